@@ -1,0 +1,6 @@
+Namespace TELSANIX
+Partial Class FrmEingabe
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace

@@ -1,0 +1,199 @@
+Imports RVent2.FormelKlasse
+Imports RVent2.BlattGrafik
+Imports System.Drawing.Imaging
+Imports Microsoft.VisualBasic.CompilerServices
+Imports Ventilation
+
+Namespace TELSANIX
+Partial Public Class FrmAnzeige
+    Inherits System.Windows.Forms.Form
+
+#Region "Control"
+#Region "Start der Routine nach der Default-Initialisierung"
+
+    ''' <summary>
+    ''' Writes the chosen radio buttons into the screen options. In each group the first checked
+    ''' button in If order wins, and a group with none checked writes no entry. Any exception,
+    ''' including a missing DisplayPanel, is swallowed, and entries written before it remain.
+    ''' </summary>
+    Friend Sub ApplyScreenOptions(Optional ByRef CB As Boolean = False)
+        Try
+            With AppState.ScreenOptions
+                .TabellenAlle = DisplayPanel.MarkAllTables.Checked
+
+                ' comboBox.tag Zuweisung der RVentoptionen
+                ' CB_option
+                .TabellenPos = DisplayPanel.ResizeZone
+                ' CB_Option
+                If Me.RbKalk_Glykolverlust.Checked Then
+                    .Btopt.Item(PayloadReader.ReadInt32(9124)) = PayloadReader.ReadInt32(9128)
+                ElseIf Me.RbKalk_rueckkuehlung.Checked Then
+                    .Btopt.Item(PayloadReader.ReadInt32(9132)) = PayloadReader.ReadInt32(9136)
+                ElseIf Me.RbKalk_Wallasek.Checked Then
+                    .Btopt.Item(PayloadReader.ReadInt32(9140)) = PayloadReader.ReadInt32(9144)
+                ElseIf Me.RbKalk_Speicherkollektor.Checked Then
+                    .Btopt.Item(PayloadReader.ReadInt32(9148)) = PayloadReader.ReadInt32(9152)
+                End If
+
+                ' CB_Bauform 
+                If Me.RbBF_U_Rohr_ST.Checked Then
+                    .Btopt.Item(PayloadReader.ReadInt32(9156)) = PayloadReader.ReadInt32(9160)
+                ElseIf Me.RbBF_U_Rohr_ML.Checked Then
+                    .Btopt.Item(PayloadReader.ReadInt32(9164)) = PayloadReader.ReadInt32(9168)
+                ElseIf Me.RBBF_U_Rohr_II.Checked Then
+                    .Btopt.Item(PayloadReader.ReadInt32(9172)) = PayloadReader.ReadInt32(9176)
+                End If
+
+                ' CB_Absorberart
+                If Me.RbAA_DoppelTRohr.Checked Then
+                    .Btopt.Item(PayloadReader.ReadInt32(9180)) = PayloadReader.ReadInt32(9184)
+                ElseIf Me.rbaa_FLACH_EP.Checked Then
+                    .Btopt.Item(PayloadReader.ReadInt32(9188)) = PayloadReader.ReadInt32(9192)
+                ElseIf Me.RBAA_BLECH_ETP.Checked Then
+                    .Btopt.Item(PayloadReader.ReadInt32(9196)) = PayloadReader.ReadInt32(9200)
+                End If
+
+                ' A separate If, outside the absorber chain, so one of these two entries is always
+                ' written whatever absorber was picked above.
+                If Me.RbAA_Flaechenheizkoerper.Checked Then     '*** Absorber =  Flachabs / Flächeheizkörper
+                    .Btopt.Item(PayloadReader.ReadInt32(9204)) = PayloadReader.ReadInt32(9208)
+                Else
+                    .Btopt.Item(PayloadReader.ReadInt32(9212)) = PayloadReader.ReadInt32(9216)
+
+                End If
+            End With
+        Catch ex As Exception
+            ' CB is assigned only on failure; on success the caller's value is left unchanged.
+            CB = PayloadReader.ReadInt32(9220) <> 0
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Runs at most one action chosen by the item's Tag, then sets option visibility by the item's
+    ''' ImageIndex. The two choices are independent.
+    ''' </summary>
+    Private Sub OnToolbarItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+
+        Dim cb As Boolean
+        Dim Wahlpos As Double
+        ' erforderliche Prüfungen von Option und Bauformen und Fluidart
+        ' und Angaben zu Optionen
+
+        Wahlpos = Val(CStr(e.ClickedItem.Tag))
+
+        ' Exact Double equality, so a Tag must parse to exactly one of these values.
+        If Wahlpos = PayloadReader.ReadDouble(9224) Then
+            ConfirmCancel()
+        ElseIf Wahlpos = PayloadReader.ReadDouble(9232) Then
+            ValidateCalculationType()
+        ElseIf Wahlpos = PayloadReader.ReadDouble(9240) Then
+            ConfirmAndPrint()
+        ElseIf Wahlpos = PayloadReader.ReadDouble(9248) Then
+            EmptyHandlerOne()
+        ElseIf Wahlpos = PayloadReader.ReadDouble(9256) Then
+            ValidateVorgabe()
+        End If
+
+        ' Read once; every button that is not singled out in a case gets this same visibility.
+        cb = PayloadReader.ReadInt32(9264) <> 0
+        ' Cases 0 to 2 and 10 cover the calculation types, 3 to 5 the designs, 6 to 8 the
+        ' absorbers. Case 9 and an ImageIndex of -1 change nothing.
+        Select Case e.ClickedItem.ImageIndex
+            Case 0
+                ' CInt of a Boolean is -1 for True and 0 for False in Visual Basic, so the product
+                ' is the negated factor, masked to unsigned 32 bits before the final comparison.
+                Me.RbKalk_Glykolverlust.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9268) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9272)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9276) And &HFFFFFFFFL)
+                Me.RbKalk_rueckkuehlung.Visible = cb
+                Me.RbKalk_Wallasek.Visible = cb
+                Me.RbKalk_Speicherkollektor.Visible = cb
+            Case 1
+                Me.RbKalk_Glykolverlust.Visible = cb
+                Me.RbKalk_rueckkuehlung.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9280) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9284)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9288) And &HFFFFFFFFL)
+                Me.RbKalk_Wallasek.Visible = cb
+                Me.RbKalk_Speicherkollektor.Visible = cb
+            Case 2
+                Me.RbKalk_Glykolverlust.Visible = cb
+                Me.RbKalk_rueckkuehlung.Visible = cb
+                Me.RbKalk_Wallasek.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9292) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9296)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9300) And &HFFFFFFFFL)
+                Me.RbKalk_Speicherkollektor.Visible = cb
+            Case 3
+                Me.RbBF_U_Rohr_ST.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9304) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9308)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9312) And &HFFFFFFFFL)
+                Me.RbBF_U_Rohr_ML.Visible = cb
+                Me.RBBF_U_Rohr_II.Visible = cb
+            Case 4
+                Me.RbBF_U_Rohr_ST.Visible = cb
+                Me.RbBF_U_Rohr_ML.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9316) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9320)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9324) And &HFFFFFFFFL)
+                Me.RBBF_U_Rohr_II.Visible = cb
+            Case 5
+                Me.RbBF_U_Rohr_ST.Visible = cb
+                Me.RbBF_U_Rohr_ML.Visible = cb
+                Me.RBBF_U_Rohr_II.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9328) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9332)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9336) And &HFFFFFFFFL)
+            Case 6
+                Me.RbAA_DoppelTRohr.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9340) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9344)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9348) And &HFFFFFFFFL)
+                Me.rbaa_FLACH_EP.Visible = cb
+                Me.RBAA_BLECH_ETP.Visible = cb
+            Case 7
+                Me.RbAA_DoppelTRohr.Visible = cb
+                Me.rbaa_FLACH_EP.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9352) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9356)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9360) And &HFFFFFFFFL)
+                Me.RBAA_BLECH_ETP.Visible = cb
+            Case 8
+                Me.RbAA_DoppelTRohr.Visible = cb
+                Me.rbaa_FLACH_EP.Visible = cb
+                Me.RBAA_BLECH_ETP.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9364) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9368)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9372) And &HFFFFFFFFL)
+            Case 9
+                ' nichts ausführen
+            Case 10
+                Me.RbKalk_Glykolverlust.Visible = cb
+                Me.RbKalk_rueckkuehlung.Visible = cb
+                Me.RbKalk_Wallasek.Visible = cb
+                Me.RbKalk_Speicherkollektor.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9376) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9380)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9384) And &HFFFFFFFFL)
+        End Select
+    End Sub
+
+    Private Sub OnDialogButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        Dim dr As DialogResult = My.Forms.FrmDialog.ShowDialog()
+
+    End Sub
+
+    Private Sub OnEmptyClick(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    ''' <summary>
+    ''' Acts only when the calculation type matches the compared value and the weight passes the
+    ''' zero comparison.
+    ''' </summary>
+    Private Sub ValidateVorgabe()
+        With AppState.ActiveFan.Vorgabe
+            If .Rechenart = PayloadReader.ReadInt32(9388) Then ' Nachtrag
+                If Decimal.Compare(.Gewicht, Decimal.Zero) > PayloadReader.ReadInt32(9392) Then
+                    ' Or rather than OrElse, so all eight design texts are compared every time.
+                    ' The third CompareString argument selects text comparison when nonzero.
+                    If (Operators.CompareString(.BAUFORM, TextResources.GetResource(3234), PayloadReader.ReadInt32(9396) <> 0) = PayloadReader.ReadInt32(9400) Or _
+                    Operators.CompareString(.BAUFORM, TextResources.GetResource(3248), PayloadReader.ReadInt32(9404) <> 0) = PayloadReader.ReadInt32(9408) Or _
+                    Operators.CompareString(.BAUFORM, TextResources.GetResource(3241), PayloadReader.ReadInt32(9412) <> 0) = PayloadReader.ReadInt32(9416) Or _
+                    Operators.CompareString(.BAUFORM, TextResources.GetResource(3255), PayloadReader.ReadInt32(9420) <> 0) = PayloadReader.ReadInt32(9424) Or _
+                    Operators.CompareString(.BAUFORM, TextResources.GetResource(3262), PayloadReader.ReadInt32(9428) <> 0) = PayloadReader.ReadInt32(9432) Or _
+                    Operators.CompareString(.BAUFORM, TextResources.GetResource(1185), PayloadReader.ReadInt32(9436) <> 0) = PayloadReader.ReadInt32(9440) Or _
+                    Operators.CompareString(.BAUFORM, TextResources.GetResource(3269), PayloadReader.ReadInt32(9444) <> 0) = PayloadReader.ReadInt32(9448) Or _
+                    Operators.CompareString(.BAUFORM, TextResources.GetResource(6440), PayloadReader.ReadInt32(9452) <> 0) = PayloadReader.ReadInt32(9456)) Then
+
+                        ' The control notice opens only if the control data set holds more tables
+                        ' than the compared count.
+                        If AppState.ControlDataSet.Tables.Count > PayloadReader.ReadInt32(9460) Then
+                            My.Forms.FrmControlNotice.ShowDialog()
+                        End If
+                    ElseIf AppState.LimitAltDataSet.Tables.Count > PayloadReader.ReadInt32(9464) Then
+                        My.Forms.FrmLimitNotice.ShowDialog()
+                    End If
+                End If
+            End If
+        End With
+    End Sub
+
+#End Region
+#End Region
+
+End Class
+End Namespace

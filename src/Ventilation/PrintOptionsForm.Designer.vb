@@ -1,0 +1,70 @@
+Namespace Ventilation
+Partial Class PrintOptionsForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FirstButton As System.Windows.Forms.Button
+    Friend WithEvents FirstComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents PoptKennCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents PoptTdat1Check As System.Windows.Forms.CheckBox
+    Friend WithEvents Popt3Check As System.Windows.Forms.CheckBox
+    Friend WithEvents PreviewCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents FirstPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents FirstTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents SecondTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents FirstLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondButton As System.Windows.Forms.Button
+    Friend WithEvents SecondLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents BP2Check As System.Windows.Forms.CheckBox
+    Friend WithEvents KennPtCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents KennPd2Check As System.Windows.Forms.CheckBox
+    Friend WithEvents KennPd1Check As System.Windows.Forms.CheckBox
+    Friend WithEvents KennDpdCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents KennPwCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents BP6Check As System.Windows.Forms.CheckBox
+    Friend WithEvents BP5Check As System.Windows.Forms.CheckBox
+    Friend WithEvents BP4Check As System.Windows.Forms.CheckBox
+    Friend WithEvents BP3Check As System.Windows.Forms.CheckBox
+    Friend WithEvents BP1Check As System.Windows.Forms.CheckBox
+    Friend WithEvents KennPStCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents KennLogRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents KennLinRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents SecondPanel As System.Windows.Forms.Panel
+    Friend WithEvents FirstPanel As System.Windows.Forms.Panel
+    Friend WithEvents FourthPanel As System.Windows.Forms.Panel
+    Friend WithEvents ThirdPanel As System.Windows.Forms.Panel
+    Friend WithEvents KennDrallCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents KennEtatotCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents KennEtastatCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents KennAkCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents KennBpCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents MainTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents FifthPanel As System.Windows.Forms.Panel
+    Friend WithEvents TdatESeiteCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents NpeSeiteCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents BP0Check As System.Windows.Forms.CheckBox
+    Friend WithEvents SixthPanel As System.Windows.Forms.Panel
+    Friend WithEvents FirstTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TenthLabel As System.Windows.Forms.Label
+    Friend WithEvents EighthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NinthLabel As System.Windows.Forms.Label
+    Friend WithEvents SeventhTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents EighthLabel As System.Windows.Forms.Label
+    Friend WithEvents SixthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SeventhLabel As System.Windows.Forms.Label
+    Friend WithEvents FifthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SixthLabel As System.Windows.Forms.Label
+    Friend WithEvents FourthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FifthLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirdTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FourthLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ThirdLabel As System.Windows.Forms.Label
+    Friend WithEvents KennESeiteCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents PoptSdatCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents KennNReiheCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents SeventhPanel As System.Windows.Forms.Panel
+    Friend WithEvents EleventhLabel As System.Windows.Forms.Label
+    Friend WithEvents BP6TextBox As System.Windows.Forms.TextBox
+End Class
+End Namespace
