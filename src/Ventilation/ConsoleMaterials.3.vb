@@ -1,7 +1,7 @@
 Namespace Ventilation
-Partial Friend NotInheritable Class ConsoleMaterials
+Partial Module ConsoleMaterials
 
-    Public Shared Sub AddFormattedColumn(ByVal name As String, ByVal value As String, Optional ByVal unit As String = "", Optional ByVal highlight As Integer = 0)
+    Public Sub AddFormattedColumn(ByVal name As String, ByVal value As String, Optional ByVal unit As String = "", Optional ByVal highlight As Integer = 0)
         Dim row(PayloadReader.ReadInt32(69364) - 1) As String
         ' The label and unit are wrapped on both sides with the same resource text.
         row(PayloadReader.ReadInt32(69368)) = HandleSlot012.Invoke(TextResources.GetResource(6188), name, TextResources.GetResource(6188))
@@ -47,5 +47,5 @@ Partial Friend NotInheritable Class ConsoleMaterials
         SentinelHolder124.Apply(Sentinel1032.Apply(Sentinel098.Apply(SingletonHolder1092.Apply(HandleSlot048.Apply(Sentinel0812.Apply(dg), InstanceHolder153.Apply(dg) - PayloadReader.ReadInt32(69548))), PayloadReader.ReadInt32(69552))), PayloadReader.ReadInt32(69556))
         dg = Nothing
     End Sub
-End Class
+End Module
 End Namespace

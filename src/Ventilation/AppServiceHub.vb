@@ -1,0 +1,59 @@
+Namespace Ventilation
+''' <summary>
+''' The program's renamed My: each name under Forms gives the default instance of the form that
+''' the code means by it.
+''' </summary>
+Friend Module AppServiceHub
+    Friend ReadOnly Forms As New FormNames
+
+    Friend NotInheritable Class FormNames
+        Friend ReadOnly Property CancelConfirmForm As TELSANIX.FrmEingabe
+            Get
+                Return My.Forms.FrmEingabe
+            End Get
+        End Property
+
+        Friend ReadOnly Property GasForm As GasMixForm
+            Get
+                Return My.Forms.GasMixForm
+            End Get
+        End Property
+
+        Friend ReadOnly Property InputForm As ItemListForm
+            Get
+                Return My.Forms.ItemListForm
+            End Get
+        End Property
+
+        Friend ReadOnly Property ItemListForm As ItemListForm
+            Get
+                Return InputForm
+            End Get
+        End Property
+
+        Friend ReadOnly Property MaterialForm As ItemListForm
+            Get
+                Return InputForm
+            End Get
+        End Property
+
+        Friend ReadOnly Property ResultsForm As ItemListForm
+            Get
+                Return InputForm
+            End Get
+        End Property
+
+        Friend ReadOnly Property StressTableForm As ItemListForm
+            Get
+                Return InputForm
+            End Get
+        End Property
+
+        Friend ReadOnly Property PrintConfirmForm As PrintOptionsForm
+            Get
+                Return My.Forms.PrintOptionsForm
+            End Get
+        End Property
+    End Class
+End Module
+End Namespace
