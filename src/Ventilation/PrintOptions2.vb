@@ -2,17 +2,17 @@ Namespace Ventilation
 Partial Module AppState
 
 ''' <summary>
-''' Plain value structure holding six integer settings and two texts.
+''' The eight design options of a print job: six integer settings and the two AKZ codes.
 ''' </summary>
 Friend Structure PrintOptions2
-    Dim Setting1 As Integer
-    Dim Setting2 As Integer
-    Dim Setting3 As Integer
-    Dim Setting4 As Integer
-    Dim Setting5 As Integer
-    Dim Setting6 As Integer
-    Dim Text1 As String
-    Dim Text2 As String
+    Dim Dreh As Integer
+    Dim Stell As Integer
+    Dim StellMotor As Integer
+    Dim ATEX As Integer
+    Dim FEPA As Integer
+    Dim Blocklager As Integer
+    Dim AKZ1 As String
+    Dim AKZ2 As String
 
 
 End Structure
