@@ -7,32 +7,32 @@ Namespace TELSANIX
         Private Sub InitializeView()
 
             With AppState.Settings
-                LblLueftungsanlagen.Text = .capt(8900)
-                LblZusZuluftanlage.Text = .capt(8904)
-                LblZusAbluftanlage.Text = .capt(8908)
-                LblWWBedarf.Text = .capt(5862)
-                LblWWBedarfsdaten.Text = .capt(8912)
-                LblWWDefaultWerte.Text = .capt(8916)
-                LblKName.Text = .capt(8920)
-                Me.Text = .capt(8924)
-                ' This is the only label whose text goes through CapsFirst.
-                LblkOrt.Text = CapsFirst(.capt(8928), True)
-                If If(AppState.ShowPreview, 1, 0) = 2002 Then LblJAZ.Text = AppState.TranslateText(AppState.Settings.caption(5075))
+                M_Dat.Text = .capt(PayloadReader.ReadInt32(8900))
+                M_Lang.Text = .capt(PayloadReader.ReadInt32(8904))
+                M_End.Text = .capt(PayloadReader.ReadInt32(8908))
+                M_Frage.Text = .capt(5862)
+                M_Info.Text = .capt(PayloadReader.ReadInt32(8912))
+                M_Help.Text = .capt(PayloadReader.ReadInt32(8916))
+                M_About.Text = .capt(PayloadReader.ReadInt32(8920))
+                Me.Text = .capt(PayloadReader.ReadInt32(8924))
+                ' This is the only label whose text went through CapsFirst, a helper missing from the tree.
+                MenuTypenvergleich.Text = .capt(PayloadReader.ReadInt32(8928))
+                If If(AppState.ShowPreview, 1, 0) = 2002 Then TSBLblProjekt.Text = AppState.TranslateText(TextResources.GetResource(5075))
 
                 ' From here on, texts come from caption and pass through TranslateText. The capt
                 ' lookups above are assigned unchanged.
-                LblHZ.Text = AppState.TranslateText(AppState.Settings.caption(6261))
-                LblHZf.Text = AppState.TranslateText(AppState.Settings.caption(6288))
-                LblZullInkTeH.Text = AppState.TranslateText(AppState.Settings.caption(6303))
-                LblZullInkTeHf.Text = AppState.TranslateText(AppState.Settings.caption(6320))
-                LblAbluInkTeH.Text = AppState.TranslateText(AppState.Settings.caption(6349))
-                LblAbluInkTehF.Text = AppState.TranslateText(AppState.Settings.caption(6374))
-                LblLueftg.Text = AppState.TranslateText(AppState.Settings.caption(6407))
-                LblAllgemein.Text = AppState.TranslateText(AppState.Settings.caption(5885))
+                TSBlbl1.Text = AppState.TranslateText(TextResources.GetResource(6261))
+                TSBlbl2.Text = AppState.TranslateText(TextResources.GetResource(6288))
+                TSBlbl3.Text = AppState.TranslateText(TextResources.GetResource(6303))
+                TSBlbl4.Text = AppState.TranslateText(TextResources.GetResource(6320))
+                TSBLblPrj.Text = AppState.TranslateText(TextResources.GetResource(6349))
+                _menuItem6.Text = AppState.TranslateText(TextResources.GetResource(6374))
+                MenuItem4.Text = AppState.TranslateText(TextResources.GetResource(6407))
+                MenuItem1.Text = AppState.TranslateText(TextResources.GetResource(5885))
 
                 ' DisplayPanel is a field that this method does not set. It must be assigned
                 ' before InitializeView runs, or this line throws a NullReferenceException.
-                DisplayPanel.Text = AppState.TranslateText(AppState.Settings.caption(874))
+                DisplayPanel.Text = AppState.TranslateText(TextResources.GetResource(874))
             End With
         End Sub
 

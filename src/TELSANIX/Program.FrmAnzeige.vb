@@ -19,46 +19,46 @@ Partial Public Class FrmAnzeige
     Friend Sub ApplyScreenOptions(Optional ByRef CB As Boolean = False)
         Try
             With AppState.ScreenOptions
-                .TabellenAlle = DisplayPanel.MarkAllTables.Checked
+                .TabellenAlle = DisplayPanel.ChkAlle.Checked
 
                 ' comboBox.tag Zuweisung der RVentoptionen
                 ' CB_option
                 .TabellenPos = DisplayPanel.ResizeZone
                 ' CB_Option
-                If Me.RbKalk_Glykolverlust.Checked Then
-                    .Btopt.Item(PayloadReader.ReadInt32(9124)) = PayloadReader.ReadInt32(9128)
-                ElseIf Me.RbKalk_rueckkuehlung.Checked Then
-                    .Btopt.Item(PayloadReader.ReadInt32(9132)) = PayloadReader.ReadInt32(9136)
-                ElseIf Me.RbKalk_Wallasek.Checked Then
-                    .Btopt.Item(PayloadReader.ReadInt32(9140)) = PayloadReader.ReadInt32(9144)
-                ElseIf Me.RbKalk_Speicherkollektor.Checked Then
-                    .Btopt.Item(PayloadReader.ReadInt32(9148)) = PayloadReader.ReadInt32(9152)
+                If Me.TSB10.Checked Then
+                    .Btopt(PayloadReader.ReadInt32(9124)) = PayloadReader.ReadInt32(9128)
+                ElseIf Me.TSB11.Checked Then
+                    .Btopt(PayloadReader.ReadInt32(9132)) = PayloadReader.ReadInt32(9136)
+                ElseIf Me.TSB12.Checked Then
+                    .Btopt(PayloadReader.ReadInt32(9140)) = PayloadReader.ReadInt32(9144)
+                ElseIf Me.TSB13.Checked Then
+                    .Btopt(PayloadReader.ReadInt32(9148)) = PayloadReader.ReadInt32(9152)
                 End If
 
                 ' CB_Bauform 
-                If Me.RbBF_U_Rohr_ST.Checked Then
-                    .Btopt.Item(PayloadReader.ReadInt32(9156)) = PayloadReader.ReadInt32(9160)
-                ElseIf Me.RbBF_U_Rohr_ML.Checked Then
-                    .Btopt.Item(PayloadReader.ReadInt32(9164)) = PayloadReader.ReadInt32(9168)
-                ElseIf Me.RBBF_U_Rohr_II.Checked Then
-                    .Btopt.Item(PayloadReader.ReadInt32(9172)) = PayloadReader.ReadInt32(9176)
+                If Me.TSB20.Checked Then
+                    .Btopt(PayloadReader.ReadInt32(9156)) = PayloadReader.ReadInt32(9160)
+                ElseIf Me.TSB21.Checked Then
+                    .Btopt(PayloadReader.ReadInt32(9164)) = PayloadReader.ReadInt32(9168)
+                ElseIf Me.TSB22.Checked Then
+                    .Btopt(PayloadReader.ReadInt32(9172)) = PayloadReader.ReadInt32(9176)
                 End If
 
                 ' CB_Absorberart
-                If Me.RbAA_DoppelTRohr.Checked Then
-                    .Btopt.Item(PayloadReader.ReadInt32(9180)) = PayloadReader.ReadInt32(9184)
-                ElseIf Me.rbaa_FLACH_EP.Checked Then
-                    .Btopt.Item(PayloadReader.ReadInt32(9188)) = PayloadReader.ReadInt32(9192)
-                ElseIf Me.RBAA_BLECH_ETP.Checked Then
-                    .Btopt.Item(PayloadReader.ReadInt32(9196)) = PayloadReader.ReadInt32(9200)
+                If Me.TSB30.Checked Then
+                    .Btopt(PayloadReader.ReadInt32(9180)) = PayloadReader.ReadInt32(9184)
+                ElseIf Me.TSB31.Checked Then
+                    .Btopt(PayloadReader.ReadInt32(9188)) = PayloadReader.ReadInt32(9192)
+                ElseIf Me.TSB32.Checked Then
+                    .Btopt(PayloadReader.ReadInt32(9196)) = PayloadReader.ReadInt32(9200)
                 End If
 
                 ' A separate If, outside the absorber chain, so one of these two entries is always
                 ' written whatever absorber was picked above.
-                If Me.RbAA_Flaechenheizkoerper.Checked Then     '*** Absorber =  Flachabs / Flächeheizkörper
-                    .Btopt.Item(PayloadReader.ReadInt32(9204)) = PayloadReader.ReadInt32(9208)
+                If Me.TSBTab.Checked Then     '*** Absorber =  Flachabs / Flächeheizkörper
+                    .Btopt(PayloadReader.ReadInt32(9204)) = PayloadReader.ReadInt32(9208)
                 Else
-                    .Btopt.Item(PayloadReader.ReadInt32(9212)) = PayloadReader.ReadInt32(9216)
+                    .Btopt(PayloadReader.ReadInt32(9212)) = PayloadReader.ReadInt32(9216)
 
                 End If
             End With
@@ -102,51 +102,51 @@ Partial Public Class FrmAnzeige
             Case 0
                 ' CInt of a Boolean is -1 for True and 0 for False in Visual Basic, so the product
                 ' is the negated factor, masked to unsigned 32 bits before the final comparison.
-                Me.RbKalk_Glykolverlust.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9268) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9272)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9276) And &HFFFFFFFFL)
-                Me.RbKalk_rueckkuehlung.Visible = cb
-                Me.RbKalk_Wallasek.Visible = cb
-                Me.RbKalk_Speicherkollektor.Visible = cb
+                Me.TSB10.Checked = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9268) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9272)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9276) And &HFFFFFFFFL)
+                Me.TSB11.Checked = cb
+                Me.TSB12.Checked = cb
+                Me.TSB13.Checked = cb
             Case 1
-                Me.RbKalk_Glykolverlust.Visible = cb
-                Me.RbKalk_rueckkuehlung.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9280) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9284)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9288) And &HFFFFFFFFL)
-                Me.RbKalk_Wallasek.Visible = cb
-                Me.RbKalk_Speicherkollektor.Visible = cb
+                Me.TSB10.Checked = cb
+                Me.TSB11.Checked = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9280) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9284)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9288) And &HFFFFFFFFL)
+                Me.TSB12.Checked = cb
+                Me.TSB13.Checked = cb
             Case 2
-                Me.RbKalk_Glykolverlust.Visible = cb
-                Me.RbKalk_rueckkuehlung.Visible = cb
-                Me.RbKalk_Wallasek.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9292) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9296)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9300) And &HFFFFFFFFL)
-                Me.RbKalk_Speicherkollektor.Visible = cb
+                Me.TSB10.Checked = cb
+                Me.TSB11.Checked = cb
+                Me.TSB12.Checked = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9292) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9296)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9300) And &HFFFFFFFFL)
+                Me.TSB13.Checked = cb
             Case 3
-                Me.RbBF_U_Rohr_ST.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9304) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9308)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9312) And &HFFFFFFFFL)
-                Me.RbBF_U_Rohr_ML.Visible = cb
-                Me.RBBF_U_Rohr_II.Visible = cb
+                Me.TSB20.Checked = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9304) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9308)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9312) And &HFFFFFFFFL)
+                Me.TSB21.Checked = cb
+                Me.TSB22.Checked = cb
             Case 4
-                Me.RbBF_U_Rohr_ST.Visible = cb
-                Me.RbBF_U_Rohr_ML.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9316) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9320)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9324) And &HFFFFFFFFL)
-                Me.RBBF_U_Rohr_II.Visible = cb
+                Me.TSB20.Checked = cb
+                Me.TSB21.Checked = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9316) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9320)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9324) And &HFFFFFFFFL)
+                Me.TSB22.Checked = cb
             Case 5
-                Me.RbBF_U_Rohr_ST.Visible = cb
-                Me.RbBF_U_Rohr_ML.Visible = cb
-                Me.RBBF_U_Rohr_II.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9328) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9332)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9336) And &HFFFFFFFFL)
+                Me.TSB20.Checked = cb
+                Me.TSB21.Checked = cb
+                Me.TSB22.Checked = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9328) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9332)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9336) And &HFFFFFFFFL)
             Case 6
-                Me.RbAA_DoppelTRohr.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9340) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9344)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9348) And &HFFFFFFFFL)
-                Me.rbaa_FLACH_EP.Visible = cb
-                Me.RBAA_BLECH_ETP.Visible = cb
+                Me.TSB30.Checked = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9340) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9344)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9348) And &HFFFFFFFFL)
+                Me.TSB31.Checked = cb
+                Me.TSB32.Checked = cb
             Case 7
-                Me.RbAA_DoppelTRohr.Visible = cb
-                Me.rbaa_FLACH_EP.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9352) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9356)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9360) And &HFFFFFFFFL)
-                Me.RBAA_BLECH_ETP.Visible = cb
+                Me.TSB30.Checked = cb
+                Me.TSB31.Checked = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9352) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9356)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9360) And &HFFFFFFFFL)
+                Me.TSB32.Checked = cb
             Case 8
-                Me.RbAA_DoppelTRohr.Visible = cb
-                Me.rbaa_FLACH_EP.Visible = cb
-                Me.RBAA_BLECH_ETP.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9364) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9368)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9372) And &HFFFFFFFFL)
+                Me.TSB30.Checked = cb
+                Me.TSB31.Checked = cb
+                Me.TSB32.Checked = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9364) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9368)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9372) And &HFFFFFFFFL)
             Case 9
                 ' nichts ausführen
             Case 10
-                Me.RbKalk_Glykolverlust.Visible = cb
-                Me.RbKalk_rueckkuehlung.Visible = cb
-                Me.RbKalk_Wallasek.Visible = cb
-                Me.RbKalk_Speicherkollektor.Visible = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9376) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9380)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9384) And &HFFFFFFFFL)
+                Me.TSB10.Checked = cb
+                Me.TSB11.Checked = cb
+                Me.TSB12.Checked = cb
+                Me.TSB13.Checked = CUInt((CInt(If(cb, 1UI, 0UI) > CUInt(PayloadReader.ReadInt32(9376) And &HFFFFFFFFL)) * PayloadReader.ReadInt32(9380)) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(9384) And &HFFFFFFFFL)
         End Select
     End Sub
 

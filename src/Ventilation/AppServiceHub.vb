@@ -7,6 +7,24 @@ Friend Module AppServiceHub
     Friend ReadOnly Forms As New FormNames
 
     Friend NotInheritable Class FormNames
+
+        Friend ReadOnly Property CalcTypeWarningForm As CalcTypeWarningForm
+            Get
+                Return My.Forms.CalcTypeWarningForm
+            End Get
+        End Property
+
+        Friend ReadOnly Property MainForm As TELSANIX.FrmAnzeige
+            Get
+                Return My.Forms.FrmAnzeige
+            End Get
+        End Property
+
+        Friend ReadOnly Property MainView As ProjectListForm
+            Get
+                Return My.Forms.ProjectListForm
+            End Get
+        End Property
         Friend ReadOnly Property CancelConfirmForm As TELSANIX.FrmEingabe
             Get
                 Return My.Forms.FrmEingabe

@@ -367,7 +367,7 @@ Partial Module AppState
 
         ' The login form opens only for one state of StatusOk.
         If If(CurrentUserData.StatusOk, 1, 0) = PayloadReader.ReadInt32(74360) Then
-            Dim resmessage As DialogResult = InstanceHolder078.Apply(My.Forms.FrmLogin)
+            Dim resmessage As DialogResult = InstanceHolder078.Apply(My.Forms.LoginForm)
         End If
 
         ' Everything after this check sits in the Else branch, so none of the remaining start-up

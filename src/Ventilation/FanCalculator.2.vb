@@ -85,7 +85,7 @@ Partial Module FanCalculator
         Sentinel0672.Invoke(InstanceHolder125.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(73684) <> 0)
         ' This runs only after every point's Regelung and all visibility flags are set.
         InitializeCharacteristics(specIndex)
-        AppServiceHub.Forms.MainForm.ResultView.ShowPage(PayloadReader.ReadInt32(73688))
+        AppServiceHub.Forms.MainForm.DisplayPanel.VidriosPlanta_Click(PayloadReader.ReadInt32(73688))
     End Sub
 
     Public Sub RefreshSetpoints(specIndex As Integer, mode As Integer, forceDesign As Boolean)

@@ -10,7 +10,7 @@ Partial Module FanCalculator
     ' One branch derives the shown values from the highest operating point's Vorgabe. The other
     ' branch shows the values stored on the specification itself.
     If mode = PayloadReader.ReadInt32(73696) Then
-        HandleSlot139.Invoke(VolumeControlSlot.Invoke(My.Forms.MainForm), NumberFormatter.Apply(Sentinel004.Apply(AppState.OperatingPoints(AppState.MaxPointIndex).Vorgabe.Vol * PayloadReader.ReadSingle(73700), PayloadReader.ReadInt32(73704))))
+        HandleSlot139.Invoke(VolumeControlSlot.Invoke(My.Forms.ItemListForm), NumberFormatter.Apply(Sentinel004.Apply(AppState.OperatingPoints(AppState.MaxPointIndex).Vorgabe.Vol * PayloadReader.ReadSingle(73700), PayloadReader.ReadInt32(73704))))
         ' Density follows the ideal gas form pressure / (R * temperature). The pressure is reduced
         ' by SS times dP over a stored divisor, and T is shifted by a stored offset. A zero R or a
         ' zero shifted temperature gives Infinity or NaN in Single arithmetic rather than an
@@ -22,24 +22,24 @@ Partial Module FanCalculator
         referenceValue = Sentinel1283.Invoke(AppState.OutputService, AppState.OperatingPoints(AppState.MaxPointIndex).Vorgabe.dP * PayloadReader.ReadSingle(73732) / density, PayloadReader.ReadSingle(73736), PayloadReader.ReadSingle(73740), PayloadReader.ReadSingle(73744), PayloadReader.ReadSingle(73748), PayloadReader.ReadSingle(73752), PayloadReader.ReadInt32(73756) <> 0)
         ' The shown value is dP corrected to the reference density and then scaled by designValue
         ' / referenceValue. A zero referenceValue makes it Infinity or NaN.
-        HandleSlot139.Invoke(NectarAnchor.Invoke(My.Forms.MainForm), NumberFormatter.Apply(Sentinel004.Apply(AppState.OperatingPoints(AppState.MaxPointIndex).Vorgabe.dP / PayloadReader.ReadSingle(73760) * (PayloadReader.ReadSingle(73764) / density) * (designValue / referenceValue), PayloadReader.ReadInt32(73768))))
-        HandleSlot139.Invoke(InstanceHolder0910.Invoke(My.Forms.MainForm), SingletonHolder133.Apply(PayloadReader.ReadInt32(73772)))
-        HandleSlot139.Invoke(Sentinel0504.Invoke(My.Forms.MainForm), SingletonHolder133.Apply(PayloadReader.ReadInt32(73776)))
-        ControlChecker.Invoke(Ixora.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(73780) <> 0)
-        ControlChecker.Invoke(Sentinel152.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(73784) <> 0)
-        ControlChecker.Invoke(SingletonHolder0952.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(73788) <> 0)
-        HandleSlot139.Invoke(FrequencyControlSlot.Invoke(My.Forms.MainForm), SingletonHolder133.Apply(AppState.OperatingPoints(AppState.MaxPointIndex).Vorgabe.Freq))
-        HandleSlot139.Invoke(Ixora.Invoke(My.Forms.MainForm), DecimalScaler.Apply(.NV))
+        HandleSlot139.Invoke(NectarAnchor.Invoke(My.Forms.ItemListForm), NumberFormatter.Apply(Sentinel004.Apply(AppState.OperatingPoints(AppState.MaxPointIndex).Vorgabe.dP / PayloadReader.ReadSingle(73760) * (PayloadReader.ReadSingle(73764) / density) * (designValue / referenceValue), PayloadReader.ReadInt32(73768))))
+        HandleSlot139.Invoke(InstanceHolder0910.Invoke(My.Forms.ItemListForm), SingletonHolder133.Apply(PayloadReader.ReadInt32(73772)))
+        HandleSlot139.Invoke(Sentinel0504.Invoke(My.Forms.ItemListForm), SingletonHolder133.Apply(PayloadReader.ReadInt32(73776)))
+        ControlChecker.Invoke(Ixora.Invoke(My.Forms.ItemListForm), PayloadReader.ReadInt32(73780) <> 0)
+        ControlChecker.Invoke(Sentinel152.Invoke(My.Forms.ItemListForm), PayloadReader.ReadInt32(73784) <> 0)
+        ControlChecker.Invoke(SingletonHolder0952.Invoke(My.Forms.ItemListForm), PayloadReader.ReadInt32(73788) <> 0)
+        HandleSlot139.Invoke(FrequencyControlSlot.Invoke(My.Forms.ItemListForm), SingletonHolder133.Apply(AppState.OperatingPoints(AppState.MaxPointIndex).Vorgabe.Freq))
+        HandleSlot139.Invoke(Ixora.Invoke(My.Forms.ItemListForm), DecimalScaler.Apply(.NV))
     Else
-        HandleSlot139.Invoke(VolumeControlSlot.Invoke(My.Forms.MainForm), DecimalScaler.Apply(.VOL))
-        HandleSlot139.Invoke(NectarAnchor.Invoke(My.Forms.MainForm), DecimalScaler.Apply(.DR))
-        HandleSlot139.Invoke(InstanceHolder0910.Invoke(My.Forms.MainForm), SingletonHolder133.Apply(PayloadReader.ReadInt32(73792)))
-        HandleSlot139.Invoke(Sentinel0504.Invoke(My.Forms.MainForm), DecimalScaler.Apply(.TBmax))
-        HandleSlot139.Invoke(FrequencyControlSlot.Invoke(My.Forms.MainForm), SingletonHolder133.Apply(AppState.OperatingPoints(AppState.MaxPointIndex).Vorgabe.Freq))
-        HandleSlot139.Invoke(Ixora.Invoke(My.Forms.MainForm), DecimalScaler.Apply(.NV))
-        ControlChecker.Invoke(Ixora.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(73796) <> 0)
-        ControlChecker.Invoke(Sentinel152.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(73800) <> 0)
-        ControlChecker.Invoke(SingletonHolder0952.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(73804) <> 0)
+        HandleSlot139.Invoke(VolumeControlSlot.Invoke(My.Forms.ItemListForm), DecimalScaler.Apply(.VOL))
+        HandleSlot139.Invoke(NectarAnchor.Invoke(My.Forms.ItemListForm), DecimalScaler.Apply(.DR))
+        HandleSlot139.Invoke(InstanceHolder0910.Invoke(My.Forms.ItemListForm), SingletonHolder133.Apply(PayloadReader.ReadInt32(73792)))
+        HandleSlot139.Invoke(Sentinel0504.Invoke(My.Forms.ItemListForm), DecimalScaler.Apply(.TBmax))
+        HandleSlot139.Invoke(FrequencyControlSlot.Invoke(My.Forms.ItemListForm), SingletonHolder133.Apply(AppState.OperatingPoints(AppState.MaxPointIndex).Vorgabe.Freq))
+        HandleSlot139.Invoke(Ixora.Invoke(My.Forms.ItemListForm), DecimalScaler.Apply(.NV))
+        ControlChecker.Invoke(Ixora.Invoke(My.Forms.ItemListForm), PayloadReader.ReadInt32(73796) <> 0)
+        ControlChecker.Invoke(Sentinel152.Invoke(My.Forms.ItemListForm), PayloadReader.ReadInt32(73800) <> 0)
+        ControlChecker.Invoke(SingletonHolder0952.Invoke(My.Forms.ItemListForm), PayloadReader.ReadInt32(73804) <> 0)
     End If
     End With
     End Sub

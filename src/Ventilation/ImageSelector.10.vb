@@ -118,5 +118,14 @@ Partial Friend Class ImageSelector
         ' A True IsRetry becomes -1, the Visual Basic value of True, before the comparison.
         If (If(AppState.IsRetry, -1, 0)) = PayloadReader.ReadInt32(2172) Then DrawVentilationPoint(CInt(_lastMode))
     End Sub
+
+    ''' <summary>
+    ''' Shared handler of the point buttons: shows the data table of one point (or of all) and
+    ''' keeps the choice for ApplyLastMode.
+    ''' </summary>
+    Friend Sub VidriosPlanta_Click(ByVal mode As Integer)
+        _lastMode = mode
+        DrawVentilationPoint(mode)
+    End Sub
 End Class
 End Namespace

@@ -8,7 +8,7 @@ Namespace Ventilation
 Partial Friend Class ImageSelector
     Inherits System.Windows.Forms.UserControl
 
-    Private WithEvents Bild_Typ As System.Windows.Forms.Label
+    Friend WithEvents Bild_Typ As System.Windows.Forms.Label
 
 #Region " Designer "
 

@@ -18,20 +18,20 @@ Partial Class ImageSelector
         AppState.IsValid = PayloadReader.ReadInt32(1160) <> 0
         AppState.ShowDetails = PayloadReader.ReadInt32(1164) <> 0
 
-        Sentinel0672.Invoke(Sentinel1004.Invoke(K5s), PayloadReader.ReadInt32(1168) <> 0)
-        Sentinel0672.Invoke(Sentinel1262.Invoke(K5s), PayloadReader.ReadInt32(1172) <> 0)
-        Sentinel0672.Invoke(HandleSlot010.Invoke(K5s), PayloadReader.ReadInt32(1176) <> 0)
-        Sentinel0672.Invoke(Wicket.Invoke(K5s), PayloadReader.ReadInt32(1180) <> 0)
-        Sentinel0672.Invoke(SentinelHolder056.Invoke(K5s), PayloadReader.ReadInt32(1184) <> 0)
+        Sentinel0672.Invoke(Sentinel1004.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(1168) <> 0)
+        Sentinel0672.Invoke(Sentinel1262.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(1172) <> 0)
+        Sentinel0672.Invoke(HandleSlot010.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(1176) <> 0)
+        Sentinel0672.Invoke(Wicket.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(1180) <> 0)
+        Sentinel0672.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(1184) <> 0)
         ' Both branches set the same OnyxMarker option. Only the flag passed depends on whether
         ' the fan's BAUFORM result matches the stored value.
-        If SingletonHolder0102.Execute(AppState.OperatingPoints(PayloadReader.ReadInt32(1188)).Vorgabe.BAUFORM, TextResources.GetResource(1185), PayloadReader.ReadInt32(1192) <> 0) = PayloadReader.ReadInt32(1196) Then Sentinel0672.Invoke(OnyxMarker.Invoke(K5s), PayloadReader.ReadInt32(1200) <> 0) Else Sentinel0672.Invoke(OnyxMarker.Invoke(K5s), PayloadReader.ReadInt32(1204) <> 0)
-        Sentinel0672.Invoke(Sentinel0183.Invoke(K5s), PayloadReader.ReadInt32(1208) <> 0)
+        If SingletonHolder0102.Execute(AppState.OperatingPoints(PayloadReader.ReadInt32(1188)).Vorgabe.BAUFORM, TextResources.GetResource(1185), PayloadReader.ReadInt32(1192) <> 0) = PayloadReader.ReadInt32(1196) Then Sentinel0672.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(1200) <> 0) Else Sentinel0672.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(1204) <> 0)
+        Sentinel0672.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(1208) <> 0)
 
-        Sentinel0672.Invoke(SelfHolder036.Invoke(K5s), PayloadReader.ReadInt32(1212) <> 0)
-        Sentinel0672.Invoke(Gale.Invoke(K5s), PayloadReader.ReadInt32(1216) <> 0)
-        Sentinel0672.Invoke(ValueLocator.Invoke(K5s), PayloadReader.ReadInt32(1220) <> 0)
-        Sentinel0672.Invoke(InstanceHolder125.Invoke(K5s), PayloadReader.ReadInt32(1224) <> 0)
+        Sentinel0672.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(1212) <> 0)
+        Sentinel0672.Invoke(Gale.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(1216) <> 0)
+        Sentinel0672.Invoke(ValueLocator.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(1220) <> 0)
+        Sentinel0672.Invoke(InstanceHolder125.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(1224) <> 0)
 
         InstanceHolder0402.Invoke(InstanceHolder136.Invoke(Me), SingletonHolder0452.Invoke(InstanceHolder148.Invoke(Me)))
 

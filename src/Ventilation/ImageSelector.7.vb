@@ -105,7 +105,7 @@ Partial Class ImageSelector
             End If
         End With
 
-        RefreshDisplay(PayloadReader.ReadInt32(1384))
+        ArrangeItems(PayloadReader.ReadInt32(1384))
 
     End Sub
 

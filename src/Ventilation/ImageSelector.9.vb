@@ -4,11 +4,11 @@ Partial Friend Class ImageSelector
 
     Friend Sub DrawVentilationPoint(ByVal index As Integer)
 
-        PicDiagram.Image = PicDiagramBackground.Image
+        Bild_Liste.Image = Bild_Liste_BG.Image
         DrawPoints()
-        DrawPoints(index, ChkShowAll.Checked)
-        PicLegend.Visible = PayloadReader.ReadInt32(1528) <> 0
-        PnlLegend.Visible = PayloadReader.ReadInt32(1532) <> 0
+        DrawPoints(index, ChkAlle.Checked)
+        Cont0.Visible = PayloadReader.ReadInt32(1528) <> 0
+        Cont1.Visible = PayloadReader.ReadInt32(1532) <> 0
 
         Dim bmp As Bitmap
         Dim gr As Graphics
@@ -17,7 +17,7 @@ Partial Friend Class ImageSelector
         Dim k As Integer
         Dim hasData As Boolean
 
-        With PicLegend
+        With Cont0
             .Font = New Font(TextResources.GetResource(1242), PayloadReader.ReadSingle(1536))
             ' This first bitmap is used only to measure text. The legend image is created later,
             ' once the final height is known.
@@ -70,7 +70,7 @@ Partial Friend Class ImageSelector
             ' replaces the image.
             bmp = New Bitmap(.Image)
             gr = Graphics.FromImage(bmp)
-            AppState.OutputService.DrawPointData(index, AppState.ActiveFan, AppState.SpecificationList(AppState.ActivePointCount).Knr_dp, AppState.SpecificationList(AppState.ActivePointCount).Knr_Pw, gr, PicLegend.Width, AppState.PriceList.P_Venti)
+            AppState.OutputService.DrawPointData(index, AppState.ActiveFan, AppState.SpecificationList(AppState.ActivePointCount).Knr_dp, AppState.SpecificationList(AppState.ActivePointCount).Knr_Pw, gr, Cont0.Width, AppState.PriceList.P_Venti)
             .Image = bmp
         End With
 
@@ -93,12 +93,12 @@ Partial Friend Class ImageSelector
                         If AppState.HasAdminRights Then
                             AppState.FanList.XPunkt(PayloadReader.ReadInt32(1860), PayloadReader.ReadInt32(1864)) = PayloadReader.ReadSingle(1868)
                             AppState.FanList.YPunkt(PayloadReader.ReadInt32(1872)) = PayloadReader.ReadSingle(1876)
-                            Dim result As DialogResult = My.Forms.FrmPointInput.ShowDialog()
+                            Dim result As DialogResult = My.Forms.ItemListForm.ShowDialog()
                         End If
                     Else
                         FanCalculator.LoadSetpoints(AppState.ActivePointCount, AppState.FanList.NVent)
                     End If
-                    UpdateDisplay(PayloadReader.ReadInt32(1880))
+                    DrawVentilationPoint(PayloadReader.ReadInt32(1880))
                     Me.Cursor = Cursors.Default
                 End If
             End If
@@ -128,11 +128,11 @@ Partial Friend Class ImageSelector
         If AppState.FanList.NVent > PayloadReader.ReadInt32(1912) And If(IsLoaded, 1, 0) = PayloadReader.ReadInt32(1916) Then
             posX = e.X
             posY = e.Y
-            ' Coordinates from the control matched by this check are relative to it, so PicChart's
+            ' Coordinates from the control matched by this check are relative to it, so Bild_Typ's
             ' location is added to bring them into the chart's frame before scaling.
             If InStr(sender.ToString(), TextResources.GetResource(1359), CType(PayloadReader.ReadInt32(1920), CompareMethod)) > PayloadReader.ReadInt32(1924) Then
-                posX = posX + PicChart.Location.X
-                posY = posY + PicChart.Location.Y
+                posX = posX + Bild_Typ.Location.X
+                posY = posY + Bild_Typ.Location.Y
             End If
 
             plotX = CDec(posX)

@@ -62,7 +62,7 @@ Namespace Ventilation
                         Dim row As DataRow = AppState.FanDataSet.Tables(TextResources.GetResource(6545)).Rows(PayloadReader.ReadInt32(76508))
                         AppState.ActiveFan.Kopfdaten.Kopftext(PayloadReader.ReadInt32(76512)) = Format(row(TextResources.GetResource(6596)), TextResources.GetResource(6607)) & TextResources.GetResource(6610) & CedarLedger.Invoke(row(TextResources.GetResource(6617)))
                         row = Nothing
-                        GaleVault.SetLabelText(Elm2.Invoke(My.Forms.MainForm), TextResources.GetResource(5075))
+                        GaleVault.SetLabelText(Elm2.Invoke(My.Forms.FrmAnzeige), TextResources.GetResource(5075))
                         AppState.PointCount = AppState.SelectedPoint
                         AppState.MaxPointIndex = AppState.PointTotal
                         AppState.OperatingPoints = AppState.ReferencePoints
@@ -128,7 +128,7 @@ Namespace Ventilation
                     entryCount = AppState.UpdateSeriesEntry(.ProjektTyp.Baureihe, .ProjektTyp.Bauform, CInt(.ProjektTyp.Frequenz), 0D, 0D, 0D, PayloadReader.ReadInt32(76600), CStr(AppState.FanDataSet.Tables(TextResources.GetResource(6545)).Rows(PayloadReader.ReadInt32(76604))(TextResources.GetResource(6562))), CStr(AppState.FanDataSet.Tables(TextResources.GetResource(6545)).Rows(PayloadReader.ReadInt32(76608))(TextResources.GetResource(6589))))
                     If entryCount > PayloadReader.ReadInt32(76612) Then
                         AppState.ShowLicenseWarning()
-                        Dim selector As ImageSelector = My.Forms.MainForm.ChartSelector
+                        Dim selector As ImageSelector = My.Forms.FrmAnzeige.DisplayPanel
                         AppState.UseStandardAir = PayloadReader.ReadInt32(76616) <> 0
                         AppState.ShowDetails = PayloadReader.ReadInt32(76620) <> 0
                         selector.UpdateChart(PayloadReader.ReadInt32(76624))
@@ -147,30 +147,30 @@ Namespace Ventilation
                                         If HandleSlot001.Invoke(AppState.FanList.TypNr, typeIndex, zyIndex, zxIndex) = pointIndex Then
                                             AppState.FanList.ZY = zyIndex
                                             AppState.FanList.ZX = zxIndex
-                                            My.Forms.MainForm.ChartSelector.LoadSettings(PayloadReader.ReadInt32(76672) <> 0)
+                                            My.Forms.FrmAnzeige.DisplayPanel.LoadSettings(PayloadReader.ReadInt32(76672) <> 0)
                                             With .Screenoptionen
                                                 ' All four views are first set to one visibility.
                                                 ' The chain below then changes at most one of them,
                                                 ' chosen by Btopt, so the order of reset and
                                                 ' selection matters.
-                                                VisibleSetter.Invoke(SentinelHolder056.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(76676) <> 0)
-                                                VisibleSetter.Invoke(OnyxMarker.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(76680) <> 0)
-                                                VisibleSetter.Invoke(Sentinel0183.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(76684) <> 0)
-                                                VisibleSetter.Invoke(SelfHolder036.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(76688) <> 0)
+                                                VisibleSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76676) <> 0)
+                                                VisibleSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76680) <> 0)
+                                                VisibleSetter.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76684) <> 0)
+                                                VisibleSetter.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76688) <> 0)
                                                 If .Btopt(PayloadReader.ReadInt32(76692)) = PayloadReader.ReadInt32(76696) Then
-                                                    VisibleSetter.Invoke(SentinelHolder056.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(76700) <> 0)
+                                                    VisibleSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76700) <> 0)
                                                 ElseIf .Btopt(PayloadReader.ReadInt32(76704)) = PayloadReader.ReadInt32(76708) Then
-                                                    VisibleSetter.Invoke(OnyxMarker.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(76712) <> 0)
+                                                    VisibleSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76712) <> 0)
                                                 ElseIf .Btopt(PayloadReader.ReadInt32(76716)) = PayloadReader.ReadInt32(76720) Then
-                                                    VisibleSetter.Invoke(Sentinel0183.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(76724) <> 0)
+                                                    VisibleSetter.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76724) <> 0)
                                                 ElseIf .Btopt(PayloadReader.ReadInt32(76728)) = PayloadReader.ReadInt32(76732) Then
-                                                    VisibleSetter.Invoke(SelfHolder036.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(76736) <> 0)
+                                                    VisibleSetter.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76736) <> 0)
                                                 End If
                                             End With
                                             If SingletonHolder0102.Invoke(AppState.ActiveFan.Vorgabe.BAUFORM, TextResources.GetResource(1185), PayloadReader.ReadInt32(76740) <> 0) = PayloadReader.ReadInt32(76744) Then
-                                                Sentinel0672.Invoke(OnyxMarker.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(76748) <> 0)
+                                                Sentinel0672.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76748) <> 0)
                                             Else
-                                                Sentinel0672.Invoke(OnyxMarker.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(76752) <> 0)
+                                                Sentinel0672.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76752) <> 0)
                                             End If
                                             ' ActivePointCount is set here and only read in
                                             ' RefreshOperatingPoints. That routine therefore uses
@@ -288,27 +288,27 @@ Namespace Ventilation
                                                     AppState.FanList.ZX = zxIndex
                                                     ' The chart index is typeIndex shifted by the value
                                                     ' read here.
-                                                    My.Forms.MainForm.ChartSelector.DrawChart(typeIndex - PayloadReader.ReadInt32(77056))
-                                                    My.Forms.MainForm.ChartSelector.LoadSettings(PayloadReader.ReadInt32(77060) <> 0)
+                                                    My.Forms.FrmAnzeige.DisplayPanel.DrawChart(typeIndex - PayloadReader.ReadInt32(77056))
+                                                    My.Forms.FrmAnzeige.DisplayPanel.LoadSettings(PayloadReader.ReadInt32(77060) <> 0)
                                                     With .Screenoptionen
-                                                        VisibleSetter.Invoke(SentinelHolder056.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(77064) <> 0)
-                                                        VisibleSetter.Invoke(OnyxMarker.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(77068) <> 0)
-                                                        VisibleSetter.Invoke(Sentinel0183.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(77072) <> 0)
-                                                        VisibleSetter.Invoke(SelfHolder036.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(77076) <> 0)
+                                                        VisibleSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77064) <> 0)
+                                                        VisibleSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77068) <> 0)
+                                                        VisibleSetter.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77072) <> 0)
+                                                        VisibleSetter.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77076) <> 0)
                                                         If .Btopt(PayloadReader.ReadInt32(77080)) = PayloadReader.ReadInt32(77084) Then
-                                                            VisibleSetter.Invoke(SentinelHolder056.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(77088) <> 0)
+                                                            VisibleSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77088) <> 0)
                                                         ElseIf .Btopt(PayloadReader.ReadInt32(77092)) = PayloadReader.ReadInt32(77096) Then
-                                                            VisibleSetter.Invoke(OnyxMarker.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(77100) <> 0)
+                                                            VisibleSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77100) <> 0)
                                                         ElseIf .Btopt(PayloadReader.ReadInt32(77104)) = PayloadReader.ReadInt32(77108) Then
-                                                            VisibleSetter.Invoke(Sentinel0183.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(77112) <> 0)
+                                                            VisibleSetter.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77112) <> 0)
                                                         ElseIf .Btopt(PayloadReader.ReadInt32(77116)) = PayloadReader.ReadInt32(77120) Then
-                                                            VisibleSetter.Invoke(SelfHolder036.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(77124) <> 0)
+                                                            VisibleSetter.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77124) <> 0)
                                                         End If
                                                     End With
                                                     If SingletonHolder0102.Invoke(AppState.ActiveFan.Vorgabe.BAUFORM, TextResources.GetResource(1185), PayloadReader.ReadInt32(77128) <> 0) = PayloadReader.ReadInt32(77132) Then
-                                                        Sentinel0672.Invoke(OnyxMarker.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(77136) <> 0)
+                                                        Sentinel0672.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77136) <> 0)
                                                     Else
-                                                        Sentinel0672.Invoke(OnyxMarker.Invoke(My.Forms.MainForm), PayloadReader.ReadInt32(77140) <> 0)
+                                                        Sentinel0672.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77140) <> 0)
                                                     End If
                                                     ' ActivePointCount is not set in this routine. The
                                                     ' value comes from the last run of
@@ -409,13 +409,13 @@ Namespace Ventilation
                 If saveResult = PayloadReader.ReadInt32(77296) Then
                     MsgBox(TextResources.GetResource(43972), CType(PayloadReader.ReadInt32(77300), MsgBoxStyle), TextResources.GetResource(11016))
                     AppState.ShowPreview = PayloadReader.ReadInt32(77304) <> 0
-                    GaleVault.SetLabelText(Elm2.Invoke(My.Forms.MainForm), TextResources.GetResource(5075))
+                    GaleVault.SetLabelText(Elm2.Invoke(My.Forms.FrmAnzeige), TextResources.GetResource(5075))
                     result = TextResources.GetResource(607)
                 Else
                     ' ProjectFan is cleared before ProjectLoader receives it.
                     AppState.ProjectFan = Nothing
                     Dim loaded As Boolean = ProjectLoader.Invoke(AppState.ProjectService, AppState.FanDataSet, AppState.ProjectFan, AppState.PathSettings, AppState.Settings.Einheiten, PayloadReader.ReadInt32(77308) <> 0)
-                    GaleVault.SetLabelText(Elm2.Invoke(My.Forms.MainForm), CStr(AppState.FanDataSet.Tables(TextResources.GetResource(6545)).Rows(PayloadReader.ReadInt32(77312))(TextResources.GetResource(6562)) & TextResources.GetResource(3343) & AppState.FanDataSet.Tables(TextResources.GetResource(6545)).Rows(PayloadReader.ReadInt32(77316))(TextResources.GetResource(6589))))
+                    GaleVault.SetLabelText(Elm2.Invoke(My.Forms.FrmAnzeige), CStr(AppState.FanDataSet.Tables(TextResources.GetResource(6545)).Rows(PayloadReader.ReadInt32(77312))(TextResources.GetResource(6562)) & TextResources.GetResource(3343) & AppState.FanDataSet.Tables(TextResources.GetResource(6545)).Rows(PayloadReader.ReadInt32(77316))(TextResources.GetResource(6589))))
                     If AppState.UseLocalData Then
                         Dim startViewer As Boolean = PayloadReader.ReadInt32(77320) <> 0
                         If mode = PayloadReader.ReadInt32(77324) Then
@@ -451,7 +451,7 @@ Namespace Ventilation
             Else
                 Dim answer As MsgBoxResult = MsgBox(TextResources.GetResource(43972), CType(PayloadReader.ReadInt32(77380), MsgBoxStyle), TextResources.GetResource(11016))
                 AppState.ShowPreview = PayloadReader.ReadInt32(77384) <> 0
-                GaleVault.SetLabelText(Elm2.Invoke(My.Forms.MainForm), TextResources.GetResource(5075))
+                GaleVault.SetLabelText(Elm2.Invoke(My.Forms.FrmAnzeige), TextResources.GetResource(5075))
             End If
             Return result
         End Function

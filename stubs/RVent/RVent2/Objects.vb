@@ -149,6 +149,9 @@ Public Structure obj_Kennlinie
     Public Knr_dp As Integer
     Public Knr_Pw As Integer
     Public nWINKELBP As Integer
+    Public Phi() As Single
+    Public Psi() As Single
+    Public Lambda() As Single
 End Structure
 
 Public Structure obj_Meldung
@@ -466,6 +469,9 @@ End Structure
 
 Public Structure obj_Kennlinienwerte
     Public KennlinienwerteNReihe As obj_KennlinienwerteNReihe
+    Public V() As Single
+    Public dPt() As Single
+    Public Pw() As Single
 End Structure
 
 Public Structure obj_KennlinienwerteNReihe
@@ -710,6 +716,8 @@ End Structure
 
 Public Structure obj_Kennwerte
     Public Kenntyp As Integer
+    Public Phi() As Single
+    Public Psi() As Single
 End Structure
 
 Public Structure obj_Werkstoff

@@ -1,0 +1,36 @@
+' Stand-in for the maker's RVent2 library, written from its callers: the project data service.
+' The members here are the ones the start-up uses; they read the shipped project data file
+' (Projekte.xml: the project table 6545 and the company list Firmen).
+Imports System.IO
+
+Namespace RVent2
+Partial Public Class RVent2ClsProjektADO
+
+    ''' <summary>
+    ''' Reads the project (fan) table 6545 into the data set, replacing a table of that name: its
+    ''' columns, and no rows, since no project is open at start. Returns the number of projects
+    ''' stored, or -1 when the project data file is missing.
+    ''' </summary>
+    Public Function VentilatorTabelleLesen(ByVal data As DataSet, ByVal seriesIndex As Integer, ByVal user As obj_UserData, ByVal paths As obj_Daten) As Long
+        If Not File.Exists(DataFiles.FullName("Projekte.xml")) Then Return -1
+        Dim table As DataTable = DataFiles.Load("Projekte.xml").Tables("6545")
+        If data.Tables.Contains(table.TableName) Then data.Tables.Remove(table.TableName)
+        data.Tables.Add(table.Clone())
+        Return table.Rows.Count
+    End Function
+
+    ''' <summary>Reads the company list (number, name, offer and order prefixes).</summary>
+    Public Sub FirmenLaden(ByRef companies() As obj_Firma, ByVal paths As obj_Daten)
+        Dim table As DataTable = DataFiles.Load("Projekte.xml").Tables("Firmen")
+        ReDim companies(Math.Max(table.Rows.Count, 1) - 1)
+        For i As Integer = 0 To table.Rows.Count - 1
+            Dim row As DataRow = table.Rows(i)
+            companies(i).FirmaNr = CInt(row("FirmaNr"))
+            companies(i).FirmenName = CStr(row("FirmenName"))
+            companies(i).PräfixAngebot = CStr(row("PräfixAngebot"))
+            companies(i).PräfixAuftrag = CStr(row("PräfixAuftrag"))
+        Next
+    End Sub
+
+End Class
+End Namespace
