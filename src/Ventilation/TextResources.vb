@@ -1,11 +1,16 @@
 ' Stand-in. The original build hid its strings in an encrypted payload that this project does
 ' not have. Each reader returns the id written as digits (GetResource(6545) gives "6545"), never
 ' the hidden text. Tables, columns, files and resources that the code looks up by such an id
-' carry that id as their name in the shipped data.
+' carry that id as their name in the shipped data. An id whose digits would break a job (a number
+' format) gets a neutral value of the needed kind in the small table below instead.
 Namespace Ventilation
 Friend NotInheritable Class TextResources
+    Private Shared ReadOnly NeutralValues As New Dictionary(Of Integer, String) From {
+        {24869, "0.000"}}
 
     Friend Shared Function GetResource(ByVal id As Integer) As String
+        Dim value As String = Nothing
+        If NeutralValues.TryGetValue(id, value) Then Return value
         Return id.ToString(Globalization.CultureInfo.InvariantCulture)
     End Function
 
