@@ -452,7 +452,7 @@ End Class
 ''' <summary>The chart's main picture (scrolls with both bars).</summary>
 Friend NotInheritable Class InstanceHolder136
     Friend Shared Function Invoke(ByVal chart As ImageSelector) As PictureBox
-        Return chart.K_Graph0
+        Return chart.Bild_Liste
     End Function
     Friend Shared Function Apply(ByVal chart As ImageSelector) As PictureBox
         Return Invoke(chart)
