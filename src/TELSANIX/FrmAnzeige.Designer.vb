@@ -261,6 +261,9 @@ Partial Public Class FrmAnzeige
         AddHandler M_End.Click, AddressOf OnCloseClicked
         AddHandler M_Info.Click, AddressOf OnDialogButtonClick
         AddHandler _menuItem6.Click, AddressOf RestoreWindowLayout
+        AddHandler BtnRDE.Click, AddressOf OnLaunchClick
+        AddHandler M_Help.Click, AddressOf OnOpenFolderClick
+        AddHandler TSBHilfe.Click, AddressOf OnOpenFolderClick
         CType(StatusBarPanel4, System.ComponentModel.ISupportInitialize).EndInit()
         CType(StatusBarPanel3, System.ComponentModel.ISupportInitialize).EndInit()
         CType(StatusBarPanel2, System.ComponentModel.ISupportInitialize).EndInit()

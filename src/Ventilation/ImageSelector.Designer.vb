@@ -39,30 +39,31 @@ Partial Class ImageSelector
         Me.PanelBP.SuspendLayout()
         Me.SuspendLayout()
         '
-        'CmdBP0 .. CmdBP6: the operating point buttons; Tag is the point index. The names begin
-        'with the id of the text that Render compares them with (resource 1192).
+        'CmdBP0 .. CmdBP6: the operating point buttons; Tag is the number of the operating point
+        '(points count from 1, point 0 holds the units), which Render compares with PointCount.
+        'The names begin with the id of the text that Render compares them with (resource 1192).
         '
         Me.CmdBP0.Name = "11920"
-        Me.CmdBP0.Text = "0"
-        Me.CmdBP0.Tag = 0
+        Me.CmdBP0.Text = "1"
+        Me.CmdBP0.Tag = 1
         Me.CmdBP1.Name = "11921"
-        Me.CmdBP1.Text = "1"
-        Me.CmdBP1.Tag = 1
+        Me.CmdBP1.Text = "2"
+        Me.CmdBP1.Tag = 2
         Me.CmdBP2.Name = "11922"
-        Me.CmdBP2.Text = "2"
-        Me.CmdBP2.Tag = 2
+        Me.CmdBP2.Text = "3"
+        Me.CmdBP2.Tag = 3
         Me.CmdBP3.Name = "11923"
-        Me.CmdBP3.Text = "3"
-        Me.CmdBP3.Tag = 3
+        Me.CmdBP3.Text = "4"
+        Me.CmdBP3.Tag = 4
         Me.CmdBP4.Name = "11924"
-        Me.CmdBP4.Text = "4"
-        Me.CmdBP4.Tag = 4
+        Me.CmdBP4.Text = "5"
+        Me.CmdBP4.Tag = 5
         Me.CmdBP5.Name = "11925"
-        Me.CmdBP5.Text = "5"
-        Me.CmdBP5.Tag = 5
+        Me.CmdBP5.Text = "6"
+        Me.CmdBP5.Tag = 6
         Me.CmdBP6.Name = "11926"
-        Me.CmdBP6.Text = "6"
-        Me.CmdBP6.Tag = 6
+        Me.CmdBP6.Text = "7"
+        Me.CmdBP6.Tag = 7
         '
         'PanelBP
         '

@@ -1,47 +1,11 @@
 Imports System.Windows.Forms
 Imports Ventilation
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' The start: start-up sequence, sign-in, main window and the settings file, run through the
 ''' program's own code under Xvfb. Each test starts from an empty user folder.
 ''' </summary>
 Public Class StartTests
-
-    Private Shared Sub UseNewUserFolder()
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "RadialFansTests", Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(folder)
-        Environment.SetEnvironmentVariable("RVENT_USERPATH", folder)
-    End Sub
-
-    ' Answers the modal dialogs of the start-up as a user would: confirms the sign-in and
-    ' closes the operating-point input that opens while no fan matches the stored point.
-    Private Shared Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
-        For Each open As Form In Application.OpenForms
-            If TypeOf open Is LoginForm Then
-                DirectCast(open, LoginForm).OkButton.PerformClick()
-                Exit For
-            ElseIf TypeOf open Is TELSANIX.FrmEingabe AndAlso open.Visible Then
-                open.Close()
-                Exit For
-            End If
-        Next
-    End Sub
-
-    Private Shared Sub RunAnswered(ByVal action As Action)
-        AddHandler Application.Idle, AddressOf AnswerDialogs
-        Try
-            action()
-        Finally
-            RemoveHandler Application.Idle, AddressOf AnswerDialogs
-        End Try
-    End Sub
-
-    Private Shared Sub StartUp()
-        UseNewUserFolder()
-        RunAnswered(AddressOf AppState.InitializeSettings)
-    End Sub
 
     <Fact>
     Public Sub StartUpSignsInTheShippedUserAndLoadsTheCatalogue()
@@ -80,10 +44,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub MainWindowShowsToolbarMenuStatusBarAndChart()
-        UseNewUserFolder()
-        Dim window As TELSANIX.FrmAnzeige = AppServiceHub.Forms.MainForm
-        RunAnswered(AddressOf window.Show)
-        Application.DoEvents()
+        Dim window As TELSANIX.FrmAnzeige = TestSupport.MainWindow()
 
         Assert.True(window.Visible)
         Assert.True(window.ToolStrip1.Items.Contains(window.TSBEingabe))
