@@ -14,7 +14,7 @@ Partial Public Class FrmEingabe
                 ' f is the value interpolated at the air temperature T. Both the relative humidity
                 ' and the saturation checks use it, until it is overwritten further down.
                 f = InterpolateValue(.T)
-                If rbBPKin.Checked Then
+                If OBox1.Checked Then
                     ' This divides out the unit factor, so lf_abs is held independent of the
                     ' chosen unit. The write-backs multiply by the same factor to display it
                     ' again.
@@ -25,8 +25,8 @@ Partial Public Class FrmEingabe
                     ' percentage.
                     If f >= .P / PayloadReader.ReadSingle(51868) Then
                         .EinheitSel(PayloadReader.ReadInt32(51876)).BPval = .lf_abs * .EinheitSel(PayloadReader.ReadInt32(51880)).Faktor * PayloadReader.ReadSingle(51884)
-                        lbBP1.Text = FormatNumber(.EinheitSel(PayloadReader.ReadInt32(51888)).BPval, .EinheitSel(PayloadReader.ReadInt32(51892)).Dezimal)
-                        bM.Text = TextResources.GetResource(24862)
+                        TBox3.Text = FormatNumber(.EinheitSel(PayloadReader.ReadInt32(51888)).BPval, .EinheitSel(PayloadReader.ReadInt32(51892)).Dezimal)
+                        TBox4.Text = TextResources.GetResource(24862)
                     Else
                         ' Entries above the limit are capped, not rejected. The message box answer
                         ' is ignored, and lf_abs is then derived from the capped lf_rel.
@@ -41,23 +41,23 @@ Partial Public Class FrmEingabe
                             .lf_abs = PayloadReader.ReadDouble(51916) * f * .lf_rel / (.P / PayloadReader.ReadSingle(51924) - .lf_rel * f)
                             .lf_tau = .T
                             .EinheitSel(PayloadReader.ReadInt32(51928)).BPval = .lf_abs * .EinheitSel(PayloadReader.ReadInt32(51932)).Faktor * PayloadReader.ReadSingle(51936)
-                            lbBP1.Text = FormatNumber(.EinheitSel(PayloadReader.ReadInt32(51940)).BPval, .EinheitSel(PayloadReader.ReadInt32(51944)).Dezimal)
+                            TBox3.Text = FormatNumber(.EinheitSel(PayloadReader.ReadInt32(51940)).BPval, .EinheitSel(PayloadReader.ReadInt32(51944)).Dezimal)
                         End If
                         ' Int rounds down, so the added offset makes the displayed percentage a
                         ' rounded figure.
-                        bM.Text = CStr(AppState.FormatValue(Int(.lf_rel * PayloadReader.ReadSingle(51948) + PayloadReader.ReadDouble(51952))))
+                        TBox4.Text = CStr(AppState.FormatValue(Int(.lf_rel * PayloadReader.ReadSingle(51948) + PayloadReader.ReadDouble(51952))))
                     End If
-                ElseIf rbBPOhne.Checked Then
+                ElseIf OBox2.Checked Then
                     ' The relative-humidity box is rewritten only when the entry was capped.
                     ' Otherwise the user's text stays as typed.
                     If .lf_rel > PayloadReader.ReadSingle(51968) Then
                         .lf_rel = PayloadReader.ReadSingle(51972)
-                        bM.Text = CStr(AppState.FormatValue(Int(.lf_rel * PayloadReader.ReadSingle(51976) + PayloadReader.ReadDouble(51980))))
+                        TBox4.Text = CStr(AppState.FormatValue(Int(.lf_rel * PayloadReader.ReadSingle(51976) + PayloadReader.ReadDouble(51980))))
                     End If
                     .lf_abs = PayloadReader.ReadDouble(51988) * f * .lf_rel / (.P / PayloadReader.ReadSingle(51996) - .lf_rel * f)
                     .EinheitSel(PayloadReader.ReadInt32(52000)).BPval = .lf_abs * .EinheitSel(PayloadReader.ReadInt32(52004)).Faktor * PayloadReader.ReadSingle(52008)
-                    lbBP1.Text = FormatNumber(.EinheitSel(PayloadReader.ReadInt32(52012)).BPval, .EinheitSel(PayloadReader.ReadInt32(52016)).Dezimal)
-                ElseIf rbBPTau.Checked Then
+                    TBox3.Text = FormatNumber(.EinheitSel(PayloadReader.ReadInt32(52012)).BPval, .EinheitSel(PayloadReader.ReadInt32(52016)).Dezimal)
+                ElseIf OBox3.Checked Then
                     .lf_tau = AppState.OutputService.ConvertUnit(.EinheitSel(PayloadReader.ReadInt32(52028)).BPval2, .EinheitSel(PayloadReader.ReadInt32(52032)).Faktor, PayloadReader.ReadInt32(52036) <> 0)
                     ' The dew point is clamped to a fixed range first. It then never exceeds the
                     ' air temperature T.
@@ -70,12 +70,12 @@ Partial Public Class FrmEingabe
                     If ft >= .P / PayloadReader.ReadSingle(52056) Then ft = .P / PayloadReader.ReadSingle(52064) * PayloadReader.ReadDouble(52068)
                     .lf_abs = PayloadReader.ReadDouble(52076) * ft * PayloadReader.ReadDouble(52084) / (.P / PayloadReader.ReadSingle(52092) - PayloadReader.ReadSingle(52096) * ft)
                     .EinheitSel(PayloadReader.ReadInt32(52100)).BPval = .lf_abs * .EinheitSel(PayloadReader.ReadInt32(52104)).Faktor * PayloadReader.ReadSingle(52108)
-                    lbBP1.Text = FormatNumber(.EinheitSel(PayloadReader.ReadInt32(52112)).BPval, .EinheitSel(PayloadReader.ReadInt32(52116)).Dezimal)
+                    TBox3.Text = FormatNumber(.EinheitSel(PayloadReader.ReadInt32(52112)).BPval, .EinheitSel(PayloadReader.ReadInt32(52116)).Dezimal)
                     ' Relative humidity uses f at the air temperature, not ft at the dew point.
                     .lf_rel = .lf_abs * .P / PayloadReader.ReadSingle(52120) / (f * (PayloadReader.ReadDouble(52124) + .lf_abs))
                     If f >= .P / PayloadReader.ReadSingle(52132) Then
-                        lbBP1.Text = FormatNumber(.EinheitSel(PayloadReader.ReadInt32(52140)).BPval, .EinheitSel(PayloadReader.ReadInt32(52144)).Dezimal)
-                        bM.Text = TextResources.GetResource(24862)
+                        TBox3.Text = FormatNumber(.EinheitSel(PayloadReader.ReadInt32(52140)).BPval, .EinheitSel(PayloadReader.ReadInt32(52144)).Dezimal)
+                        TBox4.Text = TextResources.GetResource(24862)
                     Else
                         If .lf_rel > PayloadReader.ReadSingle(52148) Then
                             Dim caption As String = AppState.Settings.capt(PayloadReader.ReadInt32(52152))
@@ -86,9 +86,9 @@ Partial Public Class FrmEingabe
                             .lf_abs = PayloadReader.ReadDouble(52168) * f * .lf_rel / (.P / PayloadReader.ReadSingle(52176) - .lf_rel * f)
                             .lf_tau = .T
                             .EinheitSel(PayloadReader.ReadInt32(52180)).BPval = .lf_abs * .EinheitSel(PayloadReader.ReadInt32(52184)).Faktor * PayloadReader.ReadSingle(52188)
-                            lbBP1.Text = FormatNumber(.EinheitSel(PayloadReader.ReadInt32(52192)).BPval, .EinheitSel(PayloadReader.ReadInt32(52196)).Dezimal)
+                            TBox3.Text = FormatNumber(.EinheitSel(PayloadReader.ReadInt32(52192)).BPval, .EinheitSel(PayloadReader.ReadInt32(52196)).Dezimal)
                         End If
-                        bM.Text = CStr(AppState.FormatValue(Int(.lf_rel * PayloadReader.ReadSingle(52200) + PayloadReader.ReadDouble(52204))))
+                        TBox4.Text = CStr(AppState.FormatValue(Int(.lf_rel * PayloadReader.ReadSingle(52200) + PayloadReader.ReadDouble(52204))))
                     End If
                 End If
                 ' f is reused here for a value computed from lf_abs. Code after this line must not
@@ -143,13 +143,13 @@ Partial Public Class FrmEingabe
                 ' The dew point is always recomputed here and converted into the selected unit.
                 ' This happens whichever value was entered.
                 .EinheitSel(PayloadReader.ReadInt32(52708)).BPval2 = AppState.OutputService.ConvertUnit(.lf_tau, .EinheitSel(PayloadReader.ReadInt32(52712)).Faktor, PayloadReader.ReadInt32(52716) <> 0)
-                lbBP2.Text = FormatNumber(_bpDefaults(_selectedIndex).EinheitSel(PayloadReader.ReadInt32(52720)).BPval2, _bpDefaults(_selectedIndex).EinheitSel(PayloadReader.ReadInt32(52724)).Dezimal)
+                TBox5.Text = FormatNumber(_bpDefaults(_selectedIndex).EinheitSel(PayloadReader.ReadInt32(52720)).BPval2, _bpDefaults(_selectedIndex).EinheitSel(PayloadReader.ReadInt32(52724)).Dezimal)
                 ' R is a rational function of lf_abs, so it changes monotonically only while the
                 ' denominator keeps its sign.
                 .R = (.lf_abs * PayloadReader.ReadSingle(52728) + PayloadReader.ReadSingle(52732)) / (.lf_abs + PayloadReader.ReadSingle(52736))
                 ' Int floors the value, so the offset rounds it, and the final division sets the
                 ' shown decimal places.
-                txStw.Text = CStr(AppState.FormatValue(Int(.R * PayloadReader.ReadSingle(52740) + PayloadReader.ReadDouble(52744)) / PayloadReader.ReadDouble(52752)))
+                TBox1.Text = CStr(AppState.FormatValue(Int(.R * PayloadReader.ReadSingle(52740) + PayloadReader.ReadDouble(52744)) / PayloadReader.ReadDouble(52752)))
             End If
         End With
     End Sub

@@ -74,33 +74,10 @@ Partial Public Class FrmEingabe
 	End Sub
 	
 	Private Sub OnFormShown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		Anzeigen(Me, chkDeckeausgeben.Checked)
 	End Sub
 	
 	Public Sub chkbox5Check(ByVal Check As Boolean)
-		
-		If Check Then
-			' chkRaFl is only ever turned on here, never turned off.
-			If chkbox5.Checked Then chkRaFl.Checked = True
-			' The noise and both damper boxes are only forced on while chkDiffusor is enabled.
-			If chkDiffusor.Enabled = True Then ' Bei Druck max. Volumenstrom
-				chkAdditionalNoise.Checked = True
-				chkSperrklappe.Checked = True
-				chkSperrklappe02.Checked = True
-			End If
-			txtSpeed.Enabled = False
-			
-			chkLR.Checked = True
-			chkAR.Checked = True
-			chkNR.Checked = True
-		Else
-			chkLR.Checked = False
-			chkAR.Checked = False
-			chkNR.Checked = False
-		End If
-		
-		' The preset is recomputed only once _flagState1 is set, so toggling the boxes before that
-		' changes the boxes alone.
+		' The preset is recomputed only once _flagState1 is set.
 		If _flagState1 = True Then
 			ReadPreset(_selectedIndex)
 		End If
@@ -109,15 +86,24 @@ Partial Public Class FrmEingabe
 	Private Sub OnApplyClicked(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		If _flagState1 = True Then
 			_flagState3 = True
-			' _bpDefaults must hold an entry at _selectedIndex, or this throws.
-			Eingabe_Pressureloss(Me, _bpDefaults(_selectedIndex).Diffusor)
-			Lbl63.Text = Modus(_selectedIndex).capt(120)
+			' The diffusor is kept in slot 0 (see SetDiffusor).
+			Eingabe_Pressureloss(Me, _bpDefaults(0).Diffusor)
 			' This reads _flagState3 after the call above, not the value assigned just before it.
 			If _flagState3 = True Then
-				chkRaFl.Checked = True
-				Logging.WriteLogmsg(Me.Name, Modus(_selectedIndex).capt(121))
+				ChkBox6.Checked = True
 			End If
 		End If
+	End Sub
+	
+	''' <summary>
+	''' Opens the diffusor dialog on the given diffusor. Saving there hands the diffusor back
+	''' through SetDiffusor, which sets _flagState3 again; cancelling leaves it cleared.
+	''' </summary>
+	Private Sub Eingabe_Pressureloss(ByVal owner As Form, ByVal Diffusor As RVent2.obj_Diffusor)
+		_flagState3 = False
+		Dim dialog As New DiffusorForm
+		dialog.ShowDiffusor(Diffusor)
+		dialog.ShowDialog(owner)
 	End Sub
 End Class
 End Namespace

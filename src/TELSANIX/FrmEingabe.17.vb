@@ -1,3 +1,4 @@
+Imports RVent2
 Imports RVent2.Methoden
 Imports RVent2.Texte
 Imports RVent2.RV_UTI
@@ -11,7 +12,7 @@ Partial Public Class FrmEingabe
 
     ''' <summary>
     ''' Makes sure every series has a leaf entry in SeriesGroups, builds the group submenus and then
-    ''' the leaf items under MENÜ_Baureihen, and checks the current series. Only entries at index 0
+    ''' the leaf items under M_Baureihen, and checks the current series. Only entries at index 0
     ''' of _bpDefaults are read or written here.
     ''' </summary>
     Private Sub RebuildSeriesMenu()
@@ -97,7 +98,7 @@ Partial Public Class FrmEingabe
         Durchläufe = Anzahl
         ' The root gets a nonzero tag so it passes the parent check below, just as group items do,
         ' whose tags are their Gruppe numbers (> 0).
-        MENÜ_Baureihen.Tag = -1
+        M_Baureihen.Tag = -1
         While Anzahl > 0
             For i = 0 To UBound(AppState.SeriesGroups)
                 With AppState.SeriesGroups(i)
@@ -107,9 +108,9 @@ Partial Public Class FrmEingabe
 
                         'Suche nach dem übergeordneten Menü
                         If .Parent = 0 Then
-                            NItem = MENÜ_Baureihen
+                            NItem = M_Baureihen
                         Else
-                            Call FindMenuItemByTag(MENÜ_Baureihen, .Parent, NItem)
+                            Call FindMenuItemByTag(M_Baureihen, .Parent, NItem)
                         End If
 
                         Try
@@ -146,7 +147,7 @@ Partial Public Class FrmEingabe
                     '-----------------------------------------------------------------------------------------------------------
 
                     'Suche nach dem übergeordneten Menü
-                    If .Parent = 0 Then NItem = MENÜ_Baureihen Else Call FindMenuItemByTag(MENÜ_Baureihen, .Parent, NItem)
+                    If .Parent = 0 Then NItem = M_Baureihen Else Call FindMenuItemByTag(M_Baureihen, .Parent, NItem)
                     Try
                         If NItem.Tag <> 0 Then
                             MItem.Text = .Name
@@ -192,11 +193,7 @@ Partial Public Class FrmEingabe
         Next
 
         '====================================================================================================
-        Baureihe = True
-        While Baureihe
-            Baureihe = IsAnyMenuItemChecked(MENÜ_Baureihen)
-            If Not Baureihe Then Baureihe = IsAnyMenuItemChecked(MENÜ_Baureihen)
-        End While
+        Baureihe = IsAnyMenuItemChecked(M_Baureihen)
 
 
         'ENDE Menü BAUREIHE, Datenaufbereitung.
@@ -206,6 +203,16 @@ Partial Public Class FrmEingabe
         If Auswahl = CStr(Texte.TXT_kein_Text) Then _bpDefaults(0).BAUREIHE = Auswahl
         Label24.Text = Auswahl
 
+    End Sub
+
+    ''' <summary>
+    ''' Click on a series in the series menu: the series becomes the one of slot 0, and the menu
+    ''' and the design list are built again for it.
+    ''' </summary>
+    Private Sub Klick_Baureihenmenü_RVP(ByVal sender As Object, ByVal e As EventArgs)
+        _bpDefaults(0).BAUREIHE = CType(sender, ToolStripMenuItem).Text
+        M_Baureihen.DropDownItems.Clear()
+        RebuildSeriesMenu()
     End Sub
 
 End Class

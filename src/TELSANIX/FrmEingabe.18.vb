@@ -24,33 +24,33 @@ Partial Public Class FrmEingabe
         Rechte = AppState.CurrentUserData.UserRechte(UserProperty.VariantenZufuegen)
         Dim dat As System.Data.DataTable
 
-        dat = AppState.CatalogDataSet.VariantenDaten.VariantenLesen(22632)
+        dat = AppState.CatalogDataSet.Tables("22632")
 
         Call VariantenFn.ListeAnzeigen(ParentMP, VarListe, VL, AppState.FanList, _
             (AppState.HasAdminRights), Rechte, dat, AppState.IsServerMode, AppState.PathSettings)
 
-        Me.cbVariante.Items.Clear()
+        Me.ComBoxBauform.Items.Clear()
 
         Dim vIndex As Integer
         vIndex = VarListe.GetUpperBound(0)
 
         For iV = 0 To vIndex Step 1
-            Me.cbVariante.Items.Add(VarListe(iV))
+            Me.ComBoxBauform.Items.Add(VarListe(iV))
             ' Option Compare Text makes this match case-insensitive.
             If _bpDefaults(0).BAUFORM = VarListe(iV) Then
-                Me.cbVariante.SelectedIndex = iV - 1
+                Me.ComBoxBauform.SelectedIndex = iV
             End If
         Next iV
 
         ' With no match, fall back to the first entry; an empty list leaves the index at -1.
-        If Me.cbVariante.SelectedIndex = -1 And cbVariante.Items.Count > 0 Then
-            Me.cbVariante.SelectedIndex = 0
+        If Me.ComBoxBauform.SelectedIndex = -1 And ComBoxBauform.Items.Count > 0 Then
+            Me.ComBoxBauform.SelectedIndex = 0
 
         End If
 
         ' Write back the shown text so the stored variant is always a list entry, or empty for an
         ' empty list.
-        _bpDefaults(0).BAUFORM = Me.cbVariante.Text
+        _bpDefaults(0).BAUFORM = Me.ComBoxBauform.Text
 
     End Sub
 
@@ -58,7 +58,7 @@ Partial Public Class FrmEingabe
 
         ' Store the current pick first so that OptionenAnzeigen sees it through VL, which refers
         ' to the same array.
-        _bpDefaults(0).BAUFORM = Me.cbVariante.Text
+        _bpDefaults(0).BAUFORM = Me.ComBoxBauform.Text
 
         Dim ParentMP As Ausgabe
         Dim VL As obj_BPVorgabe()
@@ -72,13 +72,13 @@ Partial Public Class FrmEingabe
         Dim Optionen As Integer() = Nothing
         Dim dat As System.Data.DataTable
 
-        dat = AppState.CatalogDataSet.VariantenDaten.VariantenLesen(22632)
+        dat = AppState.CatalogDataSet.Tables("22632")
 
         Call VariantenFn.OptionenAnzeigen(ParentMP, Optionen, VL, AppState.FanList, _
             (AppState.HasAdminRights), Rechte, dat, AppState.IsServerMode, AppState.PathSettings)
 
-        miSWITCHGEARnorth.Enabled = False
-        miSWITCHGEARsouth.Enabled = False
+        M1ToolStripMenuItem.Enabled = False
+        M2ToolStripMenuItem.Enabled = False
 
         Dim vIndex As Integer
         vIndex = Optionen.GetUpperBound(0)
@@ -86,37 +86,37 @@ Partial Public Class FrmEingabe
         ' Code 1 enables north, 2 south, 3 both; any other code enables nothing, so both stay off.
         For iV = 0 To vIndex Step 1
             If Optionen(iV) = 1 Then
-                miSWITCHGEARnorth.Enabled = True
+                M1ToolStripMenuItem.Enabled = True
             ElseIf Optionen(iV) = 2 Then
-                miSWITCHGEARsouth.Enabled = True
+                M2ToolStripMenuItem.Enabled = True
             ElseIf Optionen(iV) = 3 Then
-                miSWITCHGEARnorth.Enabled = True
-                miSWITCHGEARsouth.Enabled = True
+                M1ToolStripMenuItem.Enabled = True
+                M2ToolStripMenuItem.Enabled = True
             End If
         Next iV
 
         ' Reconcile the check marks with what is enabled: an unavailable north moves its check to
         ' south, an unavailable south moves the check to north or clears it, and if neither is
         ' checked the first enabled one is checked.
-        If miSWITCHGEARnorth.Enabled = False Then
-            If miSWITCHGEARnorth.Checked Then
-                miSWITCHGEARsouth.Checked = True
+        If M1ToolStripMenuItem.Enabled = False Then
+            If M1ToolStripMenuItem.Checked Then
+                M2ToolStripMenuItem.Checked = True
             End If
         End If
 
-        If miSWITCHGEARsouth.Enabled = False Then
-            If miSWITCHGEARnorth.Enabled Then
-                miSWITCHGEARnorth.Checked = True
+        If M2ToolStripMenuItem.Enabled = False Then
+            If M1ToolStripMenuItem.Enabled Then
+                M1ToolStripMenuItem.Checked = True
             Else
-                miSWITCHGEARsouth.Checked = False
+                M2ToolStripMenuItem.Checked = False
             End If
         End If
 
-        If miSWITCHGEARnorth.Checked = False And miSWITCHGEARsouth.Checked = False Then
-            If miSWITCHGEARnorth.Enabled Then
-                miSWITCHGEARnorth.Checked = True
-            ElseIf miSWITCHGEARsouth.Enabled Then
-                miSWITCHGEARsouth.Checked = True
+        If M1ToolStripMenuItem.Checked = False And M2ToolStripMenuItem.Checked = False Then
+            If M1ToolStripMenuItem.Enabled Then
+                M1ToolStripMenuItem.Checked = True
+            ElseIf M2ToolStripMenuItem.Enabled Then
+                M2ToolStripMenuItem.Checked = True
             End If
         End If
 
@@ -135,13 +135,8 @@ Partial Public Class FrmEingabe
                             result = True
                             Exit For
                         End If
-                        result = True
-                        While result
-                            result = IsAnyMenuItemChecked(subItem)
-                            If result = False Then
-                                result = IsAnyMenuItemChecked(subItem)
-                            End If
-                        End While
+                        result = IsAnyMenuItemChecked(subItem)
+                        If result Then Exit For
                     End If
                 Catch ex As Exception
                 End Try

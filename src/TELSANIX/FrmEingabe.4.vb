@@ -1,4 +1,5 @@
-Imports rvent2.Vublsadi
+Imports RVent2
+Imports Ventilation
 
 Namespace TELSANIX
 Partial Public Class FrmEingabe
@@ -10,88 +11,104 @@ Partial Public Class FrmEingabe
     ''' </summary>
     Private Sub ReadPreset(ByVal pos As Int32)
         With _bpDefaults(pos)
-            .Medium = CType(MediumCBox.SelectedIndex, Medien)
-            _bpDefaults(pos).EinheitSel(EinheitTypen.DruckPa).Kürzel = Einheit(EinheitTypen.DruckPa)
-            _bpDefaults(pos).EinheitSel(EinheitTypen.dV_dt).Kürzel = Einheit(EinheitTypen.dV_dt)
-            _bpDefaults(pos).EinheitSel(EinheitTypen.Leistung).Kürzel = Einheit(EinheitTypen.Leistung)
-            _bpDefaults(pos).EinheitSel(EinheitTypen.Energie).Kürzel = Einheit(EinheitTypen.Energie)
-            _bpDefaults(pos).EinheitSel(EinheitTypen.Temperatur).Kürzel = Einheit(EinheitTypen.Temperatur)
-            _bpDefaults(pos).EinheitSel(EinheitTypen.Laenge_L).Kürzel = Einheit(EinheitTypen.Laenge_L)
-            _bpDefaults(pos).EinheitSel(EinheitTypen.dp_rv).Kürzel = Einheit(EinheitTypen.dp_rv)
-            _bpDefaults(pos).EinheitSel(EinheitTypen.dp_Out).Kürzel = Einheit(EinheitTypen.dp_Out)
+            .Medium = CBox1.SelectedIndex
+            ' Unit slots follow the unit table: volume flow, pressure, density, temperature,
+            ' absolute pressure, altitude, humidity, power.
+            _bpDefaults(pos).EinheitSel(0).Kürzel = CBox2.Text
+            _bpDefaults(pos).EinheitSel(1).Kürzel = CBox3.Text
+            _bpDefaults(pos).EinheitSel(2).Kürzel = CBox8.Text
+            _bpDefaults(pos).EinheitSel(3).Kürzel = CBox9.Text
+            _bpDefaults(pos).EinheitSel(4).Kürzel = CBox10.Text
+            _bpDefaults(pos).EinheitSel(5).Kürzel = CBox11.Text
+            _bpDefaults(pos).EinheitSel(6).Kürzel = CBox12.Text
+            _bpDefaults(pos).EinheitSel(7).Kürzel = CBox13.Text
             ' If neither of the first two buttons is checked, lf_selected falls through to 2.
-            If Kr1_RB.Checked = True Then
+            If OBox1.Checked = True Then
                 .lf_selected = 0
-            ElseIf Kr2_RB.Checked = True Then
+            ElseIf OBox2.Checked = True Then
                 .lf_selected = 1
             Else
                 .lf_selected = 2
             End If
-            If Tot_RB.Checked = True Then
-                ' CDbl raises an exception on empty or non-numeric text. Only a non-zero value
-                ' sets the flag.
-                .ptot = CDbl(AirOptionTB.Text) <> 0
+            If OBox4.Checked = True Then
+                .ptot = True
             Else
-                .ptot = CDbl(AirOptionTB.Text) <> 0
+                .ptot = False
             End If
-            If Freiaus_RB.Checked = True Then
-                .Freiansaug = CDbl(Frfd_zw_TB.Text) <> 0
+            If OBox6.Checked = True Then
+                .Freiansaug = True
             Else
-                .Freiansaug = CDbl(AnschlussTB.Text) <> 0
+                .Freiansaug = False
             End If
-            If KanalRB.Checked = True Then
-                .SS = CDbl(seitlicher_Anschluss_TB.Text)
-            ElseIf EinlaufRB.Checked = True Then
-                .SS = CDbl(seitlicher_Anschluss_TB.Text)
+            ' The suction-side share is 0 or 100 percent, or the entered value.
+            If OBox8.Checked = True Then
+                .SS = 0
+            ElseIf OBox9.Checked = True Then
+                .SS = 100
             Else
-                .SS = Umrechnen(Ausblaswinkel_CB.Text)
+                .SS = AppState.ToNumber(TBox12.Text)
             End If
-            .Staub = Umrechnen(StaubCB.Text)
-            .MStaub = CDbl(teilchGrösse_TB.Text)
+            .Staub = AppState.ToNumber(TBox17.Text)
+            .MStaub = CBox4.SelectedIndex
             Dim i As Int32
-            ' The DruckPa and Temperatur enum values double as array positions here. The loop
-            ' copies the particle size to every entry from Temperatur through _lastIndex.
-            If pos = EinheitTypen.DruckPa Then
-                For i = EinheitTypen.Temperatur To _lastIndex
+            ' The dust kind is entered on the first point only and copied to every point.
+            If pos = 1 Then
+                For i = 1 To _lastIndex
                     _bpDefaults(i).MStaub = .MStaub
                 Next
             End If
-            .PStaub = CDbl(Staubgehalt_TB.Text)
-            .TStaub = Einheit(EinheitTypen.Temperatur_Staub)
-            ' Only the Temperatur entry receives Freq and Diff_Selected. Other entries keep their
+            .PStaub = ChkBox8.Checked
+            .TStaub = TBox13.Text
+            ' Only the first point receives Freq and Diff_Selected. Other entries keep their
             ' earlier values.
-            If pos = EinheitTypen.Temperatur Then
-                If Seitlich_RB.Checked Then
-                    .Freq = CDbl(Nennlast_TB.Text)
+            If pos = 1 Then
+                If OBox12.Checked Then
+                    .Freq = 60
                 Else
-                    .Freq = CDbl(Drehzahl_TB.Text)
+                    .Freq = 50
                 End If
-                .Diff_Selected = CDbl(Diff_Ks_CB.SelectedIndex)
+                .Diff_Selected = ChkBox6.Checked
             End If
-            .Rho_sel = Einheit(EinheitTypen.Puro) <> EuroVent.Rho_Sel
-            .T_sel = Einheit(EinheitTypen.T) <> EuroVent.T_Sel
-            .P_sel = Einheit(EinheitTypen.P) <> EuroVent.P_Sel
-            .H_sel = Einheit(EinheitTypen.h) <> EuroVent.H_Sel
-            .Kreisprozess = Einheit(EinheitTypen.Kreisprozess) <> 0
-            .R = Umrechnen(RLuftTB.Text)
-            .Kappa = Umrechnen(Kappa_TB.Text)
+            .Rho_sel = ChkBox1.Checked
+            .T_sel = ChkBox2.Checked
+            .P_sel = ChkBox3.Checked
+            .H_sel = ChkBox4.Checked
+            .Kreisprozess = ChkBox5.Checked
+            .R = AppState.ToNumber(TBox1.Text)
+            .Kappa = AppState.ToNumber(TBox2.Text)
             ' The entry is divided by 100, so 50 gives 0.5.
-            .lf_rel = Einheit(EinheitTypen.Hz) / 100
-            .EinheitSel(EinheitTypen.DruckPa).BPval2 = Umrechnen(DP_PwTB.Text)
-            .EinheitSel(EinheitTypen.dV_dt).BPval = Umrechnen(dV_dt_TB.Text)
-            .EinheitSel(EinheitTypen.Leistung).BPval = Umrechnen(PN_TB.Text)
-            .EinheitSel(EinheitTypen.Energie).BPval = Umrechnen(EneLeisTB.Text)
-            .EinheitSel(EinheitTypen.Temperatur).BPval = Umrechnen(TschTB.Text)
-            .EinheitSel(EinheitTypen.Laenge_L).BPval = Umrechnen(AnschlussTB.Text)
-            ' This takes the stored dpv1, not a text box.
-            .EinheitSel(EinheitTypen.dp_rv).BPval2 = .dpv1
-            .Pw_Zuschlag = CDbl(P_Zuschlag_rv_TB.Text)
-            .dp_Zuschlag = Umrechnen(dpv1_Zuschlag_rv1_TB.Text)
-            .dpv1_Zeta = Umrechnen(Dpv1_Zeta_TB.Text)
-            .EinheitSel(EinheitTypen.dp_Out).BPval2 = Umrechnen(DP_Out_TB.Text)
+            .lf_rel = AppState.ToNumber(TBox4.Text) / 100
+            .EinheitSel(3).BPval2 = AppState.ToNumber(TBox5.Text)
+            .EinheitSel(0).BPval = AppState.ToNumber(TBox6.Text)
+            .EinheitSel(1).BPval = AppState.ToNumber(TBox7.Text)
+            .EinheitSel(2).BPval = AppState.ToNumber(TBox11.Text)
+            .EinheitSel(3).BPval = AppState.ToNumber(TBox14.Text)
+            .EinheitSel(4).BPval = AppState.ToNumber(TBox15.Text)
+            .EinheitSel(5).BPval = AppState.ToNumber(TBox16.Text)
+            .EinheitSel(6).BPval = AppState.ToNumber(TBox3.Text)
+            .dp_Zuschlag = AppState.ToNumber(TBox9.Text)
+            .dpv1_Zeta = AppState.ToNumber(TBox10.Text)
+            .EinheitSel(1).BPval2 = AppState.ToNumber(TBox8.Text)
         End With
         ' This runs after the With block, so the display reflects the values just stored.
-        Einheit_1(pos)
+        Einheitenausschreiben(pos)
+    End Sub
+
+    ''' <summary>
+    ''' Takes factor and decimals of the units chosen for point nr from the unit table, shows the
+    ''' pressure unit beside the pressure loss and the temperature unit beside the dew point, and
+    ''' shows the point's calculated values. For air the humidity and the gas constant of the
+    ''' humid air are worked out, and the values calculated again with that gas constant.
+    ''' </summary>
+    Private Sub Einheitenausschreiben(ByVal nr As Integer)
+        UnitFactorLoader.Apply(AppState.OutputService, _bpDefaults(nr).EinheitSel, AppState.Settings.Einheiten)
+        Label17.Text = CBox3.Text
+        Label5.Text = CBox9.Text
+        Volumenstrom_Berechnen_Normal(nr)
+        If _bpDefaults(nr).Medium = 0 Then
+            StatikVorgaben(nr)
+            Volumenstrom_Berechnen_Normal(nr)
+        End If
     End Sub
 
 End Class

@@ -6,38 +6,38 @@ Partial Public Class FrmEingabe
 
     ''' <summary>
     ''' Each preset handler reads its own stored Int32, four bytes after the previous handler's, and
-    ''' passes it to ApplyPreset.
+    ''' passes it to Sub_AnmeldeButtonsEinAus.
     ''' </summary>
     Private Sub OnPresetOneClick(sender As Object, e As EventArgs)
-        ApplyPreset(PayloadReader.ReadInt32(50080))
+        Sub_AnmeldeButtonsEinAus(PayloadReader.ReadInt32(50080))
     End Sub
 
     Private Sub OnPresetTwoClick(sender As Object, e As EventArgs)
-        ApplyPreset(PayloadReader.ReadInt32(50084))
+        Sub_AnmeldeButtonsEinAus(PayloadReader.ReadInt32(50084))
     End Sub
 
     Private Sub OnPresetThreeClick(sender As Object, e As EventArgs)
-        ApplyPreset(PayloadReader.ReadInt32(50088))
+        Sub_AnmeldeButtonsEinAus(PayloadReader.ReadInt32(50088))
     End Sub
 
     Private Sub OnPresetFourClick(sender As Object, e As EventArgs)
-        ApplyPreset(PayloadReader.ReadInt32(50092))
+        Sub_AnmeldeButtonsEinAus(PayloadReader.ReadInt32(50092))
     End Sub
 
     Private Sub OnPresetFiveClick(sender As Object, e As EventArgs)
-        ApplyPreset(PayloadReader.ReadInt32(50096))
+        Sub_AnmeldeButtonsEinAus(PayloadReader.ReadInt32(50096))
     End Sub
 
     Private Sub OnPresetSixClick(sender As Object, e As EventArgs)
-        ApplyPreset(PayloadReader.ReadInt32(50100))
+        Sub_AnmeldeButtonsEinAus(PayloadReader.ReadInt32(50100))
     End Sub
 
     Private Sub OnPresetSevenClick(sender As Object, e As EventArgs)
-        ApplyPreset(PayloadReader.ReadInt32(50104))
+        Sub_AnmeldeButtonsEinAus(PayloadReader.ReadInt32(50104))
     End Sub
 
     Private Sub OnPresetEightClick(sender As Object, e As EventArgs)
-        ApplyPreset(PayloadReader.ReadInt32(50108))
+        Sub_AnmeldeButtonsEinAus(PayloadReader.ReadInt32(50108))
     End Sub
 
     Private Sub SaveSettingsOnClose(sender As Object, e As FormClosedEventArgs)

@@ -85,7 +85,7 @@ Partial Public Class FrmEingabe
                 SaveToSettings()
                 AppState.ShowLicenseWarning()
                 Dim TC As ImageSelector
-                TC = AppServiceHub.Forms.MainForm.ChartSelector
+                TC = AppServiceHub.Forms.MainForm.DisplayPanel
                 ' These flags are set before the chart calls below.
                 AppState.UseStandardAir = PayloadReader.ReadInt32(50748) <> 0
                 AppState.ShowDetails = PayloadReader.ReadInt32(50752) <> 0
@@ -118,7 +118,7 @@ Partial Public Class FrmEingabe
     Private Sub OnNoOp(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
     Private Sub OnGasSelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AppServiceHub.Forms.GasForm.SelectGas(_selectedIndex)
+        AppServiceHub.Forms.GasForm.SetSelectedIndex(_selectedIndex)
         InstanceHolder078.Invoke(AppServiceHub.Forms.GasForm)
         ' The gas constant is written only above the threshold; otherwise the box keeps its old
         ' text.

@@ -19,7 +19,7 @@ Partial Public Class FrmEingabe
             ' The two lists prepared here and on the next line are filled only from the unit loop
             ' below, not with captions.
             Call InstanceHolder0832.Invoke(Sentinel0372.Invoke(SentinelHolder004.Invoke(Me)))
-            Call InstanceHolder0832.Invoke(Sentinel0372.Invoke(ControlProxyA.Invoke(Me)))
+            Call InstanceHolder0832.Invoke(Sentinel0372.Invoke(FieldHolder02.Invoke(Me)))
 
             ' The start, end and step are all computed here rather than fixed. The end value is
             ' derived from the unit table, so the abbreviations follow the order of the entries in
@@ -35,13 +35,13 @@ Partial Public Class FrmEingabe
                     If SingletonHolder0102.Evaluate(.Einheit, TextResources.GetResource(24592), PayloadReader.ReadInt32(50388) <> 0) = PayloadReader.ReadInt32(50392) Then
                         Call ItemAdder.Invoke(Sentinel0372.Invoke(SentinelHolder004.Invoke(Me)), .Kürzel)
                     ElseIf SingletonHolder0102.Evaluate(.Einheit, TextResources.GetResource(24607), PayloadReader.ReadInt32(50396) <> 0) = PayloadReader.ReadInt32(50400) Then
-                        Call ItemAdder.Invoke(Sentinel0372.Invoke(ControlProxyA.Invoke(Me)), .Kürzel)
+                        Call ItemAdder.Invoke(Sentinel0372.Invoke(FieldHolder02.Invoke(Me)), .Kürzel)
                     ElseIf SingletonHolder0102.Evaluate(.Einheit, TextResources.GetResource(24618), PayloadReader.ReadInt32(50404) <> 0) = PayloadReader.ReadInt32(50408) Then
-                        Call ItemAdder.Invoke(Sentinel0372.Invoke(ControlProxyB.Invoke(Me)), .Kürzel)
+                        Call ItemAdder.Invoke(Sentinel0372.Invoke(FieldHolder03.Invoke(Me)), .Kürzel)
                     ElseIf SingletonHolder0102.Evaluate(.Einheit, TextResources.GetResource(17159), PayloadReader.ReadInt32(50412) <> 0) = PayloadReader.ReadInt32(50416) Then
-                        Call ItemAdder.Invoke(Sentinel0372.Invoke(ControlProxyC.Invoke(Me)), .Kürzel)
+                        Call ItemAdder.Invoke(Sentinel0372.Invoke(FieldHolder04.Invoke(Me)), .Kürzel)
                     ElseIf SingletonHolder0102.Evaluate(.Einheit, TextResources.GetResource(24631), PayloadReader.ReadInt32(50420) <> 0) = PayloadReader.ReadInt32(50424) Then
-                        Call ItemAdder.Invoke(Sentinel0372.Invoke(ControlProxyD.Invoke(Me)), .Kürzel)
+                        Call ItemAdder.Invoke(Sentinel0372.Invoke(FieldHolder05.Invoke(Me)), .Kürzel)
                     ElseIf SingletonHolder0102.Evaluate(.Einheit, TextResources.GetResource(24650), PayloadReader.ReadInt32(50428) <> 0) = PayloadReader.ReadInt32(50432) Then
                         Call ItemAdder.Invoke(Sentinel0372.Invoke(Sentinel0522.Invoke(Me)), .Kürzel)
                     ElseIf SingletonHolder0102.Evaluate(.Einheit, TextResources.GetResource(24659), PayloadReader.ReadInt32(50436) <> 0) = PayloadReader.ReadInt32(50440) Then
@@ -52,13 +52,13 @@ Partial Public Class FrmEingabe
                 End With
             Next
 
-            Call InstanceHolder0832.Invoke(Sentinel0372.Invoke(ControlProxyE.Invoke(Me)))
+            Call InstanceHolder0832.Invoke(Sentinel0372.Invoke(FieldHolder09.Invoke(Me)))
             ' Unlike the other lists, these four entries are passed through AppState.TranslateText
             ' at runtime instead of being read from .capt.
-            Call ItemAdder.Invoke(Sentinel0372.Invoke(ControlProxyE.Invoke(Me)), AppState.TranslateText(TextResources.GetResource(24692)))
-            Call ItemAdder.Invoke(Sentinel0372.Invoke(ControlProxyE.Invoke(Me)), AppState.TranslateText(TextResources.GetResource(24701)))
-            Call ItemAdder.Invoke(Sentinel0372.Invoke(ControlProxyE.Invoke(Me)), AppState.TranslateText(TextResources.GetResource(24718)))
-            Call ItemAdder.Invoke(Sentinel0372.Invoke(ControlProxyE.Invoke(Me)), AppState.TranslateText(TextResources.GetResource(24735)))
+            Call ItemAdder.Invoke(Sentinel0372.Invoke(FieldHolder09.Invoke(Me)), AppState.TranslateText(TextResources.GetResource(24692)))
+            Call ItemAdder.Invoke(Sentinel0372.Invoke(FieldHolder09.Invoke(Me)), AppState.TranslateText(TextResources.GetResource(24701)))
+            Call ItemAdder.Invoke(Sentinel0372.Invoke(FieldHolder09.Invoke(Me)), AppState.TranslateText(TextResources.GetResource(24718)))
+            Call ItemAdder.Invoke(Sentinel0372.Invoke(FieldHolder09.Invoke(Me)), AppState.TranslateText(TextResources.GetResource(24735)))
 
             ' The form's own title comes from the caption table like the controls below it.
             Call LumenToken.SetFormText(Me, .capt(PayloadReader.ReadInt32(50456)))
@@ -67,18 +67,18 @@ Partial Public Class FrmEingabe
             Call Velvet.SetContent(IrisMarker.Invoke(Me), .capt(PayloadReader.ReadInt32(50460)))
             Call Velvet.SetContent(SingletonHolder079.Invoke(Me), .capt(PayloadReader.ReadInt32(50464)))
             Call Velvet.SetContent(SingletonHolder0192.Invoke(Me), .capt(PayloadReader.ReadInt32(50468)))
-            Call Velvet.SetContent(ControlProxyF.Invoke(Me), .capt(PayloadReader.ReadInt32(50472)))
+            Call Velvet.SetContent(FieldHolder10.Invoke(Me), .capt(PayloadReader.ReadInt32(50472)))
             Call Velvet.SetContent(SelfHolder126.Invoke(Me), .capt(PayloadReader.ReadInt32(50476)))
             Call Velvet.SetContent(ControlFinder.Invoke(Me), .capt(PayloadReader.ReadInt32(50480)))
             Call Velvet.SetContent(Sentinel0373.Invoke(Me), .capt(PayloadReader.ReadInt32(50484)))
-            Call Velvet.SetContent(ControlProxyG.Invoke(Me), .capt(PayloadReader.ReadInt32(50488)))
+            Call Velvet.SetContent(FieldHolder08.Invoke(Me), .capt(PayloadReader.ReadInt32(50488)))
             Call Velvet.SetContent(SingletonHolder022.Invoke(Me), .capt(PayloadReader.ReadInt32(50492)))
             Call Velvet.SetContent(JasperSignal.Invoke(Me), .capt(PayloadReader.ReadInt32(50496)))
             Call Velvet.SetContent(InstanceHolder0552.Invoke(Me), .capt(PayloadReader.ReadInt32(50500)))
             Call Velvet.SetContent(Sentinel0724.Invoke(Me), .capt(PayloadReader.ReadInt32(50504)))
             Call Velvet.SetContent(AmberVault.Invoke(Me), .capt(PayloadReader.ReadInt32(50508)))
             Call Velvet.SetContent(GaleRelay.Invoke(Me), .capt(PayloadReader.ReadInt32(50512)))
-            Call Velvet.SetContent(ControlProxyH.Invoke(Me), .capt(PayloadReader.ReadInt32(50516)))
+            Call Velvet.SetContent(FieldHolder07.Invoke(Me), .capt(PayloadReader.ReadInt32(50516)))
             Call Velvet.SetContent(SingletonHolder0592.Invoke(Me), .capt(PayloadReader.ReadInt32(50520)))
             Call Velvet.SetContent(FlintAnchor.Invoke(Me), .capt(PayloadReader.ReadInt32(50524)))
             Call Velvet.SetContent(Sentinel0772.Invoke(Me), .capt(PayloadReader.ReadInt32(50528)))

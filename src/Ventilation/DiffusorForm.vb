@@ -68,7 +68,7 @@ Partial Friend Class DiffusorForm
       ' Only a list number or positive B1i, B2i and L closes the dialog; s may be zero. Otherwise
       ' it stays open with no message.
       If (.Nr > 0) Or ((.B1i > 0) And (.B2i > 0) And (.L > 0)) Then
-        My.Forms.MainForm.SetDiffusor(a_Diffusor)
+        My.Forms.FrmEingabe.SetDiffusor(a_Diffusor)
         Me.Close()
       End If
     End With

@@ -21,7 +21,7 @@ Partial Class GasMixForm
 
     Private Sub frm_neueLuftwerte_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call lade_captions()
-        Call lade_gasliste(AppState.OutputService, liste, Trim(AppState.CatalogDataSet) & "Form3")
+        Call AppState.OutputService.GaslisteLaden(liste, AppState.CatalogDataSet)
         Combo1.Items.Clear()
         Dim i As Integer
         ' liste is read from index 1, so combo entry i stands for liste(i + 1).
@@ -36,7 +36,7 @@ Partial Class GasMixForm
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Without a computed gas constant the main window is left unchanged.
-        If itemliste(0).Gaskonstante > 0 Then My.Forms.MainForm.GasMixtures(index) = itemliste(0)
+        If itemliste(0).Gaskonstante > 0 Then My.Forms.FrmEingabe._gasList(index) = itemliste(0)
         Me.Close()
     End Sub
 
@@ -132,7 +132,7 @@ Partial Class GasMixForm
 
     Private Sub Combo1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Combo1.SelectedIndexChanged
         ' Proposes the share still missing to reach 100; after 30 entered it offers 70.
-        TextBox1.Text = FormatValue(100 - anteil)
+        TextBox1.Text = AppState.FormatValue(100 - anteil)
         TextBox2.Text = liste(Combo1.SelectedIndex + 1).Bemerkung
         Panel2.Visible = True
         Panel1.Enabled = False
@@ -171,6 +171,17 @@ Partial Class GasMixForm
 
     Friend Sub SetSelectedIndex(ByVal frit_no As Integer)
         index = frit_no
+    End Sub
+
+    ''' <summary>
+    ''' OK on the share panel: adds the chosen gas with the share entered in TextBox1 and goes back
+    ''' to the list.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        sum = CSng(AppState.ToNumber(TextBox1.Text))
+        Call gz_props(-1)
+        Panel2.Visible = False
+        Panel1.Enabled = True
     End Sub
 End Class
 End Namespace

@@ -18,6 +18,9 @@ Friend NotInheritable Class CedarSignal
     Friend Shared Function Invoke(ByVal width As Integer, ByVal height As Integer, ByVal format As Imaging.PixelFormat) As Bitmap
         Return Create(width, height, format)
     End Function
+    Friend Shared Function CreateBitmap(ByVal width As Integer, ByVal height As Integer, ByVal format As Imaging.PixelFormat) As Bitmap
+        Return Create(width, height, format)
+    End Function
 End Class
 
 Friend NotInheritable Class CheckBoxLocator
@@ -94,6 +97,9 @@ Friend NotInheritable Class Gorse2
     Friend Shared Function Apply(ByVal value As Double) As Double
         Return Math.Floor(value)
     End Function
+    Friend Shared Function Run(ByVal value As Double) As Double
+        Return Apply(value)
+    End Function
 End Class
 
 Friend NotInheritable Class HandleSlot001
@@ -169,6 +175,9 @@ Friend NotInheritable Class InstanceHolder044
     Friend Shared Function Host(ByVal control As Control) As String
         Return control.Text
     End Function
+    Friend Shared Function Invoke(ByVal control As Control) As String
+        Return Host(control)
+    End Function
 End Class
 
 Friend NotInheritable Class InstanceHolder045
@@ -189,6 +198,9 @@ End Class
 Friend NotInheritable Class InstanceHolder0712
     Friend Shared Function Execute(ByVal control As Control) As Boolean
         Return control.Enabled
+    End Function
+    Friend Shared Function Invoke(ByVal control As Control) As Boolean
+        Return Execute(control)
     End Function
 End Class
 

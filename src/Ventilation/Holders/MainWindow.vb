@@ -133,6 +133,9 @@ Friend NotInheritable Class Hub
     Friend Shared Sub Invoke(ByVal target As Control, ByVal value As Boolean)
         Apply(target, value)
     End Sub
+    Friend Shared Sub SetChecked(ByVal target As Control, ByVal value As Boolean)
+        Apply(target, value)
+    End Sub
 End Class
 
 Friend NotInheritable Class InstanceHolder019
@@ -152,6 +155,9 @@ Friend NotInheritable Class InstanceHolder0402
         Apply(box, image)
     End Sub
     Friend Shared Sub Invoke(ByVal box As PictureBox, ByVal image As Image)
+        Apply(box, image)
+    End Sub
+    Friend Shared Sub SetImage(ByVal box As PictureBox, ByVal image As Image)
         Apply(box, image)
     End Sub
 End Class
@@ -366,6 +372,12 @@ Friend NotInheritable Class SelfHolder135
         Return Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(value)
     End Function
     Friend Shared Function Invoke(ByVal value As Object) As Integer
+        Return Execute(value)
+    End Function
+    Friend Shared Function Run(ByVal value As Object) As Integer
+        Return Execute(value)
+    End Function
+    Friend Shared Function ToIndex(ByVal value As Object) As Integer
         Return Execute(value)
     End Function
 End Class
@@ -614,6 +626,9 @@ Friend NotInheritable Class SingletonHolder1262
     Friend Shared Sub Apply(ByVal box As CheckBox, ByVal value As Boolean)
         box.Checked = value
     End Sub
+    Friend Shared Sub Invoke(ByVal box As CheckBox, ByVal value As Boolean)
+        Apply(box, value)
+    End Sub
 End Class
 
 Friend NotInheritable Class SizeReader
@@ -625,6 +640,9 @@ End Class
 Friend NotInheritable Class StringHelper
     Friend Shared Function Execute(ByVal left As Object, ByVal right As Object, ByVal textCompare As Boolean) As Boolean
         Return Microsoft.VisualBasic.CompilerServices.Operators.ConditionalCompareObjectEqual(left, right, textCompare)
+    End Function
+    Friend Shared Function Apply(ByVal left As Object, ByVal right As Object, ByVal textCompare As Boolean) As Boolean
+        Return Execute(left, right, textCompare)
     End Function
 End Class
 

@@ -622,6 +622,12 @@ Public Structure obj_UserData
     Public UserRechte() As Boolean
 End Structure
 
+' Positions in obj_UserData.UserRechte.
+Public Enum UserProperty
+    ' May see and add designs that are not released.
+    VariantenZufuegen = 1
+End Enum
+
 Public Structure obj_DruckOptionen
     Public Vorschau As Boolean
     Public pdf As Boolean
