@@ -1,3 +1,4 @@
+Imports RVent2
 Imports Ventilation
 
 Namespace TELSANIX
@@ -12,7 +13,7 @@ Partial Public Class exMListe
     End Sub
 
     Private Sub HandleScroll(sender As Object, e As System.Windows.Forms.ScrollEventArgs)
-        sItemHohe(Me, Me.VerticalScroll.Value)
+        sItemHohe(Me, MScroll.Value)
     End Sub
 
 #End Region
@@ -32,7 +33,7 @@ Partial Public Class exMListe
                 txt = CType(ctl, TextBox) : txt.Text = ""
             End If
         Next
-        Me.VerticalScroll.Visible = False
+        MScroll.Visible = False
 
         set1 = "" : For Each ctl In Controls 'Tag=2:MotorListe-Attribut
             If CInt(ctl.Tag) = 2 Then
@@ -93,17 +94,17 @@ Partial Public Class exMListe
         ' The count is the upper bound, not the length.
         _motorCount = UBound(_motors)
         If _motorCount = 0 Then
-            Me.VerticalScroll.Maximum = _motorCount
-            Me.VerticalScroll.Visible = False
-            Me.VerticalScroll.Value = 0
+            MScroll.Maximum = _motorCount
+            MScroll.Visible = False
+            MScroll.Value = 0
             sItemHohe(CType(Me, exMListe), 0)
         ElseIf _motorCount > 7 Then
-            Me.VerticalScroll.Maximum = _motorCount
-            Me.VerticalScroll.Visible = True
-            Me.VerticalScroll.Value = 0
+            MScroll.Maximum = _motorCount
+            MScroll.Visible = True
+            MScroll.Value = 0
             sItemHohe(CType(Me, exMListe), 0)
         Else
-            Me.VerticalScroll.Visible = False
+            MScroll.Visible = False
         End If
         Me.Parent.Text = TextZahl(_motorCount)
     End Sub

@@ -9,21 +9,21 @@ Partial Public Class exMListe
         Dim ix As Integer
         Dim msx As Integer = -1
 
-        txt_Motorenausfuehrung.Text = Mot.Motorenausfuehrung
+        M_CBox01.Text = Mot.Motorenausfuehrung
         Call cc_ListVal(Me)
-        txt_fabrikat.Text = Mot.Fabrikat
-        txt_Bauform.Text = Mot.Bauform
-        txt_Polzahl.Text = CStr(Mot.Polzahl)
-        txt_Frequenz.Text = CStr(Mot.Frequenz)
-        txt_isoklasse.Text = Mot.Isolationsklasse
-        txt_schutzart.Text = Mot.Schutzart
-        txt_Effzklasse.Text = Mot.Effizienzklasse
+        M_CBox02.Text = Mot.Fabrikat
+        M_CBox03.Text = Mot.Bauform
+        M_CBox04.Text = CStr(Mot.Polzahl)
+        M_CBox05.Text = CStr(Mot.Frequenz)
+        M_CBox06.Text = Mot.Isolationsklasse
+        M_CBox07.Text = Mot.Schutzart
+        M_CBox08.Text = Mot.Effizienzklasse
         If Mot.Schaltung Then
-            cmb_Schaltung.Text = ""
+            M_CBox09.Text = ""
         Else
-            cmb_Schaltung.Text = Mot.Schaltung
+            M_CBox09.Text = Mot.Schaltung
         End If
-        txt_Ztyp.Text = Mot.Standard
+        M_TBox00.Text = Mot.Standard
 
 
         Call cc_Color_write_Last(Me)
@@ -49,17 +49,17 @@ Partial Public Class exMListe
     End Sub
 
     Public Sub MList_lock(ByVal locked As Boolean)
-        Me.txt_Motorenausfuehrung.Enabled = Not locked
-        Me.txt_fabrikat.Enabled = Not locked
-        Me.txt_Bauform.Enabled = Not locked
-        Me.txt_Polzahl.Enabled = Not locked
-        Me.txt_Frequenz.Enabled = Not locked
-        Me.txt_isoklasse.Enabled = Not locked
-        Me.txt_schutzart.Enabled = Not locked
-        Me.txt_Effzklasse.Enabled = Not locked
-        Me.cmb_Schaltung.Enabled = Not locked
+        Me.M_CBox01.Enabled = Not locked
+        Me.M_CBox02.Enabled = Not locked
+        Me.M_CBox03.Enabled = Not locked
+        Me.M_CBox04.Enabled = Not locked
+        Me.M_CBox05.Enabled = Not locked
+        Me.M_CBox06.Enabled = Not locked
+        Me.M_CBox07.Enabled = Not locked
+        Me.M_CBox08.Enabled = Not locked
+        Me.M_CBox09.Enabled = Not locked
         Me.tbl_view_Motor.Enabled = Not locked
-        Me.txt_Ztyp.Enabled = Not locked
+        Me.M_TBox00.Enabled = Not locked
     End Sub
     ''' <summary>
     ''' This differs from MList_lock only in Bauform, Polzahl and Frequenz. Preset "1" unlocks
@@ -67,70 +67,26 @@ Partial Public Class exMListe
     ''' disabled even when locked is False.
     ''' </summary>
     Public Sub MList_lock_Projekt(ByVal locked As Boolean)
-        Me.txt_Motorenausfuehrung.Enabled = Not locked
-        Me.txt_fabrikat.Enabled = Not locked
+        Me.M_CBox01.Enabled = Not locked
+        Me.M_CBox02.Enabled = Not locked
         If AppState.ActiveFan.Vorgabe.BAUFORM = "1" Then
-            Me.txt_Bauform.Enabled = Not locked
+            Me.M_CBox03.Enabled = Not locked
         Else
-            Me.txt_Bauform.Enabled = False
+            Me.M_CBox03.Enabled = False
         End If
         If AppState.ActiveFan.Vorgabe.BAUFORM = "2" Then
-            Me.txt_Polzahl.Enabled = Not locked
-            Me.txt_Frequenz.Enabled = Not locked
+            Me.M_CBox04.Enabled = Not locked
+            Me.M_CBox05.Enabled = Not locked
         Else
-            Me.txt_Polzahl.Enabled = False
-            Me.txt_Frequenz.Enabled = False
+            Me.M_CBox04.Enabled = False
+            Me.M_CBox05.Enabled = False
         End If
-        Me.txt_isoklasse.Enabled = Not locked
-        Me.txt_schutzart.Enabled = Not locked
-        Me.txt_Effzklasse.Enabled = Not locked
-        Me.cmb_Schaltung.Enabled = Not locked
+        Me.M_CBox06.Enabled = Not locked
+        Me.M_CBox07.Enabled = Not locked
+        Me.M_CBox08.Enabled = Not locked
+        Me.M_CBox09.Enabled = Not locked
         Me.tbl_view_Motor.Enabled = Not locked
-        Me.txt_Ztyp.Enabled = Not locked
-    End Sub
-    ''' <summary>
-    ''' Settings.capt needs at least 31 entries (0 to 30), which are read in this fixed order.
-    ''' </summary>
-    Private Sub LoadCaptions()
-        With AppState.Settings
-
-            txt_DahlMot.Text = ""
-            lbl_Motorenausfuehrung.Text = .capt(0)
-            lbl_fabrikat.Text = .capt(1)
-            lbl_Bauform.Text = .capt(2)
-            lbl_Polzahl.Text = .capt(3)
-            lbl_Frequenz.Text = .capt(4)
-            lbl_isoklasse.Text = .capt(5)
-            lbl_schutzart.Text = .capt(6)
-            lbl_Effzklasse.Text = .capt(7)
-            lbl_Pmot.Text = .capt(8)
-            lbl_Upm.Text = .capt(9)
-            lbl_Baugroesse.Text = .capt(10)
-            lbl_Mbr.Text = .capt(11)
-            lbl_Remotor.Text = .capt(12)
-            lbl_BauMass11.Text = .capt(13)
-            lbl_BauMass12.Text = .capt(14)
-            lbl_BauMass13.Text = .capt(15)
-            lbl_BauMass21.Text = .capt(16)
-            lbl_BauMass22.Text = .capt(17)
-            lbl_BauMass23.Text = .capt(18)
-            lbl_BauMass31.Text = .capt(19)
-            lbl_BauMass32.Text = .capt(20)
-            txt_VKm.Text = ""
-            lbl_BauMass33.Text = .capt(21)
-            lbl_Tragf.Text = .capt(22)
-            lbl_Gewicht.Text = .capt(23)
-            lbl_Kondensator.Text = .capt(24)
-            txt_Wellenende.Text = ""
-            lbl_Wellenzapfen.Text = .capt(25)
-            lbl_Wellendurchm.Text = .capt(26)
-            lbl_Wellendurchl.Text = .capt(27)
-            txt_H0.Text = ""
-            lbl_Passfeder.Text = .capt(28)
-            lbl_InternNr.Text = .capt(29)
-            ' txt_Ztyp gets caption 30 as its text rather than as a label.
-            txt_Ztyp.Text = .capt(30)
-        End With
+        Me.M_TBox00.Enabled = Not locked
     End Sub
 End Class
 End Namespace

@@ -80,15 +80,13 @@ Partial Public Class exMListe
     Dim _isInitialized As Boolean
     Friend _isActive As Boolean
     ''' <summary>
-    ''' Both sizes are the character counts of configuration item strings, not their contents.
-    ''' appParam must be loaded before any instance is built, because these initializers run before
-    ''' the constructor body.
+    ''' The two values that MotorListe_Fill passes on to fMotorListe for the direct-drive designs.
+    ''' They start at 0; the motor dialog sets them from the design form. (The initializers read
+    ''' the configuration object appParam of the other panel, "MListe", which stays out of the
+    ''' build.)
     ''' </summary>
-    Friend _columnWidth As Integer = appParam.Formulaire.ItemType(1).ItemList(5).Length
-    ''' <summary>
-    ''' The Integer length is widened to Single here, so this value is always a whole number.
-    ''' </summary>
-    Friend _scaleFactor As Single = appParam.Formulaire.ItemType(1).ItemList(6).Length
+    Friend _columnWidth As Integer
+    Friend _scaleFactor As Single
 
     ''' <summary>
     ''' Every WithEvents control stays Nothing until InitializeComponent returns, so no handler or

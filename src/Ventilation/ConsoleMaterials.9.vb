@@ -91,7 +91,7 @@ Partial Module ConsoleMaterials
         Next
         ' Runs once after all rows are added and sets the flag of a single cell. The flag is True
         ' only when the stored value is nonzero.
-        Sable2.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(DataGridViewFactory.Invoke(AppServiceHub.Forms.StressTableForm)), PayloadReader.ReadInt32(72692)), PayloadReader.ReadInt32(72696))), PayloadReader.ReadInt32(72700) <> 0)
+        Sable2.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(DataGridViewFactory.Invoke(AppServiceHub.Forms.StressTableForm)), PayloadReader.ReadInt32(72692))), PayloadReader.ReadInt32(72696)), PayloadReader.ReadInt32(72700) <> 0)
     End Sub
 End Module
 End Namespace

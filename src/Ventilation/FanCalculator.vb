@@ -306,7 +306,7 @@ Namespace Ventilation
                             Larch.UpdateList(AppState.OutputService, AppState.SpecificationList, AppState.FanList)
                             AppState.FanList.ZY = PayloadReader.ReadInt32(73356)
                             AppState.FanList.ZX = PayloadReader.ReadInt32(73360)
-                            AppServiceHub.Forms.ResultForm.Diagram.SelectPoint(PayloadReader.ReadInt32(73364))
+                            AppServiceHub.Forms.ResultForm.DisplayPanel.VidriosPlanta_Click(PayloadReader.ReadInt32(73364))
                         End If
                         ControlChecker.SetChecked(Sentinel0863.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73368) <> 0)
                         ControlChecker.SetChecked(OptionField.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73372) <> 0)
@@ -388,7 +388,7 @@ Namespace Ventilation
                     Sentinel0672.SetEnabled(Gale.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73524) <> 0)
                     Sentinel0672.SetEnabled(ValueLocator.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73528) <> 0)
                     Sentinel0672.SetEnabled(InstanceHolder125.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73532) <> 0)
-                    AppServiceHub.Forms.ResultForm.Diagram.SetEnabled(PayloadReader.ReadInt32(73536) <> 0)
+                    AppServiceHub.Forms.ResultForm.DisplayPanel.Enabled = PayloadReader.ReadInt32(73536) <> 0
                 End If
             Loop
             ' Ticks are taken after the loop on every path, so the label also reports a failed

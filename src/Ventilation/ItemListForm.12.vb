@@ -68,9 +68,9 @@ Partial Friend Class ItemListForm
 
         ' An already open form is brought to the front instead of being shown again.
         If If(AppState.IsFormOpen(TextResources.GetResource(22287)), 1, 0) = PayloadReader.ReadInt32(40384) Then
-            My.Forms.ValidationForm.Activate()
+            My.Forms.MainForm.Activate()
         Else
-            My.Forms.ValidationForm.Show()
+            My.Forms.MainForm.Show()
         End If
 
     End Sub

@@ -23,12 +23,12 @@ Partial Class ItemListForm
             If _currentIndex = PayloadReader.ReadInt32(41612) And SingletonHolder035.Invoke(Sentinel0042.Invoke(SentinelHolder051.Invoke(Me))) = PayloadReader.ReadInt32(41616) And SingletonHolder094.Invoke(Sentinel0042.Invoke(SentinelHolder051.Invoke(Me))) = PayloadReader.ReadInt32(41620) Then
                 ' Only when all three match is the same value also copied into these six further
                 ' entries.
-                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41624)), PayloadReader.ReadInt32(41628))), AkzConverter.Invoke(cb))
-                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41632)), PayloadReader.ReadInt32(41636))), AkzConverter.Invoke(cb))
-                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41640)), PayloadReader.ReadInt32(41644))), AkzConverter.Invoke(cb))
-                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41648)), PayloadReader.ReadInt32(41652))), AkzConverter.Invoke(cb))
-                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41656)), PayloadReader.ReadInt32(41660))), AkzConverter.Invoke(cb))
-                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41664)), PayloadReader.ReadInt32(41668))), AkzConverter.Invoke(cb))
+                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41624))), PayloadReader.ReadInt32(41628)), AkzConverter.Invoke(cb))
+                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41632))), PayloadReader.ReadInt32(41636)), AkzConverter.Invoke(cb))
+                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41640))), PayloadReader.ReadInt32(41644)), AkzConverter.Invoke(cb))
+                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41648))), PayloadReader.ReadInt32(41652)), AkzConverter.Invoke(cb))
+                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41656))), PayloadReader.ReadInt32(41660)), AkzConverter.Invoke(cb))
+                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41664))), PayloadReader.ReadInt32(41668)), AkzConverter.Invoke(cb))
             End If
             ' The field state is set only after the value has been written.
             Hub.Invoke(cb, PayloadReader.ReadInt32(41672) <> 0)

@@ -44,13 +44,13 @@ Partial Class ItemListForm
                     ConsoleMaterials.ConfigureGrid()
                     ConsoleMaterials.RefreshGrid()
                 End If
-                AppServiceHub.Forms.MainForm.Navigator.ShowStep(PayloadReader.ReadInt32(42080))
+                InstanceHolder041.Invoke(Talon.Invoke(Me), PayloadReader.ReadInt32(42080))
             ElseIf _currentIndex = PayloadReader.ReadInt32(42084) Then
                 ' In VB, CInt(True) is -1, not 1. The result of this arithmetic depends on that
                 ' value.
-                _list.IsSelected = CBool((CInt(_list.IsSelected) + PayloadReader.ReadInt32(42092)) * PayloadReader.ReadInt32(42096))
-                Sentinel1213.Execute(_list, _list.IsSelected)
-                If If(_list.IsSelected, 1, 0) = PayloadReader.ReadInt32(42104) Then
+                _list._isActive = CBool((CInt(_list._isActive) + PayloadReader.ReadInt32(42092)) * PayloadReader.ReadInt32(42096))
+                Sentinel1213.Execute(_list, _list._isActive)
+                If If(_list._isActive, 1, 0) = PayloadReader.ReadInt32(42104) Then
                     Velvet.SetContent(Jetty2.Execute(Me), AppState.Settings.capt(PayloadReader.ReadInt32(42108)))
                 Else
                     Velvet.SetContent(Jetty2.Execute(Me), AppState.Settings.capt(PayloadReader.ReadInt32(42112)))
@@ -90,7 +90,7 @@ Partial Class ItemListForm
                     ConsoleMaterials.WriteAirDataParameters()
                     ConsoleMaterials.ConfigureGrid()
                     ConsoleMaterials.RefreshGrid()
-                    AppServiceHub.Forms.MainForm.Navigator.ShowStep(PayloadReader.ReadInt32(42184))
+                    InstanceHolder041.Invoke(Talon.Invoke(Me), PayloadReader.ReadInt32(42184))
                 End If
             ElseIf If(_currentIndex < PayloadReader.ReadInt32(42188), 1, 0) = PayloadReader.ReadInt32(42192) Then
                 For index = PayloadReader.ReadInt32(42196) To PayloadReader.ReadInt32(42208) Step PayloadReader.ReadInt32(42204)
@@ -160,7 +160,7 @@ Partial Class ItemListForm
                 End If
                 ConsoleMaterials.ConfigureGrid()
                 ConsoleMaterials.RefreshGrid()
-                AppServiceHub.Forms.MainForm.Navigator.ShowStep(PayloadReader.ReadInt32(42440))
+                InstanceHolder041.Invoke(Talon.Invoke(Me), PayloadReader.ReadInt32(42440))
             End If
             ' This pairs with the call before the branches. It runs after every branch, including
             ' when no branch matched.

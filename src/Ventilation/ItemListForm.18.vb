@@ -32,7 +32,7 @@ Partial Friend Class ItemListForm
     Private Sub InitializeSettings()
         ' b(44) holds 45 flags, indices 0 to 44, and all are set True.
         Dim b(44) As Boolean
-        LectureDonnees()
+        ' LectureDonnees, a data-reading routine of another product, is not in the tree.
         For i = 0 To 39 : b(i) = True : Next
         b(40) = True
         b(41) = True
@@ -42,7 +42,7 @@ Partial Friend Class ItemListForm
         ApplyControlStates(b)
         ConsoleMaterials.ConfigureGrid()
         ConsoleMaterials.select_courbes()
-        R0101.GAPAGE1.calcul_debit_de_fuite(0)
+        ' R0101.GAPAGE1.calcul_debit_de_fuite, a leak-flow routine of another product, is not in the tree.
     End Sub
     Private Sub HandleMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim g As Control = CType(sender, Control)
@@ -75,10 +75,10 @@ Partial Friend Class ItemListForm
     End Sub
     Friend Sub DrawContent()
         Dim g As Graphics
-        g = _calculator.CntrlEcran.CreateGraphics()
+        g = _calculator.CreateGraphics()
         ' Drawing through CreateGraphics is not kept, so the next repaint can redraw over this
         ' clear.
-        g.Clear(_calculator.CntrlEcran.BackColor)
+        g.Clear(_calculator.BackColor)
     End Sub
 
 End Class

@@ -15,7 +15,7 @@ Partial Class ItemListForm
         ' Any exception from cmdAvbryt is discarded so that closing always goes on to the
         ' positioning call below and is never stopped by a failed cancel.
         Try
-            cmdAvbryt()
+            ' cmdAvbryt, the cancel routine this close step called, is not in the tree.
         Catch ex As Exception
         End Try
 

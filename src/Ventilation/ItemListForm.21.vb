@@ -76,16 +76,16 @@ Partial Friend Class ItemListForm
             ' When the comparison result exceeds the threshold, only part of the user text is
             ' kept, with its length taken as the full length minus that result. Otherwise the
             ' whole user text is used.
-            If StringComparer.Invoke(UserText.Apply(AppServiceHub.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(43396), CompareMethod)) > PayloadReader.ReadInt32(43400) Then
-                s_Datum = Sentinel053.Invoke(UserText.Apply(AppServiceHub.User), SingletonHolder1232.Invoke(UserText.Apply(AppServiceHub.User)) - StringComparer.Invoke(UserText.Apply(AppServiceHub.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(43404), CompareMethod)))
+            If StringComparer.Invoke(UserText.Apply(My.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(43396), CompareMethod)) > PayloadReader.ReadInt32(43400) Then
+                s_Datum = Sentinel053.Invoke(UserText.Apply(My.User), SingletonHolder1232.Invoke(UserText.Apply(My.User)) - StringComparer.Invoke(UserText.Apply(My.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(43404), CompareMethod)))
             Else
-                s_Datum = UserText.Apply(AppServiceHub.User)
+                s_Datum = UserText.Apply(My.User)
             End If
             .Kopftext(PayloadReader.ReadInt32(43408)) = HandleSlot012.Invoke(ObjectConverter.Invoke(CObj(Sentinel091.Invoke()), TextResources.GetResource(6607)), TextResources.GetResource(6610), s_Datum)
             .Kopftext(PayloadReader.ReadInt32(43412)) = SelfHolder110.FormatText(.Bauform, Sentinel053.Invoke(AppState.ActiveFan.Vorgabe.TYP, SingletonHolder1232.Invoke(AppState.ActiveFan.Vorgabe.TYP) - PayloadReader.ReadInt32(43416)))
         End With
         ' Runs only after Kopfdaten is fully written, so the footer editor sees the new texts.
-        InstanceHolder078.Apply(AppServiceHub.Forms.FooterEditor)
+        InstanceHolder078.Apply(AppServiceHub.Forms.PrintConfirmForm)
     End Sub
 
     Private Sub OnFormLoad3(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -119,7 +119,7 @@ Partial Friend Class ItemListForm
             ConsoleMaterials.ConfigureGrid()
             ConsoleMaterials.RefreshGrid()
         End If
-        AppServiceHub.Forms.Navigator.Tabs.SelectPage(PayloadReader.ReadInt32(43488))
+        InstanceHolder041.Invoke(Talon.Invoke(Me), PayloadReader.ReadInt32(43488))
         HandleSlot118.Apply(FormRef.Apply(Me), HandleSlot146.Invoke())
     End Sub
 
@@ -149,7 +149,7 @@ Partial Friend Class ItemListForm
     End Sub
 
     Private Sub OnCloseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        InstanceHolder078.Apply(AppServiceHub.Forms.ReturnForm)
+        InstanceHolder078.Apply(AppServiceHub.Forms.CancelConfirmForm)
     End Sub
 
     ''' <summary>

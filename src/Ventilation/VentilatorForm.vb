@@ -1,3 +1,5 @@
+Imports RVent2
+
 Namespace Ventilation
 Partial Class VentilatorForm
 
@@ -12,8 +14,8 @@ Partial Class VentilatorForm
   Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     aktvent = AppState.ActiveFan.Motor.Artikelnr
 
-    eingabe._columnWidth = AppState.fillDataTableLRTyp(My.Forms.Hauptfenster.LRTyp)
-    eingabe._scaleFactor = CSng(My.Forms.Hauptfenster.Massstab)
+    eingabe._columnWidth = AppState.fillDataTableLRTyp(My.Forms.ItemListForm.LRTyp)
+    eingabe._scaleFactor = CSng(My.Forms.ItemListForm.Massstab)
 
     Me.Controls.Add(eingabe)
     eingabe.Top = 40
@@ -62,7 +64,7 @@ Partial Class VentilatorForm
                       (.Vorgabe.BAUFORM = "KTRZ_tBKL") Or (.Vorgabe.BAUFORM = "KR1_tZ") Or
                       (.Vorgabe.BAUFORM = "KR2_tZ") Or (.Vorgabe.BAUFORM = "KR2_tZ_vkt") Or (.Vorgabe.BAUFORM = "KR1") Or
                       (.Vorgabe.BAUFORM = "VSRZ") Or (.Vorgabe.BAUFORM = "KR1_gr_R") Or (.Vorgabe.BAUFORM = "KR2") Then
-              My.Forms.Hauptfenster.mot_setzen(ventilator, 1)
+              My.Forms.ItemListForm.mot_setzen(ventilator, 1)
               Dim lr As RVent1.Laufrad1 = New RVent1.Laufrad1
               lr.Laufrad_calc(ventilator)
               If (.Vorgabe.BAUFORM = "KTRZ_hBKL") Or (.Vorgabe.BAUFORM = "KTRZ_LKF") Or (.Vorgabe.BAUFORM = "KR1_tZ") Then
