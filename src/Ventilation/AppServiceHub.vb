@@ -8,13 +8,19 @@ Friend Module AppServiceHub
 
     Friend NotInheritable Class FormNames
 
-        Friend ReadOnly Property CalcTypeWarningForm As CalcTypeWarningForm
+        Friend ReadOnly Property CalcTypeWarningForm As ItemListForm
             Get
-                Return My.Forms.CalcTypeWarningForm
+                Return InputForm
             End Get
         End Property
 
         Friend ReadOnly Property MainForm As TELSANIX.FrmAnzeige
+            Get
+                Return My.Forms.FrmAnzeige
+            End Get
+        End Property
+
+        Friend ReadOnly Property ResultForm As TELSANIX.FrmAnzeige
             Get
                 Return My.Forms.FrmAnzeige
             End Get
@@ -49,6 +55,18 @@ Friend Module AppServiceHub
             End Get
         End Property
 
+        Friend ReadOnly Property GridForm As ItemListForm
+            Get
+                Return InputForm
+            End Get
+        End Property
+
+        Friend ReadOnly Property PrintForm As ItemListForm
+            Get
+                Return InputForm
+            End Get
+        End Property
+
         Friend ReadOnly Property MaterialForm As ItemListForm
             Get
                 Return InputForm
@@ -70,6 +88,20 @@ Friend Module AppServiceHub
         Friend ReadOnly Property PrintConfirmForm As PrintOptionsForm
             Get
                 Return My.Forms.PrintOptionsForm
+            End Get
+        End Property
+    End Class
+
+    Friend ReadOnly ControlKeys As New ControlKeyNames
+
+    ''' <summary>
+    ''' A second form collection of the renamed My: SelectedKey is the borderless pick list
+    ''' (ItemListForm2, designer name "VirtualKeyboard") that the design form's mouse-down closes.
+    ''' </summary>
+    Friend NotInheritable Class ControlKeyNames
+        Friend ReadOnly Property SelectedKey As ItemListForm2
+            Get
+                Return My.Forms.ItemListForm2
             End Get
         End Property
     End Class

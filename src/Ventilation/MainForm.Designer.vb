@@ -19,7 +19,7 @@ Partial Class MainForm
                 Sentinel018.Apply(components)
             End If
         Finally
-            BaseDisposeInvoker.Invoke(Me, disposing)
+            MyBase.Dispose(disposing)
         End Try
     End Sub
 

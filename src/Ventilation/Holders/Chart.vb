@@ -6,6 +6,9 @@ Friend NotInheritable Class Camellia
     Friend Shared Function FormatText(ByVal value As Decimal) As Double
         Return Convert.ToDouble(value)
     End Function
+    Friend Shared Function ToDouble(ByVal value As Decimal) As Double
+        Return FormatText(value)
+    End Function
 End Class
 
 Friend NotInheritable Class CedarSignal
@@ -37,6 +40,9 @@ Friend NotInheritable Class ControlChecker
     Friend Shared Sub Invoke(ByVal control As Control, ByVal value As Boolean)
         Host(control, value)
     End Sub
+    Friend Shared Sub SetChecked(ByVal control As Control, ByVal value As Boolean)
+        Host(control, value)
+    End Sub
 End Class
 
 Friend NotInheritable Class ControlColorReader
@@ -54,6 +60,9 @@ End Class
 Friend NotInheritable Class DecimalClearer
     Friend Shared Sub FormatText(ByRef target As Decimal, ByVal value As Single)
         target = New Decimal(value)
+    End Sub
+    Friend Shared Sub Apply(ByRef target As Decimal, ByVal value As Single)
+        FormatText(target, value)
     End Sub
 End Class
 
@@ -98,6 +107,9 @@ Friend NotInheritable Class Gorse2
         Return Math.Floor(value)
     End Function
     Friend Shared Function Run(ByVal value As Double) As Double
+        Return Apply(value)
+    End Function
+    Friend Shared Function Invoke(ByVal value As Double) As Double
         Return Apply(value)
     End Function
 End Class
@@ -145,11 +157,23 @@ Friend NotInheritable Class HandleSlot118
     Friend Shared Sub Invoke(ByVal control As Control, ByVal cursor As Cursor)
         control.Cursor = cursor
     End Sub
+    Friend Shared Sub Apply(ByVal control As Control, ByVal cursor As Cursor)
+        Invoke(control, cursor)
+    End Sub
+    Friend Shared Sub Execute(ByVal control As Control, ByVal cursor As Cursor)
+        Invoke(control, cursor)
+    End Sub
 End Class
 
 Friend NotInheritable Class HandleSlot146
     Friend Shared Function Resolve() As Cursor
         Return Cursors.Default
+    End Function
+    Friend Shared Function GetValue() As Cursor
+        Return Resolve()
+    End Function
+    Friend Shared Function Invoke() As Cursor
+        Return Resolve()
     End Function
 End Class
 
@@ -168,6 +192,9 @@ End Class
 Friend NotInheritable Class InstanceHolder035
     Friend Shared Sub Host(ByVal control As Control)
         control.BringToFront()
+    End Sub
+    Friend Shared Sub Invoke(ByVal control As Control)
+        Host(control)
     End Sub
 End Class
 
@@ -256,11 +283,23 @@ Friend NotInheritable Class Jigsaw
     Friend Shared Function Invoke(ByVal text As String, ByVal length As Integer) As String
         Return Strings.Left(text, length)
     End Function
+    Friend Shared Function Apply(ByVal text As String, ByVal length As Integer) As String
+        Return Invoke(text, length)
+    End Function
+    Friend Shared Function Execute(ByVal text As String, ByVal length As Integer) As String
+        Return Invoke(text, length)
+    End Function
+    Friend Shared Function LeftPart(ByVal text As String, ByVal length As Integer) As String
+        Return Invoke(text, length)
+    End Function
 End Class
 
 Friend NotInheritable Class Keel
     Friend Shared Function FormatText(ByVal value As Decimal) As Integer
         Return Convert.ToInt32(value)
+    End Function
+    Friend Shared Function Invoke(ByVal value As Decimal) As Integer
+        Return FormatText(value)
     End Function
 End Class
 
@@ -282,6 +321,12 @@ End Class
 Friend NotInheritable Class Nutmeg
     Friend Shared Function FormatText(ByVal left As Decimal, ByVal right As Decimal) As Decimal
         Return Decimal.Add(left, right)
+    End Function
+    Friend Shared Function Apply(ByVal left As Decimal, ByVal right As Decimal) As Decimal
+        Return FormatText(left, right)
+    End Function
+    Friend Shared Function Invoke(ByVal left As Decimal, ByVal right As Decimal) As Decimal
+        Return FormatText(left, right)
     End Function
 End Class
 
@@ -318,6 +363,9 @@ End Class
 Friend NotInheritable Class Sage2
     Friend Shared Function Execute(ByVal strip As ToolStrip) As ToolStripItemCollection
         Return strip.Items
+    End Function
+    Friend Shared Function Invoke(ByVal strip As ToolStrip) As ToolStripItemCollection
+        Return Execute(strip)
     End Function
 End Class
 
@@ -389,6 +437,9 @@ Friend NotInheritable Class Sentinel0782
         Return Create()
     End Function
     Friend Shared Function Invoke() As Color
+        Return Create()
+    End Function
+    Friend Shared Function Evaluate() As Color
         Return Create()
     End Function
 End Class
@@ -508,6 +559,9 @@ Friend NotInheritable Class SingletonHolder040
     Friend Shared Function Invoke(ByVal e As MouseEventArgs) As MouseButtons
         Return e.Button
     End Function
+    Friend Shared Function GetButton(ByVal e As MouseEventArgs) As MouseButtons
+        Return Invoke(e)
+    End Function
 End Class
 
 Friend NotInheritable Class SingletonHolder0452
@@ -531,6 +585,9 @@ End Class
 Friend NotInheritable Class SingletonHolder085
     Friend Shared Function Execute(ByVal items As ToolStripItemCollection, ByVal index As Integer) As ToolStripItem
         Return items(index)
+    End Function
+    Friend Shared Function Invoke(ByVal items As ToolStripItemCollection, ByVal index As Integer) As ToolStripItem
+        Return Execute(items, index)
     End Function
 End Class
 
@@ -566,6 +623,9 @@ Friend NotInheritable Class TextSetter
         control.Text = text
     End Sub
     Friend Shared Sub Invoke(ByVal control As Control, ByVal text As String)
+        Host(control, text)
+    End Sub
+    Friend Shared Sub SetText(ByVal control As Control, ByVal text As String)
         Host(control, text)
     End Sub
 End Class

@@ -226,6 +226,9 @@ Friend NotInheritable Class DiffuserZetaField
     Friend Shared Function GetControl(ByVal form As ItemListForm) As ComboBox
         Return form.ComboBox15
     End Function
+    Friend Shared Function Invoke(ByVal form As ItemListForm) As ComboBox
+        Return GetControl(form)
+    End Function
 End Class
 
 ' Diffuser number list.

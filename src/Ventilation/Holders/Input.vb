@@ -8,6 +8,9 @@ Friend NotInheritable Class AkzConverter
     Friend Shared Function Invoke(ByVal control As Control) As String
         Return control.Text
     End Function
+    Friend Shared Function GetText(ByVal control As Control) As String
+        Return Invoke(control)
+    End Function
 End Class
 
 ''' <summary>Control getter: the static pressure option (OBox5) of the input form.</summary>
@@ -67,6 +70,9 @@ Friend NotInheritable Class ControlAccessor
     Friend Shared Function Invoke(ByVal control As Control) As Object
         Return control.Tag
     End Function
+    Friend Shared Function InvokeOn(ByVal control As Control) As Object
+        Return Invoke(control)
+    End Function
 End Class
 
 ''' <summary>Control getter: the diffusor check box (ChkBox6) of the input form.</summary>
@@ -101,6 +107,15 @@ End Class
 Friend NotInheritable Class ControlHost
     Friend Shared Function Invoke(ByVal control As Control) As String
         Return control.Text
+    End Function
+    Friend Shared Function Execute(ByVal control As Control) As String
+        Return Invoke(control)
+    End Function
+    Friend Shared Function GetText(ByVal control As Control) As String
+        Return Invoke(control)
+    End Function
+    Friend Shared Function InvokeOn(ByVal control As Control) As String
+        Return Invoke(control)
     End Function
 End Class
 
@@ -280,6 +295,12 @@ Friend NotInheritable Class FloatFormatter
     Friend Shared Function Run(ByVal value As Single) As String
         Return Apply(value)
     End Function
+    Friend Shared Function Convert(ByVal value As Single) As String
+        Return Apply(value)
+    End Function
+    Friend Shared Function Invoke(ByVal value As Single) As String
+        Return Apply(value)
+    End Function
 End Class
 
 ''' <summary>Control getter: the free inlet option (OBox6) of the input form.</summary>
@@ -388,6 +409,9 @@ Friend NotInheritable Class InstanceHolder1142
     Friend Shared Sub Invoke(ByVal box As ComboBox, ByVal index As Integer)
         box.SelectedIndex = index
     End Sub
+    Friend Shared Sub Apply(ByVal box As ComboBox, ByVal index As Integer)
+        Invoke(box, index)
+    End Sub
 End Class
 
 ''' <summary>Control getter: the 50 Hz option (OBox11) of the input form.</summary>
@@ -437,12 +461,27 @@ Friend NotInheritable Class InstanceHolder452
     Friend Shared Function Run(ByVal text As String) As Double
         Return Microsoft.VisualBasic.CompilerServices.Conversions.ToDouble(text)
     End Function
+    Friend Shared Function Apply(ByVal text As String) As Double
+        Return Run(text)
+    End Function
+    Friend Shared Function Execute(ByVal text As String) As Double
+        Return Run(text)
+    End Function
+    Friend Shared Function Invoke(ByVal text As String) As Double
+        Return Run(text)
+    End Function
+    Friend Shared Function ToDouble(ByVal text As String) As Double
+        Return Run(text)
+    End Function
 End Class
 
 ''' <summary>Control.Text set.</summary>
 Friend NotInheritable Class InstanceHolder50
     Friend Shared Sub Invoke(ByVal control As Control, ByVal text As String)
         control.Text = text
+    End Sub
+    Friend Shared Sub SetText(ByVal control As Control, ByVal text As String)
+        Invoke(control, text)
     End Sub
 End Class
 
@@ -601,6 +640,9 @@ Friend NotInheritable Class Sentinel023
     Friend Shared Function Invoke(ByVal box As ComboBox) As Integer
         Return box.SelectedIndex
     End Function
+    Friend Shared Function Apply(ByVal box As ComboBox) As Integer
+        Return Invoke(box)
+    End Function
 End Class
 
 ''' <summary>Control getter: the caption of the units (Label22) of the input form.</summary>
@@ -729,6 +771,12 @@ End Class
 Friend NotInheritable Class SentinelHolder030
     Friend Shared Function Invoke(ByVal box As CheckBox) As Boolean
         Return box.Checked
+    End Function
+    Friend Shared Function Apply(ByVal box As CheckBox) As Boolean
+        Return Invoke(box)
+    End Function
+    Friend Shared Function IsChecked(ByVal box As CheckBox) As Boolean
+        Return Invoke(box)
     End Function
 End Class
 
@@ -872,6 +920,9 @@ End Class
 Friend NotInheritable Class SingletonHolder1232
     Friend Shared Function Run(ByVal text As String) As Integer
         Return Strings.Len(text)
+    End Function
+    Friend Shared Function Invoke(ByVal text As String) As Integer
+        Return Run(text)
     End Function
 End Class
 

@@ -99,6 +99,9 @@ Friend NotInheritable Class HandleSlot020
     Friend Shared Function GetText() As String
         Return Application.ProductVersion
     End Function
+    Friend Shared Function GetVersion() As String
+        Return GetText()
+    End Function
 End Class
 
 Friend NotInheritable Class HandleSlot031
@@ -228,6 +231,9 @@ End Class
 Friend NotInheritable Class InstanceHolder1292
     Friend Shared Function Parse(ByVal text As String) As Double
         Return Conversion.Val(text)
+    End Function
+    Friend Shared Function Invoke(ByVal text As String) As Double
+        Return Parse(text)
     End Function
 End Class
 
@@ -392,11 +398,20 @@ Friend NotInheritable Class Sentinel0012
     Friend Shared Function Execute(ByVal control As Control) As Size
         Return control.ClientSize
     End Function
+    Friend Shared Function GetValue(ByVal control As Control) As Size
+        Return Execute(control)
+    End Function
 End Class
 
 Friend NotInheritable Class Sentinel0033
     Friend Shared Function Execute(ByVal size As Size) As Integer
         Return size.Width
+    End Function
+    Friend Shared Function Apply(ByVal size As Size) As Integer
+        Return Execute(size)
+    End Function
+    Friend Shared Function GetValue(ByVal size As Size) As Integer
+        Return Execute(size)
     End Function
 End Class
 
@@ -437,6 +452,12 @@ Friend NotInheritable Class Sentinel0503
     Friend Shared Sub Host(ByVal controls As Control.ControlCollection, ByVal child As Control)
         Attach(controls, child)
     End Sub
+    Friend Shared Sub Invoke(ByVal controls As Control.ControlCollection, ByVal child As Control)
+        Attach(controls, child)
+    End Sub
+    Friend Shared Sub Apply(ByVal controls As Control.ControlCollection, ByVal child As Control)
+        Attach(controls, child)
+    End Sub
 End Class
 
 Friend NotInheritable Class Sentinel0672
@@ -449,6 +470,9 @@ Friend NotInheritable Class Sentinel0672
     Friend Shared Sub Invoke(ByVal item As ToolStripItem, ByVal value As Boolean)
         Apply(item, value)
     End Sub
+    Friend Shared Sub SetEnabled(ByVal item As ToolStripItem, ByVal value As Boolean)
+        Apply(item, value)
+    End Sub
 End Class
 
 Friend NotInheritable Class Sentinel0872
@@ -458,11 +482,17 @@ Friend NotInheritable Class Sentinel0872
     Friend Shared Function Host(ByVal control As Control) As Control.ControlCollection
         Return GetTarget(control)
     End Function
+    Friend Shared Function Invoke(ByVal control As Control) As Control.ControlCollection
+        Return GetTarget(control)
+    End Function
 End Class
 
 Friend NotInheritable Class Sentinel1004
     Friend Shared Function Invoke(ByVal form As TELSANIX.FrmAnzeige) As ToolStripButton
         Return form.TSBDrucken
+    End Function
+    Friend Shared Function GetControl(ByVal form As TELSANIX.FrmAnzeige) As ToolStripButton
+        Return Invoke(form)
     End Function
 End Class
 
@@ -476,17 +506,29 @@ Friend NotInheritable Class Sentinel1214
     Friend Shared Function JoinValues(ByVal left As Object, ByVal right As Object) As Object
         Return Microsoft.VisualBasic.CompilerServices.Operators.ConcatenateObject(left, right)
     End Function
+    Friend Shared Function Concat(ByVal left As Object, ByVal right As Object) As Object
+        Return JoinValues(left, right)
+    End Function
+    Friend Shared Function Invoke(ByVal left As Object, ByVal right As Object) As Object
+        Return JoinValues(left, right)
+    End Function
 End Class
 
 Friend NotInheritable Class Sentinel1262
     Friend Shared Function Invoke(ByVal form As TELSANIX.FrmAnzeige) As ToolStripButton
         Return form.TSBCalc
     End Function
+    Friend Shared Function GetControl(ByVal form As TELSANIX.FrmAnzeige) As ToolStripButton
+        Return Invoke(form)
+    End Function
 End Class
 
 Friend NotInheritable Class Sentinel1274
     Friend Shared Function GetRows(ByVal table As DataTable) As DataRowCollection
         Return table.Rows
+    End Function
+    Friend Shared Function Execute(ByVal table As DataTable) As DataRowCollection
+        Return GetRows(table)
     End Function
 End Class
 
@@ -508,6 +550,9 @@ End Class
 Friend NotInheritable Class Sentinel1474
     Friend Shared Function Invoke(ByVal item As Object) As Boolean
         Return CBool(item.Checked)
+    End Function
+    Friend Shared Function IsChecked(ByVal item As Object) As Boolean
+        Return Invoke(item)
     End Function
 End Class
 
@@ -566,6 +611,9 @@ Friend NotInheritable Class SingletonHolder0582
     Friend Shared Function GetRow(ByVal rows As DataRowCollection, ByVal index As Integer) As DataRow
         Return rows(index)
     End Function
+    Friend Shared Function Execute(ByVal rows As DataRowCollection, ByVal index As Integer) As DataRow
+        Return GetRow(rows, index)
+    End Function
 End Class
 
 Friend NotInheritable Class SingletonHolder0682
@@ -620,6 +668,12 @@ Friend NotInheritable Class SingletonHolder1222
     Friend Shared Function Run(ByVal value As Double) As Double
         Return Apply(value)
     End Function
+    Friend Shared Function Evaluate(ByVal value As Double) As Double
+        Return Apply(value)
+    End Function
+    Friend Shared Function GetValue(ByVal value As Double) As Double
+        Return Apply(value)
+    End Function
 End Class
 
 Friend NotInheritable Class SingletonHolder1262
@@ -642,6 +696,9 @@ Friend NotInheritable Class StringHelper
         Return Microsoft.VisualBasic.CompilerServices.Operators.ConditionalCompareObjectEqual(left, right, textCompare)
     End Function
     Friend Shared Function Apply(ByVal left As Object, ByVal right As Object, ByVal textCompare As Boolean) As Boolean
+        Return Execute(left, right, textCompare)
+    End Function
+    Friend Shared Function Invoke(ByVal left As Object, ByVal right As Object, ByVal textCompare As Boolean) As Boolean
         Return Execute(left, right, textCompare)
     End Function
 End Class
@@ -670,6 +727,9 @@ Friend NotInheritable Class VisibleSetter
         button.Checked = value
     End Sub
     Friend Shared Sub Invoke(ByVal button As ToolStripButton, ByVal value As Boolean)
+        Apply(button, value)
+    End Sub
+    Friend Shared Sub SetVisible(ByVal button As ToolStripButton, ByVal value As Boolean)
         Apply(button, value)
     End Sub
 End Class

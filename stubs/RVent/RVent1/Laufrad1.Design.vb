@@ -35,9 +35,10 @@ Partial Public Class Laufrad1
     ''' temperature T1 in °C): among the catalogue types of the fan's type, or else of its series,
     ''' design and frequency, those whose curve reaches the point at a speed up to their top speed
     ''' (and up to Nb when a speed is given); the cheapest by the type price list wins, then the
-    ''' smallest. The fan gets type, curve numbers, diameter, speed and shaft power (with the
-    ''' reserve in percent); a fan without a material group gets the first one. Meldung lists the
-    ''' errors (Nr below 100) when no type fits.
+    ''' smallest. The fan gets type, curve numbers, diameter, speed (rounded up to whole 1/min,
+    ''' so the fan reaches the point again at its own speed) and shaft power (with the reserve in
+    ''' percent); a fan without a material group gets the first one. Meldung lists the errors (Nr
+    ''' below 100) when no type fits.
     ''' </summary>
     Public Sub VentilatorLaufradNummerWählen(ByRef fan As obj_Ventilator, ByVal preise() As Decimal, ByVal codes() As obj_AKZ3, ByVal optionen() As Boolean, ByVal pfade As obj_Daten, ByVal reserve As Decimal)
         Dim meldungen As New List(Of obj_Meldung)
@@ -86,7 +87,7 @@ Partial Public Class Laufrad1
             .Knr_Pw = CInt(bester("Knr_Pw"))
             .D2smin = d2
             .D2smax = d2
-            .Nb = CDec(Math.Round(besteDrehzahl))
+            .Nb = CDec(Math.Ceiling(besteDrehzahl))
         End With
         fan.Kennlinie.Knr_dp = fan.Vorgabe.Knr_dp
         fan.Kennlinie.Knr_Pw = fan.Vorgabe.Knr_Pw
@@ -389,12 +390,16 @@ Partial Public Class Laufrad1
     End Function
 
     ''' <summary>
-    ''' Loads the fan's type record (series and type of its specification) from the type list:
-    ''' the record goes into table LRVO of daten and its values into the fan. Returns 1 when a
-    ''' record was found, else 0.
+    ''' Loads the fan's impeller for the design form: the type record (series and type of its
+    ''' specification) from the type list, when one is stored, goes into table LRVO of daten and
+    ''' its values into the fan; the impeller is then that of the type in the catalogue (diameter
+    ''' and curve numbers, when the fan has none yet), with its part masses, strength check,
+    ''' console and shaft worked out as the design members do. Returns 1 when a record or the
+    ''' catalogue type was found, else 0.
     ''' </summary>
     Public Function VentilatorLaden(ByVal daten As DataSet, ByRef fan As obj_Ventilator, ByVal zuordnung(,) As String, ByVal pfade As obj_Daten) As Integer
         sql_read_into_dataset(daten, fan.Vorgabe.BAUREIHE, pfade)
+        Dim gefunden As Boolean = False
         Dim liste As DataTable = daten.Tables("LRVO")
         For i As Integer = liste.Rows.Count - 1 To 0 Step -1
             Dim satz As DataRow = liste.Rows(i)
@@ -410,9 +415,24 @@ Partial Public Class Laufrad1
                 .Frequenz = CInt(Wert(satz, "Frequenz"))
             End With
             If Not IsDBNull(satz("Freigabe")) Then fan.Freigabe = CInt(satz("Freigabe"))
-            Return 1
+            gefunden = True
+            Exit For
         Next
-        Return 0
+        For Each row As DataRow In Katalog().Rows
+            If CStr(row("Typ")) <> fan.Vorgabe.TYP Then Continue For
+            If fan.Laufrad.Masse.D2s = 0 Then fan.Laufrad.Masse.D2s = CDec(row("D2"))
+            If fan.Vorgabe.Knr_dp = 0 Then fan.Vorgabe.Knr_dp = CInt(row("Knr_dp"))
+            If fan.Vorgabe.Knr_Pw = 0 Then fan.Vorgabe.Knr_Pw = CInt(row("Knr_Pw"))
+            If String.IsNullOrEmpty(fan.Vorgabe.Ausführung.MaterialGruppe) Then
+                fan.Vorgabe.Ausführung.MaterialGruppe = CStr(Werkstofftabelle().Rows(0)("Gruppe"))
+            End If
+            VentilatorLaufradNummerWählen_LT_optimieren(fan, True, Nothing, Nothing)
+            VentilatorLaufradNummerKontrolle_Lueftung(fan, Nothing, Nothing, Nothing, Nothing, pfade, 0)
+            VentilatorLaufradNummerWählen_LT_aufbereiten(fan)
+            gefunden = True
+            Exit For
+        Next
+        Return If(gefunden, 1, 0)
     End Function
 
 #End Region

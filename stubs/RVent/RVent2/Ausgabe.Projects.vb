@@ -15,7 +15,9 @@ Partial Public Class Ausgabe
 
     ''' <summary>
     ''' Takes the chosen type's curve numbers from its specification and works out the gas data of
-    ''' every operating point: inlet and outlet density, and the viscosity at the design point.
+    ''' every operating point: inlet and outlet density, and the viscosity at the design point
+    ''' (the operating point BP1, whose flow, pressure and temperature a specification without a
+    ''' design point takes).
     ''' </summary>
     Public Sub LuftdatenLaden(ByRef fan As obj_Ventilator, ByRef luft As obj_LufttechnischeDaten, ByVal tabelle As DataTable, ByVal pfade As obj_Daten)
         fan.Kennlinie.Knr_dp = fan.Vorgabe.Knr_dp
@@ -25,6 +27,10 @@ Partial Public Class Ausgabe
             GasdatenSetzen(fan.BP(i), 0)
         Next
         Dim bp1 As Integer = Math.Max(0, Math.Min(fan.BP1, UBound(fan.BP)))
+        ' A specification without a design point takes that of the design operating point.
+        If fan.Vorgabe.V1 = 0 Then fan.Vorgabe.V1 = CDec(fan.BP(bp1).Vorgabe.Vol)
+        If fan.Vorgabe.dPt = 0 Then fan.Vorgabe.dPt = CDec(fan.BP(bp1).Vorgabe.dP)
+        If fan.Vorgabe.T1 = 0 Then fan.Vorgabe.T1 = CDec(fan.BP(bp1).Vorgabe.T)
         With fan.BP(bp1)
             ' Sutherland's law for the dynamic viscosity of air, divided by the density.
             Dim t As Double = .Vorgabe.T + Kelvin

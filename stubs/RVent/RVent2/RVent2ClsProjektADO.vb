@@ -8,14 +8,21 @@ Partial Public Class RVent2ClsProjektADO
 
     ''' <summary>
     ''' Reads the project (fan) table 6545 into the data set, replacing a table of that name: its
-    ''' columns, and no rows, since no project is open at start. Returns the number of projects
-    ''' stored, or -1 when the project data file is missing.
+    ''' columns and, since no project is open at start, one row of empty texts for the current
+    ''' project. Returns the number of projects stored, or -1 when the project data file is
+    ''' missing.
     ''' </summary>
     Public Function VentilatorTabelleLesen(ByVal data As DataSet, ByVal seriesIndex As Integer, ByVal user As obj_UserData, ByVal paths As obj_Daten) As Long
         If Not File.Exists(DataFiles.FullName("Projekte.xml")) Then Return -1
         Dim table As DataTable = DataFiles.Load("Projekte.xml").Tables("6545")
         If data.Tables.Contains(table.TableName) Then data.Tables.Remove(table.TableName)
-        data.Tables.Add(table.Clone())
+        Dim current As DataTable = table.Clone()
+        Dim row As DataRow = current.NewRow()
+        For Each column As DataColumn In current.Columns
+            If column.DataType Is GetType(String) Then row(column) = ""
+        Next
+        current.Rows.Add(row)
+        data.Tables.Add(current)
         Return table.Rows.Count
     End Function
 
