@@ -12,6 +12,8 @@ Imports Ventilation
 Friend Module TestSupport
     ''' <summary>The forms that the answerer saw open, by type name.</summary>
     Friend ReadOnly OpenedForms As New List(Of String)
+    ''' <summary>The text of each dialog the answerer closed, in step with OpenedForms.</summary>
+    Friend ReadOnly OpenedMessages As New List(Of String)
 
     Friend Sub UseNewUserFolder()
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "RadialFansTests", Guid.NewGuid().ToString("N"))
@@ -27,11 +29,19 @@ Friend Module TestSupport
                 Exit For
             ElseIf open.Modal Then
                 OpenedForms.Add(open.GetType().Name)
+                OpenedMessages.Add(MessageText(open))
                 open.Close()
                 Exit For
             End If
         Next
     End Sub
+
+    ' A message box's prompt (Mono's MessageBoxForm keeps it in msgbox_text); another dialog's caption.
+    Private Function MessageText(ByVal dialog As Form) As String
+        Dim prompt As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        If prompt Is Nothing Then Return dialog.Text
+        Return CStr(prompt.GetValue(dialog))
+    End Function
 
     Friend Sub RunAnswered(ByVal action As Action)
         AddHandler Application.Idle, AddressOf AnswerDialogs
@@ -64,5 +74,73 @@ Friend Module TestSupport
 
     Friend Sub ClickToolbar(ByVal window As TELSANIX.FrmAnzeige, ByVal item As ToolStripItem)
         RunAnswered(Sub() Raise(window.ToolStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(item)))
+    End Sub
+
+    ''' <summary>
+    ''' A fan chosen as a user does: two operating points of the shipped series RF1, the fan query
+    ''' that the input form's OK runs, then a click on the chart at the first fan found. The chart
+    ''' only reacts to a point other than the one it snapped to last, so a click on the map's
+    ''' far corner comes first.
+    ''' </summary>
+    Friend Function ChooseFan() As TELSANIX.FrmAnzeige
+        Dim window As TELSANIX.FrmAnzeige = MainWindow()
+        ReDim Preserve AppState.OperatingPoints(2)
+        AppState.OperatingPoints(2) = AppState.OperatingPoints(1)
+        For point As Integer = 1 To 2
+            With AppState.OperatingPoints(point).Vorgabe
+                .BAUREIHE = "RF1"
+                .BAUFORM = "1185"
+                .Freq = 50
+                .Vol = CSng(point) * 0.5F
+                .dP = 900.0F * point
+            End With
+        Next
+        AppState.PointCount = 2
+        AppState.UpdateSeriesEntry("RF1", "1185", 50, 0D, 0D, 0D, 1, "", "")
+        Dim zy, zx As Integer
+        For zy = 0 To UBound(AppState.FanList.YPunkt)
+            For zx = 0 To AppState.FanList.NX(zy)
+                If AppState.FanList.TypNr(0, zy, zx) <> 0 Then Exit For
+            Next
+            If zx <= AppState.FanList.NX(zy) Then Exit For
+        Next
+        Dim last As Integer = AppState.FanList.NY
+        ClickChart(window.DisplayPanel, last, AppState.FanList.NX(last))
+        ClickChart(window.DisplayPanel, zy, zx)
+        Return window
+    End Function
+
+    ' A left click on the chart at point zx of row zy of the fan map.
+    Private Sub ClickChart(ByVal chart As ImageSelector, ByVal zy As Integer, ByVal zx As Integer)
+        Dim x As Decimal = CDec(AppState.FanList.XPunkt(zy, zx))
+        Dim y As Decimal = CDec(AppState.FanList.YPunkt(zy))
+        chart.ScaleToPlot(x, y, False)
+        Dim press As New MouseEventArgs(MouseButtons.Left, 1, CInt(x), CInt(y), 0)
+        RunAnswered(Sub()
+                        Raise(chart.Bild_Liste, "OnMouseDown", press)
+                        Raise(chart.Bild_Liste, "OnMouseUp", press)
+                    End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The design form for a fan chosen on the chart, shown beside the main window as its load
+    ''' path expects, for an administrator.
+    ''' </summary>
+    Friend Function OpenDesignForm() As ItemListForm
+        ChooseFan()
+        AppState.HasAdminRights = True
+        Dim design As ItemListForm = AppServiceHub.Forms.InputForm
+        RunAnswered(AddressOf design.Show)
+        Return design
+    End Function
+
+    ''' <summary>
+    ''' Recalculates the open design form's fan with the design tab's confirm button for a duty
+    ''' point that the chosen type RF1-250 reaches (600 m³/h, 800 Pa).
+    ''' </summary>
+    Friend Sub Recalculate(ByVal design As ItemListForm)
+        design.TextBox1.Text = "600"
+        design.TextBox2.Text = "800"
+        RunAnswered(AddressOf design.Button1.PerformClick)
     End Sub
 End Module

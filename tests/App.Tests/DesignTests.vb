@@ -1,0 +1,280 @@
+Imports System.Windows.Forms
+Imports Ventilation
+
+''' <summary>
+''' The design form (ItemListForm) for a fan chosen on the chart: opening, design type, weight,
+''' report grids, cell editing, recalculation, the motor tab and the LRVO type record, through the
+''' form's own handlers. Each test closes the form it opened.
+''' </summary>
+Public Class DesignTests
+
+    ' The text of one grid cell.
+    Private Shared Function Cell(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer) As String
+        Return Convert.ToString(grid.Rows(row).Cells(column).Value)
+    End Function
+
+    ' The distinct AKZ3 codes of one design's control codes, behind the "none" entry, as the code
+    ' lists of the design tab offer them.
+    Private Shared Function CodesOf(ByVal bauform As String) As String()
+        Dim codes As New List(Of String) From {TextResources.GetResource(22126)}
+        For Each code As RVent2.obj_AKZ3 In AppState.ControlCodes
+            If code.Bauform = bauform AndAlso Not codes.Contains(code.AKZ3) Then codes.Add(code.AKZ3)
+        Next
+        Return codes.ToArray()
+    End Function
+
+    Private Shared Function Items(ByVal box As ComboBox) As String()
+        Dim list As New List(Of String)
+        For Each item As Object In box.Items
+            list.Add(CStr(item))
+        Next
+        Return list.ToArray()
+    End Function
+
+    <Fact>
+    Public Sub ToolbarOpensTheDesignFormForTheChosenFanOnlyForAnAdmin()
+        Dim window As TELSANIX.FrmAnzeige = ChooseFan()
+        AppState.ActiveFan.Vorgabe.Rechenart = 0
+        Dim shown As New List(Of String)
+        ' The form opens modally: read it while it is open, then close it.
+        Dim look As EventHandler = Sub(sender, e)
+                                       For Each open As Form In Application.OpenForms
+                                           If TypeOf open Is ItemListForm AndAlso open.Modal Then
+                                               Dim design As ItemListForm = DirectCast(open, ItemListForm)
+                                               shown.Add(Cell(design.GridDaten, 0, 1))
+                                               shown.Add(design.ComboBox1.Text)
+                                               shown.Add(design.TextBox1.Text)
+                                               design.Close()
+                                               Exit For
+                                           End If
+                                       Next
+                                   End Sub
+        AddHandler Application.Idle, look
+        Try
+            AppState.HasAdminRights = False
+            ClickToolbar(window, window.TSBCalc)
+            Assert.Empty(shown)
+
+            AppState.HasAdminRights = True
+            ClickToolbar(window, window.TSBCalc)
+        Finally
+            RemoveHandler Application.Idle, look
+            AppState.HasAdminRights = True
+        End Try
+
+        With AppState.ActiveFan.Vorgabe
+            Assert.Equal(New String() {.TYP, .BAUFORM, (.V1 * 3600D).ToString("0.0")}, shown.ToArray())
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingTheOtherDesignRefillsItsCodeLists()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            Assert.Equal("1185", design.ComboBox1.Text)
+            Assert.Equal(CodesOf("1185"), Items(design.ComboBox16))
+            Assert.NotEqual(CodesOf("1185"), CodesOf("3248"))
+
+            RunAnswered(Sub() design.ComboBox1.SelectedItem = "3248")
+
+            Assert.Equal(CodesOf("3248"), Items(design.ComboBox16))
+            Assert.Equal(CodesOf("3248"), Items(design.ComboBox17))
+            Assert.Equal(0, design.ComboBox16.SelectedIndex)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WeightEntryRenewsTheWeightRowsOfTheResultsGrid()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            Dim grid As DataGridView = design.GridDaten
+            Dim rows As Integer = grid.Rows.Count
+            Dim total As Decimal = Decimal.Parse(Cell(grid, rows - 1, 1))
+            Dim weight As TextBox = DirectCast(design.Controls(TextResources.GetResource(22178) & "1"), TextBox)
+
+            RunAnswered(Sub() weight.Text = "250")
+
+            Assert.Equal(250D, AppState.CompareFan.Vorgabe.Gewicht)
+            Assert.Equal(rows, grid.Rows.Count)
+            Assert.Equal("250", Cell(grid, rows - 2, 1))
+            Assert.Equal(total + 250D, Decimal.Parse(Cell(grid, rows - 1, 1)))
+            Assert.True(grid.Rows(rows - 1).Cells(1).Style.Font.Bold)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReportTabsFillTheStrengthAndTheWeightsGrids()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage3)
+
+            Dim strength As DataGridView = design.GridLrFest
+            Assert.True(strength.Visible)
+            Assert.Equal(6, strength.Rows.Count)
+            For loadCase As Integer = 0 To 5
+                Assert.Equal(AppState.CompareFan.Laufrad.Festigkeit.sigmaS(loadCase, 0).ToString("0.00"), Cell(strength, loadCase, 2))
+            Next
+
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage5)
+
+            Dim weights As DataGridView = design.GridLr
+            Assert.Same(design.TabPage5, weights.Parent)
+            With AppState.CompareFan.Konsole.Gewicht
+                Dim frame As DataGridViewRow = Nothing
+                For Each row As DataGridViewRow In weights.Rows
+                    If Convert.ToString(row.Cells(2).Value) = .Typ_GRahmen Then frame = row
+                Next
+                Assert.NotNull(frame)
+                Assert.True(.m_GRahmen > 0D)
+                Assert.Equal(.m_GRahmen.ToString("0.00"), Convert.ToString(frame.Cells(5).Value))
+            End With
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CellComboSetsTheImpellerMaterialForItsParts()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage3)
+            Dim grid As DataGridView = design.GridLr
+            grid.CurrentCell = grid.Rows(0).Cells(1)
+            RunAnswered(Sub() Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(1, 0)))
+            Dim editor As ComboBox = design.CBox1
+            Assert.True(editor.Visible)
+            Dim other As Integer = If(CStr(editor.Items(0)) = editor.Text, 1, 0)
+            Dim material As String = CStr(editor.Items(other))
+
+            RunAnswered(Sub() editor.SelectedIndex = other)
+
+            Assert.False(editor.Visible)
+            For row As Integer = 0 To 6
+                Assert.Equal(material, Cell(grid, row, 1))
+            Next
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AdminRecalculationGivesANewFanAndRefusesAPointOutOfReach()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            Dim type As String = AppState.ActiveFan.Vorgabe.TYP
+            Assert.Equal(0D, AppState.ActiveFan.Vorgabe.Nb)
+            OpenedForms.Clear()
+
+            Recalculate(design)
+
+            Assert.Empty(OpenedForms)
+            Assert.True(AppState.IsValid)
+            With AppState.ActiveFan
+                Assert.Equal(type, .Vorgabe.TYP)
+                Assert.Equal(600D, Math.Round(.Vorgabe.V1 * 3600D, 6))
+                Assert.Equal(800D, .Vorgabe.dPt)
+                Assert.True(.Vorgabe.Nb > 0D)
+                Assert.True(.LufttechnischeDaten.PM > 0D)
+                Assert.Equal(.Vorgabe.Nb.ToString("0.###"), Cell(design.GridDaten, 3, 1))
+            End With
+            Assert.Same(design.TabPage2, design.TabCtl.SelectedTab)
+
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage1)
+            design.TextBox1.Text = "3600"
+            design.TextBox2.Text = "1000"
+            OpenedMessages.Clear()
+            RunAnswered(AddressOf design.Button1.PerformClick)
+
+            Assert.False(AppState.IsValid)
+            Assert.Single(OpenedMessages)
+            Assert.StartsWith("Kein Laufrad erreicht den Betriebspunkt", OpenedMessages(0))
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RecalculationIsRefusedToANonAdmin()
+        Dim design As ItemListForm = OpenDesignForm()
+        Dim before As RVent2.obj_VorgabeListe = AppState.ActiveFan.Vorgabe
+        AppState.HasAdminRights = False
+        Try
+            OpenedForms.Clear()
+
+            Recalculate(design)
+
+            Assert.Empty(OpenedForms)
+            Assert.True(AppState.IsValid)
+            Assert.Equal(before.V1, AppState.ActiveFan.Vorgabe.V1)
+            Assert.Equal(before.dPt, AppState.ActiveFan.Vorgabe.dPt)
+            Assert.Equal(before.Nb, AppState.ActiveFan.Vorgabe.Nb)
+        Finally
+            AppState.HasAdminRights = True
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MotorTabConfirmTakesTheChosenMotor()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            Recalculate(design)
+            Dim list As TELSANIX.exMListe = design._list
+            Assert.True(list.tbl_view_Motor.Enabled)
+            RunAnswered(Sub() Raise(list.tbl_view_Motor, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 10, 2 * TELSANIX.exMListe.MotorTabelle.ZeilenHoehe + 5, 0)))
+            Dim chosen As String = list.M_TBox01.Text
+            Assert.NotEqual("", chosen)
+
+            RunAnswered(AddressOf design.Button1.PerformClick)
+
+            Assert.Equal(chosen, AppState.ActiveFan.Motor.Artikelnr)
+            Assert.Equal(CDec(AppState.ActiveFan.Motor.Gewicht).ToString("0.###"), Cell(design.GridDaten, 11, 1))
+            Assert.False(list.tbl_view_Motor.Enabled)
+            Assert.Same(design.TabPage3, design.TabCtl.SelectedTab)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LrvoRecordIsWrittenAndAskedAboutWhenItExists()
+        ' The type list starts empty and is put back as it was afterwards: the design form loads a
+        ' stored record of its fan's type.
+        Dim file As String = RVent2.DataFiles.FullName("Typen.xml")
+        Dim kept As Byte() = If(IO.File.Exists(file), IO.File.ReadAllBytes(file), Nothing)
+        If kept IsNot Nothing Then IO.File.Delete(file)
+        Dim design As ItemListForm = OpenDesignForm()
+        Dim settings As SettingsForm = My.Forms.SettingsForm
+        Try
+            RunAnswered(AddressOf settings.Show)
+            Assert.Equal(AppState.ActiveFan.Vorgabe.TYP, settings.TextBox1.Text)
+            RunAnswered(Sub() settings.LStCombo2.SelectedItem = "RF1")
+            Assert.Equal(0, settings.DataGridView1.Rows.Count)
+            OpenedForms.Clear()
+            OpenedMessages.Clear()
+
+            RunAnswered(AddressOf settings.Button1.PerformClick)
+            Assert.Empty(OpenedForms)
+            settings.CheckBox1.Checked = True
+            RunAnswered(AddressOf settings.Button1.PerformClick)
+
+            ' The overwrite question comes for the second write only; declined, the first record stays.
+            Assert.Equal(New String() {AppState.Settings.capt(6198)}, OpenedMessages.ToArray())
+            RunAnswered(Sub() settings.LStCombo2.SelectedItem = "RF2")
+            RunAnswered(Sub() settings.LStCombo2.SelectedItem = "RF1")
+            Dim grid As DataGridView = settings.DataGridView1
+            Assert.Equal(1, grid.Rows.Count)
+            Assert.Equal(AppState.ActiveFan.Vorgabe.TYP, Convert.ToString(grid.Rows(0).Cells("TYP").Value))
+            Assert.Equal(0, CInt(grid.Rows(0).Cells("Freigabe").Value))
+        Finally
+            settings.Close()
+            design.Close()
+            If IO.File.Exists(file) Then IO.File.Delete(file)
+            If kept IsNot Nothing Then IO.File.WriteAllBytes(file, kept)
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,192 @@
+Imports System.Windows.Forms
+Imports Ventilation
+
+''' <summary>
+''' The motor list (exMListe) on the design form's motor tab and in the motor dialog
+''' (VentilatorForm), through their own handlers and the members their callers use.
+''' </summary>
+Public Class MotorTests
+
+    Private Shared Function Catalogue(ByVal filter As String) As Integer
+        Return AppState.CatalogDataSet.Tables(TextResources.GetResource(2959)).Select(filter).Length
+    End Function
+
+    ' A click on line z of the motor table (line 0 is the header).
+    Private Shared Sub ClickLine(ByVal list As TELSANIX.exMListe, ByVal z As Integer)
+        RunAnswered(Sub() Raise(list.tbl_view_Motor, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 10, z * TELSANIX.exMListe.MotorTabelle.ZeilenHoehe + 5, 0)))
+    End Sub
+
+    ' A designed fan with a motor, as the design form leaves it: recalculated, the first motor of
+    ' the motor tab's list taken with the tab's confirm.
+    Private Shared Sub FanWithMotor()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            Recalculate(design)
+            ClickLine(design._list, 1)
+            RunAnswered(AddressOf design.Button1.PerformClick)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    ' The motor dialog shown the way its caller opens it, with the motor list it holds.
+    Private Shared Function OpenDialog(ByRef list As TELSANIX.exMListe) As VentilatorForm
+        Dim dialog As VentilatorForm = My.Forms.VentilatorForm
+        RunAnswered(AddressOf dialog.Show)
+        For Each control As Control In dialog.Controls
+            If TypeOf control Is TELSANIX.exMListe Then list = DirectCast(control, TELSANIX.exMListe)
+        Next
+        Return dialog
+    End Function
+
+    ' In the open dialog: selection mode, another line of the list, then apply.
+    Private Shared Function ChooseOther(ByVal dialog As VentilatorForm, ByVal list As TELSANIX.exMListe) As String
+        RunAnswered(AddressOf dialog.Button1.PerformClick)
+        Dim current As String = AppState.ActiveFan.Motor.Artikelnr
+        For line As Integer = 1 To TELSANIX.exMListe.MotorTabelle.Zeilen
+            ClickLine(list, line)
+            If list.M_TBox01.Text <> current Then Exit For
+        Next
+        Dim chosen As String = list.M_TBox01.Text
+        OpenedMessages.Clear()
+        RunAnswered(AddressOf dialog.Button1.PerformClick)
+        Return chosen
+    End Function
+
+    <Fact>
+    Public Sub MotorTabListFiltersTheShippedMotorsByTwoAttributesWithTheCountInItsCaption()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage2)
+            Dim list As TELSANIX.exMListe = design._list
+            Assert.Same(design.TabPage2, list.Parent)
+            Assert.Equal(Catalogue("").ToString(), design.TabPage2.Text)
+
+            RunAnswered(Sub() list.M_CBox01.Text = "Normmotor")
+            Dim first As Integer = Catalogue("Motorenausfuehrung = 'Normmotor'")
+            Assert.Equal(first.ToString(), design.TabPage2.Text)
+
+            RunAnswered(Sub() list.M_CBox02.Text = "Hersteller B")
+            Dim second As Integer = Catalogue("Motorenausfuehrung = 'Normmotor' AND Fabrikat = 'Hersteller B'")
+            Assert.Equal(second.ToString(), design.TabPage2.Text)
+            Assert.True(second > 0 AndAlso second < first)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnreleasedMotorsAreListedForAdminsOnly()
+        Dim design As ItemListForm = OpenDesignForm()
+        AppState.HasAdminRights = False
+        Try
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage2)
+
+            Assert.Equal(Catalogue("Freigabe = true").ToString(), design.TabPage2.Text)
+            Assert.True(Catalogue("Freigabe = true") < Catalogue(""))
+        Finally
+            AppState.HasAdminRights = True
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DialogShowsTheFansMotorWithItsLineChosen()
+        FanWithMotor()
+        Dim motor As RVent2.obj_Motor = AppState.ActiveFan.Motor
+        Dim list As TELSANIX.exMListe = Nothing
+        Dim dialog As VentilatorForm = OpenDialog(list)
+        Try
+            Assert.Equal(motor.Artikelnr, list.M_TBox01.Text)
+            Assert.Equal(CStr(motor.Leistung), list.M_TBox02.Text)
+            Assert.Equal(motor.Fabrikat, list.M_CBox02.Text)
+            Assert.Equal(CStr(motor.Polzahl), list.M_CBox04.Text)
+            Assert.True(list.tbl_view_Motor.RowIndex > 0)
+            Dim read As RVent2.obj_Motor = Nothing
+            list.holeMotor(read)
+            Assert.Equal(motor.Artikelnr, read.Artikelnr)
+            Assert.False(list.tbl_view_Motor.Enabled)
+            Assert.Equal(AppState.Settings.capt(223), dialog.Button1.Text)
+        Finally
+            dialog.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ListLocksAndUnlocksAndProjectModeKeepsDesignPolesAndFrequencyLocked()
+        ChooseFan()
+        Dim project As Boolean = AppState.LoadSucceeded
+        Dim list As TELSANIX.exMListe = Nothing
+        Dim dialog As VentilatorForm = OpenDialog(list)
+        Dim boxes As Control() = {list.M_CBox01, list.M_CBox02, list.M_CBox03, list.M_CBox04, list.M_CBox05, list.M_CBox06, list.M_CBox07, list.M_CBox08, list.M_CBox09, list.tbl_view_Motor}
+        Try
+            AppState.LoadSucceeded = False
+            list.setAuswahl(True)
+            Assert.All(boxes, Sub(box) Assert.True(box.Enabled, box.Name))
+            list.setAuswahl(False)
+            Assert.All(boxes, Sub(box) Assert.False(box.Enabled, box.Name))
+
+            AppState.LoadSucceeded = True
+            list.setAuswahl(True)
+            For Each box As Control In boxes
+                Dim locked As Boolean = box Is list.M_CBox03 OrElse box Is list.M_CBox04 OrElse box Is list.M_CBox05
+                Assert.True(box.Enabled = Not locked, box.Name)
+            Next
+        Finally
+            AppState.LoadSucceeded = project
+            dialog.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DialogAcceptsAnotherMotorForADesignItKnowsAndRecalculatesTheImpeller()
+        FanWithMotor()
+        AppState.ActiveFan.Vorgabe.BAUFORM = "KR1"
+        AppState.ActiveFan.Laufrad.Masse.w_Fdyn63 = 0D
+        Dim list As TELSANIX.exMListe = Nothing
+        Dim dialog As VentilatorForm = OpenDialog(list)
+        Try
+            Dim chosen As String = ChooseOther(dialog, list)
+
+            Assert.Empty(OpenedMessages)
+            Assert.True(dialog.IsDisposed)
+            Assert.Equal(chosen, AppState.ActiveFan.Motor.Artikelnr)
+            Assert.True(AppState.ActiveFan.Laufrad.Masse.w_Fdyn63 > 0D)
+        Finally
+            If Not dialog.IsDisposed Then dialog.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DialogRefusesWithTheCodesMessageAndCancelShowsTheFansMotorAgain()
+        FanWithMotor()
+        Dim motor As String = AppState.ActiveFan.Motor.Artikelnr
+        Dim fan As RVent2.obj_Ventilator = AppState.ActiveFan
+        ' The shipped design, unknown to the dialog; a speed too high for the carrier disc; a
+        ' design with the weight check, whose motor carries the impeller many times over.
+        Dim cases As New List(Of KeyValuePair(Of String, String))
+        cases.Add(New KeyValuePair(Of String, String)(fan.Vorgabe.BAUFORM, "Bauform unbekannt"))
+        cases.Add(New KeyValuePair(Of String, String)("KR1", "Festigkeit des Laufrads nicht ausreichend"))
+        cases.Add(New KeyValuePair(Of String, String)("KR1_tZ", AppState.Settings.capt(359)))
+        For Each refusal As KeyValuePair(Of String, String) In cases
+            AppState.ActiveFan = fan
+            AppState.ActiveFan.Vorgabe.BAUFORM = refusal.Key
+            If refusal.Key = "KR1" Then AppState.ActiveFan.Vorgabe.Nb = 20000D
+            Dim list As TELSANIX.exMListe = Nothing
+            Dim dialog As VentilatorForm = OpenDialog(list)
+            Try
+                ChooseOther(dialog, list)
+
+                Assert.Equal(New String() {refusal.Value}, OpenedMessages.ToArray())
+                Assert.False(dialog.IsDisposed)
+                Assert.Equal(motor, AppState.ActiveFan.Motor.Artikelnr)
+
+                RunAnswered(AddressOf dialog.Button2.PerformClick)
+                Assert.Equal(motor, list.M_TBox01.Text)
+                Assert.False(dialog.Button2.Enabled)
+            Finally
+                If Not dialog.IsDisposed Then dialog.Close()
+            End Try
+        Next
+    End Sub
+End Class
