@@ -6,7 +6,7 @@ Partial Friend Class MainForm4
     ''' Despite the name, this runs the whole save: an ownership check, then the header, the data
     ''' row and the print options. Each step after the name check depends on the one before it.
     ''' </summary>
-    Private Sub HandleFormLoad(ByVal sender As Object, ByVal unused As EventArgs)
+    Private Sub HandleFormLoad(ByVal sender As Object, ByVal unused As EventArgs) Handles _confirmButton.Click
         ' Pushes three fields back through TextFormatter first, so every later read of these
         ' controls sees the formatted text.
         InstanceHolder065.Invoke(Sentinel0944.Invoke(Me), TextFormatter.Run(NectarMarker.Invoke(Sentinel0944.Invoke(Me))))
@@ -113,7 +113,7 @@ Partial Friend Class MainForm4
                 End With
                 Dim seriesCount As Integer = Salvia.Invoke(AppState.ProjectService, AppState.FanDataSet, AppState.ActiveSeriesIndex, AppState.CurrentUserData)
                 Dim imageData As String = ""
-                Dim displayForm As TELSANIX.FrmAnzeige = AppServiceHub.Forms.DisplayForm
+                Dim displayForm As TELSANIX.FrmAnzeige = My.Forms.FrmAnzeige
                 ' Screen options are applied before ReportSerializer receives
                 ' AppState.ScreenOptions and PrintOptions.
                 displayForm.ApplyScreenOptions(PayloadReader.ReadInt32(60708) <> 0)
@@ -182,35 +182,35 @@ Partial Friend Class MainForm4
                 ' Set before BuildProjectSummary, which runs after all options are collected.
                 AppState.ShowPreview = PayloadReader.ReadInt32(60752) <> 0
                 Dim reportOptions As AppState.PrintOptions2
-                reportOptions.DisplayMode = Sentinel023.Invoke(InstanceHolder0372.Invoke(AppServiceHub.Forms.MainView))
-                reportOptions.DisplayText = Sentinel0802.Run(AkzConverter.Invoke(InstanceHolder0432.Invoke(AppServiceHub.Forms.MainView)))
-                If BoolValueReader.Invoke(InstanceHolder098.Invoke(AppServiceHub.Forms.MainView)) Then
-                    reportOptions.ShowOptionA = PayloadReader.ReadInt32(60756)
+                reportOptions.Dreh = Sentinel023.Invoke(InstanceHolder0372.Invoke(My.Forms.PrintOptionsForm))
+                reportOptions.Stell = Sentinel0802.Run(AkzConverter.Invoke(InstanceHolder0432.Invoke(My.Forms.PrintOptionsForm)))
+                If BoolValueReader.Invoke(InstanceHolder098.Invoke(My.Forms.PrintOptionsForm)) Then
+                    reportOptions.StellMotor = PayloadReader.ReadInt32(60756)
                 Else
-                    reportOptions.ShowOptionA = PayloadReader.ReadInt32(60760)
+                    reportOptions.StellMotor = PayloadReader.ReadInt32(60760)
                 End If
-                If SentinelHolder030.Invoke(SentinelHolder071.Invoke(AppServiceHub.Forms.MainView)) Then
-                    reportOptions.ShowOptionB = PayloadReader.ReadInt32(60764)
+                If SentinelHolder030.Invoke(SentinelHolder071.Invoke(My.Forms.PrintOptionsForm)) Then
+                    reportOptions.ATEX = PayloadReader.ReadInt32(60764)
                 Else
-                    reportOptions.ShowOptionB = PayloadReader.ReadInt32(60768)
+                    reportOptions.ATEX = PayloadReader.ReadInt32(60768)
                 End If
-                If SentinelHolder030.Invoke(SingletonHolder118.Invoke(AppServiceHub.Forms.MainView)) Then
-                    reportOptions.ShowOptionC = PayloadReader.ReadInt32(60772)
+                If SentinelHolder030.Invoke(SingletonHolder118.Invoke(My.Forms.PrintOptionsForm)) Then
+                    reportOptions.FEPA = PayloadReader.ReadInt32(60772)
                 Else
-                    reportOptions.ShowOptionC = PayloadReader.ReadInt32(60776)
+                    reportOptions.FEPA = PayloadReader.ReadInt32(60776)
                 End If
-                If SentinelHolder030.Invoke(InstanceHolder057.Invoke(AppServiceHub.Forms.MainView)) Then
-                    reportOptions.ShowOptionD = PayloadReader.ReadInt32(60780)
+                If SentinelHolder030.Invoke(InstanceHolder057.Invoke(My.Forms.PrintOptionsForm)) Then
+                    reportOptions.Blocklager = PayloadReader.ReadInt32(60780)
                 Else
-                    reportOptions.ShowOptionD = PayloadReader.ReadInt32(60784)
+                    reportOptions.Blocklager = PayloadReader.ReadInt32(60784)
                 End If
-                reportOptions.NoteText = AkzConverter.Invoke(InstanceHolder068.Invoke(AppServiceHub.Forms.MainView))
-                reportOptions.ExtraText = AkzConverter.Invoke(SingletonHolder0422.Invoke(AppServiceHub.Forms.MainView))
+                reportOptions.AKZ1 = AkzConverter.Invoke(InstanceHolder068.Invoke(My.Forms.PrintOptionsForm))
+                reportOptions.AKZ2 = AkzConverter.Invoke(SingletonHolder0422.Invoke(My.Forms.PrintOptionsForm))
 
                 ' The options reach MainView, and the view is refreshed, only when the summary
                 ' passes this test. The row above has already been written either way.
                 If SingletonHolder0102.Run(ProjectOperations.BuildProjectSummary(overwrite, reportOptions, PayloadReader.ReadInt32(60788)), "", PayloadReader.ReadInt32(60792) <> 0) = PayloadReader.ReadInt32(60796) Then
-                    AppServiceHub.Forms.MainView.ReportOptions = reportOptions
+                    My.Forms.PrintOptionsForm.Options = reportOptions
                     InstanceHolder019.Run(Me)
                 End If
             End If

@@ -13,7 +13,7 @@ Partial Friend Class MainForm4
             ' Case-insensitive; first match wins. Without a match, the previous company's number
             ' and prefixes stay.
             For b = 0 To UBound(AppState.Companies)
-                If String.Compare(AppState.Companies(b).FirmenName, cboFirma.Text, True) = 0 Then
+                If String.Compare(AppState.Companies(b).FirmenName, _firstComboBox.Text, True) = 0 Then
                     _firmNumber = AppState.Companies(b).FirmaNr
                     _lastValue = AppState.Companies(b).PräfixAngebot
                     _orderPrefix = AppState.Companies(b).PräfixAuftrag
@@ -21,22 +21,22 @@ Partial Friend Class MainForm4
                 End If
             Next
 
-            If optAngebot.Checked Then
-                txtPrefix.Text = _lastValue
+            If _firstRadioButton.Checked Then
+                _firstPictureTextBox.Text = _lastValue
             Else
-                txtPrefix.Text = _defaultText
-                txtPrefixAuftrag.Text = _orderPrefix
+                _firstPictureTextBox.Text = _defaultText
+                _pictureTextBox2.Text = _orderPrefix
             End If
 
-            cboKunde.Items.Clear()
-            cboKundenNr.Items.Clear()
+            _categoryComboBox.Items.Clear()
+            _regionComboBox.Items.Clear()
 
             AppState.ProjectDataService.LoadCustomers(AppState.Customers, _firmNumber, AppState.PathSettings)
 
             ' Both lists get items in the same order, so equal indices belong together.
             For b = 0 To UBound(AppState.Customers)
-                cboKunde.Items.Add(AppState.Customers(b).Kunde)
-                cboKundenNr.Items.Add(AppState.Customers(b).KundenNr)
+                _categoryComboBox.Items.Add(AppState.Customers(b).Kunde)
+                _regionComboBox.Items.Add(AppState.Customers(b).KundenNr)
             Next
             _comboSyncing = False
 

@@ -10,10 +10,10 @@ Partial Friend Class ProjectListForm
     Private Sub HandleFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
         Call LoadCaptions()
         AppState.ClampFormToScreen(Me, PayloadReader.ReadInt32(58472))
-        lblStatus.Text = ""
-        lblInfo.Text = ""
-        cmdBearbeiten.Enabled = PayloadReader.ReadInt32(58476) <> 0
-        cmdLoeschen.Enabled = PayloadReader.ReadInt32(58480) <> 0
+        _firstLabel.Text = ""
+        _secondLabel.Text = ""
+        _openPdfButton.Enabled = PayloadReader.ReadInt32(58476) <> 0
+        _deletePdfButton.Enabled = PayloadReader.ReadInt32(58480) <> 0
         Dim i As Integer
         With AppState.ProjectSettings
             ' ListeSB is Nothing only before the project settings have been loaded. In that case
@@ -39,80 +39,80 @@ Partial Friend Class ProjectListForm
             ' that list.
             For i = PayloadReader.ReadInt32(58500) To UBound(.ListeSB, PayloadReader.ReadInt32(58496)) Step PayloadReader.ReadInt32(58508)
                 If If(IsNothing(.ListeSB(i)), 1, 0) = PayloadReader.ReadInt32(58504) Then
-                    cboSachbearbeiter.Items.Add(.ListeSB(i))
+                    _firstComboBox.Items.Add(.ListeSB(i))
                 End If
             Next
             For i = PayloadReader.ReadInt32(58516) To UBound(.ListeKunden, PayloadReader.ReadInt32(58512)) Step PayloadReader.ReadInt32(58524)
                 If If(IsNothing(.ListeKunden(i)), 1, 0) = PayloadReader.ReadInt32(58520) Then
-                    cboKunde.Items.Add(.ListeKunden(i))
+                    _secondComboBox.Items.Add(.ListeKunden(i))
                 End If
             Next
             With .ProjektFilter
-                cboSachbearbeiter.Text = .SB
-                cboKunde.Text = .Kunde
+                _firstComboBox.Text = .SB
+                _secondComboBox.Text = .Kunde
                 If .FilterAngebot Then
-                    optAngebote.Checked = PayloadReader.ReadInt32(58528) <> 0
+                    _firstRadioButton.Checked = PayloadReader.ReadInt32(58528) <> 0
                 Else
-                    optProjekte.Checked = PayloadReader.ReadInt32(58532) <> 0
+                    _secondRadioButton.Checked = PayloadReader.ReadInt32(58532) <> 0
                 End If
-                chkFilterSB.Checked = .FilterSB
-                chkFilterKunde.Checked = .FilterKunde
+                _firstCheckBox.Checked = .FilterSB
+                _secondCheckBox.Checked = .FilterKunde
             End With
         End With
         ' The combo boxes follow their checkboxes here and in the change handlers, so a disabled
         ' combo never feeds a filter that is switched on.
-        cboSachbearbeiter.Enabled = chkFilterSB.Checked
-        cboKunde.Enabled = chkFilterKunde.Checked
+        _firstComboBox.Enabled = _firstCheckBox.Checked
+        _secondComboBox.Enabled = _secondCheckBox.Checked
         Call SetupDataGrid()
-        cmdSuchen.FlatStyle = CType(PayloadReader.ReadInt32(58536), FlatStyle)
+        _secondButton.FlatStyle = CType(PayloadReader.ReadInt32(58536), FlatStyle)
     End Sub
     '--- On Change
     Private Sub UpdateSbFilterStyle(ByVal sender As Object, ByVal e As System.EventArgs)
-        cboSachbearbeiter.Enabled = chkFilterSB.Checked
-        cboSachbearbeiter.Focus()
-        cmdSuchen.FlatStyle = CType(PayloadReader.ReadInt32(58540), FlatStyle)
+        _firstComboBox.Enabled = _firstCheckBox.Checked
+        _firstComboBox.Focus()
+        _secondButton.FlatStyle = CType(PayloadReader.ReadInt32(58540), FlatStyle)
     End Sub
     Private Sub HandleSbFilterChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Clearing these fields raises their TextChanged handlers. Those handlers do nothing on
         ' empty text, so this cannot re-enter.
-        If chkFilterKunde.Checked Then
-            txtKundenNr.Text = ""
-            txtProjekt.Text = ""
+        If _secondCheckBox.Checked Then
+            _customerNumberTextBox.Text = ""
+            _projectTextBox.Text = ""
         End If
-        cboKunde.Enabled = chkFilterKunde.Checked
-        cboKunde.Focus()
-        cmdSuchen.FlatStyle = CType(PayloadReader.ReadInt32(58544), FlatStyle)
+        _secondComboBox.Enabled = _secondCheckBox.Checked
+        _secondComboBox.Focus()
+        _secondButton.FlatStyle = CType(PayloadReader.ReadInt32(58544), FlatStyle)
     End Sub
     Private Sub ApplySbButtonStyle(ByVal sender As Object, ByVal e As System.EventArgs)
-        cmdSuchen.FlatStyle = CType(PayloadReader.ReadInt32(58548), FlatStyle)
+        _secondButton.FlatStyle = CType(PayloadReader.ReadInt32(58548), FlatStyle)
     End Sub
     Private Sub ApplyKundeButtonStyle(ByVal sender As Object, ByVal e As System.EventArgs)
-        cmdSuchen.FlatStyle = CType(PayloadReader.ReadInt32(58552), FlatStyle)
+        _secondButton.FlatStyle = CType(PayloadReader.ReadInt32(58552), FlatStyle)
     End Sub
     ''' <summary>
     ''' Typing a customer number sets the customer checkbox, which raises HandleSbFilterChanged.
     ''' </summary>
     Private Sub HandleKundenNrTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Trim(txtKundenNr.Text) <> "" Then
-            chkFilterKunde.Checked = PayloadReader.ReadInt32(58564) <> 0
+        If Trim(_customerNumberTextBox.Text) <> "" Then
+            _secondCheckBox.Checked = PayloadReader.ReadInt32(58564) <> 0
         End If
     End Sub
     Private Sub HandleProjektTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Trim(txtProjekt.Text) <> "" Then
-            chkFilterKunde.Checked = PayloadReader.ReadInt32(58576) <> 0
+        If Trim(_projectTextBox.Text) <> "" Then
+            _secondCheckBox.Checked = PayloadReader.ReadInt32(58576) <> 0
         End If
     End Sub
     Private Sub ApplyKundenNrStyle(ByVal sender As Object, ByVal e As System.EventArgs)
-        cmdSuchen.FlatStyle = CType(PayloadReader.ReadInt32(58580), FlatStyle)
+        _secondButton.FlatStyle = CType(PayloadReader.ReadInt32(58580), FlatStyle)
     End Sub
     Private Sub ApplyProjektStyle(ByVal sender As Object, ByVal e As System.EventArgs)
-        cmdSuchen.FlatStyle = CType(PayloadReader.ReadInt32(58584), FlatStyle)
+        _secondButton.FlatStyle = CType(PayloadReader.ReadInt32(58584), FlatStyle)
     End Sub
     Private Sub ApplyPrimaryButtonStyle(ByVal sender As Object, ByVal e As System.EventArgs)
-        cmdSuchen.FlatStyle = CType(PayloadReader.ReadInt32(58588), FlatStyle)
+        _secondButton.FlatStyle = CType(PayloadReader.ReadInt32(58588), FlatStyle)
     End Sub
     Private Sub ApplySecondaryButtonStyle(ByVal sender As Object, ByVal e As System.EventArgs)
-        cmdSuchen.FlatStyle = CType(PayloadReader.ReadInt32(58592), FlatStyle)
+        _secondButton.FlatStyle = CType(PayloadReader.ReadInt32(58592), FlatStyle)
     End Sub
     '--- Key Press
     Private Sub HandleEnterKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
@@ -136,31 +136,31 @@ Partial Friend Class ProjectListForm
         With AppState.ProjectSettings.ProjektFilter
             ' Whitespace-only input counts as empty, so it leaves the filter flag at its
             ' empty-input value.
-            If Trim(txtKundenNr.Text) = "" Then
+            If Trim(_customerNumberTextBox.Text) = "" Then
                 .FilterKundenNr = PayloadReader.ReadInt32(58608) <> 0
             Else
                 .FilterKundenNr = PayloadReader.ReadInt32(58612) <> 0
             End If
-            If Trim(txtProjekt.Text) = "" Then
+            If Trim(_projectTextBox.Text) = "" Then
                 .FilterProjekt = PayloadReader.ReadInt32(58624) <> 0
             Else
                 .FilterProjekt = PayloadReader.ReadInt32(58628) <> 0
             End If
-            .SB = cboSachbearbeiter.Text
-            .Kunde = cboKunde.Text
-            .FilterAngebot = optAngebote.Checked
-            .FilterSB = chkFilterSB.Checked
-            .FilterKunde = chkFilterKunde.Checked
+            .SB = _firstComboBox.Text
+            .Kunde = _secondComboBox.Text
+            .FilterAngebot = _firstRadioButton.Checked
+            .FilterSB = _firstCheckBox.Checked
+            .FilterKunde = _secondCheckBox.Checked
             ' The stored values are trimmed to match the emptiness tests above.
-            .KundenNr = Trim(txtKundenNr.Text)
-            .Projekt = Trim(txtProjekt.Text)
+            .KundenNr = Trim(_customerNumberTextBox.Text)
+            .Projekt = Trim(_projectTextBox.Text)
         End With
         ' The filter is written back to the shared AppState settings before this call, so the next
         ' form load restores it.
         AppState.ProjectDataService.LadeProjektListe(_projectTable, AppState.ProjectSettings.ProjektFilter, AppState.PathSettings)
         Call SetupDataGrid()
-        _angebotChecked = optProjekte.Checked
-        cmdSuchen.FlatStyle = CType(PayloadReader.ReadInt32(58632), FlatStyle)
+        _angebotChecked = _secondRadioButton.Checked
+        _secondButton.FlatStyle = CType(PayloadReader.ReadInt32(58632), FlatStyle)
     End Sub
 #End Region '--- Subs
 

@@ -7,12 +7,12 @@ Partial Friend Class ProjectListForm
 	Inherits System.Windows.Forms.Form
 
     Private Sub SetupDataGrid()
-        txtProjektNr.Text = ""
-        txtBezeichnung.Text = ""
-        cmdPdfAnzeigen.Enabled = False
-        cmdPdfDrucken.Enabled = False
+        _firstTextBox.Text = ""
+        _secondTextBox.Text = ""
+        _createPdfButton.Enabled = False
+        _mailButton.Enabled = False
         Dim i As Integer
-        With dgvProjekte
+        With _projectGrid
             .DataSource = _projectTable
             .CurrentCell = Nothing
             .AllowUserToAddRows = False
@@ -47,7 +47,7 @@ Partial Friend Class ProjectListForm
         Dim ado As RVent2.RVent2ClsProjektADO = AppState.ProjectDataService
         Dim tbl As DataTable = AppState.FanDataSet.Tables(TextResources.GetResource(6545))
         ' The load result becomes the preview flag. If it is False, nothing else changes.
-        AppState.ShowPreview = ado.ProjektLaden(tbl, txtProjektNr.Text, txtBezeichnung.Text, AppState.PathSettings)
+        AppState.ShowPreview = ado.ProjektLaden(tbl, _firstTextBox.Text, _secondTextBox.Text, AppState.PathSettings)
         If AppState.ShowPreview Then
             AppState.ProjectFan = Nothing
             AppState.ProjectService.VentilatorLaden(AppState.FanDataSet, AppState.ProjectFan, AppState.PathSettings, AppState.Settings.Einheiten, False)
@@ -95,9 +95,9 @@ Partial Friend Class ProjectListForm
 
     Private Sub ExportSelectedPdf(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim datum As String = Nothing
-        If dgvProjekte.SelectedRows.Count > 0 Then
+        If _projectGrid.SelectedRows.Count > 0 Then
             Try
-                Dim wert As String = CStr(dgvProjekte.SelectedRows(0).Cells(2).Value)
+                Dim wert As String = CStr(_projectGrid.SelectedRows(0).Cells(2).Value)
                 Dim i As Integer
                 Dim pfad As String
                 ' Keep the text of column 2 up to the first separator. If there is no separator,
@@ -108,28 +108,28 @@ Partial Friend Class ProjectListForm
                     End If
                     datum = datum & Mid(wert, i, 1)
                 Next
-                txtProjektNr.Text = CStr(dgvProjekte.SelectedRows(0).Cells(0).Value)
-                txtBezeichnung.Text = CStr(dgvProjekte.SelectedRows(0).Cells(1).Value)
+                _firstTextBox.Text = CStr(_projectGrid.SelectedRows(0).Cells(0).Value)
+                _secondTextBox.Text = CStr(_projectGrid.SelectedRows(0).Cells(1).Value)
                 If _angebotChecked Then
                     ' When _angebotChecked is set, the description is left out of the file name.
                     ' Left takes a shorter project number whole.
-                    pfad = AppState.PathSettings.PdfPath & Strings.Left(txtProjektNr.Text, 4) & TextResources.GetResource(26293) & txtProjektNr.Text & TextResources.GetResource(3343) & datum
+                    pfad = AppState.PathSettings.PdfPath & Strings.Left(_firstTextBox.Text, 4) & TextResources.GetResource(26293) & _firstTextBox.Text & TextResources.GetResource(3343) & datum
                 Else
-                    pfad = AppState.PathSettings.PdfPath & Strings.Left(txtProjektNr.Text, 4) & TextResources.GetResource(26293) & txtProjektNr.Text & TextResources.GetResource(3343) & txtBezeichnung.Text & TextResources.GetResource(3343) & datum
+                    pfad = AppState.PathSettings.PdfPath & Strings.Left(_firstTextBox.Text, 4) & TextResources.GetResource(26293) & _firstTextBox.Text & TextResources.GetResource(3343) & _secondTextBox.Text & TextResources.GetResource(3343) & datum
                 End If
                 ' The PDF buttons are enabled only if the data sheet file exists.
                 If File.Exists(pfad & TextResources.GetResource(10699)) Then
-                    cmdPdfAnzeigen.Enabled = True
-                    cmdPdfDrucken.Enabled = True
+                    _createPdfButton.Enabled = True
+                    _mailButton.Enabled = True
                 Else
-                    cmdPdfAnzeigen.Enabled = False
-                    cmdPdfDrucken.Enabled = False
+                    _createPdfButton.Enabled = False
+                    _mailButton.Enabled = False
                 End If
             Catch ex As Exception
-                txtProjektNr.Text = ""
-                txtBezeichnung.Text = ""
-                cmdPdfAnzeigen.Enabled = False
-                cmdPdfDrucken.Enabled = False
+                _firstTextBox.Text = ""
+                _secondTextBox.Text = ""
+                _createPdfButton.Enabled = False
+                _mailButton.Enabled = False
             End Try
         End If
     End Sub

@@ -8,25 +8,25 @@ Namespace Ventilation
         ''' logged-in user.
         ''' </summary>
         Private Sub CheckUserAccess(sender As Object, e As EventArgs)
-            If ProjectGrid.SelectedRows.Count > 0 And ProjectNumberTextBox.Text <> "" And ProjectNameTextBox.Text <> "" Then
-                ' The owner in column 1 is trimmed, then must match the user name exactly,
+            If _projectGrid.SelectedRows.Count > 0 And _firstTextBox.Text <> "" And _secondTextBox.Text <> "" Then
+                ' The owner in column 3 is trimmed, then must match the user name exactly,
                 ' including case.
-                If ProjectGrid.SelectedRows(0).Cells(1).Value.ToString.Trim = AppState.CurrentUserData.Benutzername Then
+                If _projectGrid.SelectedRows(0).Cells(3).Value.ToString.Trim = AppState.CurrentUserData.Benutzername Then
                     ' If the preview already holds this same project number and name, the user is
                     ' only told so and nothing is saved.
-                    If AppState.ShowPreview And AppState.FanDataSet.Tables(TextResources.GetResource(6545)).Rows(0)(TextResources.GetResource(6562)) = ProjectNumberTextBox.Text And AppState.FanDataSet.Tables(TextResources.GetResource(6545)).Rows(0)(TextResources.GetResource(6589)) = ProjectNameTextBox.Text Then
+                    If AppState.ShowPreview And AppState.FanDataSet.Tables(TextResources.GetResource(6545)).Rows(0)(TextResources.GetResource(6562)) = _firstTextBox.Text And AppState.FanDataSet.Tables(TextResources.GetResource(6545)).Rows(0)(TextResources.GetResource(6589)) = _secondTextBox.Text Then
                         MsgBox(AppState.TranslateText(TextResources.GetResource(26302)), MsgBoxStyle.Information, AppState.TranslateText(TextResources.GetResource(11016)))
                     Else
                         Dim result As Integer
-                        If MsgBox(AppState.TranslateText(TextResources.GetResource(26417)) & TextResources.GetResource(6188) & ProjectNumberTextBox.Text & TextResources.GetResource(3343) & ProjectNameTextBox.Text & TextResources.GetResource(6188) & AppState.TranslateText(TextResources.GetResource(26462)), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, AppState.TranslateText(TextResources.GetResource(11016))) = MsgBoxResult.Yes Then
+                        If MsgBox(AppState.TranslateText(TextResources.GetResource(26417)) & TextResources.GetResource(6188) & _firstTextBox.Text & TextResources.GetResource(3343) & _secondTextBox.Text & TextResources.GetResource(6188) & AppState.TranslateText(TextResources.GetResource(26462)), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, AppState.TranslateText(TextResources.GetResource(11016))) = MsgBoxResult.Yes Then
                             ' Only a result of 1 counts as success; any other value shows the
                             ' error message.
-                            result = CInt(AppState.ProjectDataService.SaveProject(ProjectNumberTextBox.Text, ProjectNameTextBox.Text, AppState.PathSettings))
+                            result = CInt(AppState.ProjectDataService.SaveProject(_firstTextBox.Text, _secondTextBox.Text, AppState.PathSettings))
                             If result = 1 Then
                                 ' The grid is searched again so it shows the saved state before
                                 ' the confirmation appears.
                                 HandleSearchClick(sender, e)
-                                MsgBox(AppState.TranslateText(TextResources.GetResource(26497)) & TextResources.GetResource(6188) & ProjectNumberTextBox.Text & TextResources.GetResource(3343) & ProjectNameTextBox.Text & TextResources.GetResource(6188) & AppState.TranslateText(TextResources.GetResource(26520)), MsgBoxStyle.Information, AppState.TranslateText(TextResources.GetResource(11345)))
+                                MsgBox(AppState.TranslateText(TextResources.GetResource(26497)) & TextResources.GetResource(6188) & _firstTextBox.Text & TextResources.GetResource(3343) & _secondTextBox.Text & TextResources.GetResource(6188) & AppState.TranslateText(TextResources.GetResource(26520)), MsgBoxStyle.Information, AppState.TranslateText(TextResources.GetResource(11345)))
                             Else
                                 MsgBox(AppState.TranslateText(TextResources.GetResource(26547)), MsgBoxStyle.Critical, AppState.TranslateText(TextResources.GetResource(6680)))
                             End If
@@ -41,7 +41,7 @@ Namespace Ventilation
         Private Sub ExportToPdf(sender As Object, e As EventArgs)
             Dim prefix As String
             Try
-                Dim cellText As String = ProjectGrid.SelectedRows(0).Cells(2).Value.ToString.Trim
+                Dim cellText As String = _projectGrid.SelectedRows(0).Cells(2).Value.ToString.Trim
                 Dim i As Integer
                 Dim fileName As String
                 ' The prefix is the column 2 text before the first separator character, e.g.
@@ -55,13 +55,13 @@ Namespace Ventilation
                 Next
                 ' When True, the file name leaves out the project name.
                 If _angebotChecked Then
-                    fileName = AppState.PathSettings.PdfPath & Strings.Left(ProjectNumberTextBox.Text, 4) & TextResources.GetResource(26293) & ProjectNumberTextBox.Text & TextResources.GetResource(3343) & prefix
+                    fileName = AppState.PathSettings.PdfPath & Strings.Left(_firstTextBox.Text, 4) & TextResources.GetResource(26293) & _firstTextBox.Text & TextResources.GetResource(3343) & prefix
                 Else
-                    fileName = AppState.PathSettings.PdfPath & Strings.Left(ProjectNumberTextBox.Text, 4) & TextResources.GetResource(26293) & ProjectNumberTextBox.Text & TextResources.GetResource(3343) & ProjectNameTextBox.Text & TextResources.GetResource(3343) & prefix
+                    fileName = AppState.PathSettings.PdfPath & Strings.Left(_firstTextBox.Text, 4) & TextResources.GetResource(26293) & _firstTextBox.Text & TextResources.GetResource(3343) & _secondTextBox.Text & TextResources.GetResource(3343) & prefix
                 End If
                 ' The PDF opens only if the file exists. Any exception here, such as having no
                 ' selected row, ends the method without a message.
-                If IO.File.Exists(fileName & TextResources.GetResource(10699)) Then Process.Start(fileName & TextResources.GetResource(10699))
+                If IO.File.Exists(fileName & TextResources.GetResource(10699)) Then DocumentViewer.Open(fileName & TextResources.GetResource(10699))
             Catch ex As Exception
             End Try
         End Sub

@@ -35,6 +35,10 @@ Partial Class ProjectListForm
         Me._firstComboBox = New System.Windows.Forms.ComboBox
         Me._firstCheckBox = New System.Windows.Forms.CheckBox
         Me._thirdLabel = New System.Windows.Forms.Label
+        Me._customerNumberLabel = New System.Windows.Forms.Label
+        Me._customerNumberTextBox = New System.Windows.Forms.TextBox
+        Me._projectTextLabel = New System.Windows.Forms.Label
+        Me._projectTextBox = New System.Windows.Forms.TextBox
         CType(Me._projectGrid, ISupportInitialize).BeginInit()
         Me._layoutPanel.SuspendLayout()
         Me._leftPanel.SuspendLayout()
@@ -141,6 +145,10 @@ Partial Class ProjectListForm
         Me._bottomPanel.Controls.Add(Me._firstComboBox)
         Me._bottomPanel.Controls.Add(Me._firstCheckBox)
         Me._bottomPanel.Controls.Add(Me._thirdLabel)
+        Me._bottomPanel.Controls.Add(Me._customerNumberLabel)
+        Me._bottomPanel.Controls.Add(Me._customerNumberTextBox)
+        Me._bottomPanel.Controls.Add(Me._projectTextLabel)
+        Me._bottomPanel.Controls.Add(Me._projectTextBox)
         Me._bottomPanel.Location = New System.Drawing.Point(PayloadReader.ReadInt32(57864), PayloadReader.ReadInt32(57868))
         Me._bottomPanel.Name = TextResources.GetResource(8652)
         Me._bottomPanel.Size = New System.Drawing.Size(PayloadReader.ReadInt32(57872), PayloadReader.ReadInt32(57876))
@@ -255,6 +263,29 @@ Partial Class ProjectListForm
         Me._thirdLabel.Size = New System.Drawing.Size(PayloadReader.ReadInt32(58344), PayloadReader.ReadInt32(58348))
         Me._thirdLabel.TabIndex = PayloadReader.ReadInt32(58352)
         Me._thirdLabel.Text = TextResources.GetResource(26215)
+        ' The filter by customer number and by project text (number or name), which ApplyFilter
+        ' reads; they take the row of the hidden third filter, labelled by their columns' ids.
+        Me._customerNumberLabel.Location = New System.Drawing.Point(3, 82)
+        Me._customerNumberLabel.Name = "customerNumberLabel"
+        Me._customerNumberLabel.Size = New System.Drawing.Size(110, 21)
+        Me._customerNumberLabel.Text = TextResources.GetResource(27123)
+        Me._customerNumberLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me._customerNumberTextBox.Location = New System.Drawing.Point(116, 82)
+        Me._customerNumberTextBox.Name = "customerNumberTextBox"
+        Me._customerNumberTextBox.Size = New System.Drawing.Size(160, 20)
+        Me._customerNumberTextBox.TabIndex = 17
+        Me._projectTextLabel.Location = New System.Drawing.Point(420, 82)
+        Me._projectTextLabel.Name = "projectTextLabel"
+        Me._projectTextLabel.Size = New System.Drawing.Size(80, 21)
+        Me._projectTextLabel.Text = TextResources.GetResource(6589)
+        Me._projectTextLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me._projectTextBox.Location = New System.Drawing.Point(503, 82)
+        Me._projectTextBox.Name = "projectTextBox"
+        Me._projectTextBox.Size = New System.Drawing.Size(155, 20)
+        Me._projectTextBox.TabIndex = 18
+        ' The PDF and mail buttons had images only; until the captions are loaded a button shows
+        ' its name.
+        Me._mailButton.Text = TextResources.GetResource(26109)
         Me.AutoScaleDimensions = New System.Drawing.SizeF(PayloadReader.ReadSingle(58356), PayloadReader.ReadSingle(58360))
         Me.AutoScaleMode = CType(PayloadReader.ReadInt32(58364), System.Windows.Forms.AutoScaleMode)
         Me.ClientSize = New System.Drawing.Size(PayloadReader.ReadInt32(58368), PayloadReader.ReadInt32(58372))
@@ -273,6 +304,37 @@ Partial Class ProjectListForm
         Me._bottomPanel.PerformLayout()
         Me.ResumeLayout(PayloadReader.ReadInt32(58412) <> 0)
 
+        ' The handlers of the pieces: load and close; the filter's controls (each change marks the
+        ' search button, the Enter key searches); a click on a row of the grid; the buttons (the
+        ' mail button's handler carries its own Handles clause in ProjectListForm.SendMail).
+        AddHandler Load, AddressOf HandleFormLoad
+        AddHandler FormClosing, AddressOf OnFormClosing
+        AddHandler FormClosed, AddressOf OnFormClosed
+        AddHandler _firstCheckBox.CheckedChanged, AddressOf UpdateSbFilterStyle
+        AddHandler _secondCheckBox.CheckedChanged, AddressOf HandleSbFilterChanged
+        AddHandler _firstComboBox.TextChanged, AddressOf ApplySbButtonStyle
+        AddHandler _secondComboBox.TextChanged, AddressOf ApplyKundeButtonStyle
+        AddHandler _customerNumberTextBox.TextChanged, AddressOf HandleKundenNrTextChanged
+        AddHandler _customerNumberTextBox.TextChanged, AddressOf ApplyKundenNrStyle
+        AddHandler _projectTextBox.TextChanged, AddressOf HandleProjektTextChanged
+        AddHandler _projectTextBox.TextChanged, AddressOf ApplyProjektStyle
+        AddHandler _firstRadioButton.CheckedChanged, AddressOf ApplyPrimaryButtonStyle
+        AddHandler _secondRadioButton.CheckedChanged, AddressOf ApplySecondaryButtonStyle
+        AddHandler _firstComboBox.KeyPress, AddressOf HandleEnterKeyPress
+        AddHandler _secondComboBox.KeyPress, AddressOf HandleEnterKeyPress
+        AddHandler _customerNumberTextBox.KeyPress, AddressOf HandleEnterKeyPress
+        AddHandler _projectTextBox.KeyPress, AddressOf HandleEnterKeyPress
+        AddHandler _firstButton.Click, AddressOf HandleSettingsClick
+        AddHandler _secondButton.Click, AddressOf HandleSearchClick
+        AddHandler _projectGrid.CellClick, AddressOf ExportSelectedPdf
+        AddHandler _openPdfButton.Click, AddressOf HandleProjectLoad
+        AddHandler _deletePdfButton.Click, AddressOf CheckUserAccess
+        AddHandler _createPdfButton.Click, AddressOf ExportToPdf
     End Sub
+
+    Friend WithEvents _customerNumberLabel As System.Windows.Forms.Label
+    Friend WithEvents _customerNumberTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents _projectTextLabel As System.Windows.Forms.Label
+    Friend WithEvents _projectTextBox As System.Windows.Forms.TextBox
 End Class
 End Namespace

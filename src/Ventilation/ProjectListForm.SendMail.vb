@@ -2,7 +2,7 @@ Namespace Ventilation
 Partial Class ProjectListForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub SendMailClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SendMailClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _mailButton.Click
         Dim stemp As String
         Try
 

@@ -205,6 +205,9 @@ Friend NotInheritable Class InstanceHolder044
     Friend Shared Function Invoke(ByVal control As Control) As String
         Return Host(control)
     End Function
+    Friend Shared Function Fetch(ByVal control As Control) As String
+        Return Host(control)
+    End Function
 End Class
 
 Friend NotInheritable Class InstanceHolder045
@@ -290,6 +293,9 @@ Friend NotInheritable Class Jigsaw
         Return Invoke(text, length)
     End Function
     Friend Shared Function LeftPart(ByVal text As String, ByVal length As Integer) As String
+        Return Invoke(text, length)
+    End Function
+    Friend Shared Function InvokeStatic(ByVal text As String, ByVal length As Integer) As String
         Return Invoke(text, length)
     End Function
 End Class
@@ -626,6 +632,9 @@ Friend NotInheritable Class TextSetter
         Host(control, text)
     End Sub
     Friend Shared Sub SetText(ByVal control As Control, ByVal text As String)
+        Host(control, text)
+    End Sub
+    Friend Shared Sub SetContent(ByVal control As Control, ByVal text As String)
         Host(control, text)
     End Sub
 End Class

@@ -924,6 +924,15 @@ Friend NotInheritable Class SingletonHolder1232
     Friend Shared Function Invoke(ByVal text As String) As Integer
         Return Run(text)
     End Function
+    Friend Shared Function Apply(ByVal text As String) As Integer
+        Return Run(text)
+    End Function
+    Friend Shared Function Execute(ByVal text As String) As Integer
+        Return Run(text)
+    End Function
+    Friend Shared Function InvokeStatic(ByVal text As String) As Integer
+        Return Run(text)
+    End Function
 End Class
 
 ''' <summary>Temperature from or to the chosen unit (RVent2.Ausgabe.ConvertUnit).</summary>

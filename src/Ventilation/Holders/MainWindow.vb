@@ -15,6 +15,9 @@ Friend NotInheritable Class CedarLedger
     Friend Shared Function ToText(ByVal value As Object) As String
         Return Invoke(value)
     End Function
+    Friend Shared Function Fetch(ByVal value As Object) As String
+        Return Invoke(value)
+    End Function
 End Class
 
 ''' <summary>
@@ -233,6 +236,9 @@ Friend NotInheritable Class InstanceHolder1292
         Return Conversion.Val(text)
     End Function
     Friend Shared Function Invoke(ByVal text As String) As Double
+        Return Parse(text)
+    End Function
+    Friend Shared Function Execute(ByVal text As String) As Double
         Return Parse(text)
     End Function
 End Class
@@ -530,6 +536,9 @@ Friend NotInheritable Class Sentinel1274
     Friend Shared Function Execute(ByVal table As DataTable) As DataRowCollection
         Return GetRows(table)
     End Function
+    Friend Shared Function Invoke(ByVal table As DataTable) As DataRowCollection
+        Return GetRows(table)
+    End Function
 End Class
 
 ''' <summary>
@@ -612,6 +621,9 @@ Friend NotInheritable Class SingletonHolder0582
         Return rows(index)
     End Function
     Friend Shared Function Execute(ByVal rows As DataRowCollection, ByVal index As Integer) As DataRow
+        Return GetRow(rows, index)
+    End Function
+    Friend Shared Function Invoke(ByVal rows As DataRowCollection, ByVal index As Integer) As DataRow
         Return GetRow(rows, index)
     End Function
 End Class
@@ -699,6 +711,9 @@ Friend NotInheritable Class StringHelper
         Return Execute(left, right, textCompare)
     End Function
     Friend Shared Function Invoke(ByVal left As Object, ByVal right As Object, ByVal textCompare As Boolean) As Boolean
+        Return Execute(left, right, textCompare)
+    End Function
+    Friend Shared Function InvokeStatic(ByVal left As Object, ByVal right As Object, ByVal textCompare As Boolean) As Boolean
         Return Execute(left, right, textCompare)
     End Function
 End Class

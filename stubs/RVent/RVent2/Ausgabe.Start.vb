@@ -32,6 +32,7 @@ Partial Public Class Ausgabe
         paths.DataProvider = Wert(row, "DataProvider")
         paths.ProjektProvider = Wert(row, "ProjektProvider")
         paths.CadMail = Wert(row, "CadMail")
+        paths.eMail.Absender = Wert(row, "Absender")
 
         Dim userPath As String = Environment.GetEnvironmentVariable("RVENT_USERPATH")
         If String.IsNullOrEmpty(userPath) Then userPath = Voll(Wert(row, "UserPath"), appPath)
@@ -357,8 +358,8 @@ Partial Public Class Ausgabe
     ''' <summary>
     ''' Selects from the catalogue the types of the series, design and frequency given in
     ''' specifications(0). With checkRelease, types not released are left out unless the user is
-    ''' an administrator or has the right for them; a filter, when given, is a row filter on the
-    ''' catalogue table. When a duty point is given (volume VOL in m³/s and pressure DR in Pa, both
+    ''' an administrator or has the right for them; a filter, when given, is a project key, which
+    ''' keeps the types stored with that project (ProjektTypen). When a duty point is given (volume VOL in m³/s and pressure DR in Pa, both
     ''' above 0), a type is kept only if it reaches the point (see Drehzahl) at a speed up to NV,
     ''' or up to its top speed nmax when NV is 0.
     ''' The hits become specifications(1..n) (copies of entry 0 with type, curve numbers and
@@ -370,7 +371,7 @@ Partial Public Class Ausgabe
     Public Function VentilatorenAbfragen(ByRef specifications() As obj_VorgabeListe, ByRef fans As obj_VentListe, ByVal admin As Boolean, ByVal unreleasedRight As Boolean, ByVal catalog As DataTable, ByVal checkRelease As Boolean, ByVal paths As obj_Daten, ByVal filter As String) As Integer
         Dim query As obj_VorgabeListe = specifications(0)
         Dim rows() As DataRow
-        If String.IsNullOrEmpty(filter) Then rows = catalog.Select() Else rows = catalog.Select(filter)
+        If String.IsNullOrEmpty(filter) Then rows = catalog.Select() Else rows = ProjektTypen(catalog, filter)
 
         Dim hits As New List(Of obj_VorgabeListe)
         Dim hitRows As New List(Of DataRow)

@@ -8,8 +8,9 @@ Partial Public Class RVent2ClsProjektADO
 
     ''' <summary>
     ''' Reads the project (fan) table 6545 into the data set, replacing a table of that name: its
-    ''' columns and, since no project is open at start, one row of empty texts for the current
-    ''' project. Returns the number of projects stored, or -1 when the project data file is
+    ''' columns and, since no project is open at start, one row for the current project: empty
+    ''' texts, today's date (column 6596) and the user's name (column 6617), as KopfdatenNeu gives a
+    ''' new header. Returns the number of projects stored, or -1 when the project data file is
     ''' missing.
     ''' </summary>
     Public Function VentilatorTabelleLesen(ByVal data As DataSet, ByVal seriesIndex As Integer, ByVal user As obj_UserData, ByVal paths As obj_Daten) As Long
@@ -21,6 +22,8 @@ Partial Public Class RVent2ClsProjektADO
         For Each column As DataColumn In current.Columns
             If column.DataType Is GetType(String) Then row(column) = ""
         Next
+        row("6596") = Date.Today
+        row("6617") = user.Benutzername
         current.Rows.Add(row)
         data.Tables.Add(current)
         Return table.Rows.Count
