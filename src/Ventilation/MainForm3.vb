@@ -5,12 +5,12 @@ Partial Friend Class MainForm3
         Dim i As Integer
         With AppState.ActiveFan.BP(AppState.ActiveFan.BP1).Kennlinienwerte.KennlinienwerteNReihe
             .nDrehz = CInt(ListBox1.Items.Count)
-            ' ReDim without Preserve discards the old values; entries not written below stay 0.
-            ReDim .N(.nDrehz + 5)
-            For i = 4 To .nDrehz
+            ' ReDim without Preserve discards the old values: N holds the listed speeds.
+            ReDim .N(.nDrehz - 1)
+            For i = 0 To .nDrehz - 1
                 ' Items are Singles from loading or strings typed by the user, so CSng handles
                 ' both.
-                .N(i) = CSng(ListBox1.Items(i - 4))
+                .N(i) = CSng(ListBox1.Items(i))
             Next
             Me.Dispose()
         End With
@@ -25,7 +25,7 @@ Partial Friend Class MainForm3
         With AppState.ActiveFan.BP(AppState.ActiveFan.BP1).Kennlinienwerte.KennlinienwerteNReihe
             ' A stored count of 1 triggers default speeds from the nominal speed N; with N = 1500
             ' they are 750, 750, 1000, 1250 and 1875.
-            If .nDrehz = 1 Then
+            If .N Is Nothing OrElse .nDrehz = 1 Then
                 ReDim .N(4)
                 .N(1) = CSng(Math.Round(CDec(AppState.ActiveFan.BP(AppState.ActiveFan.BP1).Daten.N / 2), 0))
                 .N(0) = CSng(Math.Round(CDec(AppState.ActiveFan.BP(AppState.ActiveFan.BP1).Daten.N / 2), 0))
@@ -34,9 +34,8 @@ Partial Friend Class MainForm3
                 .N(4) = CSng(Math.Round(CDec(AppState.ActiveFan.BP(AppState.ActiveFan.BP1).Daten.N / 0.8), 0))
             End If
             ListBox1.Items.Clear()
-            ' Only the first five values, indexes 0 to 4, are listed, whatever count was stored.
-            .nDrehz = 4
-            For i = 0 To .nDrehz
+            ' Every stored speed is listed.
+            For i = 0 To UBound(.N)
                 ListBox1.Items.Add(.N(i))
             Next
         End With

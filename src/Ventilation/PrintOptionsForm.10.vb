@@ -32,10 +32,10 @@ Partial Class PrintOptionsForm
                 Dim t_Text As String
                 ' The editor name comes from the current user value. Which branch applies depends
                 ' on a comparison with resource 6208.
-                If StringComparer.Call(ProxySlot05.Invoke(AppServiceHub.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(18452), CompareMethod)) > PayloadReader.ReadInt32(18456) Then
-                    t_Text = Sentinel053.Call(ProxySlot05.Invoke(AppServiceHub.User), SingletonHolder1232.Call(ProxySlot05.Invoke(AppServiceHub.User)) - StringComparer.Call(ProxySlot05.Invoke(AppServiceHub.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(18460), CompareMethod)))
+                If StringComparer.Call(ProxySlot05.Invoke(My.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(18452), CompareMethod)) > PayloadReader.ReadInt32(18456) Then
+                    t_Text = Sentinel053.Call(ProxySlot05.Invoke(My.User), SingletonHolder1232.Call(ProxySlot05.Invoke(My.User)) - StringComparer.Call(ProxySlot05.Invoke(My.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(18460), CompareMethod)))
                 Else
-                    t_Text = ProxySlot05.Invoke(AppServiceHub.User)
+                    t_Text = ProxySlot05.Invoke(My.User)
                 End If
                 If SingletonHolder0102.Call(ControlHost.Invoke(ProxySlot02.Invoke(Me)), "", PayloadReader.ReadInt32(18464) <> 0) = PayloadReader.ReadInt32(18468) Then HandleSlot139.Invoke(ProxySlot02.Invoke(Me), HandleSlot012.Call(ObjectConverter.Call(Sentinel091.Call(), TextResources.GetResource(6607)), TextResources.GetResource(6610), t_Text))
                 ' Replaces the header text set above for this field with the type, but only when

@@ -9,53 +9,53 @@ Partial Class PrintOptionsForm
     ''' </summary>
     Private Sub SaveToOptions()
         With AppState.PrintOptions
-            .Vorschau = Me.chkVorschau.Checked
+            .Vorschau = Me.PreviewCheck.Checked
             ' Each BP checkbox writes to a slot chosen by a read index. LoadFromOptions must read
             ' the same slot back, or a choice returns on a different checkbox.
-            .BP(PayloadReader.ReadInt32(18808)) = Me.chkBP1.Checked
-            .BP(PayloadReader.ReadInt32(18812)) = Me.chkBP2.Checked
-            .BP(PayloadReader.ReadInt32(18816)) = Me.chkBP3.Checked
-            .BP(PayloadReader.ReadInt32(18820)) = Me.chkBP4.Checked
-            .BP(PayloadReader.ReadInt32(18824)) = Me.chkBP5.Checked
-            .BP(PayloadReader.ReadInt32(18828)) = Me.chkBP6.Checked
-            .BP(PayloadReader.ReadInt32(18832)) = Me.chkBP7.Checked
-            .DocNP_ESeite = Me.chkDocNP_ESeite.Checked
-            .DocTDat = Me.chkDocTDat.Checked
-            .DocKenn_Dklappe = Me.chkDocKenn_Dklappe.Checked
-            .DocCadDat_ESeite = Me.chkDocCadDat_ESeite.Checked
-            .DocTDat_ESeite = Me.chkDocTDat_ESeite.Checked
-            .DocKenn = Me.chkDocKenn.Checked
-            .DocKenn_ESeite = Me.chkDocKenn_ESeite.Checked
-            .DocKenn_Ptot = Me.chkDocKenn_Ptot.Checked
-            .DocKenn_PStat = Me.chkDocKenn_PStat.Checked
-            .DocKenn_PStat2 = Me.chkDocKenn_PStat2.Checked
-            .DocKenn_Pd1 = Me.chkDocKenn_Pd1.Checked
-            .DocKenn_Pd2 = Me.chkDocKenn_Pd2.Checked
-            .DocKenn_Dpd = Me.chkDocKenn_Dpd.Checked
-            .DocKenn_Pw = Me.chkDocKenn_Pw.Checked
-            .DocKenn_Etatot = Me.chkDocKenn_Etatot.Checked
-            .DocKenn_EtatWv = Me.chkDocKenn_EtatWv.Checked
-            .DocKenn_BP = Me.chkDocKenn_BP.Checked
-            .DocKenn_AK = Me.chkDocKenn_AK.Checked
-            .DocKenn_Drall = Me.chkDocKenn_Drall.Checked
-            .DocKenn_DrallPw = Me.chkDocKenn_DrallPw.Checked
-            .DocKenn_nReihe = Me.chkDocKenn_nReihe.Checked
-            .DocKenn_EtatotLR = Me.chkDocKenn_EtatotLR.Checked
-            .DocKenn_pv1 = Me.chkDocKenn_pv1.Checked
-            .DocKenn_Dif = Me.chkDocKenn_Dif.Checked
-            .DocKenn_nM = Me.chkDocKenn_nM.Checked
-            .DocKenn_dpgleich = Me.chkDocKenn_dpgleich.Checked
-            .DocSDat = Me.chkDocSDat.Checked
+            .BP(PayloadReader.ReadInt32(18808)) = Me.BP0Check.Checked
+            .BP(PayloadReader.ReadInt32(18812)) = Me.BP1Check.Checked
+            .BP(PayloadReader.ReadInt32(18816)) = Me.BP2Check.Checked
+            .BP(PayloadReader.ReadInt32(18820)) = Me.BP3Check.Checked
+            .BP(PayloadReader.ReadInt32(18824)) = Me.BP4Check.Checked
+            .BP(PayloadReader.ReadInt32(18828)) = Me.BP5Check.Checked
+            .BP(PayloadReader.ReadInt32(18832)) = Me.BP6Check.Checked
+            .DocNP_ESeite = Me.NpeSeiteCheck.Checked
+            .DocTDat = Me.PoptTdat1Check.Checked
+            .DocKenn_Dklappe = Me.Popt3Check.Checked
+            .DocCadDat_ESeite = Me.CaddatESeiteCheck.Checked
+            .DocTDat_ESeite = Me.TdatESeiteCheck.Checked
+            .DocKenn = Me.PoptKennCheck.Checked
+            .DocKenn_ESeite = Me.KennESeiteCheck.Checked
+            .DocKenn_Ptot = Me.KennPtCheck.Checked
+            .DocKenn_PStat = Me.KennPStCheck.Checked
+            .DocKenn_PStat2 = Me.KennPSt2Check.Checked
+            .DocKenn_Pd1 = Me.KennPd1Check.Checked
+            .DocKenn_Pd2 = Me.KennPd2Check.Checked
+            .DocKenn_Dpd = Me.KennDpdCheck.Checked
+            .DocKenn_Pw = Me.KennPwCheck.Checked
+            .DocKenn_Etatot = Me.KennEtatotCheck.Checked
+            .DocKenn_EtatWv = Me.KennEtastatCheck.Checked
+            .DocKenn_BP = Me.KennBpCheck.Checked
+            .DocKenn_AK = Me.KennAkCheck.Checked
+            .DocKenn_Drall = Me.KennDrallCheck.Checked
+            .DocKenn_DrallPw = Me.KennDrallPwCheck.Checked
+            .DocKenn_nReihe = Me.KennNReiheCheck.Checked
+            .DocKenn_EtatotLR = Me.KennEtatotLrCheck.Checked
+            .DocKenn_pv1 = Me.KennPv1Check.Checked
+            .DocKenn_Dif = Me.KennDifCheck.Checked
+            .DocKenn_nM = Me.KennnMCheck.Checked
+            .DocKenn_dpgleich = Me.KenndPgleichCheck.Checked
+            .DocSDat = Me.PoptSdatCheck.Checked
             .DocSDat_ESeite = PayloadReader.ReadInt32(18836) <> 0
-            .DocMomDat = Me.chkDocMomDat.Checked
+            .DocMomDat = Me.PoptMomdatCheck.Checked
             .DocMomDat_ESeite = PayloadReader.ReadInt32(18840) <> 0
-            .DocAusDat = Me.chkDocAusDat.Checked
+            .DocAusDat = Me.PoptAusdatCheck.Checked
             .DocAusDat_ESeite = PayloadReader.ReadInt32(18844) <> 0
-            .DocPreisDat = Me.chkDocPreisDat.Checked
+            .DocPreisDat = Me.PoptPreisdatCheck.Checked
             .DocPreisDat_ESeite = PayloadReader.ReadInt32(18848) <> 0
-            .DocCadDat = Me.chkDocCadDat.Checked
-            .pdf = Me.chkPdf.Checked
-            .Logo = Me.chkLogo.Checked
+            .DocCadDat = Me.PoptCaddatCheck.Checked
+            .pdf = Me.PdfCheck.Checked
+            .Logo = Me.LogoCheck.Checked
             .Dummy1 = PayloadReader.ReadInt32(18852) <> 0
             .Dummy2 = PayloadReader.ReadInt32(18856) <> 0
             .Dummy3 = PayloadReader.ReadInt32(18860) <> 0
@@ -82,21 +82,21 @@ Partial Class PrintOptionsForm
             j += PayloadReader.ReadInt32(18892)
         Loop
         With AppState.PrintOptions
-            chkVorschau.Checked = .Vorschau
-            chkBP1.Checked = .BP(PayloadReader.ReadInt32(18896))
-            chkBP2.Checked = .BP(PayloadReader.ReadInt32(18900))
-            chkBP3.Checked = .BP(PayloadReader.ReadInt32(18904))
-            chkBP4.Checked = .BP(PayloadReader.ReadInt32(18908))
-            chkBP5.Checked = .BP(PayloadReader.ReadInt32(18912))
-            chkBP6.Checked = .BP(PayloadReader.ReadInt32(18916))
-            chkBP7.Checked = .BP(PayloadReader.ReadInt32(18920))
-            chkDocNP_ESeite.Checked = .DocNP_ESeite
-            chkDocTDat.Checked = .DocTDat
-            chkDocKenn_Dklappe.Checked = .DocKenn_Dklappe
-            chkDocCadDat_ESeite.Checked = .DocCadDat_ESeite
-            chkDocTDat_ESeite.Checked = .DocTDat_ESeite
-            chkDocKenn.Checked = .DocKenn
-            chkDocKenn_ESeite.Checked = .DocKenn_ESeite
+            PreviewCheck.Checked = .Vorschau
+            BP0Check.Checked = .BP(PayloadReader.ReadInt32(18896))
+            BP1Check.Checked = .BP(PayloadReader.ReadInt32(18900))
+            BP2Check.Checked = .BP(PayloadReader.ReadInt32(18904))
+            BP3Check.Checked = .BP(PayloadReader.ReadInt32(18908))
+            BP4Check.Checked = .BP(PayloadReader.ReadInt32(18912))
+            BP5Check.Checked = .BP(PayloadReader.ReadInt32(18916))
+            BP6Check.Checked = .BP(PayloadReader.ReadInt32(18920))
+            NpeSeiteCheck.Checked = .DocNP_ESeite
+            PoptTdat1Check.Checked = .DocTDat
+            Popt3Check.Checked = .DocKenn_Dklappe
+            CaddatESeiteCheck.Checked = .DocCadDat_ESeite
+            TdatESeiteCheck.Checked = .DocTDat_ESeite
+            PoptKennCheck.Checked = .DocKenn
+            KennESeiteCheck.Checked = .DocKenn_ESeite
             ' With CAD data or logo chosen, these stored characteristic options are overwritten on
             ' load, which changes AppState.PrintOptions and not just the dialog.
             If .DocCadDat Or .Logo Then
@@ -109,39 +109,39 @@ Partial Class PrintOptionsForm
                 .DocKenn_AK = PayloadReader.ReadInt32(18948) <> 0
             End If
             ' Runs after the override above, so the checkboxes show the forced values.
-            chkDocKenn_Ptot.Checked = .DocKenn_Ptot
-            chkDocKenn_PStat.Checked = .DocKenn_PStat
-            chkDocKenn_PStat2.Checked = .DocKenn_PStat2
-            chkDocKenn_Pd1.Checked = .DocKenn_Pd1
-            chkDocKenn_Pd2.Checked = .DocKenn_Pd2
-            chkDocKenn_Dpd.Checked = .DocKenn_Dpd
-            chkDocKenn_Pw.Checked = .DocKenn_Pw
-            chkDocKenn_Etatot.Checked = .DocKenn_Etatot
-            chkDocKenn_EtatWv.Checked = .DocKenn_EtatWv
-            chkDocKenn_BP.Checked = .DocKenn_BP
-            chkDocKenn_AK.Checked = .DocKenn_AK
-            chkDocKenn_nReihe.Checked = .DocKenn_nReihe
-            chkDocKenn_Drall.Checked = .DocKenn_Drall
-            chkDocKenn_DrallPw.Checked = .DocKenn_DrallPw
-            chkDocKenn_EtatotLR.Checked = .DocKenn_EtatotLR
-            chkDocKenn_pv1.Checked = .DocKenn_pv1
-            chkDocKenn_Dif.Checked = .DocKenn_Dif
-            chkDocKenn_nM.Checked = .DocKenn_nM
-            chkDocKenn_dpgleich.Checked = .DocKenn_dpgleich
-            chkDocCadDat.Checked = .DocCadDat
-            chkLogo.Checked = .Logo
-            chkDocSDat.Checked = .DocSDat
-            chkDocMomDat.Checked = .DocMomDat
-            chkDocAusDat.Checked = .DocAusDat
-            chkDocPreisDat.Checked = .DocPreisDat
-            chkPdf.Checked = .pdf
+            KennPtCheck.Checked = .DocKenn_Ptot
+            KennPStCheck.Checked = .DocKenn_PStat
+            KennPSt2Check.Checked = .DocKenn_PStat2
+            KennPd1Check.Checked = .DocKenn_Pd1
+            KennPd2Check.Checked = .DocKenn_Pd2
+            KennDpdCheck.Checked = .DocKenn_Dpd
+            KennPwCheck.Checked = .DocKenn_Pw
+            KennEtatotCheck.Checked = .DocKenn_Etatot
+            KennEtastatCheck.Checked = .DocKenn_EtatWv
+            KennBpCheck.Checked = .DocKenn_BP
+            KennAkCheck.Checked = .DocKenn_AK
+            KennNReiheCheck.Checked = .DocKenn_nReihe
+            KennDrallCheck.Checked = .DocKenn_Drall
+            KennDrallPwCheck.Checked = .DocKenn_DrallPw
+            KennEtatotLrCheck.Checked = .DocKenn_EtatotLR
+            KennPv1Check.Checked = .DocKenn_pv1
+            KennDifCheck.Checked = .DocKenn_Dif
+            KennnMCheck.Checked = .DocKenn_nM
+            KenndPgleichCheck.Checked = .DocKenn_dpgleich
+            PoptCaddatCheck.Checked = .DocCadDat
+            LogoCheck.Checked = .Logo
+            PoptSdatCheck.Checked = .DocSDat
+            PoptMomdatCheck.Checked = .DocMomDat
+            PoptAusdatCheck.Checked = .DocAusDat
+            PoptPreisdatCheck.Checked = .DocPreisDat
+            PdfCheck.Checked = .pdf
             ' Must follow the assignment from DocKenn_ESeite so this state and enablement win.
             If _duplicatePagesFound Then
-                chkDocKenn_ESeite.Checked = (PayloadReader.ReadInt32(18952) <> 0)
-                chkDocKenn_ESeite.Enabled = (PayloadReader.ReadInt32(18956) <> 0)
+                KennESeiteCheck.Checked = (PayloadReader.ReadInt32(18952) <> 0)
+                KennESeiteCheck.Enabled = (PayloadReader.ReadInt32(18956) <> 0)
             End If
-            ' Only sets the group's enablement from chkDocKenn's state at load time.
-            grpDocKenn.Enabled = chkDocKenn.Checked
+            ' Only sets the group's enablement from PoptKennCheck's state at load time.
+            SecondPanel.Enabled = PoptKennCheck.Checked
         End With
     End Sub
 

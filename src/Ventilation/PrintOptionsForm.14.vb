@@ -11,20 +11,20 @@ Namespace Ventilation
             ' Each box reads a Checked and an Enabled value as a pair. Setting Checked raises
             ' CheckedChanged when the value differs, so any handler on these boxes runs during
             ' this sync.
-            Me.cbParameter1.Checked = CBool(PayloadReader.ReadInt32(19372))
-            Me.cbParameter1.Enabled = CBool(PayloadReader.ReadInt32(19376))
-            Me.cbParameter2.Checked = CBool(PayloadReader.ReadInt32(19380))
-            Me.cbParameter2.Enabled = CBool(PayloadReader.ReadInt32(19384))
-            Me.cbParameter3.Checked = CBool(PayloadReader.ReadInt32(19388))
-            Me.cbParameter3.Enabled = CBool(PayloadReader.ReadInt32(19392))
-            Me.cbParameter4.Checked = CBool(PayloadReader.ReadInt32(19396))
-            Me.cbParameter4.Enabled = CBool(PayloadReader.ReadInt32(19400))
-            Me.cbParameter5.Checked = CBool(PayloadReader.ReadInt32(19404))
-            Me.cbParameter5.Enabled = CBool(PayloadReader.ReadInt32(19408))
-            Me.cbParameter6.Checked = CBool(PayloadReader.ReadInt32(19412))
-            Me.cbParameter6.Enabled = CBool(PayloadReader.ReadInt32(19416))
-            Me.cbParameter7.Checked = CBool(PayloadReader.ReadInt32(19420))
-            Me.cbParameter7.Enabled = CBool(PayloadReader.ReadInt32(19424))
+            Me.BP0Check.Checked = CBool(PayloadReader.ReadInt32(19372))
+            Me.BP0Check.Enabled = CBool(PayloadReader.ReadInt32(19376))
+            Me.BP1Check.Checked = CBool(PayloadReader.ReadInt32(19380))
+            Me.BP1Check.Enabled = CBool(PayloadReader.ReadInt32(19384))
+            Me.BP2Check.Checked = CBool(PayloadReader.ReadInt32(19388))
+            Me.BP2Check.Enabled = CBool(PayloadReader.ReadInt32(19392))
+            Me.BP3Check.Checked = CBool(PayloadReader.ReadInt32(19396))
+            Me.BP3Check.Enabled = CBool(PayloadReader.ReadInt32(19400))
+            Me.BP4Check.Checked = CBool(PayloadReader.ReadInt32(19404))
+            Me.BP4Check.Enabled = CBool(PayloadReader.ReadInt32(19408))
+            Me.BP5Check.Checked = CBool(PayloadReader.ReadInt32(19412))
+            Me.BP5Check.Enabled = CBool(PayloadReader.ReadInt32(19416))
+            Me.BP6Check.Checked = CBool(PayloadReader.ReadInt32(19420))
+            Me.BP6Check.Enabled = CBool(PayloadReader.ReadInt32(19424))
             Dim i As Integer
             With AppState.ActiveFan
                 ' Walks the ventilator's own parameters, so .BP must be indexable for every i up
@@ -37,32 +37,32 @@ Namespace Ventilation
                         ' case changes neither a box nor a print option.
                         Select Case i
                             Case PayloadReader.ReadInt32(19436)
-                                Me.cbParameter1.Checked = CBool(PayloadReader.ReadInt32(19440))
-                                Me.cbParameter1.Enabled = CBool(PayloadReader.ReadInt32(19444))
+                                Me.BP0Check.Checked = CBool(PayloadReader.ReadInt32(19440))
+                                Me.BP0Check.Enabled = CBool(PayloadReader.ReadInt32(19444))
                                 AppState.PrintOptions.BP(PayloadReader.ReadInt32(19448)) = CBool(PayloadReader.ReadInt32(19452))
                             Case PayloadReader.ReadInt32(19456)
-                                Me.cbParameter2.Checked = CBool(PayloadReader.ReadInt32(19460))
-                                Me.cbParameter2.Enabled = CBool(PayloadReader.ReadInt32(19464))
+                                Me.BP1Check.Checked = CBool(PayloadReader.ReadInt32(19460))
+                                Me.BP1Check.Enabled = CBool(PayloadReader.ReadInt32(19464))
                                 AppState.PrintOptions.BP(PayloadReader.ReadInt32(19468)) = CBool(PayloadReader.ReadInt32(19472))
                             Case PayloadReader.ReadInt32(19476)
-                                Me.cbParameter3.Checked = CBool(PayloadReader.ReadInt32(19480))
-                                Me.cbParameter3.Enabled = CBool(PayloadReader.ReadInt32(19484))
+                                Me.BP2Check.Checked = CBool(PayloadReader.ReadInt32(19480))
+                                Me.BP2Check.Enabled = CBool(PayloadReader.ReadInt32(19484))
                                 AppState.PrintOptions.BP(PayloadReader.ReadInt32(19488)) = CBool(PayloadReader.ReadInt32(19492))
                             Case PayloadReader.ReadInt32(19496)
-                                Me.cbParameter4.Checked = CBool(PayloadReader.ReadInt32(19500))
-                                Me.cbParameter4.Enabled = CBool(PayloadReader.ReadInt32(19504))
+                                Me.BP3Check.Checked = CBool(PayloadReader.ReadInt32(19500))
+                                Me.BP3Check.Enabled = CBool(PayloadReader.ReadInt32(19504))
                                 AppState.PrintOptions.BP(PayloadReader.ReadInt32(19508)) = CBool(PayloadReader.ReadInt32(19512))
                             Case PayloadReader.ReadInt32(19516)
-                                Me.cbParameter5.Checked = CBool(PayloadReader.ReadInt32(19520))
-                                Me.cbParameter5.Enabled = CBool(PayloadReader.ReadInt32(19524))
+                                Me.BP4Check.Checked = CBool(PayloadReader.ReadInt32(19520))
+                                Me.BP4Check.Enabled = CBool(PayloadReader.ReadInt32(19524))
                                 AppState.PrintOptions.BP(PayloadReader.ReadInt32(19528)) = CBool(PayloadReader.ReadInt32(19532))
                             Case PayloadReader.ReadInt32(19536)
-                                Me.cbParameter6.Checked = CBool(PayloadReader.ReadInt32(19540))
-                                Me.cbParameter6.Enabled = CBool(PayloadReader.ReadInt32(19544))
+                                Me.BP5Check.Checked = CBool(PayloadReader.ReadInt32(19540))
+                                Me.BP5Check.Enabled = CBool(PayloadReader.ReadInt32(19544))
                                 AppState.PrintOptions.BP(PayloadReader.ReadInt32(19548)) = CBool(PayloadReader.ReadInt32(19552))
                             Case PayloadReader.ReadInt32(19556)
-                                Me.cbParameter7.Checked = CBool(PayloadReader.ReadInt32(19560))
-                                Me.cbParameter7.Enabled = CBool(PayloadReader.ReadInt32(19564))
+                                Me.BP6Check.Checked = CBool(PayloadReader.ReadInt32(19560))
+                                Me.BP6Check.Enabled = CBool(PayloadReader.ReadInt32(19564))
                                 AppState.PrintOptions.BP(PayloadReader.ReadInt32(19568)) = CBool(PayloadReader.ReadInt32(19572))
                         End Select
                     End If
@@ -75,42 +75,42 @@ Namespace Ventilation
                     ' that matches a case is applied.
                     Select Case i
                         Case PayloadReader.ReadInt32(19584)
-                            Me.cbParameter1.Checked = CBool(PayloadReader.ReadInt32(19588))
-                            Me.cbParameter1.Enabled = CBool(PayloadReader.ReadInt32(19592))
+                            Me.BP0Check.Checked = CBool(PayloadReader.ReadInt32(19588))
+                            Me.BP0Check.Enabled = CBool(PayloadReader.ReadInt32(19592))
                             AppState.PrintOptions.BP(PayloadReader.ReadInt32(19596)) = CBool(PayloadReader.ReadInt32(19600))
                         Case PayloadReader.ReadInt32(19604)
-                            Me.cbParameter2.Checked = CBool(PayloadReader.ReadInt32(19608))
-                            Me.cbParameter2.Enabled = CBool(PayloadReader.ReadInt32(19612))
+                            Me.BP1Check.Checked = CBool(PayloadReader.ReadInt32(19608))
+                            Me.BP1Check.Enabled = CBool(PayloadReader.ReadInt32(19612))
                             AppState.PrintOptions.BP(PayloadReader.ReadInt32(19616)) = CBool(PayloadReader.ReadInt32(19620))
                         Case PayloadReader.ReadInt32(19624)
-                            Me.cbParameter3.Checked = CBool(PayloadReader.ReadInt32(19628))
-                            Me.cbParameter3.Enabled = CBool(PayloadReader.ReadInt32(19632))
+                            Me.BP2Check.Checked = CBool(PayloadReader.ReadInt32(19628))
+                            Me.BP2Check.Enabled = CBool(PayloadReader.ReadInt32(19632))
                             AppState.PrintOptions.BP(PayloadReader.ReadInt32(19636)) = CBool(PayloadReader.ReadInt32(19640))
                         Case PayloadReader.ReadInt32(19644)
-                            Me.cbParameter4.Checked = CBool(PayloadReader.ReadInt32(19648))
-                            Me.cbParameter4.Enabled = CBool(PayloadReader.ReadInt32(19652))
+                            Me.BP3Check.Checked = CBool(PayloadReader.ReadInt32(19648))
+                            Me.BP3Check.Enabled = CBool(PayloadReader.ReadInt32(19652))
                             AppState.PrintOptions.BP(PayloadReader.ReadInt32(19656)) = CBool(PayloadReader.ReadInt32(19660))
                         Case PayloadReader.ReadInt32(19664)
-                            Me.cbParameter5.Checked = CBool(PayloadReader.ReadInt32(19668))
-                            Me.cbParameter5.Enabled = CBool(PayloadReader.ReadInt32(19672))
+                            Me.BP4Check.Checked = CBool(PayloadReader.ReadInt32(19668))
+                            Me.BP4Check.Enabled = CBool(PayloadReader.ReadInt32(19672))
                             AppState.PrintOptions.BP(PayloadReader.ReadInt32(19676)) = CBool(PayloadReader.ReadInt32(19680))
                         Case PayloadReader.ReadInt32(19684)
-                            Me.cbParameter6.Checked = CBool(PayloadReader.ReadInt32(19688))
-                            Me.cbParameter6.Enabled = CBool(PayloadReader.ReadInt32(19692))
+                            Me.BP5Check.Checked = CBool(PayloadReader.ReadInt32(19688))
+                            Me.BP5Check.Enabled = CBool(PayloadReader.ReadInt32(19692))
                             AppState.PrintOptions.BP(PayloadReader.ReadInt32(19696)) = CBool(PayloadReader.ReadInt32(19700))
                         Case PayloadReader.ReadInt32(19704)
-                            Me.cbParameter7.Checked = CBool(PayloadReader.ReadInt32(19708))
-                            Me.cbParameter7.Enabled = CBool(PayloadReader.ReadInt32(19712))
+                            Me.BP6Check.Checked = CBool(PayloadReader.ReadInt32(19708))
+                            Me.BP6Check.Enabled = CBool(PayloadReader.ReadInt32(19712))
                             AppState.PrintOptions.BP(PayloadReader.ReadInt32(19716)) = CBool(PayloadReader.ReadInt32(19720))
                     End Select
                 Next
             End With
-            ' This runs after both loops so it sees cbParameter2 in its final state. Moved
+            ' This runs after both loops so it sees BP1Check in its final state. Moved
             ' earlier, it would follow the baseline instead.
             With AppState.PrintOptions
                 ' Both branches write two entries, so these are set on every call whichever way
-                ' cbParameter2 ends up.
-                If Me.cbParameter2.Checked = True Then
+                ' BP1Check ends up.
+                If Me.BP1Check.Checked = True Then
                     .BP(PayloadReader.ReadInt32(19732)) = CBool(PayloadReader.ReadInt32(19736))
                     .BP(PayloadReader.ReadInt32(19740)) = CBool(PayloadReader.ReadInt32(19744))
                 Else

@@ -164,30 +164,30 @@ Namespace Ventilation
                                 ' No code after this point uses the row.
                                 row = Nothing
                                 With printSelection
-                                    .A100 = Sentinel023.Execute(InstanceHolder0372.Execute(Me))
-                                    .AArbeitstufe = Sentinel0802.Run(AkzConverter.Execute(InstanceHolder0432.Execute(Me)))
+                                    .Dreh = Sentinel023.Execute(InstanceHolder0372.Execute(Me))
+                                    .Stell = Sentinel0802.Run(AkzConverter.Execute(InstanceHolder0432.Execute(Me)))
                                     If BoolValueReader.Execute(InstanceHolder098.Execute(Me)) Then
-                                        .AFilter = PayloadReader.ReadInt32(20144)
+                                        .StellMotor = PayloadReader.ReadInt32(20144)
                                     Else
-                                        .AFilter = PayloadReader.ReadInt32(20148)
+                                        .StellMotor = PayloadReader.ReadInt32(20148)
                                     End If
                                     If SentinelHolder030.Execute(SentinelHolder071.Execute(Me)) Then
-                                        .ABeruhigungsbox = PayloadReader.ReadInt32(20152)
+                                        .ATEX = PayloadReader.ReadInt32(20152)
                                     Else
-                                        .ABeruhigungsbox = PayloadReader.ReadInt32(20156)
+                                        .ATEX = PayloadReader.ReadInt32(20156)
                                     End If
                                     If SentinelHolder030.Execute(SingletonHolder118.Execute(Me)) Then
-                                        .ASchalli = PayloadReader.ReadInt32(20160)
+                                        .FEPA = PayloadReader.ReadInt32(20160)
                                     Else
-                                        .ASchalli = PayloadReader.ReadInt32(20164)
+                                        .FEPA = PayloadReader.ReadInt32(20164)
                                     End If
                                     If SentinelHolder030.Execute(InstanceHolder057.Execute(Me)) Then
-                                        .AZubehoer = PayloadReader.ReadInt32(20168)
+                                        .Blocklager = PayloadReader.ReadInt32(20168)
                                     Else
-                                        .AZubehoer = PayloadReader.ReadInt32(20172)
+                                        .Blocklager = PayloadReader.ReadInt32(20172)
                                     End If
-                                    .AHeizdecken = AkzConverter.Execute(InstanceHolder068.Execute(Me))
-                                    .AKuehldecken = AkzConverter.Execute(SingletonHolder0422.Execute(Me))
+                                    .AKZ1 = AkzConverter.Execute(InstanceHolder068.Execute(Me))
+                                    .AKZ2 = AkzConverter.Execute(SingletonHolder0422.Execute(Me))
                                 End With
                                 ' Options, doPrint and the settings only change when
                                 ' BuildProjectSummary's result passes this comparison. A failing

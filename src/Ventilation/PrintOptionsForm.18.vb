@@ -8,7 +8,7 @@ Partial Friend Class PrintOptionsForm
         Dim Druckername As String
         ' If no installed name matches, PrinterName stays at the default printer.
         For Each Druckername In System.Drawing.Printing.PrinterSettings.InstalledPrinters
-            If Druckername = cboDrucker.Text Then
+            If Druckername = SecondComboBox.Text Then
                 objPrint.PrinterName = Druckername
                 Exit For
             End If
@@ -29,8 +29,8 @@ Partial Friend Class PrintOptionsForm
         ' Changes are ignored until the form is initialized, so setting the check state during
         ' setup opens no dialog.
         If _isInitialized = True Then
-            If chkDrehzahlAutomatik.Checked Then
-                My.Forms.DrehzahlEingabe.ShowDialog()
+            If KennNReiheCheck.Checked Then
+                My.Forms.MainForm3.ShowDialog()
             Else
                 AppState.ActiveFan.BP(AppState.ActiveFan.BP1).Kennlinienwerte.KennlinienwerteNReihe.nDrehz = 10
             End If
@@ -38,7 +38,7 @@ Partial Friend Class PrintOptionsForm
     End Sub
 
     Private Sub OnConfirmClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim tid As DialogResult = My.Forms.BestaetigungsDialog.ShowDialog()
+        Dim tid As DialogResult = My.Forms.SettingsForm.ShowDialog()
     End Sub
 
 #End Region
@@ -47,7 +47,7 @@ Partial Friend Class PrintOptionsForm
         ' With an empty article number the motor dialog is never opened.
         If AppState.ActiveFan.Motor.Artikelnr <> "" Then
             Dim aktMotor As String = AppState.ActiveFan.Motor.Artikelnr
-            My.Forms.MotorAuswahl.ShowDialog()
+            My.Forms.VentilatorForm.ShowDialog()
             ' Only a changed article number triggers a recalculation, so closing the dialog or
             ' picking the same motor leaves the operating points as they are.
             If aktMotor <> AppState.ActiveFan.Motor.Artikelnr Then
@@ -62,14 +62,14 @@ Partial Friend Class PrintOptionsForm
 
     Private Sub UpdateEnabledState(ByVal sender As Object, ByVal e As System.EventArgs)
         ' The printer list can only be used while the checkbox is checked.
-        cboDrucker.Enabled = chkDruckerAuswahl.Checked
+        SecondComboBox.Enabled = PrinterChoiceCheck.Checked
     End Sub
 
     Private Sub ReadMotorValuesFromControls(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim FreigabeKontrollrechnungFenster As Control
         ' Controls are matched by Tag against resource texts; a control with no matching Tag is
         ' left unchanged.
-        For Each FreigabeKontrollrechnungFenster In grpMotor.Controls
+        For Each FreigabeKontrollrechnungFenster In MotorPanel.Controls
             If CStr(FreigabeKontrollrechnungFenster.Tag) = TextResources.GetResource(11440) Then
                 FreigabeKontrollrechnungFenster.Text = Format(AppState.ActiveFan.Motor.Leistung, TextResources.GetResource(10484))
             ElseIf CStr(FreigabeKontrollrechnungFenster.Tag) = TextResources.GetResource(11455) Then
@@ -82,7 +82,7 @@ Partial Friend Class PrintOptionsForm
 
     Private Sub ApplyControlsToMotor(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim FreigabeKontrollrechnungFenster As Control
-        For Each FreigabeKontrollrechnungFenster In grpMotor.Controls
+        For Each FreigabeKontrollrechnungFenster In MotorPanel.Controls
             If CStr(FreigabeKontrollrechnungFenster.Tag) = TextResources.GetResource(11440) Then
                 AppState.ActiveFan.Motor.Leistung = AppState.TextToDouble(FreigabeKontrollrechnungFenster.Text)
             ElseIf CStr(FreigabeKontrollrechnungFenster.Tag) = TextResources.GetResource(11455) Then
@@ -108,10 +108,10 @@ Partial Friend Class PrintOptionsForm
         ' controls are refilled.
         For BP_Zähler = 1 To AppState.PointCount
             With AppState.ActiveFan.BP(BP_Zähler).Daten
-                .dL_BP = AppState.TextToDouble(txtBP.Text)
-                .dL_Rho = AppState.TextToDouble(txtRho.Text)
-                .dL_N = AppState.TextToDouble(txtN.Text)
-                .dL_Dr = AppState.TextToDouble(txtDr.Text)
+                .dL_BP = AppState.TextToDouble(Input1TextBox.Text)
+                .dL_Rho = AppState.TextToDouble(Input2TextBox.Text)
+                .dL_N = AppState.TextToDouble(Input3TextBox.Text)
+                .dL_Dr = AppState.TextToDouble(Input4TextBox.Text)
                 ' Each point is recalculated right after its four air values are set, and every
                 ' point gets the same values.
                 AppState.OutputService.BerechneBP(AppState.ActiveFan, BP_Zähler)

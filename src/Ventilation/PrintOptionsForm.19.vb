@@ -38,28 +38,28 @@ Namespace Ventilation
                 ' ReDim without Preserve drops the old header texts and gives nine empty slots, 0
                 ' to 8, which are refilled below.
                 ReDim .Kopftext(8)
-                .Kopftext(0) = CBKopftext0.Text
-                .Kopftext(1) = CBKopftext1.Text
-                .Kopftext(2) = CBKopftext2.Text
-                .Kopftext(3) = CBKopftext3.Text
-                .Kopftext(4) = CBKopftext4.Text
+                .Kopftext(0) = FirstTextBox.Text
+                .Kopftext(1) = SecondTextBox.Text
+                .Kopftext(2) = ThirdTextBox.Text
+                .Kopftext(3) = FourthTextBox.Text
+                .Kopftext(4) = FifthTextBox.Text
                 ' Every company is tested and a later match overrides an earlier one. If the order
                 ' text starts with a company prefix, it is cut down to that prefix, e.g. "AB-1234"
                 ' with prefix "AB" becomes "AB". With no companies the loop does not run.
                 For i As Integer = 0 To UBound(AppState.Companies)
                     If Strings.Left(.Kopftext(3), Len(AppState.Companies(i).PräfixAuftrag)) = AppState.Companies(i).PräfixAuftrag Then .Kopftext(3) = AppState.Companies(i).PräfixAuftrag
                 Next
-                .Kopftext(5) = CBKopftext5.Text
-                .Kopftext(6) = CBKopftext6.Text
-                .Kopftext(7) = CBKopftext7.Text
-                .Kopftext(8) = CBKopftext8.Text
+                .Kopftext(5) = SixthTextBox.Text
+                .Kopftext(6) = SeventhTextBox.Text
+                .Kopftext(7) = EighthTextBox.Text
+                .Kopftext(8) = NinthTextBox.Text
                 .BPtext = New String(5) {}
-                .BPtext(0) = TBBPtext0.Text
-                .BPtext(1) = TBBPtext1.Text
-                .BPtext(2) = TBBPtext2.Text
-                .BPtext(3) = TBBPtext3.Text
-                .BPtext(4) = TBBPtext4.Text
-                .BPtext(5) = TBBPtext5.Text
+                .BPtext(0) = BP1TextBox.Text
+                .BPtext(1) = BP2TextBox.Text
+                .BPtext(2) = BP3TextBox.Text
+                .BPtext(3) = BP4TextBox.Text
+                .BPtext(4) = BP5TextBox.Text
+                .BPtext(5) = BP6TextBox.Text
 
                 ' This keeps a reference to the filled array. The ReDim below swaps in ten empty
                 ' entries, so the preview shows blank header texts, and the next line restores the
@@ -79,8 +79,8 @@ Namespace Ventilation
 
                 ' Settings are written only when the language actually changes. SelectedIndex must
                 ' point at an existing entry.
-                If .P_Lang <> .SprachenKürzel(cboAnspreche.SelectedIndex) Then
-                    .P_Lang = .SprachenKürzel(cboAnspreche.SelectedIndex)
+                If .P_Lang <> .SprachenKürzel(FirstComboBox.SelectedIndex) Then
+                    .P_Lang = .SprachenKürzel(FirstComboBox.SelectedIndex)
                     SaveSettings(AppState.OutputService, AppState.Settings, 0, AppState.MaterialDataSet.DataSetName & "")
                 End If
 
@@ -92,55 +92,55 @@ Namespace Ventilation
                 ' footer builder has not run.
                 ReDim .BPtext(5)
 
-                .BPtext(0) = TBBPtext0.Text
-                .BPtext(1) = TBBPtext1.Text
-                .BPtext(2) = TBBPtext2.Text
-                .BPtext(3) = TBBPtext3.Text
-                .BPtext(4) = TBBPtext4.Text
-                .BPtext(5) = TBBPtext5.Text
+                .BPtext(0) = BP1TextBox.Text
+                .BPtext(1) = BP2TextBox.Text
+                .BPtext(2) = BP3TextBox.Text
+                .BPtext(3) = BP4TextBox.Text
+                .BPtext(4) = BP5TextBox.Text
+                .BPtext(5) = BP6TextBox.Text
 
                 Dim d As AppState.PrintOptions2
-                d.FormatIndex = cboFormat.SelectedIndex
+                d.Dreh = RotationComboBox.SelectedIndex
                 ' CInt throws on non-numeric input.
-                d.Copies = CInt(txtCopies.Text)
-                If chkHeader.Checked Then
-                    d.PrintHeader = 1
+                d.Stell = CInt(PositionTextBox.Text)
+                If MotorPositionYesRadio.Checked Then
+                    d.StellMotor = 1
                 Else
-                    d.PrintHeader = 0
+                    d.StellMotor = 0
                 End If
-                If optFooter.Checked Then
-                    d.PrintFooter = 1
+                If AtexOptionCheck.Checked Then
+                    d.ATEX = 1
                 Else
-                    d.PrintFooter = 0
+                    d.ATEX = 0
                 End If
-                If optLogo.Checked Then
-                    d.PrintLogo = 1
+                If FepaOptionCheck.Checked Then
+                    d.FEPA = 1
                 Else
-                    d.PrintLogo = 0
+                    d.FEPA = 0
                 End If
-                If optDrawing.Checked Then
-                    d.PrintDrawing = 1
+                If BlocklagerOptionCheck.Checked Then
+                    d.Blocklager = 1
                 Else
-                    d.PrintDrawing = 0
+                    d.Blocklager = 0
                 End If
-                d.Remark1 = txtRemark1.Text
-                d.Remark2 = txtRemark2.Text
+                d.AKZ1 = Akz1ComboBox.Text
+                d.AKZ2 = Akz2ComboBox.Text
 
-                My.Forms.DocumentOutputForm.ShowDialog()
+                My.Forms.MainForm4.ShowDialog()
 
                 ' The collected options are kept only when preview is on; otherwise they are
                 ' discarded.
                 If AppState.ShowPreview Then
                     Options = d
-                    CBKopftext0.Text = .Kopftext(0)
-                    CBKopftext1.Text = .Kopftext(1)
-                    CBKopftext2.Text = .Kopftext(2)
-                    CBKopftext3.Text = .Kopftext(3)
-                    CBKopftext4.Text = .Kopftext(4)
-                    CBKopftext5.Text = .Kopftext(5)
-                    CBKopftext6.Text = .Kopftext(6)
-                    CBKopftext7.Text = .Kopftext(7)
-                    CBKopftext8.Text = .Kopftext(8)
+                    FirstTextBox.Text = .Kopftext(0)
+                    SecondTextBox.Text = .Kopftext(1)
+                    ThirdTextBox.Text = .Kopftext(2)
+                    FourthTextBox.Text = .Kopftext(3)
+                    FifthTextBox.Text = .Kopftext(4)
+                    SixthTextBox.Text = .Kopftext(5)
+                    SeventhTextBox.Text = .Kopftext(6)
+                    EighthTextBox.Text = .Kopftext(7)
+                    NinthTextBox.Text = .Kopftext(8)
                     SaveToOptions()
                     LoadOptions()
                 End If

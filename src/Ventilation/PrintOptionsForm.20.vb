@@ -89,7 +89,7 @@ Partial Friend Class PrintOptionsForm
             ' A non-empty result triggers the dialog and one retry, and only the second attempt's
             ' result is kept.
             If A <> "" Then
-                Dim aw As DialogResult = InstanceHolder078.Invoke(AppServiceHub.Forms.MissingAddress)
+                Dim aw As DialogResult = InstanceHolder078.Invoke(My.Forms.MailAddressForm)
                 A = InstanceHolder025.Invoke(AppState.OutputService, AppState.PathSettings.eMail)
             End If
 

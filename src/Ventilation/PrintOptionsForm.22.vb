@@ -10,24 +10,24 @@ Partial Class PrintOptionsForm
     Friend Sub LoadParameters(ByRef Ventilator As RVent2.obj_Ventilator, ByVal CalledFrom As Integer)
         ' ATEX, FEPA and Blocklager are stored as 1 or 0, while AKZ1 and AKZ2 below take the
         ' Boolean directly.
-        If chk_ATEX.Checked Then
+        If AtexOptionCheck.Checked Then
             Ventilator.Vorgabe.Ausführung.ATEX = 1
         Else : Ventilator.Vorgabe.Ausführung.ATEX = 0
         End If
 
-        If chk_FEPA.Checked Then
+        If FepaOptionCheck.Checked Then
             Ventilator.Vorgabe.Ausführung.FEPA = 1
         Else : Ventilator.Vorgabe.Ausführung.FEPA = 0
         End If
 
-        If chk_Blocklager.Checked Then
+        If BlocklagerOptionCheck.Checked Then
             Ventilator.Vorgabe.Ausführung.Blocklager = 1
         Else : Ventilator.Vorgabe.Ausführung.Blocklager = 0
         End If
 
 
-        Ventilator.Vorgabe.Ausführung.AKZ1 = chk_AKZ1.Checked
-        Ventilator.Vorgabe.Ausführung.AKZ2 = chk_AKZ2.Checked
+        Ventilator.Vorgabe.Ausführung.AKZ1 = Akz1ComboBox.Text
+        Ventilator.Vorgabe.Ausführung.AKZ2 = Akz2ComboBox.Text
 
         Dim Laufrad1 As New RVent1.Laufrad1
         ' The array covers indices 0 to Werte.Stufen.MaxIndex, one flag per stage.

@@ -13,11 +13,11 @@ Partial Friend Class PrintOptionsForm
             ' design type, including an empty one, selects the second. The 1 and 0 are converted
             ' to True and False.
             If .BAUFORM = "KR" Or .BAUFORM = "KR-FV" Then
-                Me.RdBxKonusform1.Checked = 1
-                Me.RdBxKonusform2.Checked = 0
+                Me.FirstRadio.Checked = 1
+                Me.SecondRadio.Checked = 0
             Else
-                Me.RdBxKonusform1.Checked = 0
-                Me.RdBxKonusform2.Checked = 1
+                Me.FirstRadio.Checked = 0
+                Me.SecondRadio.Checked = 1
             End If
             Me.BlocklagerCheck.Checked = .Blocklager
             Me.SecondChoiceBox.Text = .BAUFORM

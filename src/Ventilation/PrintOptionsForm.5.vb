@@ -11,20 +11,20 @@ Partial Friend Class PrintOptionsForm
         Try
             With Options
                 ' Each check compares a value in Options with the matching entry on this form.
-                If If(.Value1 = Sentinel0802.Execute(AkzConverter.Invoke(InstanceHolder0432.Invoke(Me))), 1, 0) = PayloadReader.ReadInt32(16308) Then
+                If If(.Stell = Sentinel0802.Execute(AkzConverter.Invoke(InstanceHolder0432.Invoke(Me))), 1, 0) = PayloadReader.ReadInt32(16308) Then
                     AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16312))
                 End If
-                If If(.Value2 = Sentinel023.Invoke(InstanceHolder0372.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16316) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16320))
+                If If(.Dreh = Sentinel023.Invoke(InstanceHolder0372.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16316) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16320))
                 ' A checkbox entry matches its option in two ways: when checked with one stored
                 ' value, or when unchecked with another.
-                If BoolValueReader.Invoke(InstanceHolder098.Invoke(Me)) And .Option1 = PayloadReader.ReadInt32(16324) Or If(BoolValueReader.Invoke(InstanceHolder098.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16328) And .Option1 = PayloadReader.ReadInt32(16332) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16336))
-                If SentinelHolder030.Invoke(SentinelHolder071.Invoke(Me)) And .Option2 = PayloadReader.ReadInt32(16340) Or If(SentinelHolder030.Invoke(SentinelHolder071.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16344) And .Option2 = PayloadReader.ReadInt32(16348) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16352))
-                If SentinelHolder030.Invoke(SingletonHolder118.Invoke(Me)) And .Option3 = PayloadReader.ReadInt32(16356) Or If(SentinelHolder030.Invoke(SingletonHolder118.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16360) And .Option3 = PayloadReader.ReadInt32(16364) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16368))
-                If SentinelHolder030.Invoke(InstanceHolder057.Invoke(Me)) And .Option4 = PayloadReader.ReadInt32(16372) Or If(SentinelHolder030.Invoke(InstanceHolder057.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16376) And .Option4 = PayloadReader.ReadInt32(16380) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16384))
+                If BoolValueReader.Invoke(InstanceHolder098.Invoke(Me)) And .StellMotor = PayloadReader.ReadInt32(16324) Or If(BoolValueReader.Invoke(InstanceHolder098.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16328) And .StellMotor = PayloadReader.ReadInt32(16332) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16336))
+                If SentinelHolder030.Invoke(SentinelHolder071.Invoke(Me)) And .ATEX = PayloadReader.ReadInt32(16340) Or If(SentinelHolder030.Invoke(SentinelHolder071.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16344) And .ATEX = PayloadReader.ReadInt32(16348) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16352))
+                If SentinelHolder030.Invoke(SingletonHolder118.Invoke(Me)) And .FEPA = PayloadReader.ReadInt32(16356) Or If(SentinelHolder030.Invoke(SingletonHolder118.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16360) And .FEPA = PayloadReader.ReadInt32(16364) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16368))
+                If SentinelHolder030.Invoke(InstanceHolder057.Invoke(Me)) And .Blocklager = PayloadReader.ReadInt32(16372) Or If(SentinelHolder030.Invoke(InstanceHolder057.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16376) And .Blocklager = PayloadReader.ReadInt32(16380) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16384))
                 ' Text1 and Text2 go through the same conversion before they are compared with the
                 ' form's text entries.
-                If If(FallbackHolder18.Execute(.Text1) = Sentinel023.Invoke(InstanceHolder068.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16388) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16392))
-                If If(FallbackHolder18.Execute(.Text2) = Sentinel023.Invoke(SingletonHolder0422.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16396) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16400))
+                If If(FallbackHolder18.Execute(.AKZ1) = Sentinel023.Invoke(InstanceHolder068.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16388) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16392))
+                If If(FallbackHolder18.Execute(.AKZ2) = Sentinel023.Invoke(SingletonHolder0422.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16396) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16400))
             End With
         Catch ex As Exception
             AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16404))

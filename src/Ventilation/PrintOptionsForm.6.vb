@@ -120,13 +120,13 @@ Partial Friend Class PrintOptionsForm
                     ' its Sel flag, unlike the per-field values above.
                     If HH = AppState.MaxPointIndex Then
                         c = CStr(ObjectConverter.FormatValue(.dL_N, TextResources.GetResource(561)))
-                        tx_BP_NA_Lap_DL.Text = c
+                        Input3TextBox.Text = c
                         c = CStr(ObjectConverter.FormatValue(.dL_Rho, TextResources.GetResource(561)))
-                        tx_BP_NA_Lap_Rho.Text = c
+                        Input2TextBox.Text = c
                         c = CStr(ObjectConverter.FormatValue(.dL_BP, TextResources.GetResource(561)))
-                        tx_BP_NA_Lap_BP.Text = c
+                        Input1TextBox.Text = c
                         c = CStr(ObjectConverter.FormatValue(.dL_Dr, TextResources.GetResource(561)))
-                        tx_BP_NA_Lap_Druck.Text = c
+                        Input4TextBox.Text = c
                     End If
 
 
@@ -146,7 +146,7 @@ Partial Friend Class PrintOptionsForm
 
             'Tab befüllen
 
-            Me.pc_BP_Form_Typ_comboVEN.Text = .Vorgabe.TYP
+            Me.NineteenthLabel.Text = .Vorgabe.TYP
             FillParameterRows()
 
             ' This runs after FillParameterRows, so text it sets on a shared control replaces what

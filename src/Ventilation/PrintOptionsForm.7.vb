@@ -303,13 +303,6 @@ Namespace Ventilation
                     AppState.ActiveFan.Kopfdaten.Kopftext(5) = KopfTextAlt(0)
                 End If
 
-                'Schriftart immer in Landessprache
-                With AppState.Settings
-                    If .P_Lang <> .SprachenKürzel(CInt(Lang)) Then
-
-                    End If
-                End With
-
                 ' The page counter starts at 1 for preview and PDF export, and at 0 for printing.
                 AppState.PrintOptions.Seite = 1
                 If AppState.PrintOptions.Vorschau Then
@@ -322,7 +315,7 @@ Namespace Ventilation
                     ' The printer is matched by exact name against the combo box text. Without a
                     ' match, the settings keep the default printer, which IsValid then checks.
                     For Each printerName In PrinterSettings.InstalledPrinters
-                        If printerName = cboDrucker.Text Then
+                        If printerName = SecondComboBox.Text Then
                             objPrinterSettings.PrinterName = printerName
                             Exit For
                         End If
@@ -331,15 +324,18 @@ Namespace Ventilation
                         Try
                             ' The handler is attached for this print only and detached in Finally,
                             ' so repeated prints never call OnPrintPage twice per page.
-                            AddHandler PrintDocument1.PrintPage, AddressOf OnPrintPage
-                            PrintDocument1.PrinterSettings.PrinterName = objPrinterSettings.PrinterName
-                            PrintDocument1.Print()
+                            AddHandler MainPrintDocument.PrintPage, AddressOf OnPrintPage
+                            MainPrintDocument.PrinterSettings.PrinterName = objPrinterSettings.PrinterName
+                            MainPrintDocument.Print()
                         Catch ex As Exception
                             ' Printing errors are shown to the user and not rethrown.
                             MessageBox.Show(ex.Message, TextResources.GetResource(10618))
                         Finally
-                            RemoveHandler PrintDocument1.PrintPage, AddressOf OnPrintPage
+                            RemoveHandler MainPrintDocument.PrintPage, AddressOf OnPrintPage
                         End Try
+                    ElseIf PrinterSettings.InstalledPrinters.Count = 0 Then
+                        ' No printer at all (Mono without CUPS): the printer stand-in takes the pages.
+                        PrinterStandIn.PrintPages()
                     Else
                         Dim result As DialogResult = MessageBox.Show(TextResources.GetResource(10641), TextResources.GetResource(10618))
                     End If

@@ -15,11 +15,11 @@ Namespace Ventilation
 
             Dim Drucker As New Printing.PrinterSettings     ' der verwendete Drucker
 
-            TC_Optionen.TabPages.Remove(TP_Extra)
-            BT_Export.Visible = PayloadReader.ReadInt32(17628) <> 0
-            BT_Senden.Visible = PayloadReader.ReadInt32(17632) <> 0
-            BT_Export.Enabled = PayloadReader.ReadInt32(17636) <> 0
-            BT_Senden.Enabled = PayloadReader.ReadInt32(17640) <> 0
+            MainTabControl.TabPages.Remove(FifthTabPage)
+            ExportButton.Visible = PayloadReader.ReadInt32(17628) <> 0
+            SendButton.Visible = PayloadReader.ReadInt32(17632) <> 0
+            ExportButton.Enabled = PayloadReader.ReadInt32(17636) <> 0
+            SendButton.Enabled = PayloadReader.ReadInt32(17640) <> 0
 
             Dim Druckername As String
             Dim EinheitenUnterschiedlich As Boolean
@@ -27,32 +27,32 @@ Namespace Ventilation
             ' Server mode drops the characteristic tab and hides the optional outputs before any
             ' fan data is touched.
             If AppState.IsServerMode Then
-                TC_Optionen.TabPages.Remove(TP_Kennlinie)
-                BT_Export.Visible = PayloadReader.ReadInt32(17644) <> 0
-                BT_Senden.Visible = PayloadReader.ReadInt32(17648) <> 0
-                ckb_Motor.Visible = PayloadReader.ReadInt32(17652) <> 0
-                ckb_Schall.Visible = PayloadReader.ReadInt32(17656) <> 0
-                ckb_Kennlinie.Visible = PayloadReader.ReadInt32(17660) <> 0
+                MainTabControl.TabPages.Remove(FourthTabPage)
+                ExportButton.Visible = PayloadReader.ReadInt32(17644) <> 0
+                SendButton.Visible = PayloadReader.ReadInt32(17648) <> 0
+                PoptMomdatCheck.Visible = PayloadReader.ReadInt32(17652) <> 0
+                PoptSdatCheck.Visible = PayloadReader.ReadInt32(17656) <> 0
+                PoptKennCheck.Visible = PayloadReader.ReadInt32(17660) <> 0
             Else
                 Ergebnis = AppState.OutputService.PruefeGrenzen(AppState.PathSettings, AppState.ActiveFan, MaxLimit, ValueTwo, PnLimit, Akz3Text)
                 With AppState.ActiveFan.Vorgabe
                     ' The characteristic editor is added and refreshed only when the fan's Gewicht
                     ' is above zero; otherwise the tab stays empty.
                     If .Gewicht > 0 Then
-                        TP_Kennlinie.Controls.Add(_characteristicEditor)
+                        FourthTabPage.Controls.Add(_characteristicEditor)
                         _characteristicEditor.Dock = CType(PayloadReader.ReadInt32(17668), DockStyle)
-                        _characteristicEditor.Aktualisieren(Nothing, Nothing)
+                        _characteristicEditor.OnRecalculate(Nothing, Nothing)
                     End If
                 End With
             End If
 
-            CB_Sprache.Items.Clear()
+            FirstComboBox.Items.Clear()
             With AppState.Settings
                 ' Selects the entry whose code matches P_Lang; if no code matches, the box keeps
                 ' its previous text.
                 For i = PayloadReader.ReadInt32(17676) To UBound(.SprachenText, PayloadReader.ReadInt32(17672)) Step PayloadReader.ReadInt32(17688)
-                    CB_Sprache.Items.Add(.SprachenText(i))
-                    If .SprachenKürzel(i) = .P_Lang Then CB_Sprache.Text = .SprachenText(i)
+                    FirstComboBox.Items.Add(.SprachenText(i))
+                    If .SprachenKürzel(i) = .P_Lang Then FirstComboBox.Text = .SprachenText(i)
                 Next i
             End With
 
@@ -73,7 +73,7 @@ Namespace Ventilation
                     If Mid(SprachTabelle, Pos, PayloadReader.ReadInt32(17700)) = TextResources.GetResource(10752) Then
                         With AppState.Settings
                             For i = PayloadReader.ReadInt32(17716) To UBound(.SprachenKürzel, PayloadReader.ReadInt32(17712)) Step PayloadReader.ReadInt32(17728)
-                                If .SprachenKürzel(i) = Kuerzel Then CB_Sprache.Text = .SprachenText(i)
+                                If .SprachenKürzel(i) = Kuerzel Then FirstComboBox.Text = .SprachenText(i)
                             Next i
                         End With
                         Exit For
@@ -82,11 +82,11 @@ Namespace Ventilation
                 Next Pos
             End If
 
-            CB_Drucker.Items.Clear()
+            SecondComboBox.Items.Clear()
             ' All installed printers are listed, but LastMessage is filled only once, with the
             ' first valid printer, and only if it was empty.
             For Each Druckername In Printing.PrinterSettings.InstalledPrinters
-                CB_Drucker.Items.Add(Druckername)
+                SecondComboBox.Items.Add(Druckername)
                 If AppState.LastMessage = "" Then
                     Drucker.PrinterName = Druckername
                     If Drucker.IsValid Then AppState.LastMessage = Druckername
@@ -102,20 +102,20 @@ Namespace Ventilation
 
             ' If no installed printer is valid, LastMessage stays empty and no printer is
             ' preselected.
-            CB_Drucker.Text = AppState.LastMessage
+            SecondComboBox.Text = AppState.LastMessage
 
             Dim Rad As RVent1.Laufrad1
             Dim Daten As System.Data.DataSet
             If AppState.IsServerMode Then
-                PN_Zusatz.Visible = PayloadReader.ReadInt32(17760) <> 0
-                BT_Senden.Visible = PayloadReader.ReadInt32(17764) <> 0
-                ckb_Motor.Visible = PayloadReader.ReadInt32(17768) <> 0
-                ckb_Schall.Visible = PayloadReader.ReadInt32(17772) <> 0
-                ckb_Kennlinie.Visible = PayloadReader.ReadInt32(17776) <> 0
-                PN_Drucker.Visible = PayloadReader.ReadInt32(17780) <> 0
-                ckb_Archiv.Visible = PayloadReader.ReadInt32(17784) <> 0
-                ckb_Diagramm.Visible = PayloadReader.ReadInt32(17788) <> 0
-                PN_Benutzer.Visible = PayloadReader.ReadInt32(17792) <> 0
+                OptionPanel.Visible = PayloadReader.ReadInt32(17760) <> 0
+                SendButton.Visible = PayloadReader.ReadInt32(17764) <> 0
+                PoptMomdatCheck.Visible = PayloadReader.ReadInt32(17768) <> 0
+                PoptSdatCheck.Visible = PayloadReader.ReadInt32(17772) <> 0
+                PoptKennCheck.Visible = PayloadReader.ReadInt32(17776) <> 0
+                PrinterPanel.Visible = PayloadReader.ReadInt32(17780) <> 0
+                ArchiveCheck.Visible = PayloadReader.ReadInt32(17784) <> 0
+                KennPStCheck.Visible = PayloadReader.ReadInt32(17788) <> 0
+                UserPanel.Visible = PayloadReader.ReadInt32(17792) <> 0
             Else
                 Rad = New RVent1.Laufrad1()
                 Daten = New System.Data.DataSet()
@@ -135,8 +135,8 @@ Namespace Ventilation
             ' threshold, the speed of the chosen operating point is copied into both Nb fields and
             ' the impeller is updated.
             If Ergebnis = PayloadReader.ReadInt32(17800) Then
-                BT_Export.Enabled = PayloadReader.ReadInt32(17804) <> 0
-                BT_Senden.Enabled = PayloadReader.ReadInt32(17808) <> 0
+                ExportButton.Enabled = PayloadReader.ReadInt32(17804) <> 0
+                SendButton.Enabled = PayloadReader.ReadInt32(17808) <> 0
             ElseIf AppState.ActiveFan.Vorgabe.Rechenart > PayloadReader.ReadInt32(17812) Then
                 AppState.ActiveFan.Vorgabe.Nb = CDec(AppState.ActiveFan.BP(PayloadReader.ReadInt32(17816)).Daten.N)
                 AppState.ActiveFan.LufttechnischeDaten.Nb = AppState.ActiveFan.Vorgabe.Nb
@@ -178,43 +178,43 @@ Namespace Ventilation
 
                     With Options
                         ' Dreh is used directly as the list index, so it must lie within
-                        ' CB_Seite's items.
-                        CB_Seite.SelectedIndex = .Dreh
+                        ' RotationComboBox's items.
+                        RotationComboBox.SelectedIndex = .Dreh
                         ' Only the magnitude of Stell is shown; the sign is dropped.
-                        TXT_Stellung.Text = CStr(Math.Abs(.Stell))
+                        PositionTextBox.Text = CStr(Math.Abs(.Stell))
                         If .StellMotor = PayloadReader.ReadInt32(17832) Then
-                            RB_StellMotJa.Checked = PayloadReader.ReadInt32(17836) <> 0
+                            MotorPositionYesRadio.Checked = PayloadReader.ReadInt32(17836) <> 0
                         Else
-                            RB_StellMotNein.Checked = PayloadReader.ReadInt32(17840) <> 0
+                            MotorPositionNoRadio.Checked = PayloadReader.ReadInt32(17840) <> 0
                         End If
 
                         If .ATEX = PayloadReader.ReadInt32(17844) Then
-                            ckbATEX.Checked = PayloadReader.ReadInt32(17848) <> 0
+                            AtexOptionCheck.Checked = PayloadReader.ReadInt32(17848) <> 0
                         Else
-                            ckbATEX.Checked = PayloadReader.ReadInt32(17852) <> 0
+                            AtexOptionCheck.Checked = PayloadReader.ReadInt32(17852) <> 0
                         End If
 
                         If .ATEX = PayloadReader.ReadInt32(17856) Then
-                            ckbATEX.Checked = PayloadReader.ReadInt32(17860) <> 0
+                            AtexOptionCheck.Checked = PayloadReader.ReadInt32(17860) <> 0
                         Else
-                            ckbATEX.Checked = PayloadReader.ReadInt32(17864) <> 0
+                            AtexOptionCheck.Checked = PayloadReader.ReadInt32(17864) <> 0
                         End If
 
                         If .FEPA = PayloadReader.ReadInt32(17868) Then
-                            ckbFEPA.Checked = PayloadReader.ReadInt32(17872) <> 0
+                            FepaOptionCheck.Checked = PayloadReader.ReadInt32(17872) <> 0
                         Else
-                            ckbFEPA.Checked = PayloadReader.ReadInt32(17876) <> 0
+                            FepaOptionCheck.Checked = PayloadReader.ReadInt32(17876) <> 0
                         End If
 
                         If .Blocklager = PayloadReader.ReadInt32(17880) Then
-                            ckbLager.Checked = PayloadReader.ReadInt32(17884) <> 0
+                            BlocklagerOptionCheck.Checked = PayloadReader.ReadInt32(17884) <> 0
                         Else
-                            ckbLager.Checked = PayloadReader.ReadInt32(17888) <> 0
+                            BlocklagerOptionCheck.Checked = PayloadReader.ReadInt32(17888) <> 0
                         End If
 
                         ' Empty codes leave the text boxes as they are.
-                        If .AKZ1 <> "" Then TXT_AKZ1.Text = .AKZ1
-                        If .AKZ2 <> "" Then TXT_AKZ2.Text = .AKZ2
+                        If .AKZ1 <> "" Then Akz1ComboBox.Text = .AKZ1
+                        If .AKZ2 <> "" Then Akz2ComboBox.Text = .AKZ2
                     End With
 
                     AppState.AllowEdit = PayloadReader.ReadInt32(17908) <> 0
@@ -226,7 +226,7 @@ Namespace Ventilation
                             ' and resizes N; each later field goes into N in order. The last field
                             ' is taken at the end of the string, even without a trailing
                             ' separator.
-                            Messwerte = AppState.ProjectFan.Sonstiges.StrDaten(PayloadReader.ReadInt32(17916))
+                            Messwerte = AppState.ProjectFan.Sonstiges.StrDaten
                             With AppState.ActiveFan.BP(AppState.ActiveFan.BP1).Kennlinienwerte.KennlinienwerteNReihe
                                 Wert = ""
                                 Idx = PayloadReader.ReadInt32(17920)
@@ -259,8 +259,8 @@ Namespace Ventilation
                     End If
                 End If
             Else
-                BT_Projekt.Enabled = PayloadReader.ReadInt32(17980) <> 0
-                PN_Projekt.Visible = PayloadReader.ReadInt32(17984) <> 0
+                ProjectButton.Enabled = PayloadReader.ReadInt32(17980) <> 0
+                ProjectPanel.Visible = PayloadReader.ReadInt32(17984) <> 0
             End If
 
             SyncBreathingParameters()
@@ -283,9 +283,9 @@ Namespace Ventilation
                 If IsNothing(AppState.ActiveFan.Motor.Artikelnr) Then AppState.ActiveFan.Motor.Artikelnr = ""
                 If AppState.ActiveFan.Motor.Artikelnr = "" And AppState.ActiveFan.Berechnung = PayloadReader.ReadInt32(18012) Then LoadMotor(AppState.ActiveFan.Motor, AppState.ActiveFan.Vorgabe.ID)
             Else
-                ckb_Motor.Checked = PayloadReader.ReadInt32(18016) <> 0
-                ckb_Schall.Checked = PayloadReader.ReadInt32(18020) <> 0
-                ckb_Kennlinie.Checked = PayloadReader.ReadInt32(18024) <> 0
+                PoptMomdatCheck.Checked = PayloadReader.ReadInt32(18016) <> 0
+                PoptSdatCheck.Checked = PayloadReader.ReadInt32(18020) <> 0
+                PoptKennCheck.Checked = PayloadReader.ReadInt32(18024) <> 0
             End If
 
             EinheitenUnterschiedlich = PayloadReader.ReadInt32(18028) <> 0
@@ -310,30 +310,30 @@ Namespace Ventilation
             ' With differing units or pressure types, the unit option is forced to a fixed state
             ' and locked.
             If EinheitenUnterschiedlich Then
-                ckb_Einheiten.Checked = PayloadReader.ReadInt32(18100) <> 0
-                ckb_Einheiten.Enabled = PayloadReader.ReadInt32(18104) <> 0
+                TdatESeiteCheck.Checked = PayloadReader.ReadInt32(18100) <> 0
+                TdatESeiteCheck.Enabled = PayloadReader.ReadInt32(18104) <> 0
             End If
 
             RefreshLayout()
 
             ' The archive option is reset first; the rights check below may show and enable it
             ' again, so keep this order.
-            ckb_Archiv.Checked = PayloadReader.ReadInt32(18108) <> 0
-            ckb_Archiv.Visible = PayloadReader.ReadInt32(18112) <> 0
+            ArchiveCheck.Checked = PayloadReader.ReadInt32(18108) <> 0
+            ArchiveCheck.Visible = PayloadReader.ReadInt32(18112) <> 0
 
             ' Users without admin rights cannot change the internal and price options, and the
             ' extra panel is hidden for them.
             If AppState.HasAdminRights = False Then
-                ckb_Intern.Checked = PayloadReader.ReadInt32(18120) <> 0
-                ckb_Intern.Enabled = PayloadReader.ReadInt32(18124) <> 0
-                ckb_Preise.Checked = PayloadReader.ReadInt32(18128) <> 0
-                ckb_Preise.Enabled = PayloadReader.ReadInt32(18132) <> 0
-                PN_Zusatz.Visible = PayloadReader.ReadInt32(18136) <> 0
+                PoptAusdatCheck.Checked = PayloadReader.ReadInt32(18120) <> 0
+                PoptAusdatCheck.Enabled = PayloadReader.ReadInt32(18124) <> 0
+                PoptPreisdatCheck.Checked = PayloadReader.ReadInt32(18128) <> 0
+                PoptPreisdatCheck.Enabled = PayloadReader.ReadInt32(18132) <> 0
+                OptionPanel.Visible = PayloadReader.ReadInt32(18136) <> 0
             End If
 
             If AppState.CurrentUserData.UserRechte(PayloadReader.ReadInt32(18140)) And AppState.IsServerMode = False Then
-                ckb_Archiv.Visible = PayloadReader.ReadInt32(18148) <> 0
-                ckb_Archiv.Enabled = PayloadReader.ReadInt32(18152) <> 0
+                ArchiveCheck.Visible = PayloadReader.ReadInt32(18148) <> 0
+                ArchiveCheck.Enabled = PayloadReader.ReadInt32(18152) <> 0
             End If
 
             ' One operating point with free suction, without ptot, or with Diff selected is enough
@@ -341,15 +341,15 @@ Namespace Ventilation
             For i = PayloadReader.ReadInt32(18156) To AppState.ActiveFan.nBP Step PayloadReader.ReadInt32(18172)
                 With AppState.ActiveFan.BP(i).Vorgabe
                     If .Freiansaug Or .ptot = False Or .Diff_Selected Then
-                        ckb_Diagramm.Checked = PayloadReader.ReadInt32(18164) <> 0
-                        ckb_Diagramm.Enabled = PayloadReader.ReadInt32(18168) <> 0
+                        KennPStCheck.Checked = PayloadReader.ReadInt32(18164) <> 0
+                        KennPStCheck.Enabled = PayloadReader.ReadInt32(18168) <> 0
                         Exit For
                     End If
                 End With
             Next i
 
-            ' This runs after the server and rights checks, so it has the last word on PN_Zusatz.
-            If AppState.IsInitialized = False Then PN_Zusatz.Visible = PayloadReader.ReadInt32(18180) <> 0
+            ' This runs after the server and rights checks, so it has the last word on OptionPanel.
+            If AppState.IsInitialized = False Then OptionPanel.Visible = PayloadReader.ReadInt32(18180) <> 0
 
             ' The report is built while the wait cursor is still shown.
             PrintReport()

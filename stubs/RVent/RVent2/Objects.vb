@@ -50,6 +50,8 @@ Public Structure obj_VorgabeListe
     Public D2smin As Decimal
     Public D2smax As Decimal
     Public Gewicht As Decimal
+    ' The fan's price (the output dialog's weight and price step).
+    Public Preis As Decimal
     Public MT As Decimal
     Public NM As Decimal
     Public PM As Decimal
