@@ -436,6 +436,8 @@ Partial Friend Class ItemListForm
         For column As Integer = 1 To 7
             Me.GridLr.Columns.Add("GridLrColumn" & column.ToString(), "")
         Next
+        'The report grid's header row, which the report code keeps (its parts start at row 1).
+        Me.GridLr.Rows.Add()
         Me.GridLrFest.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column3, Me.Column4, Me.Column5, Me.Column6, Me.Column7})
         Me.Column1.Name = "Column1"
         Me.Column2.Name = "Column2"

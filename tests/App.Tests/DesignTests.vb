@@ -143,8 +143,8 @@ Public Class DesignTests
         Try
             RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage3)
             Dim grid As DataGridView = design.GridLr
-            grid.CurrentCell = grid.Rows(0).Cells(1)
-            RunAnswered(Sub() Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(1, 0)))
+            grid.CurrentCell = grid.Rows(1).Cells(1)
+            RunAnswered(Sub() Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(1, 1)))
             Dim editor As ComboBox = design.CBox1
             Assert.True(editor.Visible)
             Dim other As Integer = If(CStr(editor.Items(0)) = editor.Text, 1, 0)
@@ -153,9 +153,31 @@ Public Class DesignTests
             RunAnswered(Sub() editor.SelectedIndex = other)
 
             Assert.False(editor.Visible)
-            For row As Integer = 0 To 6
+            For row As Integer = 1 To 7
                 Assert.Equal(material, Cell(grid, row, 1))
             Next
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReportConfirmTakesTheImpellerMaterialOfTheCellCombo()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage3)
+            Dim grid As DataGridView = design.GridLr
+            grid.CurrentCell = grid.Rows(1).Cells(1)
+            RunAnswered(Sub() Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(1, 1)))
+            Dim editor As ComboBox = design.CBox1
+            Dim other As Integer = If(CStr(editor.Items(0)) = editor.Text, 1, 0)
+            Dim material As String = CStr(editor.Items(other))
+            RunAnswered(Sub() editor.SelectedIndex = other)
+
+            RunAnswered(AddressOf design.Button1.PerformClick)
+
+            Assert.Equal(material, AppState.CompareFan.Laufrad.Gewicht.Mat_T)
+            Assert.Equal(material, AppState.CompareFan.Laufrad.Gewicht.Mat_K)
         Finally
             design.Close()
         End Try
