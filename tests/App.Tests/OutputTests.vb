@@ -9,37 +9,7 @@ Public Class OutputTests
 
     ' A fan of the shipped series RF1 chosen on the chart, as the main window's chart click does.
     Private Shared Function WithFan() As TELSANIX.FrmAnzeige
-        Dim window As TELSANIX.FrmAnzeige = MainWindow()
-        ReDim Preserve AppState.OperatingPoints(2)
-        AppState.OperatingPoints(2) = AppState.OperatingPoints(1)
-        For point As Integer = 1 To 2
-            With AppState.OperatingPoints(point).Vorgabe
-                .BAUREIHE = "RF1"
-                .BAUFORM = "1185"
-                .Freq = 50
-                .Vol = 0.08F + 0.02F * point
-                .dP = 600.0F + 100.0F * point
-            End With
-        Next
-        ' Point 0 carries the unit selection, as the input form leaves it.
-        If AppState.OperatingPoints(0).Vorgabe.EinheitSel Is Nothing Then AppState.OperatingPoints(0).Vorgabe.EinheitSel = AppState.OperatingPoints(1).Vorgabe.EinheitSel
-        AppState.PointCount = 2
-        AppState.UpdateSeriesEntry("RF1", "1185", 50, 0D, 0D, 0D, 1, "", "")
-        Dim chart As ImageSelector = window.DisplayPanel
-        Dim zy, zx As Integer
-        For zy = 0 To UBound(AppState.FanList.YPunkt)
-            For zx = 0 To AppState.FanList.NX(zy)
-                If AppState.FanList.TypNr(0, zy, zx) <> 0 Then Exit For
-            Next
-            If zx <= AppState.FanList.NX(zy) Then Exit For
-        Next
-        Dim x As Decimal = CDec(AppState.FanList.XPunkt(zy, zx))
-        Dim y As Decimal = CDec(AppState.FanList.YPunkt(zy))
-        chart.ScaleToPlot(x, y, False)
-        Dim press As New MouseEventArgs(MouseButtons.Left, 1, CInt(x), CInt(y), 0)
-        RunAnswered(Sub() Raise(chart.Bild_Liste, "OnMouseDown", press))
-        RunAnswered(Sub() Raise(chart.Bild_Liste, "OnMouseUp", press))
-        Return window
+        Return ChooseFan(0.1F, 700.0F, 0.12F, 800.0F)
     End Function
 
     Private Shared Function OpenDialog() As PrintOptionsForm

@@ -82,19 +82,24 @@ Friend Module TestSupport
     ''' only reacts to a point other than the one it snapped to last, so a click on the map's
     ''' far corner comes first.
     ''' </summary>
-    Friend Function ChooseFan() As TELSANIX.FrmAnzeige
+    Friend Function ChooseFan(Optional ByVal volume1 As Single = 0.5F, Optional ByVal pressure1 As Single = 900.0F,
+                              Optional ByVal volume2 As Single = 1.0F, Optional ByVal pressure2 As Single = 1800.0F) As TELSANIX.FrmAnzeige
         Dim window As TELSANIX.FrmAnzeige = MainWindow()
         ReDim Preserve AppState.OperatingPoints(2)
         AppState.OperatingPoints(2) = AppState.OperatingPoints(1)
+        Dim volumes() As Single = {0, volume1, volume2}
+        Dim pressures() As Single = {0, pressure1, pressure2}
         For point As Integer = 1 To 2
             With AppState.OperatingPoints(point).Vorgabe
                 .BAUREIHE = "RF1"
                 .BAUFORM = "1185"
                 .Freq = 50
-                .Vol = CSng(point) * 0.5F
-                .dP = 900.0F * point
+                .Vol = volumes(point)
+                .dP = pressures(point)
             End With
         Next
+        ' Point 0 carries the unit selection, as the input form leaves it.
+        If AppState.OperatingPoints(0).Vorgabe.EinheitSel Is Nothing Then AppState.OperatingPoints(0).Vorgabe.EinheitSel = AppState.OperatingPoints(1).Vorgabe.EinheitSel
         AppState.PointCount = 2
         AppState.UpdateSeriesEntry("RF1", "1185", 50, 0D, 0D, 0D, 1, "", "")
         Dim zy, zx As Integer
