@@ -85,6 +85,18 @@ Friend Module AppServiceHub
             End Get
         End Property
 
+        Friend ReadOnly Property CadForm As MainForm2
+            Get
+                Return My.Forms.MainForm2
+            End Get
+        End Property
+
+        Friend ReadOnly Property ListForm As MainForm5
+            Get
+                Return My.Forms.MainForm5
+            End Get
+        End Property
+
         Friend ReadOnly Property PrintConfirmForm As PrintOptionsForm
             Get
                 Return My.Forms.PrintOptionsForm

@@ -12,10 +12,9 @@ Namespace Ventilation
             Dim i As Integer
             Dim j As Integer
 
-            With frmElpInit.Obj_CAD(0)
+            With AppServiceHub.Forms.CadForm.CadListItems(0)
                 .N_Zub = 0
 
-                dt = clsDB.DataTableSchranky
                 dt = AppState.ControlDataSet.Tables(TextResources.GetResource(28371))
                 .N_Zub = dt.Rows.Count
 
@@ -24,8 +23,7 @@ Namespace Ventilation
                 ' past N_Zub.
                 ReDim Preserve .Zub_List(7, .N_Zub + 3)
 
-                ref = Strings.Left(frmElpInit.cmbNazevMJ.Text, 2)
-                If ref = TextResources.GetResource(28386) Or ref = TextResources.GetResource(28386) Then ref = TextResources.GetResource(28391)
+                ref = TextResources.GetResource(28391)
 
                 For i = 0 To .N_Zub - 1
 
@@ -34,13 +32,13 @@ Namespace Ventilation
                     ' Only rows flagged 1 in the unit's column are stored. Other rows leave their
                     ' slot untouched, so list indices keep following table row numbers.
                     If Val(dr.Item(ref).ToString) = 1 Then
-                        Call clsST.AddItemToArray_2D(.Zub_List, 1, 1 + i, Trim(dr.Item(TextResources.GetResource(28396)).ToString))
-                        Call clsST.AddItemToArray_2D(.Zub_List, 2, 1 + i, Trim(dr.Item(TextResources.GetResource(28401)).ToString))
-                        Call clsST.AddItemToArray_2D(.Zub_List, 3, 1 + i, Trim(dr.Item(TextResources.GetResource(28416)).ToString))
-                        Call clsST.AddItemToArray_2D(.Zub_List, 4, 1 + i, Trim(dr.Item(TextResources.GetResource(28429)).ToString))
-                        Call clsST.AddItemToArray_2D(.Zub_List, 5, 1 + i, Trim(dr.Item(TextResources.GetResource(15329)).ToString))
-                        Call clsST.AddItemToArray_2D(.Zub_List, 6, 1 + i, Trim(dr.Item(TextResources.GetResource(28444)).ToString))
-                        Call clsST.AddItemToArray_2D(.Zub_List, 7, 1 + i, Trim(dr.Item(TextResources.GetResource(28453)).ToString))
+                        Call Zone.Invoke(.Zub_List, 1, 1 + i, Trim(dr.Item(TextResources.GetResource(28396)).ToString))
+                        Call Zone.Invoke(.Zub_List, 2, 1 + i, Trim(dr.Item(TextResources.GetResource(28401)).ToString))
+                        Call Zone.Invoke(.Zub_List, 3, 1 + i, Trim(dr.Item(TextResources.GetResource(28416)).ToString))
+                        Call Zone.Invoke(.Zub_List, 4, 1 + i, Trim(dr.Item(TextResources.GetResource(28429)).ToString))
+                        Call Zone.Invoke(.Zub_List, 5, 1 + i, Trim(dr.Item(TextResources.GetResource(15329)).ToString))
+                        Call Zone.Invoke(.Zub_List, 6, 1 + i, Trim(dr.Item(TextResources.GetResource(28444)).ToString))
+                        Call Zone.Invoke(.Zub_List, 7, 1 + i, Trim(dr.Item(TextResources.GetResource(28453)).ToString))
                     End If
                 Next
 
@@ -78,7 +76,7 @@ Namespace Ventilation
             Dim i As Integer
             Dim ctrl As Control
 
-            With frmElpInit.Obj_CAD(0)
+            With AppServiceHub.Forms.CadForm.CadListItems(0)
                 If .Z_Prop(1, no) = TextResources.GetResource(561) Then
                     ' Slots 0–3 and 4–7 form two groups. The choice is stored on the first
                     ' reserved slot of the clicked group, which may not be the clicked one.
@@ -101,11 +99,11 @@ Namespace Ventilation
                     ' records nothing.
                     SelectedIndex = -1
 
-                    Dim vysledek As DialogResult = frmImageSelect.ShowDialog()
+                    Dim vysledek As DialogResult = My.Forms.ImageSelectForm.ShowDialog()
                     If SelectedIndex > -1 Then
-                        Call clsST.AddItemToArray_2D(.Z_Prop, 13, i, TextResources.GetResource(607))
-                        Call clsST.AddItemToArray_2D(.Z_Prop, 14, i, Trim(Str(SelectedIndex)))
-                        Call clsFN.CWP_Zapis_Zakazka(AppState.OutputService, frmElpInit.Obj_CAD(0), i, AppState.ControlDataSet)
+                        Call Zone.Invoke(.Z_Prop, 13, i, TextResources.GetResource(607))
+                        Call Zone.Invoke(.Z_Prop, 14, i, Trim(Str(SelectedIndex)))
+                        Call AppState.OutputService.UpdateZone(AppServiceHub.Forms.CadForm.CadListItems(0), i, AppState.ControlDataSet)
 
                         Call CheckAccessoryErrors()
                         For Each ctrl In Me.Controls
@@ -130,7 +128,7 @@ Namespace Ventilation
 
             ' The BorderStyle check stops repeated events from shrinking the box again. Each 4 px
             ' inset keeps it centred: 100×80 at (10,10) becomes 92×72 at (14,14).
-            If frmElpInit.Obj_CAD(0).Z_Prop(1, CInt(pb.Tag)) <> TextResources.GetResource(561) And pb.BorderStyle = BorderStyle.None Then
+            If AppServiceHub.Forms.CadForm.CadListItems(0).Z_Prop(1, CInt(pb.Tag)) <> TextResources.GetResource(561) And pb.BorderStyle = BorderStyle.None Then
                 pb.Top = pb.Top + 4
                 pb.Left = pb.Left + 4
                 pb.Width = pb.Width - 8

@@ -7,7 +7,7 @@ Partial Friend Class MainForm5
         Dim TAG As Integer
 
         ' Every .Z_Prop, .Zub_Selected and .Zub_List below refers to this single CadLists entry.
-        With My.Forms.CadListForm.CadLists(PayloadReader.ReadInt32(64192))
+        With AppServiceHub.Forms.CadForm.CadListItems(PayloadReader.ReadInt32(64192))
             ' The two controls swap the same two texts depending on which side of the threshold
             ' the selected column falls.
             If .Zub_Selected < PayloadReader.ReadInt32(64196) Then
@@ -74,14 +74,14 @@ Partial Friend Class MainForm5
             ' on each side of the threshold.
             If .Zub_Selected < PayloadReader.ReadInt32(64320) Then
                 ' CInt rounds halves to even, so a value of 2.5 gives 2 and 3.5 gives 4.
-                SelfHolder104.Invoke(SingletonHolder1172.Invoke(Me), CInt(SingletonHolder1222.Execute(Fennel2.Invoke(FlintRelay.Invoke(Me)) + PayloadReader.ReadDouble(64324) * HandleSlot092.Invoke(FlintRelay.Invoke(Me)))))
+                SelfHolder104.Invoke(SingletonHolder1172.Invoke(Me), CInt(SingletonHolder1222.Execute(Fennel2.Invoke(FlintRelay) + PayloadReader.ReadDouble(64324) * HandleSlot092.Invoke(FlintRelay))))
             Else
-                SelfHolder104.Invoke(SingletonHolder1172.Invoke(Me), CInt(SingletonHolder1222.Execute(Fennel2.Invoke(FlintRelay.Invoke(Me)) + PayloadReader.ReadDouble(64332) * HandleSlot092.Invoke(FlintRelay.Invoke(Me)))))
+                SelfHolder104.Invoke(SingletonHolder1172.Invoke(Me), CInt(SingletonHolder1222.Execute(Fennel2.Invoke(FlintRelay) + PayloadReader.ReadDouble(64332) * HandleSlot092.Invoke(FlintRelay))))
             End If
 
             ' This subtracts the overlay's own current value, so the result depends on where the
             ' overlay stands at this moment.
-            ControlSizeSetter.Invoke(SingletonHolder1172.Invoke(Me), CInt(SingletonHolder1222.Execute(SingletonHolder0412.Invoke(FlintRelay.Invoke(Me)) + PayloadReader.ReadDouble(64340) * SingletonHolder0992.Invoke(FlintRelay.Invoke(Me)) - SingletonHolder0992.Invoke(SingletonHolder1172.Invoke(Me)))))
+            ControlSizeSetter.Invoke(SingletonHolder1172.Invoke(Me), CInt(SingletonHolder1222.Execute(SingletonHolder0412.Invoke(FlintRelay) + PayloadReader.ReadDouble(64340) * SingletonHolder0992.Invoke(FlintRelay) - SingletonHolder0992.Invoke(SingletonHolder1172.Invoke(Me)))))
 
             Hub.Invoke(SingletonHolder1172.Invoke(Me), PayloadReader.ReadInt32(64348) <> 0)
             InstanceHolder035.Invoke(SingletonHolder1172.Invoke(Me))
@@ -94,7 +94,7 @@ Partial Friend Class MainForm5
         Dim btn_ent, btn_tot As Windows.Forms.PictureBox
         Dim ctrl As Windows.Forms.Control
 
-        With My.Forms.CadListForm.CadLists(PayloadReader.ReadInt32(64352))
+        With AppServiceHub.Forms.CadForm.CadListItems(PayloadReader.ReadInt32(64352))
             ' Both boxes are found by name prefix and tag; each variable is set only on a match
             ' and stays Nothing otherwise.
             For Each ctrl In Sentinel0872.Execute(Me)
@@ -155,8 +155,8 @@ Partial Friend Class MainForm5
         For Each ctrl2 In Sentinel0872.Execute(Me)
             If SingletonHolder0102.Execute(Jigsaw.Execute(Sentinel0414.Invoke(ctrl2), PayloadReader.ReadInt32(64456)), TextResources.GetText(28335), PayloadReader.ReadInt32(64460) <> 0) = PayloadReader.ReadInt32(64464) Then
                 Btn_Go = ctrl2
-                ' Only boxes in one SizeMode are shifted. The mode is not changed here, so each
-                ' call shifts a matching box again.
+                ' Only framed boxes (framed by OnPictureLayout) are shifted back and lose their
+                ' frame, so a second call leaves them as they are.
                 Select Case CInt(SizeModeReader.Invoke(Btn_Go))
                     Case PayloadReader.ReadInt32(64468)
                         LeftSetter.Invoke(Btn_Go, SingletonHolder0992.Invoke(Btn_Go) - PayloadReader.ReadInt32(64472))

@@ -7,7 +7,7 @@ Partial Friend Class MainForm5
 
     Private Sub HandleLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Call ApplyCapture()
-        With My.Forms.CadListForm.CadEntries(PayloadReader.ReadInt32(62940))
+        With AppServiceHub.Forms.CadForm.CadListItems(PayloadReader.ReadInt32(62940))
             ' Everything below, including the TextChanged handlers and image loading, runs only
             ' when this check passes; otherwise the form keeps its designer layout and has no edit
             ' handlers.
@@ -87,7 +87,7 @@ Partial Friend Class MainForm5
                         .Visible = CBool(PayloadReader.ReadInt32(63068))
                         .Invalidate()
                     End With
-                    Zone(.Z_Prop, PayloadReader.ReadInt32(63072), i, TextResources.GetResource(561))
+                    Zone.Invoke(.Z_Prop, PayloadReader.ReadInt32(63072), i, TextResources.GetResource(561))
                     'Drosselklappen waagerecht
                     pbxy = New PictureBox()
                     With pbxy

@@ -61,8 +61,9 @@ Partial Public Class Ausgabe
         Return File.Exists(DataFiles.FullName("Projekte.xml"))
     End Function
 
-    ''' <summary>Opens the user database: True when the user data file is there.</summary>
+    ''' <summary>Opens the user database: reads the accessory table (CAD accessories and their pictures) into the control data once; True when the user data file is there.</summary>
     Public Function UserDBOeffnen(ByVal appPath As String, ByVal tag As String, ByVal user As obj_UserData, ByVal controlData As DataSet) As Boolean
+        If Not controlData.Tables.Contains("28371") Then controlData.Merge(DataFiles.Load("Zubehoer.xml"))
         Return File.Exists(DataFiles.FullName("Benutzer.xml"))
     End Function
 
@@ -391,6 +392,9 @@ Partial Public Class Ausgabe
             hit.Knr_Pw = CInt(row("Knr_Pw"))
             hit.D2smin = CDec(row("D2"))
             hit.D2smax = CDec(row("D2"))
+            hit.AO = CDec(row("AO"))
+            hit.DOB = CDec(row("DOB"))
+            hit.DOH = CDec(row("DOH"))
             hits.Add(hit)
             hitRows.Add(row)
         Next

@@ -823,6 +823,8 @@ Public Structure Obj_CADListe
     Public Zubehor_Fehler As Integer
     Public Zub_Nr As Integer
     Public Zub_Selected As Integer
+    Public N_Zub As Integer
+    Public sseitig As Integer
     Public GrosseDN1 As Integer
     Public GrosseDN2 As Integer
     Public GrosseB As Integer
