@@ -33,11 +33,12 @@ Partial Friend Class MainForm5
     Friend WithEvents HandleSlot093 As System.Windows.Forms.TextBox
     Friend WithEvents Sentinel1003 As System.Windows.Forms.TextBox
 
-    ' The images are blank placeholders: the program's pictures are missing.
+    ' The images are blank placeholders with a thin frame: the program's pictures are missing.
     Private Shared Function Placeholder(ByVal width As Integer, ByVal height As Integer, ByVal color As System.Drawing.Color) As System.Drawing.Bitmap
         Dim image As New System.Drawing.Bitmap(width, height)
         Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(image)
             g.Clear(color)
+            g.DrawRectangle(System.Drawing.Pens.Gray, 0, 0, width - 1, height - 1)
         End Using
         Return image
     End Function

@@ -70,7 +70,9 @@ Public Class AccessoryTests
                 Assert.False(Box(editor, "P1" & slot).Visible)
             Next
         End With
-        Assert.Equal(180, Box(editor, "P04").Top - Box(editor, "P00").Top + 90)
+        Assert.Equal(90, Box(editor, "P04").Top - Box(editor, "P00").Top)
+        ' The table has no pictures: each accessory shows a copy of the blank placeholder.
+        Assert.Equal(editor.BackgroundImage.Size, editor.Images(1).Size)
         editor.Close()
     End Sub
 
