@@ -299,4 +299,29 @@ Public Class DesignTests
             If kept IsNot Nothing Then IO.File.WriteAllBytes(file, kept)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ChartReclickAfterACancelledInputFormChoosesThePointsFanAgain()
+        Dim window As TELSANIX.FrmAnzeige = ChooseFan()
+        ' A point whose first fan is not the type index that the input form leaves behind (1).
+        Dim zy, zx As Integer
+        For zy = 0 To AppState.FanList.NY
+            For zx = 0 To AppState.FanList.NX(zy)
+                If AppState.FanList.TypNr(0, zy, zx) > 1 Then Exit For
+            Next
+            If zx <= AppState.FanList.NX(zy) Then Exit For
+        Next
+        ClickChart(window.DisplayPanel, zy, zx)
+        Dim chosen As String = AppState.SpecificationList(AppState.FanList.TypNr(0, zy, zx)).TYP
+        Assert.Equal(chosen, AppState.ActiveFan.Vorgabe.TYP)
+        OpenedForms.Clear()
+
+        ClickToolbar(window, window.TSBEingabe)
+        Assert.Equal(New String() {"FrmEingabe"}, OpenedForms.ToArray())
+        ClickChart(window.DisplayPanel, zy, zx)
+
+        ' The input form leaves its series flag in the chosen type index; the click chooses again.
+        Assert.Equal(AppState.FanList.TypNr(0, zy, zx), AppState.ActivePointCount)
+        Assert.Equal(chosen, AppState.ActiveFan.Vorgabe.TYP)
+    End Sub
 End Class

@@ -116,7 +116,7 @@ Friend Module TestSupport
     End Function
 
     ' A left click on the chart at point zx of row zy of the fan map.
-    Private Sub ClickChart(ByVal chart As ImageSelector, ByVal zy As Integer, ByVal zx As Integer)
+    Friend Sub ClickChart(ByVal chart As ImageSelector, ByVal zy As Integer, ByVal zx As Integer)
         Dim x As Decimal = CDec(AppState.FanList.XPunkt(zy, zx))
         Dim y As Decimal = CDec(AppState.FanList.YPunkt(zy))
         chart.ScaleToPlot(x, y, False)
