@@ -143,6 +143,7 @@ Partial Public Class Laufrad1
             Dim m As obj_LaufradMasse = .Masse
             Dim d1 As Double = CDbl(m.D1s)
             Dim schaufeln As Integer = If(fan.Vorgabe.SZ > 0, fan.Vorgabe.SZ, 10)
+            .Masse.SpZ = schaufeln
             ' Disc-shaped parts: carrier disc, cover disc, cone and cover ring.
             Teil(.Gewicht.o_T, .Gewicht.m_T, .Gewicht.I_T, Math.PI / 4 * d2 * d2, m.s_T, d2, 0, .Gewicht.Mat_T, gruppe, gewichtsmatrix)
             Teil(.Gewicht.o_D, .Gewicht.m_D, .Gewicht.I_D, Math.PI / 4 * (d2 * d2 - d1 * d1), m.s_D, d2, d1, .Gewicht.Mat_D, gruppe, gewichtsmatrix)
@@ -525,6 +526,10 @@ Partial Public Class Laufrad1
             If .D1s = 0 Then .D1s = Math.Round(0.7D * d2, 3)
             If .b1 = 0 Then .b1 = Math.Round(0.12D * d2, 3)
             If .b2 = 0 Then .b2 = Math.Round(0.08D * d2, 3)
+            ' Inlet as wide as the eye; the impeller may be trimmed down to nine tenths of D2.
+            If .D3 = 0 Then .D3 = .D1s
+            If .D2max = 0 Then .D2max = d2
+            If .D2min = 0 Then .D2min = Math.Round(0.9D * d2, 3)
             If .s_T = 0 Then .s_T = blech
             If .s_D = 0 Then .s_D = blech
             If .s_sch = 0 Then .s_sch = blech
@@ -538,6 +543,9 @@ Partial Public Class Laufrad1
             If .sGR = 0 Then .sGR = 0.005D
             If .sSp = 0 Then .sSp = 0.003D
             If .sGD = 0 Then .sGD = 0.003D
+            ' Inlet opening of the housing and its inlet ring, a little wider than the eye.
+            If .Dö_th = 0 Then .Dö_th = Math.Round(1.05D * fan.Laufrad.Masse.D1s, 3)
+            If .Dr1 = 0 Then .Dr1 = Math.Round(1.15D * fan.Laufrad.Masse.D1s, 3)
         End With
         If fan.Ansaugkasten.Masse.s = 0 Then fan.Ansaugkasten.Masse.s = 0.003D
     End Sub

@@ -1,0 +1,106 @@
+Imports System.Windows.Forms
+Imports Ventilation
+
+''' <summary>
+''' The 3-D view (RadialVentPanel) in its window and on the design form's and the output
+''' dialog's tabs, through the program's own handlers.
+''' </summary>
+Public Class ViewAndBatchTests
+
+    ' The picture as PNG bytes, to tell two drawings apart.
+    Private Shared Function Png(ByVal image As Drawing.Image) As Byte()
+        Using stream As New IO.MemoryStream
+            image.Save(stream, Drawing.Imaging.ImageFormat.Png)
+            Return stream.ToArray()
+        End Using
+    End Function
+
+    Private Shared Function ViewButton(ByVal view As RadialVentPanel, ByVal caption As String) As Button
+        Return view.Panel4.Controls.OfType(Of Button)().First(Function(b) b.Text = caption)
+    End Function
+
+    ' The read-out of a fan as OnRecalculate writes it.
+    Private Shared Sub AssertShowsDimensions(ByVal view As RadialVentPanel, ByVal fan As RVent2.obj_Ventilator)
+        Assert.Contains("D2s: " & Format(fan.Laufrad.Masse.D2s * 1000, "0"), view.Lbl3d1.Text)
+        Assert.Contains("D2 min / max: " & Format(fan.Laufrad.Masse.D2min * 1000, "0") & " / " & Format(fan.Laufrad.Masse.D2max * 1000, "0"), view.Lbl3d1.Text)
+        Assert.StartsWith("Schaufeln: " & CStr(Fix(fan.Laufrad.Masse.SpZ)) & "   c1: ", view.Lbl3d3.Text)
+        Assert.True(fan.Laufrad.Masse.SpZ > 0 AndAlso fan.Laufrad.Masse.D2min > 0)
+        Assert.DoesNotContain("NaN", view.Lbl3d3.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ThreeDWindowShowsTheFanAndTurnsZoomsAndJumpsOnItsButtons()
+        Dim design As ItemListForm = OpenDesignForm()
+        Recalculate(design)
+        RunAnswered(Sub() Raise(design.ToolBar1, "OnItemClicked", New ToolStripItemClickedEventArgs(design.ToolStripButton2)))
+        Application.DoEvents()
+        Dim window As MainForm = Application.OpenForms.OfType(Of MainForm)().Single()
+        Dim view As RadialVentPanel = window.Controls.OfType(Of RadialVentPanel)().Single()
+        ' The window's name is not one of the two the panel checks, so it shows the comparison fan.
+        AssertShowsDimensions(view, AppState.CompareFan)
+        Dim start() As Byte = Png(view.PictureBox1.Image)
+
+        ' Held down, a rotate button turns the view on every tick of the panel's timer.
+        Dim press As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
+        Raise(ViewButton(view, "X+"), "OnMouseDown", press)
+        Dim until As Date = Now.AddMilliseconds(400)
+        Do While Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Raise(ViewButton(view, "X+"), "OnMouseUp", press)
+        Assert.NotEqual(start, Png(view.PictureBox1.Image))
+
+        ' The preset "." jumps back to the start view.
+        Raise(ViewButton(view, "."), "OnMouseDown", press)
+        Raise(view.Timer1, "OnTick", EventArgs.Empty)
+        Assert.Equal(start, Png(view.PictureBox1.Image))
+
+        ' Zooming in stops after 50 steps, even while the button stays down or is pressed again;
+        ' zooming out still works.
+        Raise(ViewButton(view, "<"), "OnMouseDown", press)
+        For tick As Integer = 1 To 50
+            Raise(view.Timer1, "OnTick", EventArgs.Empty)
+        Next
+        Dim zoomed As Drawing.Image = view.PictureBox1.Image
+        Raise(view.Timer1, "OnTick", EventArgs.Empty)
+        Raise(ViewButton(view, "<"), "OnMouseDown", press)
+        Raise(view.Timer1, "OnTick", EventArgs.Empty)
+        Assert.Same(zoomed, view.PictureBox1.Image)
+        Raise(ViewButton(view, ">"), "OnMouseDown", press)
+        Raise(view.Timer1, "OnTick", EventArgs.Empty)
+        Assert.NotSame(zoomed, view.PictureBox1.Image)
+        Raise(ViewButton(view, ">"), "OnMouseUp", press)
+
+        window.Close()
+        design.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ThreeDPanelShowsTheFanOnTheDesignFormAndTheOutputDialog()
+        Dim design As ItemListForm = OpenDesignForm()
+        Recalculate(design)
+        ' The design form redraws its panel in the middle of its recalculation, so the read-out
+        ' is that of the impeller, not yet of the final blade count.
+        With design._calculator
+            Assert.Contains("D2s: " & Format(AppState.CompareFan.Laufrad.Masse.D2s * 1000, "0"), .Lbl3d1.Text)
+            Assert.Matches("^Schaufeln: [1-9]", .Lbl3d3.Text)
+            Assert.DoesNotContain("NaN", .Lbl3d3.Text)
+        End With
+        design.Close()
+
+        ' The output dialog shows the panel only for a fan that carries a weight (the design form's
+        ' weight entry is reset when it loads again, so the weight is given here).
+        AppState.ActiveFan.Vorgabe.Gewicht = 250D
+        Dim dialog As PrintOptionsForm = AppServiceHub.Forms.PrintConfirmForm
+        RunAnswered(AddressOf dialog.Show)
+        Application.DoEvents()
+        Dim view As RadialVentPanel = dialog.FourthTabPage.Controls.OfType(Of RadialVentPanel)().Single()
+        AssertShowsDimensions(view, AppState.CompareFan)
+        ' A check box of the panel draws the fan again with that part left out.
+        Dim before() As Byte = Png(view.PictureBox1.Image)
+        view.Chk3d1.Checked = False
+        Assert.NotEqual(before, Png(view.PictureBox1.Image))
+        dialog.Close()
+    End Sub
+End Class
