@@ -1659,6 +1659,7 @@ Partial Friend Class ItemListForm
         AddHandler Me.TabCtl.SelectedIndexChanged, AddressOf OnFormLoad2
         AddHandler Me.ToolBar1.ItemClicked, AddressOf OnToolStripItemClicked
         AddHandler Me.BeendenToolStripMenuItem.Click, AddressOf OnShowStatusClicked
+        AddHandler Me.BatchListeToolStripMenuItem.Click, Sub() My.Forms.VentilatorForm2.Show()
         AddHandler Me.BerechnenToolStripMenuItem.Click, AddressOf OnFormLoad3
         AddHandler Me.SchaufelgeometrieToolStripMenuItem.Click, AddressOf OnSaveClick
         AddHandler Me.CopyToolStripMenuItem.Click, AddressOf CopySelectionToClipboard

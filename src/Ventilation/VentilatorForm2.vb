@@ -86,8 +86,8 @@ Namespace Ventilation
                 I = PayloadReader.ReadInt32(23008)
                 zeile = PayloadReader.ReadInt32(23012)
                 PitchP = PayloadReader.ReadSingle(23016)
-                ' Main form settings are applied once per run, not per row.
-                My.Forms.MainForm.ApplySettings()
+                ' The design form's entries are checked once per run, not per row.
+                My.Forms.ItemListForm.ValidateInput()
                 tmpBool = New Boolean(PayloadReader.ReadInt32(23020) - 1) {}
                 For I = PayloadReader.ReadInt32(23024) To PayloadReader.ReadInt32(23036) Step PayloadReader.ReadInt32(23032)
                     tmpBool(I) = PayloadReader.ReadInt32(23028) <> 0
@@ -243,10 +243,10 @@ Namespace Ventilation
                                 .Normdüse = CBool(Datensatz(TextResources.GetResource(13674)))
                                 .SZgerade = CBool(Datensatz(TextResources.GetResource(13691)))
                                 .SZVorgabe = CBool(Datensatz(TextResources.GetResource(13708)))
-                                ' Temp1 and Temp2 come from the main form's check boxes, not from
+                                ' Temp1 and Temp2 come from the design form's check boxes, not from
                                 ' the table, so all rows in a run share them.
-                                .Temp1 = My.Forms.MainForm.CheckBoxTemp1.Checked
-                                .Temp2 = My.Forms.MainForm.CheckBoxTemp2.Checked
+                                .Temp1 = My.Forms.ItemListForm.TmpBox1.Checked
+                                .Temp2 = My.Forms.ItemListForm.TmpBox2.Checked
                                 If IsDBNull(Datensatz(TextResources.GetResource(13727))) = False Then .VL = CStr(Datensatz(TextResources.GetResource(13727)))
                                 ' The diffuser settings are fixed here, not read from the row.
                                 .Dif_Nr = PayloadReader.ReadInt32(23360)

@@ -3,7 +3,7 @@ Imports Ventilation
 
 ''' <summary>
 ''' The 3-D view (RadialVentPanel) in its window and on the design form's and the output
-''' dialog's tabs, through the program's own handlers.
+''' dialog's tabs, and the batch run (VentilatorForm2), through the program's own handlers.
 ''' </summary>
 Public Class ViewAndBatchTests
 
@@ -102,5 +102,45 @@ Public Class ViewAndBatchTests
         view.Chk3d1.Checked = False
         Assert.NotEqual(before, Png(view.PictureBox1.Image))
         dialog.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BatchListRunsTheFlaggedRowsAndWritesTheirStatus()
+        ' The run stores its fans in the type list, which is put back as it was afterwards.
+        Dim file As String = RVent2.DataFiles.FullName("Typen.xml")
+        Dim kept As Byte() = If(IO.File.Exists(file), IO.File.ReadAllBytes(file), Nothing)
+        If kept IsNot Nothing Then IO.File.Delete(file)
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(AddressOf design.BatchListeToolStripMenuItem.PerformClick)
+            Dim batch As VentilatorForm2 = Application.OpenForms.OfType(Of VentilatorForm2)().Single()
+            Dim table As DataTable = DirectCast(batch.DataGridView1.DataSource, DataSet).Tables("13177")
+            ' The shipped table: three rows, the first and the last flagged.
+            Assert.Equal(New Object() {True, False, True}, table.Rows.Cast(Of DataRow)().Select(Function(r) r("13326")).ToArray())
+
+            ' With CheckBox1 ticked the fans are stored released.
+            batch.CheckBox1.Checked = True
+            RunAnswered(AddressOf batch.Button1.PerformClick)
+
+            Dim status() As Object = table.Rows.Cast(Of DataRow)().Select(Function(r) r("14053")).ToArray()
+            Assert.Equal(New Object() {"13794", DBNull.Value, "13794"}, status)
+            Assert.Equal(New Object() {False, False, False}, table.Rows.Cast(Of DataRow)().Select(Function(r) r("13326")).ToArray())
+            Dim records As DataTable = RVent2.DataFiles.Load("Typen.xml").Tables("LRVO")
+            Assert.Equal(2, records.Rows.Count)
+            Assert.All(records.Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal(1, CInt(r("Freigabe"))))
+            Assert.Equal(TextResources.GetResource(13002), batch.Button1.Text)
+
+            ' Flagged again, a row whose type record exists keeps that record and says so.
+            table.Rows(0)("13326") = True
+            batch.CheckBox1.Checked = False
+            RunAnswered(AddressOf batch.Button1.PerformClick)
+            Assert.Equal("13955", table.Rows(0)("14053"))
+            Assert.All(RVent2.DataFiles.Load("Typen.xml").Tables("LRVO").Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal(1, CInt(r("Freigabe"))))
+            batch.Close()
+        Finally
+            design.Close()
+            If IO.File.Exists(file) Then IO.File.Delete(file)
+            If kept IsNot Nothing Then IO.File.WriteAllBytes(file, kept)
+        End Try
     End Sub
 End Class

@@ -275,7 +275,8 @@ Partial Public Class Laufrad1
             .Masse.Loslager.Gew = lagergewicht
             .Masse.Kupplung.Typ = "K" & Math.Round(welle * 1000).ToString("0")
             .Masse.Kupplung.Gew = CDec(Math.Round(2 + 20 * (welle / 0.1) ^ 2, 1))
-            .Fehler = New String(-1) {}
+            ' No console errors: only slot 0, which the callers keep for their status text.
+            .Fehler = New String(0) {}
         End With
     End Sub
 
