@@ -143,4 +143,57 @@ Public Class ViewAndBatchTests
             If kept IsNot Nothing Then IO.File.WriteAllBytes(file, kept)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub CaptionWindowBuildsItsLabelsOnceWhenFirstShown()
+        MainWindow()
+        Dim legend As New GridForm
+        legend.Show()
+        Application.DoEvents()
+        Dim count As Integer = legend.Controls.Count
+        Assert.True(count > 1)
+        ' The first row label takes its own caption, the key labels the prefix and theirs.
+        Dim label As String = TextResources.GetResource(27690)
+        Assert.Equal(AppState.Settings.capt(100), legend.Controls(label & "1").Text)
+        Assert.Equal(TextResources.GetResource(11756) & AppState.Settings.capt(111), legend.Controls(label & "11").Text)
+        legend.Hide()
+        legend.Show()
+        Application.DoEvents()
+        Assert.Equal(count, legend.Controls.Count)
+        legend.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ImpellerHelpHasItsHiddenPicturesAndShowsNoneByLocation()
+        MainWindow()
+        Dim help As New ImpellerVariantsForm
+        help.Show()
+        Dim pictures As List(Of PictureBox) = help.Controls.OfType(Of PictureBox)().ToList()
+        Assert.Equal(8, pictures.Count)
+        Assert.All(pictures, Sub(p) Assert.NotNull(p.Image))
+        ' As written, a picture is found by its ImageLocation, which the designer never sets.
+        help.ArrangeVariants("Laufrad", 10, 10)
+        Assert.All(pictures, Sub(p) Assert.False(p.Visible))
+        help.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PickListAppendsTheChosenEntryToTheDesignFormsFlow()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            Dim typed As String = design.TextBox1.Text
+            Dim pick As ItemListForm2 = AppServiceHub.ControlKeys.SelectedKey
+            pick.PopulateList(1)
+            Assert.False(design.Enabled)
+            Assert.Equal(85, pick.List1.Items.Count)
+            Assert.Equal(typed, pick.List1.Items(0))
+            pick.List1.SelectedIndex = 0
+            RunAnswered(Sub() Raise(pick.List1, "OnDoubleClick", EventArgs.Empty))
+            Assert.Equal(typed & typed, design.TextBox1.Text)
+            Assert.True(design.Enabled)
+            Assert.True(pick.IsDisposed)
+        Finally
+            design.Close()
+        End Try
+    End Sub
 End Class
