@@ -77,13 +77,13 @@ Friend Module TestSupport
     End Sub
 
     ''' <summary>
-    ''' A fan chosen as a user does: two operating points of the shipped series RF1, the fan query
-    ''' that the input form's OK runs, then a click on the chart at the first fan found. The chart
-    ''' only reacts to a point other than the one it snapped to last, so a click on the map's
-    ''' far corner comes first.
+    ''' A fan chosen as a user does: two operating points of the shipped series RF1 (its design 1185
+    ''' unless another is given), the fan query that the input form's OK runs, then a click on the
+    ''' chart at the first fan found. The chart only reacts to a point other than the one it snapped
+    ''' to last, so a click on the map's far corner comes first.
     ''' </summary>
     Friend Function ChooseFan(Optional ByVal volume1 As Single = 0.5F, Optional ByVal pressure1 As Single = 900.0F,
-                              Optional ByVal volume2 As Single = 1.0F, Optional ByVal pressure2 As Single = 1800.0F) As TELSANIX.FrmAnzeige
+                              Optional ByVal volume2 As Single = 1.0F, Optional ByVal pressure2 As Single = 1800.0F, Optional ByVal design As String = "1185") As TELSANIX.FrmAnzeige
         Dim window As TELSANIX.FrmAnzeige = MainWindow()
         ReDim Preserve AppState.OperatingPoints(2)
         AppState.OperatingPoints(2) = AppState.OperatingPoints(1)
@@ -92,7 +92,7 @@ Friend Module TestSupport
         For point As Integer = 1 To 2
             With AppState.OperatingPoints(point).Vorgabe
                 .BAUREIHE = "RF1"
-                .BAUFORM = "1185"
+                .BAUFORM = design
                 .Freq = 50
                 .Vol = volumes(point)
                 .dP = pressures(point)
@@ -101,7 +101,7 @@ Friend Module TestSupport
         ' Point 0 carries the unit selection, as the input form leaves it.
         If AppState.OperatingPoints(0).Vorgabe.EinheitSel Is Nothing Then AppState.OperatingPoints(0).Vorgabe.EinheitSel = AppState.OperatingPoints(1).Vorgabe.EinheitSel
         AppState.PointCount = 2
-        AppState.UpdateSeriesEntry("RF1", "1185", 50, 0D, 0D, 0D, 1, "", "")
+        AppState.UpdateSeriesEntry("RF1", design, 50, 0D, 0D, 0D, 1, "", "")
         Dim zy, zx As Integer
         For zy = 0 To UBound(AppState.FanList.YPunkt)
             For zx = 0 To AppState.FanList.NX(zy)

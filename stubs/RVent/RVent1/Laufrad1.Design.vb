@@ -274,7 +274,8 @@ Partial Public Class Laufrad1
             .Masse.Loslager.Gew = lagergewicht
             .Masse.Kupplung.Typ = "K" & Math.Round(welle * 1000).ToString("0")
             .Masse.Kupplung.Gew = CDec(Math.Round(2 + 20 * (welle / 0.1) ^ 2, 1))
-            .Fehler = New String(-1) {}
+            ' The console's error list starts anew; slot 0 is kept for the motor dialog's weight warning.
+            .Fehler = New String(0) {""}
         End With
     End Sub
 

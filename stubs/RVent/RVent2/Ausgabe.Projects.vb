@@ -17,10 +17,12 @@ Partial Public Class Ausgabe
     ''' Takes the chosen type's curve numbers from its specification and works out the gas data of
     ''' every operating point: inlet and outlet density, and the viscosity at the design point
     ''' (the operating point BP1, whose flow, pressure and temperature a specification without a
-    ''' design point takes).
+    ''' design point takes). A fan without a console error list gets one.
     ''' </summary>
     Public Sub LuftdatenLaden(ByRef fan As obj_Ventilator, ByRef luft As obj_LufttechnischeDaten, ByVal tabelle As DataTable, ByVal pfade As obj_Daten)
         fan.Kennlinie.Knr_dp = fan.Vorgabe.Knr_dp
+        ' A fan new from the chart gets its console error list, slot 0 kept for the weight warning.
+        If fan.Konsole.Fehler Is Nothing Then fan.Konsole.Fehler = New String(0) {""}
         fan.Kennlinie.Knr_Pw = fan.Vorgabe.Knr_Pw
         If fan.BP Is Nothing Then Return
         For i As Integer = 0 To UBound(fan.BP)
