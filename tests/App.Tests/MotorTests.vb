@@ -29,6 +29,15 @@ Public Class MotorTests
         End Try
     End Sub
 
+    ' A fan chosen on the chart that the output dialog gave its motor, the dialog left open.
+    Private Shared Function OutputDialogWithMotor(Optional ByVal design As String = "1185") As PrintOptionsForm
+        ChooseFan(0.1F, 700.0F, 0.12F, 800.0F, design)
+        Dim output As PrintOptionsForm = AppServiceHub.Forms.PrintConfirmForm
+        RunAnswered(AddressOf output.Show)
+        Application.DoEvents()
+        Return output
+    End Function
+
     ' The motor dialog shown the way its caller opens it, with the motor list it holds.
     Private Shared Function OpenDialog(ByRef list As TELSANIX.exMListe) As VentilatorForm
         Dim dialog As VentilatorForm = My.Forms.VentilatorForm
@@ -70,6 +79,28 @@ Public Class MotorTests
             Dim second As Integer = Catalogue("Motorenausfuehrung = 'Normmotor' AND Fabrikat = 'Hersteller B'")
             Assert.Equal(second.ToString(), design.TabPage2.Text)
             Assert.True(second > 0 AndAlso second < first)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ScrollBarMovesTheTableAndTheTableFollowsTheListsWidth()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage2)
+            Dim list As TELSANIX.exMListe = design._list
+            Assert.True(list.MScroll.Visible)
+
+            list.MScroll.Value = 4
+            Raise(list.MScroll, "OnScroll", New ScrollEventArgs(ScrollEventType.ThumbPosition, 4))
+            ClickLine(list, 1)
+            Assert.Equal(5, list.tbl_view_Motor.RowIndex)
+            Assert.Equal(AppState.CatalogDataSet.Tables(TextResources.GetResource(2959)).Select("", "Leistung")(4)("Artikelnr"), list.M_TBox01.Text)
+
+            list.Width += 100
+            Assert.Equal(list.ClientSize.Width - list.MScroll.Width - 2 * list.tbl_view_Motor.Left, list.tbl_view_Motor.Width)
+            Assert.Equal(list.tbl_view_Motor.Right, list.MScroll.Left)
         Finally
             design.Close()
         End Try
@@ -139,9 +170,48 @@ Public Class MotorTests
     End Sub
 
     <Fact>
-    Public Sub DialogAcceptsAnotherMotorForADesignItKnowsAndRecalculatesTheImpeller()
-        FanWithMotor()
-        AppState.ActiveFan.Vorgabe.BAUFORM = "KR1"
+    Public Sub OutputDialogsMotorButtonOpensTheMotorDialogWithTheFansMotor()
+        Dim output As PrintOptionsForm = OutputDialogWithMotor()
+        Try
+            OpenedForms.Clear()
+            RunAnswered(AddressOf output.MotorButton.PerformClick)
+
+            ' Its caption is the count of the list, filtered by the attributes of the fan's motor.
+            Dim m As RVent2.obj_Motor = AppState.ActiveFan.Motor
+            Dim same As String = String.Format("Motorenausfuehrung = '{0}' AND Fabrikat = '{1}' AND Bauform = '{2}' AND Polzahl = {3} AND Frequenz = {4} AND Schutzart = '{5}' AND Effizienzklasse = '{6}'",
+                                               m.Motorenausfuehrung, m.Fabrikat, m.Bauform, m.Polzahl, m.Frequenz, m.Schutzart, m.Effizienzklasse)
+            Assert.Equal(New String() {"VentilatorForm"}, OpenedForms.ToArray())
+            Assert.Equal(Catalogue(same).ToString(), OpenedMessages(0))
+        Finally
+            output.Close()
+        End Try
+    End Sub
+
+    ' A fan just chosen on the chart has its console error list: the dialog, which opens it in
+    ' selection mode as it has no motor yet, refuses the unknown design with its message.
+    <Fact>
+    Public Sub ChartChosenFanIsRefusedForTheUnknownDesignWithTheDialogsMessage()
+        ChooseFan()
+        Dim motor As String = AppState.ActiveFan.Motor.Artikelnr
+        Dim list As TELSANIX.exMListe = Nothing
+        Dim dialog As VentilatorForm = OpenDialog(list)
+        Try
+            ClickLine(list, 1)
+            OpenedMessages.Clear()
+            RunAnswered(AddressOf dialog.Button1.PerformClick)
+
+            Assert.Equal(New String() {"Bauform unbekannt"}, OpenedMessages.ToArray())
+            Assert.Equal(motor, AppState.ActiveFan.Motor.Artikelnr)
+        Finally
+            dialog.Close()
+        End Try
+    End Sub
+
+    ' The shipped design KR1 is one the dialog knows: a chart-chosen fan of it takes another motor
+    ' and its impeller is recalculated.
+    <Fact>
+    Public Sub DialogAcceptsAnotherMotorForTheShippedDesignItKnowsAndRecalculatesTheImpeller()
+        OutputDialogWithMotor("KR1").Close()
         AppState.ActiveFan.Laufrad.Masse.w_Fdyn63 = 0D
         Dim list As TELSANIX.exMListe = Nothing
         Dim dialog As VentilatorForm = OpenDialog(list)
@@ -154,6 +224,28 @@ Public Class MotorTests
             Assert.True(AppState.ActiveFan.Laufrad.Masse.w_Fdyn63 > 0D)
         Finally
             If Not dialog.IsDisposed Then dialog.Close()
+        End Try
+    End Sub
+
+    ' A console error that is a hint stops a user but not an admin, who gets to the design check.
+    <Fact>
+    Public Sub ConsoleHintStopsUsersButAdminsSkipIt()
+        FanWithMotor()
+        Dim fan As RVent2.obj_Ventilator = AppState.ActiveFan
+        fan.Konsole.Fehler = New String() {"", "Hinweis: Lager"}
+        Try
+            For Each admin As Boolean In {False, True}
+                AppState.ActiveFan = fan
+                AppState.HasAdminRights = admin
+                Dim list As TELSANIX.exMListe = Nothing
+                Dim dialog As VentilatorForm = OpenDialog(list)
+                ChooseOther(dialog, list)
+                dialog.Close()
+
+                Assert.Equal(New String() {If(admin, "Bauform unbekannt", "Hinweis: Lager")}, OpenedMessages.ToArray())
+            Next
+        Finally
+            AppState.HasAdminRights = True
         End Try
     End Sub
 
