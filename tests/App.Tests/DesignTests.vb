@@ -188,7 +188,6 @@ Public Class DesignTests
         Dim design As ItemListForm = OpenDesignForm()
         Try
             Dim type As String = AppState.ActiveFan.Vorgabe.TYP
-            Assert.Equal(0D, AppState.ActiveFan.Vorgabe.Nb)
             OpenedForms.Clear()
 
             Recalculate(design)

@@ -84,6 +84,23 @@ Public Class MotorTests
         End Try
     End Sub
 
+    ' A fan just chosen on the chart carries its speed: the motor tab takes a motor before the
+    ' design tab has been calculated.
+    <Fact>
+    Public Sub MotorTabTakesAMotorForAChartChosenFanNotYetCalculated()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage2)
+            ClickLine(design._list, 1)
+            RunAnswered(AddressOf design.Button1.PerformClick)
+
+            Assert.Equal(design._list.M_TBox01.Text, AppState.ActiveFan.Motor.Artikelnr)
+            Assert.True(AppState.CompareFan.LufttechnischeDaten.Pnsoll > 0D)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ScrollBarMovesTheTableAndTheTableFollowsTheListsWidth()
         Dim design As ItemListForm = OpenDesignForm()

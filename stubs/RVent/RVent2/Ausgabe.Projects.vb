@@ -17,7 +17,9 @@ Partial Public Class Ausgabe
     ''' Takes the chosen type's curve numbers from its specification and works out the gas data of
     ''' every operating point: inlet and outlet density, and the viscosity at the design point
     ''' (the operating point BP1, whose flow, pressure and temperature a specification without a
-    ''' design point takes). A fan without a console error list gets one.
+    ''' design point takes), and the fan's speed into its air data, for a fan without one the
+    ''' speed of its type at the design point (see Typdrehzahl). A fan without a console error
+    ''' list gets one.
     ''' </summary>
     Public Sub LuftdatenLaden(ByRef fan As obj_Ventilator, ByRef luft As obj_LufttechnischeDaten, ByVal tabelle As DataTable, ByVal pfade As obj_Daten)
         fan.Kennlinie.Knr_dp = fan.Vorgabe.Knr_dp
@@ -39,8 +41,11 @@ Partial Public Class Ausgabe
             If t <= 0 Then t = 20 + Kelvin
             luft.vis = CSng(0.000001458 * t ^ 1.5 / (t + 110.4) / .Daten.Rho(0))
         End With
+        ' A fan new from the chart has no speed yet: its type's at the design point.
+        If fan.Vorgabe.Nb = 0 Then fan.Vorgabe.Nb = Typdrehzahl(fan.Vorgabe, fan.BP(bp1))
         luft.Nb = fan.Vorgabe.Nb
         fan.LufttechnischeDaten.vis = luft.vis
+        fan.LufttechnischeDaten.Nb = luft.Nb
     End Sub
 
     ''' <summary>

@@ -482,6 +482,26 @@ Partial Public Class Ausgabe
         Return 0
     End Function
 
+    ''' <summary>
+    ''' The speed (1/min, rounded up) of the specification's type (its catalogue row of type and
+    ''' design) at the operating point bp by the fan laws: the speed at which it meets the point
+    ''' (see Drehzahl, the pressure taken back to standard density), its top speed nmax where
+    ''' that is higher or the curve never meets the point, its catalogue speed n0 for a point
+    ''' without flow or pressure; 0 for a type the catalogue lacks.
+    ''' </summary>
+    Private Function Typdrehzahl(ByVal spec As obj_VorgabeListe, ByVal bp As obj_Betriebspunkt) As Decimal
+        For Each row As DataRow In DataFiles.Load("Katalog.xml").Tables("22632").Rows
+            If CStr(row("Typ")) <> spec.TYP OrElse CStr(row("Bauform")) <> spec.BAUFORM Then Continue For
+            Dim n As Double = CDbl(row("n0"))
+            If bp.Vorgabe.Vol > 0 AndAlso bp.Vorgabe.dP > 0 Then
+                n = Drehzahl(row, bp.Vorgabe.Vol, bp.Vorgabe.dP * KennfeldDichte / bp.Daten.Rho(0))
+                If n <= 0 OrElse n > CDbl(row("nmax")) Then n = CDbl(row("nmax"))
+            End If
+            Return CDec(Math.Ceiling(n))
+        Next
+        Return 0D
+    End Function
+
     ' The points (phi, psi) of a characteristic set, from the table KennwerteLaden read.
     Private Function Kurve(ByVal kind As Integer) As List(Of Double())
         Dim points As New List(Of Double())
