@@ -244,6 +244,25 @@ Public Class MotorTests
         End Try
     End Sub
 
+    ' A design with the weight check takes a motor that carries the impeller with room to spare,
+    ' without a warning.
+    <Fact>
+    Public Sub WeightCheckTakesAMotorThatCarriesTheImpeller()
+        FanWithMotor()
+        AppState.ActiveFan.Vorgabe.BAUFORM = "KR1_tZ"
+        Dim list As TELSANIX.exMListe = Nothing
+        Dim dialog As VentilatorForm = OpenDialog(list)
+        Try
+            Dim chosen As String = ChooseOther(dialog, list)
+
+            Assert.Empty(OpenedMessages)
+            Assert.Equal(chosen, AppState.ActiveFan.Motor.Artikelnr)
+            Assert.Equal("", AppState.ActiveFan.Konsole.Fehler(0))
+        Finally
+            If Not dialog.IsDisposed Then dialog.Close()
+        End Try
+    End Sub
+
     ' A console error that is a hint stops a user but not an admin, who gets to the design check.
     <Fact>
     Public Sub ConsoleHintStopsUsersButAdminsSkipIt()
@@ -271,12 +290,10 @@ Public Class MotorTests
         FanWithMotor()
         Dim motor As String = AppState.ActiveFan.Motor.Artikelnr
         Dim fan As RVent2.obj_Ventilator = AppState.ActiveFan
-        ' The shipped design, unknown to the dialog; a speed too high for the carrier disc; a
-        ' design with the weight check, whose motor carries the impeller many times over.
+        ' The shipped design, unknown to the dialog; a speed too high for the carrier disc.
         Dim cases As New List(Of KeyValuePair(Of String, String))
         cases.Add(New KeyValuePair(Of String, String)(fan.Vorgabe.BAUFORM, "Bauform unbekannt"))
         cases.Add(New KeyValuePair(Of String, String)("KR1", "Festigkeit des Laufrads nicht ausreichend"))
-        cases.Add(New KeyValuePair(Of String, String)("KR1_tZ", AppState.Settings.capt(359)))
         For Each refusal As KeyValuePair(Of String, String) In cases
             AppState.ActiveFan = fan
             AppState.ActiveFan.Vorgabe.BAUFORM = refusal.Key

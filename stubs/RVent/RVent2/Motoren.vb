@@ -61,14 +61,17 @@ Public Module Motoren
     End Sub
 
     ''' <summary>
-    ''' The shaft-load reserve of a motor in percent: its permissible radial force fq (N) over the
-    ''' load of the impeller on the shaft end, the weight force of its mass masse (kg) plus its
-    ''' dynamic force fDyn (N). 9999 when the motor has no permissible force or there is no load.
+    ''' The weight check of the impeller on the motor's shaft end, in percent: the motor's
+    ''' permissible radial force fq (N) over the part of it that the impeller's load leaves free,
+    ''' the load being the weight force of its mass masse (kg) plus its dynamic force fDyn (N). It
+    ''' rises from 100 with the load: 148 when the load takes a third of fq, 280 at two thirds,
+    ''' 1000 at nine tenths. 9999 when the motor has no permissible force, there is no load or the
+    ''' load reaches fq.
     ''' </summary>
     Public Function getGewichtLR(ByVal service As Ausgabe, ByVal fq As Single, ByVal masse As Single, ByVal fDyn As Single) As Single
         Dim last As Double = masse * 9.81 + fDyn
-        If fq <= 0 OrElse last <= 0 Then Return 9999
-        Return CSng(100 * fq / last)
+        If fq <= 0 OrElse last <= 0 OrElse last >= fq Then Return 9999
+        Return CSng(100 * fq / (fq - last))
     End Function
 
     ' One motor record from a row of the motor table (columns named as the record's fields).
