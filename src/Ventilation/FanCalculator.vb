@@ -19,9 +19,8 @@ Namespace Ventilation
             ' The form is read in full only when this option flag matches. Otherwise only
             ' Polpaarzahl is refreshed and CompareFan keeps the data it already holds.
             If If(options(PayloadReader.ReadInt32(72868)), 1, 0) = PayloadReader.ReadInt32(72872) Then
-                ' Both fans start from ReferenceFan, so every field not read from the form below
-                ' keeps the reference value.
-                AppState.ActiveFan = AppState.ReferenceFan
+                ' CompareFan starts from ReferenceFan, so every field not read from the form below
+                ' keeps the reference value. ActiveFan keeps its fan until one is accepted below.
                 AppState.CompareFan = AppState.ReferenceFan
                 ' Validation runs before the first field is read.
                 AppServiceHub.Forms.InputForm.ValidateInput()

@@ -324,4 +324,27 @@ Public Class DesignTests
         Assert.Equal(AppState.FanList.TypNr(0, zy, zx), AppState.ActivePointCount)
         Assert.Equal(chosen, AppState.ActiveFan.Vorgabe.TYP)
     End Sub
+
+    <Fact>
+    Public Sub FooterButtonOpensTheOutputDialogForTheFanKeptAfterARefusedRecalculation()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            Dim type As String = AppState.ActiveFan.Vorgabe.TYP
+            design.TextBox1.Text = "3600"
+            design.TextBox2.Text = "1000"
+            RunAnswered(AddressOf design.Button1.PerformClick)
+            Assert.False(AppState.IsValid)
+            Assert.Equal(type, AppState.ActiveFan.Vorgabe.TYP)
+            OpenedForms.Clear()
+
+            RunAnswered(AddressOf design.Button2.PerformClick)
+
+            Assert.Equal(New String() {"PrintOptionsForm"}, OpenedForms.ToArray())
+            With AppState.ActiveFan.Kopfdaten
+                Assert.Equal(New String() {type, AppState.ActiveFan.Vorgabe.BAUFORM}, New String() {.Typ, .Bauform})
+            End With
+        Finally
+            design.Close()
+        End Try
+    End Sub
 End Class
