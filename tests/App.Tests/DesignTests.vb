@@ -347,4 +347,103 @@ Public Class DesignTests
             design.Close()
         End Try
     End Sub
+    <Fact>
+    Public Sub ChartButtonsStepThroughThePriceAndWeightTables()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(Sub() design.CheckBox13.Checked = True)
+            RunAnswered(AddressOf design.BtnReset.PerformClick)
+            Dim limit As String = design.TextBox1.Text
+
+            RunAnswered(AddressOf design.BtnNP1.PerformClick)
+            Dim first As String = design.TextBox1.Text
+            Assert.True(CDec(first) < CDec(limit))
+            RunAnswered(AddressOf design.BtnNP1.PerformClick)
+            Assert.True(CDec(design.TextBox1.Text) < CDec(first))
+            RunAnswered(AddressOf design.BtnNP3.PerformClick)
+            Assert.Equal(first, design.TextBox1.Text)
+            Assert.Equal(CSng(first), AppState.FanList.XPunkt(0, 0))
+            RunAnswered(AddressOf design.BtnNP2.PerformClick)
+            Assert.Equal(limit, design.TextBox1.Text)
+            RunAnswered(AddressOf design.BtnNP4.PerformClick)
+            Assert.Equal(CSng(design.TextBox2.Text), AppState.FanList.YPunkt(0))
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReportGridCopiesTheSelectedCellsToTheClipboard()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage3)
+            Dim grid As DataGridView = design.GridLr
+            grid.ClearSelection()
+            grid.Rows(2).Cells(0).Selected = True
+            RunAnswered(Sub() Raise(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 20, 20, 0)))
+            Assert.True(design.ContextMenuStrip1.Visible)
+
+            RunAnswered(AddressOf design.CopyToolStripMenuItem.PerformClick)
+
+            Assert.Equal(Cell(grid, 2, 0), Clipboard.GetText())
+            Assert.True(grid.ReadOnly)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NumericInputsOutsideTheirLimitsShowTheLimitMessage()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            Dim boxes() As TextBox = {design.TextBox6, design.TextBox4, design.TxtInput1, design.TxtInput2, design.TxtInput3}
+            Dim entries()() As String = {New String() {"20000", "-1", "1000"}, New String() {"600", "-60", "20"},
+                                         New String() {"200", "-1", "30"}, New String() {"200", "-1", "45"}, New String() {"99", "1", "12"}}
+            Dim messages()() As Integer = {New Integer() {21731, 15937}, New Integer() {21742, 16804},
+                                           New Integer() {10202, 16804}, New Integer() {10202, 16804}, New Integer() {16804, 776}}
+            For box As Integer = 0 To 4
+                For entry As Integer = 0 To 2
+                    boxes(box).Text = entries(box)(entry)
+                    RunAnswered(Sub() Raise(boxes(box), "OnValidated", EventArgs.Empty))
+                    Dim expected As String = If(entry < 2, TextResources.GetResource(messages(box)(entry)), entries(box)(entry))
+                    Assert.Equal(expected, boxes(box).Text)
+                Next
+            Next
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OptionBoxesExcludeEachOtherAndTheIntakeBoxEnablesItsLists()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            design.CheckBox1.Checked = True
+            design.CheckBox2.Checked = True
+            Assert.False(design.CheckBox1.Checked)
+            design.CheckBox1.Checked = True
+            Assert.False(design.CheckBox2.Checked)
+
+            design.CheckBox11.Checked = True
+            Assert.True(design.ComboBox12.Enabled AndAlso design.ComboBox13.Enabled)
+            Assert.Equal(0, design.ComboBox13.SelectedIndex)
+            design.CheckBox11.Checked = False
+            Assert.False(design.ComboBox12.Enabled OrElse design.ComboBox13.Enabled)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CancelOpensTheInputFormAndCloseEndsTheDesignForm()
+        Dim design As ItemListForm = OpenDesignForm()
+        OpenedForms.Clear()
+
+        RunAnswered(AddressOf design.Button3.PerformClick)
+
+        Assert.Equal(New String() {"FrmEingabe"}, OpenedForms.ToArray())
+        Assert.True(design.Visible)
+        RunAnswered(AddressOf design.BeendenToolStripMenuItem.PerformClick)
+        Assert.True(design.IsDisposed)
+    End Sub
 End Class
