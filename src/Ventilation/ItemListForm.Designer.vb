@@ -426,6 +426,7 @@ Partial Friend Class ItemListForm
         Me.GridLr.AllowUserToAddRows = False
         Me.GridLr.AllowUserToDeleteRows = False
         Me.GridLr.ReadOnly = True
+        Me.GridLr.RowHeadersVisible = False
         Me.GridLrFest.AllowUserToAddRows = False
         Me.GridLrFest.AllowUserToDeleteRows = False
         Me.GridLrFest.ReadOnly = True

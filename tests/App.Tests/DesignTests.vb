@@ -162,6 +162,29 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub CellTextBoxEditsTheClickedCellInPlace()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage4)
+            Dim grid As DataGridView = design.GridLr
+            grid.CurrentCell = grid.Rows(5).Cells(3)
+            RunAnswered(Sub() Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(3, 5)))
+            Dim editor As TextBox = design.CTxt1
+            Assert.True(editor.Visible)
+            ' The editor lies over the clicked cell, not a row header's width to its left.
+            Assert.InRange(editor.Left - grid.Left - grid.GetCellDisplayRectangle(3, 5, False).Left, -8, 8)
+
+            editor.Text = "4.5"
+            RunAnswered(Sub() Raise(editor, "OnLeave", EventArgs.Empty))
+
+            Assert.False(editor.Visible)
+            Assert.Equal("4.5", Cell(grid, 5, 3))
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReportConfirmTakesTheImpellerMaterialOfTheCellCombo()
         Dim design As ItemListForm = OpenDesignForm()
         Try
