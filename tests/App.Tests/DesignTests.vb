@@ -86,6 +86,24 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub VariantListFollowsTheBearingChoiceAndKeepsTheHousing()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            ' Distinct: a test run signs in more than once, and each start-up reads the catalogue again.
+            Dim housing As String = design.ComboBox14.Text
+            Assert.Equal(New String() {"22105"}, Items(design.ComboBox6).Distinct())
+
+            RunAnswered(Sub() design.ComboBox5.SelectedItem = "13588")
+
+            Assert.Equal(New String() {"13420"}, Items(design.ComboBox6).Distinct())
+            Assert.Equal(0, design.ComboBox6.SelectedIndex)
+            Assert.Equal(housing, design.ComboBox14.Text)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub WeightEntryRenewsTheWeightRowsOfTheResultsGrid()
         Dim design As ItemListForm = OpenDesignForm()
         Try
