@@ -86,6 +86,24 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub VariantListFollowsTheBearingChoiceAndKeepsTheHousing()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            ' Distinct: a test run signs in more than once, and each start-up reads the catalogue again.
+            Dim housing As String = design.ComboBox14.Text
+            Assert.Equal(New String() {"22105"}, Items(design.ComboBox6).Distinct())
+
+            RunAnswered(Sub() design.ComboBox5.SelectedItem = "13588")
+
+            Assert.Equal(New String() {"13420"}, Items(design.ComboBox6).Distinct())
+            Assert.Equal(0, design.ComboBox6.SelectedIndex)
+            Assert.Equal(housing, design.ComboBox14.Text)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub WeightEntryRenewsTheWeightRowsOfTheResultsGrid()
         Dim design As ItemListForm = OpenDesignForm()
         Try
@@ -156,6 +174,29 @@ Public Class DesignTests
             For row As Integer = 1 To 7
                 Assert.Equal(material, Cell(grid, row, 1))
             Next
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CellTextBoxEditsTheClickedCellInPlace()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage4)
+            Dim grid As DataGridView = design.GridLr
+            grid.CurrentCell = grid.Rows(5).Cells(3)
+            RunAnswered(Sub() Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(3, 5)))
+            Dim editor As TextBox = design.CTxt1
+            Assert.True(editor.Visible)
+            ' The editor lies over the clicked cell, not a row header's width to its left.
+            Assert.InRange(editor.Left - grid.Left - grid.GetCellDisplayRectangle(3, 5, False).Left, -8, 8)
+
+            editor.Text = "4.5"
+            RunAnswered(Sub() Raise(editor, "OnLeave", EventArgs.Empty))
+
+            Assert.False(editor.Visible)
+            Assert.Equal("4.5", Cell(grid, 5, 3))
         Finally
             design.Close()
         End Try
@@ -322,5 +363,127 @@ Public Class DesignTests
         ' The input form leaves its series flag in the chosen type index; the click chooses again.
         Assert.Equal(AppState.FanList.TypNr(0, zy, zx), AppState.ActivePointCount)
         Assert.Equal(chosen, AppState.ActiveFan.Vorgabe.TYP)
+    End Sub
+
+    <Fact>
+    Public Sub FooterButtonOpensTheOutputDialogForTheFanKeptAfterARefusedRecalculation()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            Dim type As String = AppState.ActiveFan.Vorgabe.TYP
+            design.TextBox1.Text = "3600"
+            design.TextBox2.Text = "1000"
+            RunAnswered(AddressOf design.Button1.PerformClick)
+            Assert.False(AppState.IsValid)
+            Assert.Equal(type, AppState.ActiveFan.Vorgabe.TYP)
+            OpenedForms.Clear()
+
+            RunAnswered(AddressOf design.Button2.PerformClick)
+
+            Assert.Equal(New String() {"PrintOptionsForm"}, OpenedForms.ToArray())
+            With AppState.ActiveFan.Kopfdaten
+                Assert.Equal(New String() {type, AppState.ActiveFan.Vorgabe.BAUFORM}, New String() {.Typ, .Bauform})
+            End With
+        Finally
+            design.Close()
+        End Try
+    End Sub
+    <Fact>
+    Public Sub ChartButtonsStepThroughThePriceAndWeightTables()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(Sub() design.CheckBox13.Checked = True)
+            RunAnswered(AddressOf design.BtnReset.PerformClick)
+            Dim limit As String = design.TextBox1.Text
+
+            RunAnswered(AddressOf design.BtnNP1.PerformClick)
+            Dim first As String = design.TextBox1.Text
+            Assert.True(CDec(first) < CDec(limit))
+            RunAnswered(AddressOf design.BtnNP1.PerformClick)
+            Assert.True(CDec(design.TextBox1.Text) < CDec(first))
+            RunAnswered(AddressOf design.BtnNP3.PerformClick)
+            Assert.Equal(first, design.TextBox1.Text)
+            Assert.Equal(CSng(first), AppState.FanList.XPunkt(0, 0))
+            RunAnswered(AddressOf design.BtnNP2.PerformClick)
+            Assert.Equal(limit, design.TextBox1.Text)
+            RunAnswered(AddressOf design.BtnNP4.PerformClick)
+            Assert.Equal(CSng(design.TextBox2.Text), AppState.FanList.YPunkt(0))
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReportGridCopiesTheSelectedCellsToTheClipboard()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage3)
+            Dim grid As DataGridView = design.GridLr
+            grid.ClearSelection()
+            grid.Rows(2).Cells(0).Selected = True
+            RunAnswered(Sub() Raise(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 20, 20, 0)))
+            Assert.True(design.ContextMenuStrip1.Visible)
+
+            RunAnswered(AddressOf design.CopyToolStripMenuItem.PerformClick)
+
+            Assert.Equal(Cell(grid, 2, 0), Clipboard.GetText())
+            Assert.True(grid.ReadOnly)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NumericInputsOutsideTheirLimitsShowTheLimitMessage()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            Dim boxes() As TextBox = {design.TextBox6, design.TextBox4, design.TxtInput1, design.TxtInput2, design.TxtInput3}
+            Dim entries()() As String = {New String() {"20000", "-1", "1000"}, New String() {"600", "-60", "20"},
+                                         New String() {"200", "-1", "30"}, New String() {"200", "-1", "45"}, New String() {"99", "1", "12"}}
+            Dim messages()() As Integer = {New Integer() {21731, 15937}, New Integer() {21742, 16804},
+                                           New Integer() {10202, 16804}, New Integer() {10202, 16804}, New Integer() {16804, 776}}
+            For box As Integer = 0 To 4
+                For entry As Integer = 0 To 2
+                    boxes(box).Text = entries(box)(entry)
+                    RunAnswered(Sub() Raise(boxes(box), "OnValidated", EventArgs.Empty))
+                    Dim expected As String = If(entry < 2, TextResources.GetResource(messages(box)(entry)), entries(box)(entry))
+                    Assert.Equal(expected, boxes(box).Text)
+                Next
+            Next
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OptionBoxesExcludeEachOtherAndTheIntakeBoxEnablesItsLists()
+        Dim design As ItemListForm = OpenDesignForm()
+        Try
+            design.CheckBox1.Checked = True
+            design.CheckBox2.Checked = True
+            Assert.False(design.CheckBox1.Checked)
+            design.CheckBox1.Checked = True
+            Assert.False(design.CheckBox2.Checked)
+
+            design.CheckBox11.Checked = True
+            Assert.True(design.ComboBox12.Enabled AndAlso design.ComboBox13.Enabled)
+            Assert.Equal(0, design.ComboBox13.SelectedIndex)
+            design.CheckBox11.Checked = False
+            Assert.False(design.ComboBox12.Enabled OrElse design.ComboBox13.Enabled)
+        Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CancelOpensTheInputFormAndCloseEndsTheDesignForm()
+        Dim design As ItemListForm = OpenDesignForm()
+        OpenedForms.Clear()
+
+        RunAnswered(AddressOf design.Button3.PerformClick)
+
+        Assert.Equal(New String() {"FrmEingabe"}, OpenedForms.ToArray())
+        Assert.True(design.Visible)
+        RunAnswered(AddressOf design.BeendenToolStripMenuItem.PerformClick)
+        Assert.True(design.IsDisposed)
     End Sub
 End Class
