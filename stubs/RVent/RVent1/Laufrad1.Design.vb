@@ -395,8 +395,9 @@ Partial Public Class Laufrad1
     ''' Loads the fan's impeller for the design form: the type record (series and type of its
     ''' specification) from the type list, when one is stored, goes into table LRVO of daten and
     ''' its values into the fan; the impeller is then that of the type in the catalogue (diameter
-    ''' and curve numbers, when the fan has none yet), with its part masses, strength check,
-    ''' console and shaft worked out as the design members do. Returns 1 when a record or the
+    ''' and curve numbers, when the fan has none yet), with its inlet flow (the specified flow),
+    ''' part masses, strength check, console and shaft worked out as the design members do.
+    ''' Returns 1 when a record or the
     ''' catalogue type was found, else 0.
     ''' </summary>
     Public Function VentilatorLaden(ByVal daten As DataSet, ByRef fan As obj_Ventilator, ByVal zuordnung(,) As String, ByVal pfade As obj_Daten) As Integer
@@ -428,6 +429,7 @@ Partial Public Class Laufrad1
             If String.IsNullOrEmpty(fan.Vorgabe.Ausführung.MaterialGruppe) Then
                 fan.Vorgabe.Ausführung.MaterialGruppe = CStr(Werkstofftabelle().Rows(0)("Gruppe"))
             End If
+            fan.LufttechnischeDaten.V_1 = fan.Vorgabe.V1
             VentilatorLaufradNummerWählen_LT_optimieren(fan, True, Nothing, Nothing)
             VentilatorLaufradNummerKontrolle_Lueftung(fan, Nothing, Nothing, Nothing, Nothing, pfade, 0)
             VentilatorLaufradNummerWählen_LT_aufbereiten(fan)
