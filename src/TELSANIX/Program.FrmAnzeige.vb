@@ -179,13 +179,15 @@ Partial Public Class FrmAnzeige
                     Operators.CompareString(.BAUFORM, TextResources.GetResource(3269), PayloadReader.ReadInt32(9444) <> 0) = PayloadReader.ReadInt32(9448) Or _
                     Operators.CompareString(.BAUFORM, TextResources.GetResource(6440), PayloadReader.ReadInt32(9452) <> 0) = PayloadReader.ReadInt32(9456)) Then
 
-                        ' The control notice opens only if the control data set holds more tables
-                        ' than the compared count.
+                        ' The CAD order form (with accessories and flanges from the control data)
+                        ' opens only if the control data set holds more tables than the compared
+                        ' count.
                         If AppState.ControlDataSet.Tables.Count > PayloadReader.ReadInt32(9460) Then
-                            My.Forms.FrmControlNotice.ShowDialog()
+                            My.Forms.MainForm2.ShowDialog()
                         End If
                     ElseIf AppState.LimitAltDataSet.Tables.Count > PayloadReader.ReadInt32(9464) Then
-                        My.Forms.FrmLimitNotice.ShowDialog()
+                        ' The twin order form (CadDataForm) stays out of the build; MainForm2 does its jobs.
+                        My.Forms.MainForm2.ShowDialog()
                     End If
                 End If
             End If

@@ -90,6 +90,34 @@ Friend Module AppServiceHub
                 Return My.Forms.PrintOptionsForm
             End Get
         End Property
+
+        ' The CAD order form's accessory editor (MainForm2.OnFormClosed disposes it, the flange
+        ' detail opens it).
+        Friend ReadOnly Property ListForm As MainForm5
+            Get
+                Return My.Forms.MainForm5
+            End Get
+        End Property
+
+        Friend ReadOnly Property DetailForm As MainForm5
+            Get
+                Return ListForm
+            End Get
+        End Property
+
+        ' The notice that the CAD order form shows on open.
+        Friend ReadOnly Property LinkedForm As CadNoticeForm
+            Get
+                Return My.Forms.CadNoticeForm
+            End Get
+        End Property
+
+        ' The address dialog before the CAD mail's retry.
+        Friend ReadOnly Property ConfirmForm As MailAddressForm
+            Get
+                Return My.Forms.MailAddressForm
+            End Get
+        End Property
     End Class
 
     Friend ReadOnly ControlKeys As New ControlKeyNames
@@ -102,6 +130,13 @@ Friend Module AppServiceHub
         Friend ReadOnly Property SelectedKey As ItemListForm2
             Get
                 Return My.Forms.ItemListForm2
+            End Get
+        End Property
+
+        ' The CAD order form's cancel prompt.
+        Friend ReadOnly Property Prompt As CadPromptForm
+            Get
+                Return My.Forms.CadPromptForm
             End Get
         End Property
     End Class

@@ -60,7 +60,7 @@ Partial Friend Class MainForm2
         End With
         InstanceHolder1142.Apply(SingletonHolder1452.GetControl(Me), PayloadReader.ReadInt32(28152))
 
-        HandleSlot139.Apply(HandleSlot006.GetControl(Me), Sentinel053.Convert(SingletonHolder133.Format(ValueConverter.Convert(Sentinel155.GetValue()), PayloadReader.ReadInt32(28156))))
+        HandleSlot139.Apply(HandleSlot006.GetControl(Me), Sentinel053.Convert(SingletonHolder133.Format(ValueConverter.Convert(Sentinel155.GetValue())), PayloadReader.ReadInt32(28156)))
 
         ' The user's Telefon value, read as a double, decides whether both flange lists are
         ' enabled.

@@ -36,7 +36,6 @@ Partial Class MainForm2
             ' An empty current entry falls back to a label that is also in sizeList, so the
             ' marking step below can still find an item.
             If SingletonHolder0102.Execute(formText, "", PayloadReader.ReadInt32(28460) <> 0) = PayloadReader.ReadInt32(28464) Then formText = TextResources.GetResource(10221)
-            Dim layoutName As String
             For c = PayloadReader.ReadInt32(28476) To SentinelHolder141.Execute(CadListItems(PayloadReader.ReadInt32(28468)).GHAuschluss, PayloadReader.ReadInt32(28472)) Step PayloadReader.ReadInt32(28520)
                 With CadListItems(PayloadReader.ReadInt32(28480)).GHAuschluss(c)
                     ' An entry counts only if its type, rotation and AKst all match. Its GHst then
@@ -76,10 +75,6 @@ Partial Class MainForm2
             For c = PayloadReader.ReadInt32(28576) To InstanceHolder262.Invoke(Sentinel0372.Invoke(InstanceHolder65.Invoke(Me))) - PayloadReader.ReadInt32(28572) Step PayloadReader.ReadInt32(28584)
                 If StringHelper.Execute(Sentinel1294.Invoke(Sentinel0372.Invoke(InstanceHolder65.Invoke(Me)), c), formText, PayloadReader.ReadInt32(28580) <> 0) Then InstanceHolder1142.Invoke(InstanceHolder65.Invoke(Me), c)
             Next
-            ' The layout name is derived from the same type name used for filtering above.
-            layoutName = Jigsaw.Execute(SingletonHolder100.Invoke(HandleSlot103.Invoke(Me)), PayloadReader.ReadInt32(28588))
-            LoadLayout(layoutName)
-            ' This runs after LoadLayout so the control states reflect the newly loaded layout.
             UpdateControlStates()
         ElseIf SingletonHolder0102.Execute(Sentinel0414.Invoke(selectedBox), TextResources.GetResource(7329), PayloadReader.ReadInt32(28592) <> 0) = PayloadReader.ReadInt32(28596) Then
             If SingletonHolder0102.Execute(AkzConverter.Invoke(InstanceHolder65.Invoke(Me)), TextResources.GetResource(10214), PayloadReader.ReadInt32(28600) <> 0) = PayloadReader.ReadInt32(28604) And SingletonHolder0102.Execute(AppState.ActiveFan.Vorgabe.BAUFORM, TextResources.GetResource(3241), PayloadReader.ReadInt32(28608) <> 0) <> PayloadReader.ReadInt32(28612) Then

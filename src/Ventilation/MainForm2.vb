@@ -5,46 +5,9 @@ Partial Class MainForm2
 #Region "Vom Windows Form Designer generierter Code "
 
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
-    Friend WithEvents ComboBox1 As System.Windows.Forms.Button
-    Friend WithEvents OptionCheck As System.Windows.Forms.CheckBox
-    Friend WithEvents Combo3 As System.Windows.Forms.ComboBox
     Friend WithEvents EnableCheck As System.Windows.Forms.CheckBox
 #End Region
     Friend CadListItems() As RVent2.Obj_CADListe
-
-    Private Sub LoadLayout(ByVal index As String)
-
-        Dim caX, caY, caZ As Integer
-
-        zf_getCadAufruf(ListAlleZBs(caX, caY, caZ), 0, split(index, "."), schlüsselZBListe())
-        ' When caX comes back as glb_zUndef, both unit flags are read from the unindexed list;
-        ' otherwise they come from the entry at caX, caY, caZ.
-        If caX = glb_zUndef Then
-            EnableCheck.Checked = getCadWert(schlüsselZBListe(), "EIMengeneinheit")
-            OptionCheck.Checked = getCadWert(schlüsselZBListe(), "EILVmengeneinheit")
-        Else
-            If getCadWert(schlüsselZBListe(caX, caY, caZ), "EIMengeneinheit") Then EnableCheck.Checked = True Else EnableCheck.Checked = False
-            If getCadWert(schlüsselZBListe(caX, caY, caZ), "EILVmengeneinheit") Then OptionCheck.Checked = True Else OptionCheck.Checked = False
-        End If
-        ' The export flags use a different test from the one above: glb_zBUndef or glb_zX selects
-        ' the unindexed list.
-        If caX = glb_zBUndef Or caX = glb_zX Then
-            RadioButton1.Checked = getCadWert(schlüsselZBListe(), "EIMengeneinheitsexp")
-            ' ComboBox1 is shown exactly when RadioButton1 is checked, because both read the same
-            ' key.
-            ComboBox1.Visible = getCadWert(schlüsselZBListe(), "EIMengeneinheitsexp")
-            RadioButton2.Checked = getCadWert(schlüsselZBListe(), "EILVMengeneinheitsexp")
-        Else
-            RadioButton1.Checked = getCadWert(schlüsselZBListe(caX, caY, caZ), "EIMengeneinheitsexp")
-            ComboBox1.Visible = getCadWert(schlüsselZBListe(caX, caY, caZ), "EIMengeneinheitsexp")
-            If getCadWert(schlüsselZBListe(caX, caY, caZ), "EILVMengeneinheitsexp") Then RadioButton2.Checked = True Else RadioButton2.Checked = False
-        End If
-        ' Always read from the unindexed list, whatever caX holds.
-        Combo3.Enabled = getCadWert(schlüsselZBListe(), "EILVMengeneinheitsexp")
-
-    End Sub
 
     ''' <summary>
     ''' Bound to Click rather than CheckedChanged, so setting Checked in code, as LoadLayout does,
@@ -71,17 +34,6 @@ Partial Class MainForm2
         ElseIf eventArgs.KeyChar < "0" Or eventArgs.KeyChar > "9" Or eventArgs.KeyChar = Chr(13) Or eventArgs.KeyChar = Chr(8) Then
             eventArgs.Handled = False
         End If
-    End Sub
-
-    ''' <summary>
-    ''' Both key events set the flag, so typing counts even if only one of them fires.
-    ''' </summary>
-    Private Sub OnComboKeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Combo3.KeyDown
-        activeKONTROLLvar = True
-    End Sub
-
-    Private Sub OnComboKeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Combo3.KeyPress
-        activeKONTROLLvar = True
     End Sub
 
     Private Sub OnComboSelectionChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)

@@ -43,6 +43,9 @@ Friend NotInheritable Class ControlChecker
     Friend Shared Sub SetChecked(ByVal control As Control, ByVal value As Boolean)
         Host(control, value)
     End Sub
+    Friend Shared Sub Apply(ByVal control As Control, ByVal value As Boolean)
+        Invoke(control, value)
+    End Sub
 End Class
 
 Friend NotInheritable Class ControlColorReader

@@ -117,6 +117,9 @@ Friend NotInheritable Class ControlHost
     Friend Shared Function InvokeOn(ByVal control As Control) As String
         Return Invoke(control)
     End Function
+    Friend Shared Function Run(ByVal control As Control) As String
+        Return Invoke(control)
+    End Function
 End Class
 
 ''' <summary>Control getter: the caption of the loss coefficient (Label19) of the input form.</summary>
@@ -301,6 +304,9 @@ Friend NotInheritable Class FloatFormatter
     Friend Shared Function Invoke(ByVal value As Single) As String
         Return Apply(value)
     End Function
+    Friend Shared Function Execute(ByVal value As Single) As String
+        Return Apply(value)
+    End Function
 End Class
 
 ''' <summary>Control getter: the free inlet option (OBox6) of the input form.</summary>
@@ -364,12 +370,18 @@ Friend NotInheritable Class InstanceHolder022
     Friend Shared Function Invoke(ByVal e As KeyPressEventArgs) As Integer
         Return AscW(e.KeyChar)
     End Function
+    Friend Shared Function Execute(ByVal e As KeyPressEventArgs) As Integer
+        Return Invoke(e)
+    End Function
 End Class
 
 ''' <summary>KeyPressEventArgs.Handled set.</summary>
 Friend NotInheritable Class InstanceHolder023
     Friend Shared Sub Invoke(ByVal e As KeyPressEventArgs, ByVal value As Boolean)
         e.Handled = value
+    End Sub
+    Friend Shared Sub Execute(ByVal e As KeyPressEventArgs, ByVal value As Boolean)
+        Invoke(e, value)
     End Sub
 End Class
 
@@ -602,6 +614,9 @@ Friend NotInheritable Class SelfHolder080
     Friend Shared Sub Invoke(ByVal box As TextBox)
         box.SelectAll()
     End Sub
+    Friend Shared Sub Execute(ByVal box As TextBox)
+        Invoke(box)
+    End Sub
 End Class
 
 ''' <summary>Control getter: the closed cycle check box (ChkBox5) of the input form.</summary>
@@ -656,6 +671,9 @@ End Class
 Friend NotInheritable Class Sentinel0372
     Friend Shared Function Invoke(ByVal box As ComboBox) As ComboBox.ObjectCollection
         Return box.Items
+    End Function
+    Friend Shared Function GetItems(ByVal box As ComboBox) As ComboBox.ObjectCollection
+        Return Invoke(box)
     End Function
 End Class
 

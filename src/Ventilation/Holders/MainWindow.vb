@@ -148,6 +148,9 @@ Friend NotInheritable Class InstanceHolder019
     Friend Shared Sub Run(ByVal form As Form)
         form.Close()
     End Sub
+    Friend Shared Sub Invoke(ByVal form As Form)
+        Run(form)
+    End Sub
 End Class
 
 Friend NotInheritable Class InstanceHolder0402
@@ -240,6 +243,9 @@ Friend NotInheritable Class InstanceHolder1292
     End Function
     Friend Shared Function Execute(ByVal text As String) As Double
         Return Parse(text)
+    End Function
+    Friend Shared Function ToDouble(ByVal text As String) As Double
+        Return Invoke(text)
     End Function
 End Class
 

@@ -1208,6 +1208,9 @@ Friend NotInheritable Class SingletonHolder133
     Friend Shared Function ToText(ByVal value As Object) As String
         Return Invoke(value)
     End Function
+    Friend Shared Function Format(ByVal value As Object) As String
+        Return Invoke(value)
+    End Function
 End Class
 
 ''' <summary>Component.Dispose of a form or control.</summary>

@@ -33,6 +33,8 @@ Partial Public Class Ausgabe
         paths.ProjektProvider = Wert(row, "ProjektProvider")
         paths.CadMail = Wert(row, "CadMail")
         paths.eMail.Absender = Wert(row, "Absender")
+        ' Mail goes by SMTP when Setup.xml names a server (the local stand-in), else to the mail program.
+        paths.eMail.smtp = Wert(row, "SmtpServer") <> ""
 
         Dim userPath As String = Environment.GetEnvironmentVariable("RVENT_USERPATH")
         If String.IsNullOrEmpty(userPath) Then userPath = Voll(Wert(row, "UserPath"), appPath)
@@ -61,8 +63,12 @@ Partial Public Class Ausgabe
         Return File.Exists(DataFiles.FullName("Projekte.xml"))
     End Function
 
-    ''' <summary>Opens the user database: True when the user data file is there.</summary>
+    ''' <summary>
+    ''' Opens the user database: True when the user data file is there. Its control data (the CAD
+    ''' order's tables, Steuerdaten.xml) go into controlData.
+    ''' </summary>
     Public Function UserDBOeffnen(ByVal appPath As String, ByVal tag As String, ByVal user As obj_UserData, ByVal controlData As DataSet) As Boolean
+        If File.Exists(DataFiles.FullName("Steuerdaten.xml")) Then controlData.Merge(DataFiles.Load("Steuerdaten.xml"))
         Return File.Exists(DataFiles.FullName("Benutzer.xml"))
     End Function
 

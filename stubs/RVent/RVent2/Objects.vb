@@ -24,6 +24,7 @@ Public Structure obj_Ventilator
     Public Ansaugkasten As obj_Ansaugkasten
     Public Konsole As obj_Konsole
     Public Welle As obj_Welle
+    Public Diffusor As obj_Diffusor
 End Structure
 
 Public Structure obj_VorgabeListe
@@ -536,6 +537,8 @@ Public Structure obj_Diffusor
     Public B2i As Single
     Public L As Single
     Public s As Single
+    Public B1 As Single
+    Public B2 As Single
 End Structure
 
 Public Structure obj_Gasliste

@@ -1,18 +1,26 @@
 Namespace Ventilation
 ''' <summary>
-''' Notice that FrmAnzeige.ValidateVorgabe shows for the listed designs when the control data set has tables.
-''' No class of this name is in the tree, so this is the plainest working form: a notice with an
-''' empty text and an OK button. Its texts are unknown and not guessed.
+''' The prompt that the CAD order form's cancel button shows (MainForm2.OnCloseClicked,
+''' AppServiceHub.ControlKeys.Prompt); the form takes no action on its answer. No class of it is in
+''' the tree, so this is the plainest working form: an empty text with OK and Cancel. Its texts are
+''' unknown and not guessed.
 ''' </summary>
-Friend Class FrmControlNotice
+Friend Class CadPromptForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents LblNotice As System.Windows.Forms.Label
     Friend WithEvents BtnOK As System.Windows.Forms.Button
+    Friend WithEvents BtnCancel As System.Windows.Forms.Button
 
     Public Sub New()
         LblNotice = New System.Windows.Forms.Label()
         BtnOK = New System.Windows.Forms.Button()
+        BtnCancel = New System.Windows.Forms.Button()
+        BtnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        BtnCancel.Dock = System.Windows.Forms.DockStyle.Bottom
+        BtnCancel.Name = "BtnCancel"
+        BtnCancel.Text = "Cancel"
+        CancelButton = BtnCancel
         LblNotice.Dock = System.Windows.Forms.DockStyle.Fill
         LblNotice.Name = "LblNotice"
         LblNotice.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -24,10 +32,11 @@ Friend Class FrmControlNotice
         ClientSize = New System.Drawing.Size(320, 140)
         Controls.Add(LblNotice)
         Controls.Add(BtnOK)
+        Controls.Add(BtnCancel)
         FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         MaximizeBox = False
         MinimizeBox = False
-        Name = "FrmControlNotice"
+        Name = "CadPromptForm"
         StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
     End Sub
 End Class

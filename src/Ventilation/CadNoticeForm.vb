@@ -1,10 +1,11 @@
 Namespace Ventilation
 ''' <summary>
-''' Notice that FrmAnzeige.ValidateVorgabe shows when the alternative limit data set has tables.
-''' No class of this name is in the tree, so this is the plainest working form: a notice with an
-''' empty text and an OK button. Its texts are unknown and not guessed.
+''' The notice that the CAD order form (MainForm2.HandleFormLoad, AppServiceHub.Forms.LinkedForm)
+''' shows modally on open, unless the fan's design is 3248. No class of it is in the tree, so this
+''' is the plainest working form: a notice with an empty text and an OK button. Its texts are
+''' unknown and not guessed.
 ''' </summary>
-Friend Class FrmLimitNotice
+Friend Class CadNoticeForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents LblNotice As System.Windows.Forms.Label
@@ -27,7 +28,7 @@ Friend Class FrmLimitNotice
         FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         MaximizeBox = False
         MinimizeBox = False
-        Name = "FrmLimitNotice"
+        Name = "CadNoticeForm"
         StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
     End Sub
 End Class

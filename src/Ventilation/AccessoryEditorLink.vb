@@ -1,0 +1,16 @@
+Namespace Ventilation
+''' <summary>
+''' The one member of the accessory editor (MainForm5, AppServiceHub.Forms.DetailForm/ListForm)
+''' that the CAD order form calls and that none of MainForm5's pieces has: a flange combo with a
+''' flange chosen (MainForm2.OnComboSelectionChanged) opens the editor beside the order form, which
+''' disposes it when it closes (MainForm2.OnFormClosed). The index (the combo's tag: suction or
+''' pressure side) is not used: the editor shows the slots of both sides.
+''' </summary>
+Partial Friend Class MainForm5
+    Inherits System.Windows.Forms.Form
+
+    Friend Sub ShowEntry(ByVal index As Integer)
+        Show()
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,53 @@
+Namespace Ventilation
+Partial Friend Class MainForm2
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' The drawing order, the OK button's job (OnConfirmClick): the CAD record is sized anew and
+    ''' filled with the variable table of the fan (PopulateCadData, with the next drawing number
+    ''' from the shared counter file), of its diffusor (WriteDiffusorParameters) and of its
+    ''' accessories (BuildAccessoryTables); entries bound to a table are taken over as plain rows
+    ''' (InsertEntry). The two CAD files are written to the temp folder and, when the mail box is
+    ''' checked, mailed to the CAD address (SendCadMail). Then the form closes.
+    ''' </summary>
+    Private Sub ConfirmSettings()
+        AppState.PathSettings.eMail.sendemail = ChkMail.Checked
+        ReDim _cadDataItems(0)
+        PopulateCadData()
+        WriteDiffusorParameters()
+        BuildAccessoryTables()
+        InsertEntry()
+        WriteCadFiles()
+        If AppState.PathSettings.eMail.sendemail Then SendCadMail()
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the record's two files that SendCadMail attaches (temp folder, text 6208, the padded
+    ''' order number and the extensions 14498 and 14507): the first holds every row of the
+    ''' variable table (CAD variable, value), the second the rows that name an LBP table (LBP
+    ''' table, CAD variable, value). Fields are separated by tabs.
+    ''' </summary>
+    Private Sub WriteCadFiles()
+        Dim cad As New List(Of String)
+        Dim lbp As New List(Of String)
+        With _cadDataItems(0)
+            For i As Integer = 0 To UBound(.CADWert)
+                cad.Add(.CADVariable(i) & vbTab & .CADWert(i))
+                If .LBPVariable(i) <> "" Then lbp.Add(.LBPVariable(i) & vbTab & .CADVariable(i) & vbTab & .CADWert(i))
+            Next
+        End With
+        IO.File.WriteAllLines(CadFileName(14498), cad, System.Text.Encoding.Default)
+        IO.File.WriteAllLines(CadFileName(14507), lbp, System.Text.Encoding.Default)
+    End Sub
+
+    ''' <summary>The path of a CAD file as SendCadMail attaches it (order number padded as there).</summary>
+    Friend Function CadFileName(ByVal extension As Integer) As String
+        Dim AD As String = _cadDataItems(PayloadReader.ReadInt32(29708)).AN
+        Do Until Len(AD) >= PayloadReader.ReadInt32(29712)
+            AD = TextResources.GetResource(561) & AD
+        Loop
+        Return AppState.PathSettings.TempPath & TextResources.GetResource(6208) & AD & TextResources.GetResource(extension)
+    End Function
+End Class
+End Namespace
