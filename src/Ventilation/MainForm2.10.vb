@@ -8,7 +8,8 @@ Partial Friend Class MainForm2
     ''' from the shared counter file), of its diffusor (WriteDiffusorParameters) and of its
     ''' accessories (BuildAccessoryTables); entries bound to a table are taken over as plain rows
     ''' (InsertEntry). The two CAD files are written to the temp folder and, when the mail box is
-    ''' checked, mailed to the CAD address (SendCadMail). Then the form closes.
+    ''' checked, mailed to the CAD address (SendCadMail), which shows its outcome in the status
+    ''' field; the form stays open for it (the close button closes it).
     ''' </summary>
     Private Sub ConfirmSettings()
         AppState.PathSettings.eMail.sendemail = ChkMail.Checked
@@ -19,7 +20,6 @@ Partial Friend Class MainForm2
         InsertEntry()
         WriteCadFiles()
         If AppState.PathSettings.eMail.sendemail Then SendCadMail()
-        Close()
     End Sub
 
     ''' <summary>

@@ -146,12 +146,14 @@ Public Class CadTests
         AppState.ActiveFan.Vorgabe.Ausführung.Diffusor = True
         AppState.ActiveFan.Diffusor.B1 = 0.25F
         Dim table As String = ""
+        Dim status As String = ""
         WithSmtpPort(Sub(folder)
                          Dim seen As List(Of String) = OnOrderForm(window, Sub(form)
                                                                                form.TxtAuftrag.Text = "4711"
                                                                                form.ChkMail.Checked = True
                                                                                form.BtnOK.PerformClick()
                                                                                table = form.CadFileName(14498)
+                                                                               status = form.TxtStatus.Text
                                                                            End Sub)
                          Assert.DoesNotContain("MailAddressForm", seen)
                          Dim mails() As String = IO.Directory.GetFiles(folder, "mail-*.eml")
@@ -159,6 +161,7 @@ Public Class CadTests
                          Dim mail As String = IO.File.ReadAllText(mails(0))
                          Assert.Contains("To: cad@localhost", mail)
                          Assert.Contains("56147111449", mail.Replace(vbCrLf & " ", ""))
+                         Assert.Equal("1453314533" & AppState.TranslateText("14865"), status)
                      End Sub)
         AppState.ActiveFan.Vorgabe.Ausführung.Diffusor = False
 
