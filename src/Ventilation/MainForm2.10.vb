@@ -5,9 +5,9 @@ Partial Friend Class MainForm2
     ''' <summary>
     ''' The drawing order, the OK button's job (OnConfirmClick): the CAD record is sized anew and
     ''' filled with the variable table of the fan (PopulateCadData, with the next drawing number
-    ''' from the shared counter file), of its diffusor (WriteDiffusorParameters) and of its
-    ''' accessories (BuildAccessoryTables); entries bound to a table are taken over as plain rows
-    ''' (InsertEntry). The two CAD files are written to the temp folder and, when the mail box is
+    ''' from the shared counter file, and its inlet-box position, WriteInletBoxPosition), of its
+    ''' diffusor (WriteDiffusorParameters) and of its accessories (BuildAccessoryTables); entries
+    ''' bound to a table are taken over as plain rows (InsertEntry). The two CAD files are written to the temp folder and, when the mail box is
     ''' checked, mailed to the CAD address (SendCadMail), which shows its outcome in the status
     ''' field; the form stays open for it (the close button closes it).
     ''' </summary>
@@ -15,6 +15,7 @@ Partial Friend Class MainForm2
         AppState.PathSettings.eMail.sendemail = ChkMail.Checked
         ReDim _cadDataItems(0)
         PopulateCadData()
+        WriteInletBoxPosition()
         WriteDiffusorParameters()
         BuildAccessoryTables()
         InsertEntry()

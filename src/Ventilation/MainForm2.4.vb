@@ -93,6 +93,37 @@ Partial Class MainForm2
                     End If
                 End With
             Next
+
+            ' The inlet-box list from the positions just collected: the twin form's fill of its
+            ' inlet-box combo (CadDataForm.LoadHousingData), joined here with its offsets. The
+            ' current text is read before the list is cleared, and an empty one falls back to a
+            ' default.
+            Dim pipingText As String = AkzConverter.Invoke(Vine.Invoke(Me))
+            If SingletonHolder0102.Apply(pipingText, "", PayloadReader.ReadInt32(25144) <> 0) = PayloadReader.ReadInt32(25148) Then pipingText = TextResources.GetResource(10202)
+
+            InstanceHolder0832.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me)))
+
+            For c = PayloadReader.ReadInt32(25212) To SentinelHolder141.Apply(sizeList, PayloadReader.ReadInt32(25208)) Step PayloadReader.ReadInt32(25248)
+                found = PayloadReader.ReadInt32(25216) <> 0
+                For d = PayloadReader.ReadInt32(25224) To SentinelHolder141.Apply(matches, PayloadReader.ReadInt32(25220)) Step PayloadReader.ReadInt32(25240)
+                    If SingletonHolder0102.Apply(sizeList(c), matches(d), PayloadReader.ReadInt32(25228) <> 0) = PayloadReader.ReadInt32(25232) Then
+                        found = PayloadReader.ReadInt32(25236) <> 0
+                        Exit For
+                    End If
+                Next
+                If If(found, 1, 0) = PayloadReader.ReadInt32(25244) Then
+                    Dim addedIndex As Integer = IntReader.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me)), sizeList(c))
+                End If
+            Next
+
+            ' Default selection, kept when no item matches the saved inlet-box text.
+            InstanceHolder1142.Invoke(Vine.Invoke(Me), PayloadReader.ReadInt32(25252))
+
+            For c = PayloadReader.ReadInt32(25260) To InstanceHolder262.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me))) - PayloadReader.ReadInt32(25256) Step PayloadReader.ReadInt32(25268)
+                If StringHelper.Apply(Sentinel1294.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me)), c), pipingText, PayloadReader.ReadInt32(25264) <> 0) Then
+                    InstanceHolder1142.Invoke(Vine.Invoke(Me), c)
+                End If
+            Next
         End If
     End Sub
 End Class

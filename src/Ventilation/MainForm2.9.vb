@@ -73,5 +73,32 @@ Namespace Ventilation
 
         End Sub
 #End Region
+
+#Region "Akstell (the inlet-box position)"
+        ''' <summary>
+        ''' The twin form's inlet-box row (CadDataForm.FillCadData, CAD variable 15299): the shown
+        ''' inlet-box position, else the stored default. Appended as one more row of the parallel
+        ''' arrays.
+        ''' </summary>
+        Private Sub WriteInletBoxPosition()
+            With _cadDataItems(PayloadReader.ReadInt32(26188))
+                If Vine.Invoke(Me).Visible = True Then
+                    .Akstell = AkzConverter.Invoke(Vine.Invoke(Me))
+                Else
+                    .Akstell = SingletonHolder133.Apply(PayloadReader.ReadInt32(26192))
+                End If
+                Dim zeile As Integer = SentinelHolder141.Execute(.CADWert, 1) + 1
+                ReDim Preserve .LBPTabelle(zeile)
+                ReDim Preserve .LBPVariable(zeile)
+                ReDim Preserve .CADVariable(zeile)
+                ReDim Preserve .CADWert(zeile)
+                ReDim Preserve .TabellenName(zeile)
+                ReDim Preserve .FeldName(zeile)
+                .LBPVariable(zeile) = ""
+                .CADVariable(zeile) = TextResources.GetResource(15299)
+                .CADWert(zeile) = .Akstell
+            End With
+        End Sub
+#End Region
     End Class
 End Namespace

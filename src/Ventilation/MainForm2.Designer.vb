@@ -23,6 +23,7 @@ Partial Class MainForm2
     Friend WithEvents CboDreh As System.Windows.Forms.ComboBox
     Friend WithEvents CboFlanschSS As System.Windows.Forms.ComboBox
     Friend WithEvents CboFlanschDS As System.Windows.Forms.ComboBox
+    Friend WithEvents CboAnsaugkasten As System.Windows.Forms.ComboBox
     Friend WithEvents CboZubehoer As System.Windows.Forms.ComboBox
     Friend WithEvents TxtAuftrag As System.Windows.Forms.TextBox
     Friend WithEvents TxtAngebot As System.Windows.Forms.TextBox
@@ -66,6 +67,7 @@ Partial Class MainForm2
         CboDreh = New System.Windows.Forms.ComboBox()
         CboFlanschSS = New System.Windows.Forms.ComboBox()
         CboFlanschDS = New System.Windows.Forms.ComboBox()
+        CboAnsaugkasten = New System.Windows.Forms.ComboBox()
         CboZubehoer = New System.Windows.Forms.ComboBox()
         TxtAuftrag = New System.Windows.Forms.TextBox()
         TxtAngebot = New System.Windows.Forms.TextBox()
@@ -111,6 +113,8 @@ Partial Class MainForm2
         LblFlanschDS.Size = New System.Drawing.Size(150, 18)
         CboFlanschDS.Location = New System.Drawing.Point(170, 124)
         CboFlanschDS.Size = New System.Drawing.Size(180, 21)
+        CboAnsaugkasten.Location = New System.Drawing.Point(370, 376)
+        CboAnsaugkasten.Size = New System.Drawing.Size(180, 21)
         Label4.Location = New System.Drawing.Point(12, 155)
         Label4.Size = New System.Drawing.Size(150, 18)
         CboZubehoer.Location = New System.Drawing.Point(170, 152)
@@ -190,6 +194,7 @@ Partial Class MainForm2
         CboDreh.Name = "CboDreh"
         CboFlanschSS.Name = "CboFlanschSS"
         CboFlanschDS.Name = "CboFlanschDS"
+        CboAnsaugkasten.Name = "CboAnsaugkasten"
         CboZubehoer.Name = "CboZubehoer"
         TxtAuftrag.Name = "TxtAuftrag"
         TxtAngebot.Name = "TxtAngebot"
@@ -218,6 +223,7 @@ Partial Class MainForm2
         CboDreh.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         CboFlanschSS.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         CboFlanschDS.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        CboAnsaugkasten.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         CboZubehoer.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         ' ComboBoxSelectionChanged tells the rotation combo and the housing-position combo apart by
         ' their names (texts 7181 and 7329).
@@ -257,6 +263,7 @@ Partial Class MainForm2
         Controls.Add(CboDreh)
         Controls.Add(CboFlanschSS)
         Controls.Add(CboFlanschDS)
+        Controls.Add(CboAnsaugkasten)
         Controls.Add(CboZubehoer)
         Controls.Add(TxtAuftrag)
         Controls.Add(TxtAngebot)

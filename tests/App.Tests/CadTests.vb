@@ -77,6 +77,7 @@ Public Class CadTests
                                                               lists.Add({form.TxtBauform.Text, form.TxtJahr.Text})
                                                               lists.Add(Items(form.CboDreh))
                                                               lists.Add(Items(form.CboStellung))
+                                                              lists.Add(Items(form.CboAnsaugkasten))
                                                               lists.Add(Items(form.CboFlanschSS))
                                                               lists.Add(Items(form.CboZubehoer))
                                                               lists.Add({CStr(form.CboZubehoer.Visible), CStr(form.ChkHaube.Visible), CStr(form.ChkIso.Visible), CStr(form.ChkMail.Checked)})
@@ -86,9 +87,10 @@ Public Class CadTests
         Assert.Equal({"1185", Right(CStr(Year(Now)), 2)}, lists(0))
         Assert.Equal({AppState.Settings.capt(720), AppState.Settings.capt(721)}, lists(1))
         Assert.Equal({" 10197", " 10202", " 10207", " 10214", " 10221", " 10228", " 10235"}, lists(2))
-        Assert.Equal({"-", "DIN 24154 R1", "DIN 24154 R2"}, lists(3))
-        Assert.Equal({"15937", " 10214", "15944"}, lists(4))
-        Assert.Equal({"False", "True", "False", "True"}, lists(5))
+        Assert.Equal({" 10197", " 10221"}, lists(3))
+        Assert.Equal({"-", "DIN 24154 R1", "DIN 24154 R2"}, lists(4))
+        Assert.Equal({"15937", " 10214", "15944"}, lists(5))
+        Assert.Equal({"False", "True", "False", "True"}, lists(6))
     End Sub
 
     <Fact>
@@ -170,6 +172,7 @@ Public Class CadTests
         Assert.Contains("15430" & vbTab & "4711", rows)
         Assert.Contains("15446" & vbTab & "100042", rows)
         Assert.Contains("15603" & vbTab & "250", rows)
+        Assert.Contains("15299" & vbTab & " 10197", rows)
         Assert.Contains("16301" & vbTab & "0", rows)
     End Sub
 

@@ -185,6 +185,13 @@ Friend NotInheritable Class DsListHolder
     End Function
 End Class
 
+' Inlet-box position combo.
+Friend NotInheritable Class Vine
+    Friend Shared Function Invoke(ByVal form As MainForm2) As ComboBox
+        Return form.CboAnsaugkasten
+    End Function
+End Class
+
 ' Send-mail check box.
 Friend NotInheritable Class Sentinel1033
     Friend Shared Function GetControl(ByVal form As MainForm2) As CheckBox
