@@ -38,20 +38,21 @@ Namespace Ventilation
                 End If
                 .Stell = RetStell(Me)
                 .Dreh = ModulVar.Y_stehV(ModulVar.Y_StehTxt(RetDreh(Me)))
-                .masstab = ""
-                .BLATT = ""
+                ' The twin form's values (CadDataForm.FillCadData) where this piece has lost them.
+                .masstab = TextResources.GetResource(561)
+                .BLATT = TextResources.GetResource(648)
                 .Benutzer = ModulVar.Y_stehV(AppState.CurrentUserData.Telefon)
-                .druck = ""
-                .DXF = ""
+                .druck = TextFormatter.Apply(SingletonHolder133.Apply(PayloadReader.ReadInt32(26196)))
+                .DXF = TextResources.GetResource(561)
                 If RRend(Me) Then .InEx = TextResources.GetResource(561) Else .InEx = TextResources.GetResource(607)
-                If AppState.PathSettings.eMail.sendemail Then .eMail = "" Else .eMail = ""
-                .Sprache = ""
-                .Projekt = ""
-                .jahr = ""
+                If AppState.PathSettings.eMail.sendemail Then .eMail = TextResources.GetResource(607) Else .eMail = TextResources.GetResource(561)
+                .Sprache = TextFormatter.Apply(SingletonHolder133.Apply(PayloadReader.ReadInt32(26200)))
+                .Projekt = Sentinel053.Apply(SingletonHolder133.Apply(PlanNumberSource.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26204))
+                .jahr = Sentinel053.Apply(SingletonHolder133.Apply(PlanNumberSource.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26208))
                 If Len(.jahr) = PayloadReader.ReadInt32(30140) Then .jahr = SelfHolder110.FormatText(TextResources.GetResource(561), .jahr)
-                .monat = ""
+                .monat = Sentinel053.Apply(SingletonHolder133.Apply(PlanMonthSource.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26212))
                 If Len(.monat) = PayloadReader.ReadInt32(30144) Then .monat = SelfHolder110.FormatText(TextResources.GetResource(561), .monat)
-                .tage = ""
+                .tage = Sentinel053.Apply(SingletonHolder133.Apply(Inlet.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26216))
                 If Len(.tage) = PayloadReader.ReadInt32(30148) Then .tage = SelfHolder110.FormatText(TextResources.GetResource(561), .tage)
                 ' The Boolean becomes 1 or 0 so it can be compared with the integer read. Both
                 ' branches set AN, aufn and aufn1.

@@ -305,6 +305,27 @@ Friend NotInheritable Class ValueConverter
     End Function
 End Class
 
+''' <summary>Year of a date (DateAndTime.Year).</summary>
+Friend NotInheritable Class PlanNumberSource
+    Friend Shared Function Apply(ByVal value As Date) As Integer
+        Return DateAndTime.Year(value)
+    End Function
+End Class
+
+''' <summary>Month of a date (DateAndTime.Month).</summary>
+Friend NotInheritable Class PlanMonthSource
+    Friend Shared Function Apply(ByVal value As Date) As Integer
+        Return DateAndTime.Month(value)
+    End Function
+End Class
+
+''' <summary>Day of a date (DateAndTime.Day).</summary>
+Friend NotInheritable Class Inlet
+    Friend Shared Function Apply(ByVal value As Date) As Integer
+        Return DateAndTime.Day(value)
+    End Function
+End Class
+
 ''' <summary>A new two-dimensional String array with the given upper bounds.</summary>
 Friend NotInheritable Class SingletonHolder123
     Friend Shared Function Combine(ByVal bound1 As Integer, ByVal bound2 As Integer) As String(,)
