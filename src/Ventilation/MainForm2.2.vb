@@ -53,6 +53,11 @@ Partial Friend Class MainForm2
         SingletonHolder1262.Apply(Sentinel1033.GetControl(Me), AppState.PathSettings.eMail.sendemail)
 
         UpdateBauformVisibility()
+        ' The twin form's rule (CadDataForm.OnFormLoad): the designs 6440 and 3276 have no inlet box.
+        If SingletonHolder0102.Compare(AppState.ActiveFan.Vorgabe.BAUFORM, TextResources.GetResource(6440), PayloadReader.ReadInt32(24684) <> 0) = PayloadReader.ReadInt32(24688) Or
+           SingletonHolder0102.Compare(AppState.ActiveFan.Vorgabe.BAUFORM, TextResources.GetResource(3276), PayloadReader.ReadInt32(24692) <> 0) = PayloadReader.ReadInt32(24696) Then
+            Hub.Apply(Vine.Invoke(Me), PayloadReader.ReadInt32(24700) <> 0)
+        End If
 
         With AppState.Settings
             IntReader.Add(Sentinel0372.GetItems(SingletonHolder1452.GetControl(Me)), .capt(PayloadReader.ReadInt32(28144)))
