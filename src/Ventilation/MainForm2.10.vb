@@ -34,6 +34,8 @@ Partial Friend Class MainForm2
         Dim lbp As New List(Of String)
         With _cadDataItems(0)
             For i As Integer = 0 To UBound(.CADWert)
+                ' Rows the accessory tables reserved but did not fill are left out.
+                If .CADVariable(i) Is Nothing AndAlso .CADWert(i) Is Nothing Then Continue For
                 cad.Add(.CADVariable(i) & vbTab & .CADWert(i))
                 If .LBPVariable(i) <> "" Then lbp.Add(.LBPVariable(i) & vbTab & .CADVariable(i) & vbTab & .CADWert(i))
             Next

@@ -140,6 +140,22 @@ Public Class CadTests
         Return True
     End Function
 
+    ' One accessory in the first slot of the suction side, as the accessory editor leaves it: its
+    ' list entry (row 14), its marker (row 1, "561" for an empty slot) and no size error.
+    Private Shared Sub PlaceAccessory(ByVal form As MainForm2)
+        With form.CadListItems(0)
+            .Zubehor_Fehler = 0
+            For slot As Integer = 0 To 7
+                .Z_Prop(1, slot) = "561"
+            Next
+            .Z_Prop(1, 0) = "5"
+            .Z_Prop(14, 0) = "1"
+            .Zub_List = New String(7, 3) {}
+            .Zub_List(1, 1) = "250"
+            .Zub_List(2, 1) = "315"
+        End With
+    End Sub
+
     <Fact>
     Public Sub DrawingWritesTheTableWithTheNextNumberAndMailsItToTheCadAddress()
         Dim window As TELSANIX.FrmAnzeige = WithDesignedFan()
@@ -153,6 +169,7 @@ Public Class CadTests
                          Dim seen As List(Of String) = OnOrderForm(window, Sub(form)
                                                                                form.TxtAuftrag.Text = "4711"
                                                                                form.ChkMail.Checked = True
+                                                                               PlaceAccessory(form)
                                                                                form.BtnOK.PerformClick()
                                                                                table = form.CadFileName(14498)
                                                                                status = form.TxtStatus.Text
@@ -173,7 +190,10 @@ Public Class CadTests
         Assert.Contains("15446" & vbTab & "100042", rows)
         Assert.Contains("15603" & vbTab & "250", rows)
         Assert.Contains("15299" & vbTab & " 10197", rows)
-        Assert.Contains("16301" & vbTab & "0", rows)
+        Assert.Contains("16301" & vbTab & "1", rows)
+        Assert.Contains("16340116353" & vbTab & "250", rows)
+        Assert.Contains("16340116372" & vbTab & "315", rows)
+        Assert.Contains("163401163871615" & "5" & vbTab & "5", rows)
     End Sub
 
     <Fact>
