@@ -94,7 +94,7 @@ Public Class CadTests
     End Sub
 
     <Fact>
-    Public Sub RotationRefillsThePositionsAndOkNeedsAnOrderOrAnOfferWithPosition()
+    Public Sub RotationRefillsThePositionsOkNeedsAnOrderOrAnOfferWithPositionAndAccessoriesShowTheirList()
         Dim window As TELSANIX.FrmAnzeige = WithDesignedFan()
         Dim states As New List(Of String)
 
@@ -111,9 +111,11 @@ Public Class CadTests
                                 form.TxtPosition.Text = ""
                                 form.TxtAuftrag.Text = "4711"
                                 states.Add(CStr(form.BtnOK.Enabled) & CStr(form.TxtAngebot.Enabled) & CStr(form.TxtPosition.Enabled))
+                                Raise(form.EnableCheck, "OnClick", EventArgs.Empty)
+                                states.Add(CStr(form.CboZubehoer.Visible))
                             End Sub)
 
-        Assert.Equal({"False", " 10197| 10207| 10214| 10221= 10207", "FalseFalse", "True", "TrueFalseFalse"}, states.ToArray())
+        Assert.Equal({"False", " 10197| 10207| 10214| 10221= 10207", "FalseFalse", "True", "TrueFalseFalse", "True"}, states.ToArray())
     End Sub
 
     ' A free port on the loopback for an SMTP stand-in of the test, written into the program's
