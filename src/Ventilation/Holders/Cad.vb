@@ -343,13 +343,6 @@ Friend NotInheritable Class InstanceHolder011
     End Function
 End Class
 
-''' <summary>Write of a two-dimensional array cell: values(index1, index2) = value.</summary>
-Friend NotInheritable Class Zone
-    Friend Shared Sub Invoke(ByVal values As Array, ByVal index1 As Integer, ByVal index2 As Integer, ByVal value As Object)
-        values.SetValue(value, index1, index2)
-    End Sub
-End Class
-
 ''' <summary>RVent2 Ausgabe: the CAD list's housing positions from the limit data.</summary>
 Friend NotInheritable Class CadListLoader
     Friend Shared Sub Load(ByVal service As RVent2.Ausgabe, ByRef list As RVent2.Obj_CADListe, ByVal data As DataSet)

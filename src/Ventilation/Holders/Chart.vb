@@ -178,6 +178,9 @@ Friend NotInheritable Class HandleSlot146
     Friend Shared Function Invoke() As Cursor
         Return Resolve()
     End Function
+    Friend Shared Function Execute() As Cursor
+        Return Resolve()
+    End Function
 End Class
 
 Friend NotInheritable Class ImageSourceConverter

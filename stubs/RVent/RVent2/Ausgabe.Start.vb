@@ -65,10 +65,12 @@ Partial Public Class Ausgabe
 
     ''' <summary>
     ''' Opens the user database: True when the user data file is there. Its control data (the CAD
-    ''' order's tables, Steuerdaten.xml) go into controlData.
+    ''' order's tables, Steuerdaten.xml) go into controlData, and the accessory table (CAD
+    ''' accessories and their pictures, Zubehoer.xml) once.
     ''' </summary>
     Public Function UserDBOeffnen(ByVal appPath As String, ByVal tag As String, ByVal user As obj_UserData, ByVal controlData As DataSet) As Boolean
         If File.Exists(DataFiles.FullName("Steuerdaten.xml")) Then controlData.Merge(DataFiles.Load("Steuerdaten.xml"))
+        If Not controlData.Tables.Contains("28371") Then controlData.Merge(DataFiles.Load("Zubehoer.xml"))
         Return File.Exists(DataFiles.FullName("Benutzer.xml"))
     End Function
 
@@ -397,6 +399,9 @@ Partial Public Class Ausgabe
             hit.Knr_Pw = CInt(row("Knr_Pw"))
             hit.D2smin = CDec(row("D2"))
             hit.D2smax = CDec(row("D2"))
+            hit.AO = CDec(row("AO"))
+            hit.DOB = CDec(row("DOB"))
+            hit.DOH = CDec(row("DOH"))
             hits.Add(hit)
             hitRows.Add(row)
         Next
@@ -482,6 +487,26 @@ Partial Public Class Ausgabe
             End If
         Next
         Return 0
+    End Function
+
+    ''' <summary>
+    ''' The speed (1/min, rounded up) of the specification's type (its catalogue row of type and
+    ''' design) at the operating point bp by the fan laws: the speed at which it meets the point
+    ''' (see Drehzahl, the pressure taken back to standard density), its top speed nmax where
+    ''' that is higher or the curve never meets the point, its catalogue speed n0 for a point
+    ''' without flow or pressure; 0 for a type the catalogue lacks.
+    ''' </summary>
+    Private Function Typdrehzahl(ByVal spec As obj_VorgabeListe, ByVal bp As obj_Betriebspunkt) As Decimal
+        For Each row As DataRow In DataFiles.Load("Katalog.xml").Tables("22632").Rows
+            If CStr(row("Typ")) <> spec.TYP OrElse CStr(row("Bauform")) <> spec.BAUFORM Then Continue For
+            Dim n As Double = CDbl(row("n0"))
+            If bp.Vorgabe.Vol > 0 AndAlso bp.Vorgabe.dP > 0 Then
+                n = Drehzahl(row, bp.Vorgabe.Vol, bp.Vorgabe.dP * KennfeldDichte / bp.Daten.Rho(0))
+                If n <= 0 OrElse n > CDbl(row("nmax")) Then n = CDbl(row("nmax"))
+            End If
+            Return CDec(Math.Ceiling(n))
+        Next
+        Return 0D
     End Function
 
     ' The points (phi, psi) of a characteristic set, from the table KennwerteLaden read.
