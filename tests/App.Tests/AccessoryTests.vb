@@ -28,7 +28,7 @@ Public Class AccessoryTests
     End Function
 
     ' A click on a slot, with the picker answered by choosing the accessory named.
-    Private Shared Sub Place(ByVal editor As MainForm5, ByVal slot As Integer, ByVal accessory As String)
+    Friend Shared Sub Place(ByVal editor As MainForm5, ByVal slot As Integer, ByVal accessory As String)
         Dim answer As EventHandler =
             Sub(sender, e)
                 For Each open As Form In Application.OpenForms

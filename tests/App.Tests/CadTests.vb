@@ -142,20 +142,26 @@ Public Class CadTests
         Return True
     End Function
 
-    ' One accessory in the first slot of the suction side, as the accessory editor leaves it: its
-    ' list entry (row 14), its marker (row 1, "561" for an empty slot) and no size error.
+    ' The suction flange chosen on the order form opens the accessory editor as a dialog; its
+    ' first slot gets a damper from the picker, and the editor is closed again.
     Private Shared Sub PlaceAccessory(ByVal form As MainForm2)
-        With form.CadListItems(0)
-            .Zubehor_Fehler = 0
-            For slot As Integer = 0 To 7
-                .Z_Prop(1, slot) = "561"
-            Next
-            .Z_Prop(1, 0) = "5"
-            .Z_Prop(14, 0) = "1"
-            .Zub_List = New String(7, 3) {}
-            .Zub_List(1, 1) = "250"
-            .Zub_List(2, 1) = "315"
-        End With
+        Dim placed As Boolean = False
+        Dim answer As EventHandler =
+            Sub(sender, e)
+                For Each editor As MainForm5 In Application.OpenForms.OfType(Of MainForm5).ToList()
+                    If placed OrElse Not editor.Visible Then Exit Sub
+                    placed = True
+                    AccessoryTests.Place(editor, 0, "Drosselklappe")
+                    editor.Close()
+                Next
+            End Sub
+        AddHandler Application.Idle, answer
+        Try
+            form.CboFlanschSS.SelectedIndex = 1
+        Finally
+            RemoveHandler Application.Idle, answer
+        End Try
+        Assert.True(placed)
     End Sub
 
     <Fact>
@@ -193,9 +199,12 @@ Public Class CadTests
         Assert.Contains("15603" & vbTab & "250", rows)
         Assert.Contains("15299" & vbTab & " 10197", rows)
         Assert.Contains("16301" & vbTab & "1", rows)
-        Assert.Contains("16340116353" & vbTab & "250", rows)
-        Assert.Contains("16340116372" & vbTab & "315", rows)
-        Assert.Contains("163401163871615" & "5" & vbTab & "5", rows)
+        ' The damper from the editor: its length and weight from the accessory table, its name,
+        ' and its inlet end sized to the fan's inlet.
+        Assert.Contains("16340116353" & vbTab & "150", rows)
+        Assert.Contains("16340116372" & vbTab & "8", rows)
+        Assert.Contains("1634011638716155" & vbTab & "Drosselklappe", rows)
+        Assert.Contains("1634011638716172" & vbTab & "200", rows)
     End Sub
 
     <Fact>
