@@ -36,7 +36,6 @@ Partial Class MainForm2
             ' An empty current entry falls back to a label that is also in sizeList, so the
             ' marking step below can still find an item.
             If SingletonHolder0102.Execute(formText, "", PayloadReader.ReadInt32(28460) <> 0) = PayloadReader.ReadInt32(28464) Then formText = TextResources.GetResource(10221)
-            Dim layoutName As String
             For c = PayloadReader.ReadInt32(28476) To SentinelHolder141.Execute(CadListItems(PayloadReader.ReadInt32(28468)).GHAuschluss, PayloadReader.ReadInt32(28472)) Step PayloadReader.ReadInt32(28520)
                 With CadListItems(PayloadReader.ReadInt32(28480)).GHAuschluss(c)
                     ' An entry counts only if its type, rotation and AKst all match. Its GHst then
@@ -76,10 +75,6 @@ Partial Class MainForm2
             For c = PayloadReader.ReadInt32(28576) To InstanceHolder262.Invoke(Sentinel0372.Invoke(InstanceHolder65.Invoke(Me))) - PayloadReader.ReadInt32(28572) Step PayloadReader.ReadInt32(28584)
                 If StringHelper.Execute(Sentinel1294.Invoke(Sentinel0372.Invoke(InstanceHolder65.Invoke(Me)), c), formText, PayloadReader.ReadInt32(28580) <> 0) Then InstanceHolder1142.Invoke(InstanceHolder65.Invoke(Me), c)
             Next
-            ' The layout name is derived from the same type name used for filtering above.
-            layoutName = Jigsaw.Execute(SingletonHolder100.Invoke(HandleSlot103.Invoke(Me)), PayloadReader.ReadInt32(28588))
-            LoadLayout(layoutName)
-            ' This runs after LoadLayout so the control states reflect the newly loaded layout.
             UpdateControlStates()
         ElseIf SingletonHolder0102.Execute(Sentinel0414.Invoke(selectedBox), TextResources.GetResource(7329), PayloadReader.ReadInt32(28592) <> 0) = PayloadReader.ReadInt32(28596) Then
             If SingletonHolder0102.Execute(AkzConverter.Invoke(InstanceHolder65.Invoke(Me)), TextResources.GetResource(10214), PayloadReader.ReadInt32(28600) <> 0) = PayloadReader.ReadInt32(28604) And SingletonHolder0102.Execute(AppState.ActiveFan.Vorgabe.BAUFORM, TextResources.GetResource(3241), PayloadReader.ReadInt32(28608) <> 0) <> PayloadReader.ReadInt32(28612) Then
@@ -97,6 +92,37 @@ Partial Class MainForm2
                         matches(SentinelHolder141.Execute(matches, PayloadReader.ReadInt32(28676))) = SingletonHolder133.Execute(.AKst)
                     End If
                 End With
+            Next
+
+            ' The inlet-box list from the positions just collected: the twin form's fill of its
+            ' inlet-box combo (CadDataForm.LoadHousingData), joined here with its offsets. The
+            ' current text is read before the list is cleared, and an empty one falls back to a
+            ' default.
+            Dim pipingText As String = AkzConverter.Invoke(Vine.Invoke(Me))
+            If SingletonHolder0102.Apply(pipingText, "", PayloadReader.ReadInt32(25144) <> 0) = PayloadReader.ReadInt32(25148) Then pipingText = TextResources.GetResource(10202)
+
+            InstanceHolder0832.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me)))
+
+            For c = PayloadReader.ReadInt32(25212) To SentinelHolder141.Apply(sizeList, PayloadReader.ReadInt32(25208)) Step PayloadReader.ReadInt32(25248)
+                found = PayloadReader.ReadInt32(25216) <> 0
+                For d = PayloadReader.ReadInt32(25224) To SentinelHolder141.Apply(matches, PayloadReader.ReadInt32(25220)) Step PayloadReader.ReadInt32(25240)
+                    If SingletonHolder0102.Apply(sizeList(c), matches(d), PayloadReader.ReadInt32(25228) <> 0) = PayloadReader.ReadInt32(25232) Then
+                        found = PayloadReader.ReadInt32(25236) <> 0
+                        Exit For
+                    End If
+                Next
+                If If(found, 1, 0) = PayloadReader.ReadInt32(25244) Then
+                    Dim addedIndex As Integer = IntReader.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me)), sizeList(c))
+                End If
+            Next
+
+            ' Default selection, kept when no item matches the saved inlet-box text.
+            InstanceHolder1142.Invoke(Vine.Invoke(Me), PayloadReader.ReadInt32(25252))
+
+            For c = PayloadReader.ReadInt32(25260) To InstanceHolder262.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me))) - PayloadReader.ReadInt32(25256) Step PayloadReader.ReadInt32(25268)
+                If StringHelper.Apply(Sentinel1294.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me)), c), pipingText, PayloadReader.ReadInt32(25264) <> 0) Then
+                    InstanceHolder1142.Invoke(Vine.Invoke(Me), c)
+                End If
             Next
         End If
     End Sub

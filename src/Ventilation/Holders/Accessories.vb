@@ -106,15 +106,6 @@ Friend NotInheritable Class FormStateReader
     End Function
 End Class
 
-Partial Friend NotInheritable Class Sentinel0872
-    Friend Shared Function Apply(ByVal control As Control) As Control.ControlCollection
-        Return GetTarget(control)
-    End Function
-    Friend Shared Function Execute(ByVal control As Control) As Control.ControlCollection
-        Return GetTarget(control)
-    End Function
-End Class
-
 ''' <summary>
 ''' Shows the wait cursor while the program works on (the toolkit's Cursor.Current, which goes
 ''' back by itself when the window takes messages again).
@@ -125,30 +116,4 @@ Friend NotInheritable Class AutoCursor
     End Sub
 End Class
 
-End Namespace
-
-Namespace Ventilation
-Partial Friend NotInheritable Class SelfHolder135
-    Friend Shared Function Apply(ByVal value As Object) As Integer
-        Return Execute(value)
-    End Function
-End Class
-
-Partial Friend NotInheritable Class InstanceHolder1292
-    Friend Shared Function Apply(ByVal text As String) As Double
-        Return Parse(text)
-    End Function
-End Class
-
-Partial Friend NotInheritable Class HandleSlot146
-    Friend Shared Function Execute() As Cursor
-        Return Resolve()
-    End Function
-End Class
-
-Partial Friend NotInheritable Class SingletonHolder1222
-    Friend Shared Function Execute(ByVal value As Double) As Double
-        Return Apply(value)
-    End Function
-End Class
 End Namespace

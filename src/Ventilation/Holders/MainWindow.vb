@@ -148,6 +148,9 @@ Friend NotInheritable Class InstanceHolder019
     Friend Shared Sub Run(ByVal form As Form)
         form.Close()
     End Sub
+    Friend Shared Sub Invoke(ByVal form As Form)
+        Run(form)
+    End Sub
 End Class
 
 Friend NotInheritable Class InstanceHolder0402
@@ -239,6 +242,12 @@ Friend NotInheritable Class InstanceHolder1292
         Return Parse(text)
     End Function
     Friend Shared Function Execute(ByVal text As String) As Double
+        Return Parse(text)
+    End Function
+    Friend Shared Function ToDouble(ByVal text As String) As Double
+        Return Invoke(text)
+    End Function
+    Friend Shared Function Apply(ByVal text As String) As Double
         Return Parse(text)
     End Function
 End Class
@@ -392,6 +401,9 @@ Friend NotInheritable Class SelfHolder135
     Friend Shared Function ToIndex(ByVal value As Object) As Integer
         Return Execute(value)
     End Function
+    Friend Shared Function Apply(ByVal value As Object) As Integer
+        Return Execute(value)
+    End Function
 End Class
 
 Friend NotInheritable Class SelfHolder147
@@ -489,6 +501,12 @@ Friend NotInheritable Class Sentinel0872
         Return GetTarget(control)
     End Function
     Friend Shared Function Invoke(ByVal control As Control) As Control.ControlCollection
+        Return GetTarget(control)
+    End Function
+    Friend Shared Function Apply(ByVal control As Control) As Control.ControlCollection
+        Return GetTarget(control)
+    End Function
+    Friend Shared Function Execute(ByVal control As Control) As Control.ControlCollection
         Return GetTarget(control)
     End Function
 End Class
@@ -684,6 +702,9 @@ Friend NotInheritable Class SingletonHolder1222
         Return Apply(value)
     End Function
     Friend Shared Function GetValue(ByVal value As Double) As Double
+        Return Apply(value)
+    End Function
+    Friend Shared Function Execute(ByVal value As Double) As Double
         Return Apply(value)
     End Function
 End Class
