@@ -1,7 +1,7 @@
 ' Another program's code that came with MainForm2.vb: a unit-of-quantity layout read from that
 ' program's key lists (zf_getCadAufruf, ListAlleZBs, schlüsselZBListe, getCadWert, glb_z*) and
 ' its input flag activeKONTROLLvar. None of these exists in this program, so the file stays out of
-' the build (README, "Not in the build").
+' the build (README, "What stays out of the build").
 Namespace Ventilation
 Partial Class MainForm2
     Inherits System.Windows.Forms.Form
