@@ -486,4 +486,26 @@ Public Class DesignTests
         RunAnswered(AddressOf design.BeendenToolStripMenuItem.PerformClick)
         Assert.True(design.IsDisposed)
     End Sub
+
+    <Fact>
+    Public Sub DesignTabConfirmAcceptsAFanChosenOnTheChartAtItsPoint()
+        ' The chart gives RF1-250 its speed for 600 m³/h at 800 Pa; the design form's confirm
+        ' recalculates the same point with that speed as the limit.
+        ChooseFan(600.0F / 3600.0F, 800.0F, design:="KR1")
+        AppState.HasAdminRights = True
+        Dim design As ItemListForm = AppServiceHub.Forms.InputForm
+        RunAnswered(AddressOf design.Show)
+        Try
+            Assert.Equal(AppState.ActiveFan.Vorgabe.Nb, CDec(Val(design.TextBox6.Text)))
+            OpenedMessages.Clear()
+
+            RunAnswered(AddressOf design.Button1.PerformClick)
+
+            Assert.Empty(OpenedMessages)
+            Assert.True(AppState.IsValid)
+            Assert.Equal("RF1-250", AppState.ActiveFan.Vorgabe.TYP)
+        Finally
+            design.Close()
+        End Try
+    End Sub
 End Class

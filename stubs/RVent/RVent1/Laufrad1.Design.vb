@@ -11,9 +11,10 @@ Imports RVent2
 Namespace RVent1
 Partial Public Class Laufrad1
 
-    ' Density of standard air (kg/m³) of the catalogue curves.
-    Private Const Normdichte As Double = 1.2
-    Private Const Kelvin As Double = 273.15
+    ' Air as the program presets an operating point: 101325 Pa, and the gas constant (J/(kg K))
+    ' that gives it 1.205 kg/m³ at 20 °C, R = P / (rho (20 + 273)).
+    Private Const Luftdruck As Single = 101325
+    Private Const Luftkonstante As Single = CSng(101325 / (1.205 * 293))
     ' Steel (t/m³) when no material is known.
     Private Const Stahldichte As Double = 7.85
     ' Allowed torsional stress of the shaft (N/mm²).
@@ -52,18 +53,17 @@ Partial Public Class Laufrad1
             fan.Meldung = meldungen.ToArray()
             Return
         End If
-        ' The curves are for standard air: the pressure is taken back to that density.
         Dim rho As Double = Dichte(fan)
-        Dim dpNorm As Double = dp * Normdichte / rho
 
         Dim bester As DataRow = Nothing
         Dim besteDrehzahl As Double = 0
         Dim bestePreis As Decimal = Decimal.MaxValue
         For Each row As DataRow In Kandidaten(fan.Vorgabe)
-            Dim n As Double = Drehzahl(row, v, dpNorm)
+            Dim n As Double = Drehzahl(row, v, dp, rho)
             Dim grenze As Double = CDbl(row("nmax"))
             If fan.Vorgabe.Nb > 0 Then grenze = Math.Min(grenze, CDbl(fan.Vorgabe.Nb))
-            If n <= 0 OrElse n > grenze Then Continue For
+            ' Speeds count in whole 1/min, as the fan gets its speed rounded up below.
+            If n <= 0 OrElse Math.Ceiling(n) > Math.Ceiling(grenze) Then Continue For
             Dim preis As Decimal = Typpreis(CStr(row("Typ")))
             If bester Is Nothing OrElse preis < bestePreis OrElse (preis = bestePreis AndAlso CDbl(row("D2")) < CDbl(bester("D2"))) Then
                 bester = row
@@ -466,23 +466,11 @@ Partial Public Class Laufrad1
         Return liste
     End Function
 
-    ' The speed (1/min) at which the type delivers v (m³/s) against p (Pa, standard air): the
-    ' pressure curve psi(phi) cut with the parabola psi = k phi² of the point, 0 when out of reach.
-    Private Function Drehzahl(ByVal row As DataRow, ByVal v As Double, ByVal p As Double) As Double
+    ' The speed (1/min) at which the type delivers v (m³/s) against p (Pa) at the density rho:
+    ' its pressure curve solved as the chart does it (Ausgabe.Kurvendrehzahl), 0 when out of reach.
+    Private Function Drehzahl(ByVal row As DataRow, ByVal v As Double, ByVal p As Double, ByVal rho As Double) As Double
         Dim punkte As List(Of Double()) = Kurve(CInt(row("Knr_dp")))
-        Dim d2 As Double = CDbl(row("D2"))
-        Dim flaeche As Double = Math.PI / 4 * d2 * d2
-        Dim k As Double = p * flaeche * flaeche / (Normdichte / 2 * v * v)
-        For i As Integer = 1 To punkte.Count - 1
-            Dim f0 As Double = punkte(i - 1)(1) - k * punkte(i - 1)(0) ^ 2
-            Dim f1 As Double = punkte(i)(1) - k * punkte(i)(0) ^ 2
-            If f0 >= 0 AndAlso f1 <= 0 AndAlso f0 <> f1 Then
-                Dim phi As Double = punkte(i - 1)(0) + (punkte(i)(0) - punkte(i - 1)(0)) * f0 / (f0 - f1)
-                If phi <= 0 Then Return 0
-                Return 60 * v / (flaeche * phi) / (Math.PI * d2)
-            End If
-        Next
-        Return 0
+        Return Ausgabe.Kurvendrehzahl(punkte.ConvertAll(Function(x) CSng(x(0))).ToArray(), punkte.ConvertAll(Function(x) CSng(x(1))).ToArray(), CDbl(row("D2")), v, p, rho)
     End Function
 
     ' Shaft power (kW) from the power set: lambda(phi) rho/2 u2³ A.
@@ -513,11 +501,20 @@ Partial Public Class Laufrad1
         Return punkte
     End Function
 
-    ' Gas density at the inlet temperature T1 (°C), from standard air at 20 °C.
+    ' Gas density at the inlet temperature T1 (°C), as the chart side works out a point's
+    ' (Ausgabe.GasdatenSetzen): with the gas of the fan's design point, else with air as the
+    ' program presets a point.
     Private Shared Function Dichte(ByVal fan As obj_Ventilator) As Double
-        Dim t As Double = CDbl(fan.Vorgabe.T1) + Kelvin
-        If t <= 0 Then Return Normdichte
-        Return Normdichte * (20 + Kelvin) / t
+        Dim punkt As New obj_Betriebspunkt
+        If fan.BP IsNot Nothing AndAlso fan.BP1 <= UBound(fan.BP) Then
+            punkt.Vorgabe = fan.BP(fan.BP1).Vorgabe
+        Else
+            punkt.Vorgabe.P = Luftdruck
+            punkt.Vorgabe.R = Luftkonstante
+        End If
+        punkt.Vorgabe.T = CSng(fan.Vorgabe.T1)
+        Ausgabe.GasdatenSetzen(punkt, 0)
+        Return punkt.Daten.Rho(0)
     End Function
 
     ' First-pass dimensions still 0: sheet thicknesses by the diameter, the blade count.

@@ -152,39 +152,46 @@ Partial Public Class Ausgabe
         Return CSng(fan.Vorgabe.D2smin)
     End Function
 
-    ' Along a point's system parabola dp ~ V², psi = k phi² with k = 2 dp A² / (rho V²) at every
-    ' speed, so where the curve (straight between its points) meets psi = k phi² gives phi, and
-    ' u2 = V / (phi A) the speed. 0 when the curve does not reach the point.
+    ' The speed at which the fan's curve meets the operating point (see Kurvendrehzahl), at the
+    ' point's density. 0 when the curve does not reach the point.
     Private Shared Function PassendeDrehzahl(ByRef fan As obj_Ventilator, ByVal index As Integer) As Single
         GasdatenSetzen(fan.BP(index), 0)
-        Dim v As Single = fan.BP(index).Vorgabe.Vol
-        Dim dp As Single = fan.BP(index).Vorgabe.dP
-        Dim rho As Single = fan.BP(index).Daten.Rho(0)
-        Dim d2 As Single = Durchmesser(fan)
-        Dim a As Double = Math.PI / 4 * d2 * d2
-        If v <= 0 OrElse dp <= 0 OrElse rho <= 0 OrElse d2 <= 0 OrElse fan.Kennlinie.Phi Is Nothing Then Return 0
-        Dim k As Double = 2 * dp * a * a / (rho * v * v)
-        With fan.Kennlinie
-            For j As Integer = 1 To UBound(.Phi)
-                If .Phi(j) = .Phi(j - 1) Then Continue For
-                ' On this piece psi = c + s phi, so k phi² - s phi - c = 0.
-                Dim s As Double = (.Psi(j) - .Psi(j - 1)) / (.Phi(j) - .Phi(j - 1))
-                Dim c As Double = .Psi(j - 1) - s * .Phi(j - 1)
-                Dim diskriminante As Double = s * s + 4 * k * c
-                If diskriminante < 0 Then Continue For
-                For Each phi As Double In New Double() {(s + Math.Sqrt(diskriminante)) / (2 * k), (s - Math.Sqrt(diskriminante)) / (2 * k)}
-                    If phi > 0 AndAlso phi >= Math.Min(.Phi(j - 1), .Phi(j)) AndAlso phi <= Math.Max(.Phi(j - 1), .Phi(j)) Then
-                        Return CSng(60 * v / (phi * a) / (Math.PI * d2))
-                    End If
-                Next
-            Next
+        With fan.BP(index)
+            Return CSng(Kurvendrehzahl(fan.Kennlinie.Phi, fan.Kennlinie.Psi, Durchmesser(fan), .Vorgabe.Vol, .Vorgabe.dP, .Daten.Rho(0)))
         End With
+    End Function
+
+    ''' <summary>
+    ''' The speed (1/min) at which a curve psi(phi) of an impeller of diameter d2 (m) delivers v
+    ''' (m³/s) against dp (Pa) at the density rho (kg/m³); 0 when the curve does not reach the
+    ''' point. Along the system parabola dp ~ V², psi = k phi² with k = 2 dp A² / (rho V²) at every
+    ''' speed, so where the curve (straight between its points) meets psi = k phi² gives phi, and
+    ''' u2 = V / (phi A) the speed. The fan query and the impeller selection (Laufrad1) use it too.
+    ''' </summary>
+    Friend Shared Function Kurvendrehzahl(ByVal phis() As Single, ByVal psis() As Single, ByVal d2 As Double, ByVal v As Double, ByVal dp As Double, ByVal rho As Double) As Double
+        Dim a As Double = Math.PI / 4 * d2 * d2
+        If v <= 0 OrElse dp <= 0 OrElse rho <= 0 OrElse d2 <= 0 OrElse phis Is Nothing Then Return 0
+        Dim k As Double = 2 * dp * a * a / (rho * v * v)
+        For j As Integer = 1 To UBound(phis)
+            If phis(j) = phis(j - 1) Then Continue For
+            ' On this piece psi = c + s phi, so k phi² - s phi - c = 0.
+            Dim s As Double = (psis(j) - psis(j - 1)) / (phis(j) - phis(j - 1))
+            Dim c As Double = psis(j - 1) - s * phis(j - 1)
+            Dim diskriminante As Double = s * s + 4 * k * c
+            If diskriminante < 0 Then Continue For
+            For Each phi As Double In New Double() {(s + Math.Sqrt(diskriminante)) / (2 * k), (s - Math.Sqrt(diskriminante)) / (2 * k)}
+                If phi > 0 AndAlso phi >= Math.Min(phis(j - 1), phis(j)) AndAlso phi <= Math.Max(phis(j - 1), phis(j)) Then
+                    Return 60 * v / (phi * a) / (Math.PI * d2)
+                End If
+            Next
+        Next
         Return 0
     End Function
 
     ' Inlet density (the chosen one, else the ideal gas law from pressure in Pa, gas constant and
-    ' temperature in °C) plus a correction, and the outlet density after an isentropic rise.
-    Private Shared Sub GasdatenSetzen(ByRef bp As obj_Betriebspunkt, ByVal korrektur As Single)
+    ' temperature in °C) plus a correction, and the outlet density after an isentropic rise. The
+    ' impeller selection (Laufrad1) takes its density from here too.
+    Friend Shared Sub GasdatenSetzen(ByRef bp As obj_Betriebspunkt, ByVal korrektur As Single)
         Dim rho As Single = StandardDichte
         With bp.Vorgabe
             If .Rho_sel AndAlso .Rho > 0 Then

@@ -459,27 +459,12 @@ Partial Public Class Ausgabe
 
     ''' <summary>
     ''' The speed (1/min) at which the type (catalogue row) delivers the volume v (m³/s) against
-    ''' the pressure p (Pa, standard density), or 0 when its curve cannot reach the point. By the
-    ''' fan laws all speeds share one dimensionless curve psi(phi); the point lies on the parabola
-    ''' psi = k phi² with k = p A² / (rho/2 v²), so the curve is cut with that parabola and the
-    ''' speed follows from phi = v / (A u2), u2 = pi D2 n / 60.
+    ''' the pressure p (Pa, standard density), or 0 when its curve cannot reach the point: its
+    ''' pressure set solved as the chart solves a fan's curve (see Kurvendrehzahl).
     ''' </summary>
     Private Function Drehzahl(ByVal row As DataRow, ByVal v As Double, ByVal p As Double) As Double
         Dim curve As List(Of Double()) = Kurve(CInt(row("Knr_dp")))
-        Dim d2 As Double = CDbl(row("D2"))
-        Dim area As Double = Math.PI / 4 * d2 * d2
-        If v <= 0 OrElse p <= 0 OrElse curve.Count < 2 Then Return 0
-        Dim k As Double = p * area * area / (KennfeldDichte / 2 * v * v)
-        For i As Integer = 1 To curve.Count - 1
-            Dim f0 As Double = curve(i - 1)(1) - k * curve(i - 1)(0) ^ 2
-            Dim f1 As Double = curve(i)(1) - k * curve(i)(0) ^ 2
-            If f0 >= 0 AndAlso f1 <= 0 AndAlso f0 <> f1 Then
-                Dim phi As Double = curve(i - 1)(0) + (curve(i)(0) - curve(i - 1)(0)) * f0 / (f0 - f1)
-                If phi <= 0 Then Return 0
-                Return 60 * v / (area * phi) / (Math.PI * d2)
-            End If
-        Next
-        Return 0
+        Return Kurvendrehzahl(curve.ConvertAll(Function(x) CSng(x(0))).ToArray(), curve.ConvertAll(Function(x) CSng(x(1))).ToArray(), CDbl(row("D2")), v, p, KennfeldDichte)
     End Function
 
     ''' <summary>
