@@ -297,6 +297,13 @@ Public Class DesignTests
             Assert.Equal(CDec(AppState.ActiveFan.Motor.Gewicht).ToString("0.###"), Cell(design.GridDaten, 11, 1))
             Assert.False(list.tbl_view_Motor.Enabled)
             Assert.Same(design.TabPage3, design.TabCtl.SelectedTab)
+
+            ' The next recalculation on the design tab lays the console on the motor's shaft
+            ' height (its frame size H in mm).
+            Dim shaftHeight As Decimal = CDec(AppState.CompareFan.Motor.H) / 1000D
+            design.TabCtl.SelectedTab = design.TabPage1
+            Recalculate(design)
+            Assert.Equal(shaftHeight, AppState.CompareFan.Konsole.Masse.hAchse)
         Finally
             design.Close()
         End Try
