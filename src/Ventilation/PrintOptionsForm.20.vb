@@ -61,7 +61,7 @@ Partial Friend Class PrintOptionsForm
     End Sub
     Public Sub SendMail(Dateiname As String)
         Dim Adresse As String
-        Dim X As RVent2.obj_eMail
+        Dim X As RVent2.obj_eMail = AppState.PathSettings.eMail
 
 
         ' When CadMail starts with the prefix, the rest of it is the recipient; otherwise the
@@ -84,18 +84,18 @@ Partial Friend Class PrintOptionsForm
         X.Anhang(PayloadReader.ReadInt32(21196)) = Dateiname
         Dim A As String
         If X.smtp Then
-            A = InstanceHolder025.Invoke(AppState.OutputService, AppState.PathSettings.eMail)
+            A = InstanceHolder025.Invoke(AppState.OutputService, X)
 
             ' A non-empty result triggers the dialog and one retry, and only the second attempt's
             ' result is kept.
             If A <> "" Then
                 Dim aw As DialogResult = InstanceHolder078.Invoke(My.Forms.MailAddressForm)
-                A = InstanceHolder025.Invoke(AppState.OutputService, AppState.PathSettings.eMail)
+                A = InstanceHolder025.Invoke(AppState.OutputService, X)
             End If
 
 
         Else
-            A = HandleSlot152.Invoke(AppState.OutputService, AppState.PathSettings.eMail)
+            A = HandleSlot152.Invoke(AppState.OutputService, X)
         End If
 
         If A = "" Then

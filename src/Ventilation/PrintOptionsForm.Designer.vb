@@ -933,6 +933,7 @@ Partial Class PrintOptionsForm
         Me.PositionTextBox.Location = New System.Drawing.Point(128, 32)
         Me.PositionTextBox.Name = "PositionTextBox"
         Me.PositionTextBox.Size = New System.Drawing.Size(132, 21)
+        Me.PositionTextBox.Text = "0"
         '
         'MotorPositionYesRadio
         '
@@ -1580,6 +1581,7 @@ Partial Class PrintOptionsForm
         AddHandler Me.FourthButton.Click, AddressOf BuildDocumentText
         AddHandler Me.ProjectButton.Click, AddressOf ConfirmAndStore
         AddHandler Me.ExportButton.Click, AddressOf StartApplication
+        AddHandler Me.SendButton.Click, Sub() SendMail(AppState.PathSettings.TempPath & TextResources.GetResource(10708))
         AddHandler Me.ThirdButton.Click, AddressOf FillBPData
         AddHandler Me.MotorButton.Click, AddressOf OnArticleNumberChanged
         AddHandler Me.MotorPowerTextBox.Validated, AddressOf ApplyControlsToMotor

@@ -3,14 +3,15 @@
 ' the hidden text. Tables, columns, files and resources that the code looks up by such an id
 ' carry that id as their name in the shipped data. An id whose digits would break a job (a number
 ' or date format, a fragment of a motor-table row filter, the one-character separator of a
-' project's language list or of a stored speed series, the characters a project number may have)
-' gets a neutral value of the needed kind in the small table below instead.
+' project's language list or of a stored speed series, the characters a project number may have,
+' the path separator and the folder part of a project's PDF path) gets a neutral value of the
+' needed kind in the small table below instead.
 Namespace Ventilation
 Friend NotInheritable Class TextResources
     Private Shared ReadOnly NeutralValues As New Dictionary(Of Integer, String) From {
         {3032, "'"}, {3087, " AND "}, {3159, " = '"}, {3164, ""}, {3197, ""}, {3994, "0.00"},
-        {6607, "yyyy-MM-dd"}, {10484, "0.00"}, {10752, ";"}, {10764, ";"}, {24447, "0.0000"},
-        {24869, "0.000"}, {27616, "0123456789"}, {28618, "0.00"}, {28627, "0.000"}, {28638, "0.000"}, {43132, "0.00"}}
+        {6208, "/"}, {6607, "yyyy-MM-dd"}, {10484, "0.00"}, {10752, ";"}, {10764, ";"}, {11698, ""}, {24447, "0.0000"},
+        {24869, "0.000"}, {26293, "/"}, {27616, "0123456789"}, {28618, "0.00"}, {28627, "0.000"}, {28638, "0.000"}, {43132, "0.00"}}
 
     Friend Shared Function GetResource(ByVal id As Integer) As String
         Dim value As String = Nothing

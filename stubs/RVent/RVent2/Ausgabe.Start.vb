@@ -33,6 +33,7 @@ Partial Public Class Ausgabe
         paths.ProjektProvider = Wert(row, "ProjektProvider")
         paths.CadMail = Wert(row, "CadMail")
         paths.eMail.Absender = Wert(row, "Absender")
+        paths.eMail.smtp = Wert(row, "SmtpServer") <> ""
 
         Dim userPath As String = Environment.GetEnvironmentVariable("RVENT_USERPATH")
         If String.IsNullOrEmpty(userPath) Then userPath = Voll(Wert(row, "UserPath"), appPath)
