@@ -83,4 +83,36 @@ Public Class OutputTests
             Assert.Equal(2000.0F, .N(.nDrehz - 1))
         End With
     End Sub
+    ''' <summary>
+    ''' The project button saves the fan through the save-project dialog (offer, two languages ticked)
+    ''' and writes one PDF per project language into the project's PDF folder.
+    ''' </summary>
+    <Fact>
+    Public Sub ProjectButtonSavesAndWritesOnePdfPerProjectLanguage()
+        ProjectTests.KeepingProjects(
+            Sub()
+                Dim dialog As PrintOptionsForm = OpenDialog()
+                dialog.FirstComboBox.SelectedIndex = 0
+                ProjectTests.SaveAnswered(AddressOf dialog.ProjectButton.PerformClick, False)
+                Dim project As DataRow = AppState.FanDataSet.Tables("6545").Rows(0)
+                Assert.StartsWith("43619;1;", CStr(project("10735")))
+                For Each language As String In {"43619", "1"}
+                    Assert.True(IO.File.Exists(AppState.PathSettings.PdfPath & "A000/A000023343Test3343" & language & "10699"), language)
+                Next
+                dialog.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SendButtonMailsThePrintedPdf()
+        Dim dialog As PrintOptionsForm = OpenDialog()
+        dialog.PreviewCheck.Checked = False
+        dialog.PdfCheck.Checked = True
+        RunAnswered(AddressOf dialog.FirstButton.PerformClick)
+        OpenedForms.Clear()
+        RunAnswered(AddressOf dialog.SendButton.PerformClick)
+        ' Nothing listens on the shipped SMTP port here: the failed send opens the mail-address dialog.
+        Assert.Contains("MailAddressForm", OpenedForms)
+        dialog.Close()
+    End Sub
 End Class
