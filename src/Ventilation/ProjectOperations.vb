@@ -445,6 +445,14 @@ Namespace Ventilation
                     AppState.AllowEdit = PayloadReader.ReadInt32(77368) <> 0
                     AppState.IsFirstRun = PayloadReader.ReadInt32(77372) <> 0
                     AppState.ShowPreview = PayloadReader.ReadInt32(77376) <> 0
+                    ' The saved project is now the shown one: its points are kept as the second
+                    ' set, as ApplyOperatingPoints keeps them on an open, for LoadProjectData to
+                    ' put back when the project is left.
+                    If AppState.SelectedPoint = 0 Then
+                        AppState.SelectedPoint = AppState.PointCount
+                        AppState.PointTotal = AppState.MaxPointIndex
+                        AppState.ReferencePoints = AppState.OperatingPoints
+                    End If
                     ' ID receives the same key that was stamped into the saved rows.
                     AppState.ActiveFan.Vorgabe.ID = projectKey
                 End If

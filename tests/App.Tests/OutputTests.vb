@@ -67,6 +67,33 @@ Public Class OutputTests
         dialog.Close()
     End Sub
 
+    ''' <summary>
+    ''' The sound correction: the corrections typed into the four inputs reach every operating point
+    ''' and each is recalculated (a pressure correction of 25 Pa raises each point's pressure by 25 Pa).
+    ''' </summary>
+    <Fact>
+    Public Sub TypedCorrectionsRecalculateEveryPoint()
+        Dim dialog As PrintOptionsForm = OpenDialog()
+        Dim before(AppState.PointCount) As Single
+        For point As Integer = 1 To AppState.PointCount
+            before(point) = AppState.ActiveFan.BP(point).Daten.dPt
+        Next
+        dialog.MainTabControl.SelectedTab = dialog.ThirdTabPage
+        dialog.Input1TextBox.Text = "0"
+        dialog.Input2TextBox.Text = "0"
+        dialog.Input3TextBox.Text = "0"
+        dialog.Input4TextBox.Text = "25"
+        RunAnswered(AddressOf dialog.ThirdButton.PerformClick)
+        Assert.Equal(2, AppState.PointCount)
+        For point As Integer = 1 To AppState.PointCount
+            With AppState.ActiveFan.BP(point).Daten
+                Assert.Equal(25.0F, .dL_Dr)
+                Assert.Equal(before(point) + 25.0F, .dPt, 2)
+            End With
+        Next
+        dialog.Close()
+    End Sub
+
     <Fact>
     Public Sub SpeedSeriesIsEditedAndKept()
         WithFan()

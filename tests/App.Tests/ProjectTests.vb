@@ -43,6 +43,7 @@ Public Class ProjectTests
         Finally
             IO.File.WriteAllBytes(store, shipped)
             AppState.ShowPreview = False
+            AppState.SelectedPoint = 0
             AppState.FanDataSet.Tables("6545").Clear()
             AppState.FanDataSet.Tables("6545").Merge(current)
             AppState.OperatingPoints = points
@@ -176,6 +177,39 @@ Public Class ProjectTests
                 Assert.True(AppState.ShowPreview)
                 Assert.Equal("P00077", CStr(AppState.FanDataSet.Tables("6545").Rows(0)("6562")))
                 Assert.Equal("RF1", AppState.ActiveFan.Vorgabe.BAUREIHE)
+                ' The reopened points keep a pressure unit in their pressure slot.
+                Assert.Equal("Pa", AppState.OperatingPoints(1).Vorgabe.EinheitSel(1).Kürzel)
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A fan saved as an offer through the save dialog (never opened from the browser) is left with
+    ''' the main window's project button, the question answered Yes: the project is no longer shown
+    ''' and the fan's own operating points stay current.
+    ''' </summary>
+    <Fact>
+    Public Sub SavedProjectIsLeftWithItsPointsKept()
+        KeepingProjects(
+            Sub()
+                Dim window As TELSANIX.FrmAnzeige = ChooseFan()
+                SaveAnswered(AddressOf My.Forms.MainForm4.ShowDialog, False)
+                Assert.Equal("A000023343Test", window.TSBLblProjekt.Text)
+                Dim yes As EventHandler =
+                    Sub(sender, e)
+                        For Each message As Form In Application.OpenForms.OfType(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                            message.DialogResult = DialogResult.Yes
+                        Next
+                    End Sub
+                AddHandler Application.Idle, yes
+                Try
+                    window.TSBPrjDelete.PerformClick()
+                Finally
+                    RemoveHandler Application.Idle, yes
+                End Try
+                Assert.False(AppState.ShowPreview)
+                Assert.Equal("5075", window.TSBLblProjekt.Text)
+                Assert.Equal(2, AppState.PointCount)
+                Assert.Equal(1.0F, AppState.OperatingPoints(2).Vorgabe.Vol)
             End Sub)
     End Sub
 

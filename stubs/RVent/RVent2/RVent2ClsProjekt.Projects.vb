@@ -10,9 +10,10 @@ Partial Public Class RVent2ClsProjekt
 
     ''' <summary>
     ''' Reads the project's fan from the project row. Unless einheitenBehalten is set, every
-    ''' operating point then shows its values in the current unit settings (einheiten): each entry
-    ''' of its unit selection is replaced by the current one, with the values converted by the
-    ''' factors. Returns False, with the fan left as it was, when there is no row or no fan in it.
+    ''' operating point then shows its values in the current unit settings (einheiten, the unit
+    ''' table): each entry of its unit selection is replaced by the first (default) unit of its
+    ''' quantity in the table, with the values converted by the factors. Returns False, with the
+    ''' fan left as it was, when there is no row or no fan in it.
     ''' </summary>
     Public Function VentilatorLaden(ByVal daten As DataSet, ByRef ventilator As obj_ProjektVentilator, ByVal pfade As obj_Daten, ByVal einheiten() As obj_Einheit, ByVal einheitenBehalten As Boolean) As Boolean
         Dim tabelle As DataTable = daten.Tables("6545")
@@ -27,8 +28,9 @@ Partial Public Class RVent2ClsProjekt
             For i As Integer = 0 To UBound(gelesen.Vorgabe)
                 Dim auswahl() As obj_Einheit = gelesen.Vorgabe(i).EinheitSel
                 If auswahl Is Nothing Then Continue For
-                For k As Integer = 0 To Math.Min(UBound(auswahl), UBound(einheiten))
-                    Dim neu As obj_Einheit = einheiten(k)
+                For k As Integer = 0 To UBound(auswahl)
+                    Dim groesse As String = auswahl(k).Einheit
+                    Dim neu As obj_Einheit = Array.Find(einheiten, Function(e) e.Einheit = groesse)
                     If auswahl(k).Faktor <> 0 Then
                         neu.BPval = auswahl(k).BPval / auswahl(k).Faktor * neu.Faktor
                         neu.BPval2 = auswahl(k).BPval2 / auswahl(k).Faktor * neu.Faktor
