@@ -23,12 +23,13 @@ Partial Friend Class PrintOptionsForm
 		AddHandler BP5TextBox.Validated, AddressOf OnRefreshClick
 		AddHandler BP6TextBox.Validated, AddressOf OnRefreshClick
 		AddHandler SecondComboBox.Validated, AddressOf OnRefreshClick
-		' Check and combo boxes refresh the status on Click rather than on validation.
+		' Check boxes refresh the status on Click, the code lists once an entry is chosen (a
+		' combo's Click comes as it opens, before the choice that LoadParameters reads).
 		AddHandler AtexOptionCheck.Click, AddressOf RefreshStatus
 		AddHandler FepaOptionCheck.Click, AddressOf RefreshStatus
 		AddHandler BlocklagerOptionCheck.Click, AddressOf RefreshStatus
-		AddHandler Akz1ComboBox.Click, AddressOf RefreshStatus
-		AddHandler Akz2ComboBox.Click, AddressOf RefreshStatus
+		AddHandler Akz1ComboBox.SelectedIndexChanged, AddressOf RefreshStatus
+		AddHandler Akz2ComboBox.SelectedIndexChanged, AddressOf RefreshStatus
 	End Sub
 	''' <summary>
 	''' The close reason is not checked, so every way of closing writes the entries back.

@@ -95,6 +95,14 @@ Public Class OutputTests
     End Sub
 
     <Fact>
+    Public Sub ChosenAkzCodeIsTakenIntoTheDesign()
+        Dim dialog As PrintOptionsForm = OpenDialog()
+        RunAnswered(Sub() dialog.Akz1ComboBox.SelectedIndex = 1)
+        Assert.Equal("10283", AppState.ActiveFan.Vorgabe.Ausführung.AKZ1)
+        dialog.Close()
+    End Sub
+
+    <Fact>
     Public Sub SpeedSeriesIsEditedAndKept()
         WithFan()
         Dim editor As MainForm3 = My.Forms.MainForm3
