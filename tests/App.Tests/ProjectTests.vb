@@ -134,6 +134,18 @@ Public Class ProjectTests
     End Sub
 
     <Fact>
+    Public Sub BrowserKeepsItsWindowPosition()
+        Dim browser As ProjectListForm = OpenBrowser()
+        browser.Location = New Drawing.Point(123, 97)
+        browser.Close()
+        Dim reopened As ProjectListForm = OpenBrowser()
+        Assert.NotSame(browser, reopened)
+        Assert.Equal(New Drawing.Point(123, 97), reopened.Location)
+        browser = reopened
+        browser.Close()
+    End Sub
+
+    <Fact>
     Public Sub SaveDialogGivesNewNumbersSyncsTheCustomerAndEnablesOkWhenFilled()
         ChooseFan()
         Dim dialog As MainForm4 = My.Forms.MainForm4
