@@ -138,6 +138,32 @@ Public Class OutputTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A shown project that another user owns (its row's author is "kollege"): after an option
+    ''' change, printing with the archive option asks for no save, shows the refusal and prints
+    ''' nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintingAnotherUsersProjectIsRefused()
+        ProjectTests.KeepingProjects(
+            Sub()
+                Dim dialog As PrintOptionsForm = OpenDialog()
+                dialog.FirstComboBox.SelectedIndex = 0
+                ProjectTests.SaveAnswered(AddressOf dialog.ProjectButton.PerformClick, False)
+                AppState.FanDataSet.Tables("6545").Rows(0)("6617") = "kollege"
+                dialog.ArchiveCheck.Checked = True
+                RunAnswered(Sub() Raise(dialog.BlocklagerOptionCheck, "OnClick", EventArgs.Empty))
+                dialog.PreviewCheck.Checked = False
+                dialog.PdfCheck.Checked = False
+                PrinterStandIn.PrintedPages.Clear()
+                OpenedMessages.Clear()
+                RunAnswered(AddressOf dialog.FirstButton.PerformClick)
+                Assert.Equal({"11044"}, OpenedMessages)
+                Assert.Empty(PrinterStandIn.PrintedPages)
+                dialog.Close()
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub SendButtonMailsThePrintedPdf()
         Dim dialog As PrintOptionsForm = OpenDialog()
