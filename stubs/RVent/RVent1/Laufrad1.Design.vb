@@ -5,7 +5,6 @@
 ' (Werkstoffe.xml) and prices (Preise.xml: type prices 43608) with the fan laws and plain
 ' mechanics; the type list is the DataSet XML file Typen.xml in the program's Data folder.
 ' Lengths are in metres, masses in kg, speeds in 1/min, powers in kW, stresses in N/mm².
-Imports System.IO
 Imports RVent2
 
 Namespace RVent1
@@ -642,8 +641,7 @@ Partial Public Class Laufrad1
 
     ' The type list, or an empty one before the first record is written.
     Private Shared Function Typenablage() As DataSet
-        If File.Exists(DataFiles.FullName(TypenDatei)) Then Return DataFiles.Load(TypenDatei)
-        Return New DataSet("Typen")
+        Return DataFiles.LoadOrNew(TypenDatei, "Typen")
     End Function
 
 #End Region

@@ -1,7 +1,6 @@
 ' Stand-in for the maker's RVent2 library (class Ausgabe), written from its callers in the
 ' program: the fan types stored with a project, for the catalogue query that reopens a project
 ' (ProjectOperations.ApplyOperatingPoints through AppState.UpdateSeriesEntry).
-Imports System.IO
 
 Namespace RVent2
 Partial Public Class Ausgabe
@@ -12,13 +11,11 @@ Partial Public Class Ausgabe
     ''' </summary>
     Private Shared Function ProjektTypen(ByVal catalog As DataTable, ByVal key As String) As DataRow()
         Dim typen As New List(Of String)
-        If File.Exists(DataFiles.FullName("Projekte.xml")) Then
-            Dim lrvo As DataTable = DataFiles.Load("Projekte.xml").Tables("LRVO")
-            If lrvo IsNot Nothing AndAlso lrvo.Columns.Contains("43967") Then
-                For Each row As DataRow In lrvo.Rows
-                    If Convert.ToString(row("43967")).Trim() = key.Trim() Then typen.Add(Convert.ToString(row("TYP")))
-                Next
-            End If
+        Dim lrvo As DataTable = DataFiles.LoadOrNew("Projekte.xml", "Projekte").Tables("LRVO")
+        If lrvo IsNot Nothing AndAlso lrvo.Columns.Contains("43967") Then
+            For Each row As DataRow In lrvo.Rows
+                If Convert.ToString(row("43967")).Trim() = key.Trim() Then typen.Add(Convert.ToString(row("TYP")))
+            Next
         End If
         Dim rows As New List(Of DataRow)
         For Each row As DataRow In catalog.Rows

@@ -15,6 +15,12 @@ Public NotInheritable Class DataFiles
         Return ds
     End Function
 
+    ''' <summary>The file's data set, or an empty one of that name before the file is first written.</summary>
+    Public Shared Function LoadOrNew(ByVal fileName As String, ByVal dataSetName As String) As DataSet
+        If File.Exists(FullName(fileName)) Then Return Load(fileName)
+        Return New DataSet(dataSetName)
+    End Function
+
     Public Shared Sub Save(ByVal ds As DataSet, ByVal fileName As String)
         ds.WriteXml(FullName(fileName), XmlWriteMode.WriteSchema)
     End Sub

@@ -3,7 +3,6 @@
 ' Projekte.xml in the program's Data folder: table 6545 holds one row per project (number in
 ' column 6562, name in column 6589), and the fan record tables carry the project key in column
 ' 43967.
-Imports System.IO
 
 Namespace RVent2
 Partial Public Class RVent2ClsProjektADO
@@ -69,8 +68,7 @@ Partial Public Class RVent2ClsProjektADO
 
     ' The project store, or an empty one before the first project is stored.
     Private Shared Function ProjekteLaden() As DataSet
-        If File.Exists(DataFiles.FullName(ProjektDatei)) Then Return DataFiles.Load(ProjektDatei)
-        Return New DataSet("Projekte")
+        Return DataFiles.LoadOrNew(ProjektDatei, "Projekte")
     End Function
 End Class
 End Namespace
