@@ -44,13 +44,9 @@ Partial Friend Class MainForm2
         IO.File.WriteAllLines(CadFileName(14507), lbp, System.Text.Encoding.Default)
     End Sub
 
-    ''' <summary>The path of a CAD file as SendCadMail attaches it (order number padded as there).</summary>
+    ''' <summary>The path of a CAD file as SendCadMail attaches it.</summary>
     Friend Function CadFileName(ByVal extension As Integer) As String
-        Dim AD As String = _cadDataItems(PayloadReader.ReadInt32(29708)).AN
-        Do Until Len(AD) >= PayloadReader.ReadInt32(29712)
-            AD = TextResources.GetResource(561) & AD
-        Loop
-        Return AppState.PathSettings.TempPath & TextResources.GetResource(6208) & AD & TextResources.GetResource(extension)
+        Return AppState.PathSettings.TempPath & TextResources.GetResource(6208) & PaddedOrderNumber() & TextResources.GetResource(extension)
     End Function
 End Class
 End Namespace

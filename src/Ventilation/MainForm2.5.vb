@@ -2,16 +2,21 @@ Namespace Ventilation
 Partial Class MainForm2
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>The order number padded to the CAD files' name length (SendCadMail, CadFileName).</summary>
+    Friend Function PaddedOrderNumber() As String
+        Dim AD As String = _cadDataItems(PayloadReader.ReadInt32(29708)).AN
+        ' The loop ends only once the value reaches the threshold, so each pass must grow AD
+        ' or it never stops.
+        Do Until SingletonHolder1232.Invoke(AD) >= PayloadReader.ReadInt32(29712)
+            AD = SelfHolder110.FormatText(TextResources.GetResource(561), AD)
+        Loop
+        Return AD
+    End Function
+
     Public Sub SendCadMail()
-        Dim AD As String
+        Dim AD As String = PaddedOrderNumber()
         Dim MailKopie As String
         With AppState.PathSettings.eMail
-            AD = _cadDataItems(PayloadReader.ReadInt32(29708)).AN
-            ' The loop ends only once the value reaches the threshold, so each pass must grow AD
-            ' or it never stops.
-            Do Until SingletonHolder1232.Invoke(AD) >= PayloadReader.ReadInt32(29712)
-                AD = SelfHolder110.FormatText(TextResources.GetResource(561), AD)
-            Loop
             If SingletonHolder0102.Invoke(SentinelHolder081.Invoke(Jigsaw.Invoke(AppState.PathSettings.CadMail, PayloadReader.ReadInt32(29716))), TextResources.GetResource(11603), PayloadReader.ReadInt32(29720) <> 0) = PayloadReader.ReadInt32(29724) Then
                 MailKopie = Sentinel053.Invoke(AppState.PathSettings.CadMail, SingletonHolder1232.Invoke(AppState.PathSettings.CadMail) - PayloadReader.ReadInt32(29728))
             Else
