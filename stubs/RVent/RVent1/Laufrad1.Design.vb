@@ -43,7 +43,7 @@ Partial Public Class Laufrad1
     Public Sub VentilatorLaufradNummerWählen(ByRef fan As obj_Ventilator, ByVal preise() As Decimal, ByVal codes() As obj_AKZ3, ByVal optionen() As Boolean, ByVal pfade As obj_Daten, ByVal reserve As Decimal)
         Dim meldungen As New List(Of obj_Meldung)
         If String.IsNullOrEmpty(fan.Vorgabe.Ausführung.MaterialGruppe) Then
-            fan.Vorgabe.Ausführung.MaterialGruppe = CStr(Werkstofftabelle().Rows(0)("Gruppe"))
+            fan.Vorgabe.Ausführung.MaterialGruppe = CStr(Tabelle("Werkstoffe").Rows(0)("Gruppe"))
         End If
         Dim v As Double = CDbl(fan.Vorgabe.V1)
         Dim dp As Double = CDbl(fan.Vorgabe.dPt)
@@ -426,7 +426,7 @@ Partial Public Class Laufrad1
             If fan.Vorgabe.Knr_dp = 0 Then fan.Vorgabe.Knr_dp = CInt(row("Knr_dp"))
             If fan.Vorgabe.Knr_Pw = 0 Then fan.Vorgabe.Knr_Pw = CInt(row("Knr_Pw"))
             If String.IsNullOrEmpty(fan.Vorgabe.Ausführung.MaterialGruppe) Then
-                fan.Vorgabe.Ausführung.MaterialGruppe = CStr(Werkstofftabelle().Rows(0)("Gruppe"))
+                fan.Vorgabe.Ausführung.MaterialGruppe = CStr(Tabelle("Werkstoffe").Rows(0)("Gruppe"))
             End If
             fan.LufttechnischeDaten.V_1 = fan.Vorgabe.V1
             VentilatorLaufradNummerWählen_LT_optimieren(fan, True, Nothing, Nothing)
@@ -574,8 +574,7 @@ Partial Public Class Laufrad1
     Private Shared Function Dichte(ByVal material As String, ByVal gruppe As String, ByVal matrix(,) As Decimal) As Double
         Dim zeile As Integer = Werkstoffzeile(material, gruppe)
         If matrix Is Nothing Then
-            Dim tabelle As DataTable = DataFiles.Load("Werkstoffe.xml").Tables("Gewichte")
-            For Each row As DataRow In tabelle.Rows
+            For Each row As DataRow In Tabelle("Gewichte").Rows
                 If CInt(row("Zeile")) = zeile AndAlso CInt(row("Spalte")) = 0 Then Return CDbl(row("Wert"))
             Next
             Return Stahldichte
@@ -586,14 +585,14 @@ Partial Public Class Laufrad1
 
     ' Yield stress (N/mm²) of a material.
     Private Shared Function Streckgrenze(ByVal material As String, ByVal gruppe As String) As Double
-        Dim row As DataRow = Werkstofftabelle().Rows(Werkstoffzeile(material, gruppe))
+        Dim row As DataRow = Tabelle("Werkstoffe").Rows(Werkstoffzeile(material, gruppe))
         Return CDbl(row("Streckgrenze"))
     End Function
 
     ' Place of a material in the material list: by its number at the start of the text, else
     ' the first material of the group, else 0.
     Private Shared Function Werkstoffzeile(ByVal material As String, ByVal gruppe As String) As Integer
-        Dim rows As DataRowCollection = Werkstofftabelle().Rows
+        Dim rows As DataRowCollection = Tabelle("Werkstoffe").Rows
         If Not String.IsNullOrEmpty(material) Then
             For i As Integer = 0 To rows.Count - 1
                 If material.StartsWith(CStr(rows(i)("WstNr")), StringComparison.Ordinal) Then Return i
@@ -633,10 +632,6 @@ Partial Public Class Laufrad1
 
     Private Shared Function Katalog() As DataTable
         Return DataFiles.Load("Katalog.xml").Tables("22632")
-    End Function
-
-    Private Shared Function Werkstofftabelle() As DataTable
-        Return DataFiles.Load("Werkstoffe.xml").Tables("Werkstoffe")
     End Function
 
     ' The type list, or an empty one before the first record is written.

@@ -44,7 +44,7 @@ Partial Public Class Laufrad1
         If fan.Vorgabe.Nb <= 0 AndAlso fan.BP IsNot Nothing AndAlso fan.BP1 <= UBound(fan.BP) Then ausgabe.DrehzahlAnpassen(fan, fan.BP1)
         If fan.Laufrad.Masse.D2s = 0 Then fan.Laufrad.Masse.D2s = fan.Vorgabe.D2smax
         If String.IsNullOrEmpty(fan.Vorgabe.Ausführung.MaterialGruppe) Then
-            fan.Vorgabe.Ausführung.MaterialGruppe = CStr(Werkstofftabelle().Rows(0)("Gruppe"))
+            fan.Vorgabe.Ausführung.MaterialGruppe = CStr(Tabelle("Werkstoffe").Rows(0)("Gruppe"))
         End If
         VentilatorLaufradNummerWählen_LT_optimieren(fan, fan.Laufrad.Masse.D1s = 0, Nothing, Nothing)
         VentilatorLaufradNummerKontrolle_Lueftung(fan, Nothing, Nothing, Nothing, Nothing, New obj_Daten, 0D)
@@ -128,9 +128,8 @@ Partial Public Class Laufrad1
             If CStr(row("Typ")) = fan.Vorgabe.TYP Then typpreis = CDec(row("Preis"))
         Next
         Dim kiloPreis As Decimal = 0D
-        Dim tabelle As DataTable = DataFiles.Load("Werkstoffe.xml").Tables("Preise")
         Dim zeile As Integer = Werkstoffzeile(fan.Laufrad.Gewicht.Mat_T, fan.Vorgabe.Ausführung.MaterialGruppe)
-        For Each row As DataRow In tabelle.Rows
+        For Each row As DataRow In Tabelle("Preise").Rows
             If CInt(row("Nr")) = zeile Then kiloPreis = CDec(row("Preis"))
         Next
         fan.Vorgabe.Preis = Math.Round(typpreis + gesamt * kiloPreis, 2)
