@@ -131,7 +131,7 @@ Partial Public Class FrmEingabe
 
         iAltMax = UBound(_bpDefaults)
         ReDim Preserve _bpDefaults(_lastIndex)
-        ReDim Preserve _bpDefaults(_lastIndex).EinheitSel(UBound(_bpDefaults(0).EinheitSel) + 2)
+        ReDim Preserve _bpDefaults(_lastIndex).EinheitSel(UBound(_bpDefaults(0).EinheitSel))
 
         ReDim Preserve _gasList(_lastIndex)
         ' Only when the array grew does the new last element take EinheitSel from point 0.

@@ -29,6 +29,55 @@ Public Class OutputTests
         dialog.Close()
     End Sub
 
+    ''' <summary>
+    ''' Two points entered through the input form, the second with its new-point button, both
+    ''' ticked in the output dialog: the PDF and the print carry the data sheet of both points.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintingTwoPointsEnteredInTheInputFormCoversBoth()
+        Dim window As TELSANIX.FrmAnzeige = MainWindow()
+        Drive(Of TELSANIX.FrmEingabe)(Sub() ClickToolbar(window, window.TSBEingabe),
+            Sub(input)
+                input.Button3.PerformClick()
+                DirectCast(input.M_Baureihen.DropDownItems(0), ToolStripMenuItem).DropDownItems(0).PerformClick()
+                input.TBox6.Text = "3600"
+                input.TBox7.Text = "750"
+                input.CmdBP.PerformClick()
+                input.TBox6.Text = "5400"
+                input.TBox7.Text = "900"
+                input.Cmd2.PerformClick()
+            End Sub)
+        Assert.Equal(2, AppState.PointCount)
+        ClickChart(window.DisplayPanel, AppState.FanList.ZY, AppState.FanList.ZX)
+        Dim pdf As String = AppState.PathSettings.TempPath & TextResources.GetResource(10708)
+        IO.File.Delete(pdf)
+        PrinterStandIn.PrintedPages.Clear()
+        Drive(Of PrintOptionsForm)(Sub() ClickToolbar(window, window.TSBDrucken),
+            Sub(dialog)
+                dialog.BP1Check.Checked = True
+                dialog.BP2Check.Checked = True
+                dialog.PreviewCheck.Checked = False
+                dialog.PdfCheck.Checked = True
+                dialog.FirstButton.PerformClick()
+                dialog.PdfCheck.Checked = False
+                dialog.FirstButton.PerformClick()
+            End Sub)
+
+        Dim points As New List(Of Integer)
+        With AppState.PrintOptions
+            For page As Integer = 1 To .letzteSeite
+                If .SeiteDoc(page) = RVent1.BO.IO.Seite_TDat OrElse .SeiteDoc(page) = RVent1.BO.IO.Seite_NPDat Then
+                    For point As Integer = .SeiteBPmin(page) To .SeiteBPmax(page)
+                        points.Add(point)
+                    Next
+                End If
+            Next
+        End With
+        Assert.Equal(New Integer() {1, 2}, points.ToArray())
+        Assert.True(IO.File.Exists(pdf))
+        Assert.NotEmpty(PrinterStandIn.PrintedPages)
+    End Sub
+
     <Fact>
     Public Sub PrintButtonWritesTheTemporaryPdf()
         Dim dialog As PrintOptionsForm = OpenDialog()

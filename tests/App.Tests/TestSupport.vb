@@ -21,11 +21,28 @@ Friend Module TestSupport
         Environment.SetEnvironmentVariable("RVENT_USERPATH", folder)
     End Sub
 
-    ' Confirms the sign-in and closes any other dialog that opens, noting its type.
+    ' The modal dialog that Drive hands its steps, and the one they run in.
+    Private _drivenType As Type
+    Private _steps As Action(Of Form)
+    Private _driving As Form
+
+    ' Confirms the sign-in, hands the dialog that Drive waits for its steps and closes any other
+    ' dialog that opens, noting its type.
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each open As Form In Application.OpenForms
+            If open Is _driving Then Continue For
             If TypeOf open Is LoginForm Then
                 DirectCast(open, LoginForm).OkButton.PerformClick()
+                Exit For
+            ElseIf open.Modal AndAlso _steps IsNot Nothing AndAlso _drivenType.IsInstanceOfType(open) Then
+                Dim steps As Action(Of Form) = _steps
+                _steps = Nothing
+                _driving = open
+                Try
+                    steps(open)
+                Finally
+                    _driving = Nothing
+                End Try
                 Exit For
             ElseIf open.Modal Then
                 OpenedForms.Add(open.GetType().Name)
@@ -49,6 +66,21 @@ Friend Module TestSupport
             action()
         Finally
             RemoveHandler Application.Idle, AddressOf AnswerDialogs
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Runs opens, a user's step that opens a modal dialog of type T (answered, as ClickToolbar
+    ''' is), and works in that dialog as a user does with steps; the dialog is closed afterwards if
+    ''' the steps left it open.
+    ''' </summary>
+    Friend Sub Drive(Of T As Form)(ByVal opens As Action, ByVal steps As Action(Of T))
+        _drivenType = GetType(T)
+        _steps = Sub(dialog As Form) steps(DirectCast(dialog, T))
+        Try
+            opens()
+        Finally
+            _steps = Nothing
         End Try
     End Sub
 
