@@ -13,18 +13,12 @@ Public Class InputTests
         Return input
     End Function
 
-    ' Leaves a field the way the focus change does, which runs its checks.
-    Private Shared Sub Enter(ByVal box As TextBox, ByVal text As String)
-        box.Text = text
-        RunAnswered(Sub() Raise(box, "OnLostFocus", EventArgs.Empty))
-    End Sub
-
     <Fact>
     Public Sub OpeningShowsTheStoredPointWithItsLists()
         Dim input As TELSANIX.FrmEingabe = OpenInput()
 
         Assert.Equal(3, input.CBox1.Items.Count)
-        Assert.Equal("3600", input.TBox6.Text)
+        Assert.Equal(CStr(AppState.OperatingPoints(1).Vorgabe.EinheitSel(0).BPval), input.TBox6.Text)
         input.Cmd1.PerformClick()
     End Sub
 

@@ -30,8 +30,8 @@ Public Class MotorTests
     End Sub
 
     ' A fan chosen on the chart that the output dialog gave its motor, the dialog left open.
-    Private Shared Function OutputDialogWithMotor(Optional ByVal design As String = "1185") As PrintOptionsForm
-        ChooseFan(0.1F, 700.0F, 0.12F, 800.0F, design)
+    Private Shared Function OutputDialogWithMotor() As PrintOptionsForm
+        ChooseFan(0.1F, 700.0F, 0.12F, 800.0F)
         Dim output As PrintOptionsForm = AppServiceHub.Forms.PrintConfirmForm
         RunAnswered(AddressOf output.Show)
         Application.DoEvents()
@@ -48,19 +48,39 @@ Public Class MotorTests
         Return dialog
     End Function
 
-    ' In the open dialog: selection mode, another line of the list, then apply.
-    Private Shared Function ChooseOther(ByVal dialog As VentilatorForm, ByVal list As TELSANIX.exMListe) As String
+    ' In the open dialog: selection mode, the line of the given motor (or the first other than
+    ' the fan's), then apply.
+    Private Shared Function ChooseOther(ByVal dialog As VentilatorForm, ByVal list As TELSANIX.exMListe, Optional ByVal motor As String = "") As String
         RunAnswered(AddressOf dialog.Button1.PerformClick)
         Dim current As String = AppState.ActiveFan.Motor.Artikelnr
         For line As Integer = 1 To TELSANIX.exMListe.MotorTabelle.Zeilen
             ClickLine(list, line)
-            If list.M_TBox01.Text <> current Then Exit For
+            If If(motor = "", list.M_TBox01.Text <> current, list.M_TBox01.Text = motor) Then Exit For
         Next
         Dim chosen As String = list.M_TBox01.Text
         OpenedMessages.Clear()
         RunAnswered(AddressOf dialog.Button1.PerformClick)
         Return chosen
     End Function
+
+    ' The motor dialog opened with the output dialog's motor button, for a fan of the design
+    ' whose point (360 m³/h, 700 Pa) is entered in the input form and chosen on the chart; steps
+    ' work in the dialog. The answerer notes the dialog only if the steps left it open.
+    Private Shared Sub InMotorDialog(ByVal design As String, ByVal steps As Action(Of VentilatorForm, TELSANIX.exMListe))
+        Dim window As TELSANIX.FrmAnzeige = MainWindow()
+        EnterPoints(window, design, "360", "700")
+        ClickFirstFan(window)
+        OpenedForms.Clear()
+        Drive(Of PrintOptionsForm)(Sub() ClickToolbar(window, window.TSBDrucken),
+            Sub(output) Drive(Of VentilatorForm)(Sub() output.MotorButton.PerformClick(),
+                Sub(dialog)
+                    Dim list As TELSANIX.exMListe = Nothing
+                    For Each control As Control In dialog.Controls
+                        If TypeOf control Is TELSANIX.exMListe Then list = DirectCast(control, TELSANIX.exMListe)
+                    Next
+                    steps(dialog, list)
+                End Sub))
+    End Sub
 
     <Fact>
     Public Sub MotorTabListFiltersTheShippedMotorsByTwoAttributesWithTheCountInItsCaption()
@@ -191,6 +211,7 @@ Public Class MotorTests
         Dim output As PrintOptionsForm = OutputDialogWithMotor()
         Try
             OpenedForms.Clear()
+            OpenedMessages.Clear()
             RunAnswered(AddressOf output.MotorButton.PerformClick)
 
             ' Its caption is the count of the list, filtered by the attributes of the fan's motor.
@@ -224,43 +245,45 @@ Public Class MotorTests
         End Try
     End Sub
 
-    ' The shipped design KR1 is one the dialog knows: a chart-chosen fan of it takes another motor
-    ' and its impeller is recalculated.
+    ' The shipped design KR1 is one the dialog knows: the output dialog shows its motor button for
+    ' a chart-chosen fan of it, the dialog takes a larger motor and the impeller is recalculated.
     <Fact>
-    Public Sub DialogAcceptsAnotherMotorForTheShippedDesignItKnowsAndRecalculatesTheImpeller()
-        OutputDialogWithMotor("KR1").Close()
-        AppState.ActiveFan.Laufrad.Masse.w_Fdyn63 = 0D
-        Dim list As TELSANIX.exMListe = Nothing
-        Dim dialog As VentilatorForm = OpenDialog(list)
-        Try
-            Dim chosen As String = ChooseOther(dialog, list)
+    Public Sub MotorButtonTakesAnotherMotorForADesignTheDialogKnowsAndRecalculatesTheImpeller()
+        Dim chosen As String = Nothing
+        Dim before As Decimal
+        Dim messages() As String = Nothing
+        InMotorDialog("KR1", Sub(dialog, list)
+                                 before = AppState.ActiveFan.LufttechnischeDaten.M_NM
+                                 chosen = ChooseOther(dialog, list, "M-2-100-A")
+                                 messages = OpenedMessages.ToArray()
+                             End Sub)
 
-            Assert.Empty(OpenedMessages)
-            Assert.True(dialog.IsDisposed)
-            Assert.Equal(chosen, AppState.ActiveFan.Motor.Artikelnr)
-            Assert.True(AppState.ActiveFan.Laufrad.Masse.w_Fdyn63 > 0D)
-        Finally
-            If Not dialog.IsDisposed Then dialog.Close()
-        End Try
+        Assert.Empty(messages)
+        Assert.DoesNotContain("VentilatorForm", OpenedForms)
+        Assert.Equal(chosen, AppState.ActiveFan.Motor.Artikelnr)
+        ' The start-up data follow the larger motor's rated torque.
+        Assert.True(AppState.ActiveFan.LufttechnischeDaten.M_NM > before)
     End Sub
 
-    ' A design with the weight check takes a motor that carries the impeller with room to spare,
-    ' without a warning.
+    ' The design KR1_tZ has the weight check: a motor whose permissible radial force is below the
+    ' impeller's load is refused with the check's message, one that carries it is taken.
     <Fact>
-    Public Sub WeightCheckTakesAMotorThatCarriesTheImpeller()
-        FanWithMotor()
-        AppState.ActiveFan.Vorgabe.BAUFORM = "KR1_tZ"
-        Dim list As TELSANIX.exMListe = Nothing
-        Dim dialog As VentilatorForm = OpenDialog(list)
-        Try
-            Dim chosen As String = ChooseOther(dialog, list)
+    Public Sub WeightCheckRefusesAMotorThatCannotCarryTheImpellerAndTakesOneThatCan()
+        Dim refusal() As String = Nothing
+        Dim taken As String = Nothing
+        Dim messages() As String = Nothing
+        InMotorDialog("KR1_tZ", Sub(dialog, list)
+                                    ChooseOther(dialog, list, "M-2-090-C")
+                                    refusal = OpenedMessages.ToArray()
+                                    taken = ChooseOther(dialog, list, "M-2-100-A")
+                                    messages = OpenedMessages.ToArray()
+                                End Sub)
 
-            Assert.Empty(OpenedMessages)
-            Assert.Equal(chosen, AppState.ActiveFan.Motor.Artikelnr)
-            Assert.Equal("", AppState.ActiveFan.Konsole.Fehler(0))
-        Finally
-            If Not dialog.IsDisposed Then dialog.Close()
-        End Try
+        Assert.Equal(New String() {AppState.Settings.capt(364)}, refusal)
+        Assert.Empty(messages)
+        Assert.DoesNotContain("VentilatorForm", OpenedForms)
+        Assert.Equal(taken, AppState.ActiveFan.Motor.Artikelnr)
+        Assert.Equal("", AppState.ActiveFan.Konsole.Fehler(0))
     End Sub
 
     ' A console error that is a hint stops a user but not an admin, who gets to the design check.

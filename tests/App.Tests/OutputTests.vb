@@ -36,17 +36,7 @@ Public Class OutputTests
     <Fact>
     Public Sub PrintingTwoPointsEnteredInTheInputFormCoversBoth()
         Dim window As TELSANIX.FrmAnzeige = MainWindow()
-        Drive(Of TELSANIX.FrmEingabe)(Sub() ClickToolbar(window, window.TSBEingabe),
-            Sub(input)
-                input.Button3.PerformClick()
-                DirectCast(input.M_Baureihen.DropDownItems(0), ToolStripMenuItem).DropDownItems(0).PerformClick()
-                input.TBox6.Text = "3600"
-                input.TBox7.Text = "750"
-                input.CmdBP.PerformClick()
-                input.TBox6.Text = "5400"
-                input.TBox7.Text = "900"
-                input.Cmd2.PerformClick()
-            End Sub)
+        EnterPoints(window, "1185", "3600", "750", "5400", "900")
         Assert.Equal(2, AppState.PointCount)
         ClickChart(window.DisplayPanel, AppState.FanList.ZY, AppState.FanList.ZX)
         Dim pdf As String = AppState.PathSettings.TempPath & TextResources.GetResource(10708)

@@ -21,27 +21,29 @@ Friend Module TestSupport
         Environment.SetEnvironmentVariable("RVENT_USERPATH", folder)
     End Sub
 
-    ' The modal dialog that Drive hands its steps, and the one they run in.
+    ' The modal dialog that Drive hands its steps, and the dialogs whose steps are running.
     Private _drivenType As Type
     Private _steps As Action(Of Form)
-    Private _driving As Form
+    Private ReadOnly _driving As New List(Of Form)
 
     ' Confirms the sign-in, hands the dialog that Drive waits for its steps and closes any other
     ' dialog that opens, noting its type.
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each open As Form In Application.OpenForms
-            If open Is _driving Then Continue For
+            If _driving.Contains(open) Then Continue For
             If TypeOf open Is LoginForm Then
                 DirectCast(open, LoginForm).OkButton.PerformClick()
                 Exit For
             ElseIf open.Modal AndAlso _steps IsNot Nothing AndAlso _drivenType.IsInstanceOfType(open) Then
                 Dim steps As Action(Of Form) = _steps
                 _steps = Nothing
-                _driving = open
+                _driving.Add(open)
                 Try
+                    ' The dialog's Shown comes after its first idle.
+                    Application.DoEvents()
                     steps(open)
                 Finally
-                    _driving = Nothing
+                    _driving.Remove(open)
                 End Try
                 Exit For
             ElseIf open.Modal Then
@@ -84,6 +86,33 @@ Friend Module TestSupport
         End Try
     End Sub
 
+    ' Leaves a field the way the focus change does, which runs its checks.
+    Friend Sub Enter(ByVal box As TextBox, ByVal text As String)
+        box.Text = text
+        RunAnswered(Sub() Raise(box, "OnLostFocus", EventArgs.Empty))
+    End Sub
+
+    ''' <summary>
+    ''' Operating points entered as a user does: the main window's input item, a fresh entry,
+    ''' the first series of the series menu (RF1) in the given design, each point's flow (m³/h)
+    ''' and pressure (Pa) with the new-point button before each further point, then OK, which runs
+    ''' the fan query.
+    ''' </summary>
+    Friend Sub EnterPoints(ByVal window As TELSANIX.FrmAnzeige, ByVal design As String, ByVal ParamArray flowsAndPressures As String())
+        Drive(Of TELSANIX.FrmEingabe)(Sub() ClickToolbar(window, window.TSBEingabe),
+            Sub(input)
+                input.Button3.PerformClick()
+                DirectCast(input.M_Baureihen.DropDownItems(0), ToolStripMenuItem).DropDownItems(0).PerformClick()
+                input.ComBoxBauform.Text = design
+                For point As Integer = 0 To UBound(flowsAndPressures) Step 2
+                    If point > 0 Then input.CmdBP.PerformClick()
+                    Enter(input.TBox6, flowsAndPressures(point))
+                    Enter(input.TBox7, flowsAndPressures(point + 1))
+                Next
+                input.Cmd2.PerformClick()
+            End Sub)
+    End Sub
+
     Friend Sub StartUp()
         UseNewUserFolder()
         RunAnswered(AddressOf AppState.InitializeSettings)
@@ -111,8 +140,7 @@ Friend Module TestSupport
     ''' <summary>
     ''' A fan chosen as a user does: two operating points of the shipped series RF1 (its design 1185
     ''' unless another is given), the fan query that the input form's OK runs, then a click on the
-    ''' chart at the first fan found. The chart only reacts to a point other than the one it snapped
-    ''' to last, so a click on the map's far corner comes first.
+    ''' chart at the first fan found.
     ''' </summary>
     Friend Function ChooseFan(Optional ByVal volume1 As Single = 0.5F, Optional ByVal pressure1 As Single = 900.0F,
                               Optional ByVal volume2 As Single = 1.0F, Optional ByVal pressure2 As Single = 1800.0F, Optional ByVal design As String = "1185") As TELSANIX.FrmAnzeige
@@ -134,6 +162,15 @@ Friend Module TestSupport
         If AppState.OperatingPoints(0).Vorgabe.EinheitSel Is Nothing Then AppState.OperatingPoints(0).Vorgabe.EinheitSel = AppState.OperatingPoints(1).Vorgabe.EinheitSel
         AppState.PointCount = 2
         AppState.UpdateSeriesEntry("RF1", design, 50, 0D, 0D, 0D, 1, "", "")
+        ClickFirstFan(window)
+        Return window
+    End Function
+
+    ''' <summary>
+    ''' A click on the chart at the first fan of the map. The chart only reacts to a point other
+    ''' than the one it snapped to last, so a click on the map's far corner comes first.
+    ''' </summary>
+    Friend Sub ClickFirstFan(ByVal window As TELSANIX.FrmAnzeige)
         Dim zy, zx As Integer
         For zy = 0 To UBound(AppState.FanList.YPunkt)
             For zx = 0 To AppState.FanList.NX(zy)
@@ -144,8 +181,7 @@ Friend Module TestSupport
         Dim last As Integer = AppState.FanList.NY
         ClickChart(window.DisplayPanel, last, AppState.FanList.NX(last))
         ClickChart(window.DisplayPanel, zy, zx)
-        Return window
-    End Function
+    End Sub
 
     ' A left click on the chart at point zx of row zy of the fan map.
     Friend Sub ClickChart(ByVal chart As ImageSelector, ByVal zy As Integer, ByVal zx As Integer)

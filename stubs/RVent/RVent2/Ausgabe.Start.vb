@@ -370,8 +370,8 @@ Partial Public Class Ausgabe
     ''' keeps the types stored with that project (ProjektTypen). When a duty point is given (volume VOL in m³/s and pressure DR in Pa, both
     ''' above 0), a type is kept only if it reaches the point (see Drehzahl) at a speed up to NV,
     ''' or up to its top speed nmax when NV is 0.
-    ''' The hits become specifications(1..n) (copies of entry 0 with type, curve numbers and
-    ''' diameter) and fans the performance map of the hits: pressures YPunkt(zy) (Pa at standard
+    ''' The hits become specifications(1..n) (copies of entry 0 with type, curve numbers,
+    ''' diameter and the design's calculation type and motor range) and fans the performance map of the hits: pressures YPunkt(zy) (Pa at standard
     ''' density) by volumes XPunkt(zy, zx) (m³/h) up to the largest volume and pressure of the
     ''' hits at top speed; TypNr(s, zy, zx) lists the hits (by their index in specifications) that
     ''' reach that point; ZY and ZX mark the point nearest the duty point. Returns n.
@@ -402,6 +402,11 @@ Partial Public Class Ausgabe
             hit.AO = CDec(row("AO"))
             hit.DOB = CDec(row("DOB"))
             hit.DOH = CDec(row("DOH"))
+            ' The design's calculation type and the motor frame sizes and mounting it takes.
+            hit.Rechenart = CInt(Val(Wert(row, "Rechenart")))
+            hit.MBGmin = CInt(Val(Wert(row, "MBGmin")))
+            hit.MBGmax = CInt(Val(Wert(row, "MBGmax")))
+            hit.MBauform = Wert(row, "MBauform")
             hits.Add(hit)
             hitRows.Add(row)
         Next
