@@ -226,9 +226,15 @@ Public Class DesignTests
 
     <Fact>
     Public Sub AdminRecalculationGivesANewFanAndRefusesAPointOutOfReach()
-        Dim design As ItemListForm = OpenDesignForm()
+        ' The chart gives RF1-250 its speed for 700 m³/h at 900 Pa, the point that stays the design
+        ' operating point; the recalculation for 600 m³/h at 800 Pa needs less.
+        ChooseFan(700.0F / 3600.0F, 900.0F)
+        AppState.HasAdminRights = True
+        Dim design As ItemListForm = AppServiceHub.Forms.InputForm
+        RunAnswered(AddressOf design.Show)
         Try
             Dim type As String = AppState.ActiveFan.Vorgabe.TYP
+            Dim chartSpeed As Decimal = AppState.ActiveFan.Vorgabe.Nb
             OpenedForms.Clear()
 
             Recalculate(design)
@@ -239,7 +245,7 @@ Public Class DesignTests
                 Assert.Equal(type, .Vorgabe.TYP)
                 Assert.Equal(600D, Math.Round(.Vorgabe.V1 * 3600D, 6))
                 Assert.Equal(800D, .Vorgabe.dPt)
-                Assert.True(.Vorgabe.Nb > 0D)
+                Assert.InRange(.Vorgabe.Nb, 1D, chartSpeed - 1D)
                 Assert.True(.LufttechnischeDaten.PM > 0D)
                 Assert.Equal(.Vorgabe.Nb.ToString("0.###"), Cell(design.GridDaten, 3, 1))
             End With

@@ -12,6 +12,8 @@ Partial Public Class Ausgabe
     Private Const Kelvin As Single = 273.15F
     ' Control mode of an operating point whose speed is fitted to the point.
     Private Const RegelungDrehzahl As Integer = 1
+    ' Berechnung of a fan that the impeller selection designed for its own duty point.
+    Private Const BerechnungAuslegung As Integer = 1
 
     ''' <summary>
     ''' Takes the chosen type's curve numbers from its specification and works out the gas data of
@@ -81,14 +83,15 @@ Partial Public Class Ausgabe
 
     ''' <summary>
     ''' Sets the speed at which the fan's curve passes through the operating point (see
-    ''' PassendeDrehzahl); for the design point it becomes the fan's speed. A point the curve does
-    ''' not reach keeps its speed.
+    ''' PassendeDrehzahl); for the design point it becomes the fan's speed, unless the selection
+    ''' designed the fan for a duty point of its own (the design form's recalculation), whose speed
+    ''' it keeps. A point the curve does not reach keeps its speed.
     ''' </summary>
     Public Sub DrehzahlAnpassen(ByRef fan As obj_Ventilator, ByVal index As Integer)
         Dim drehzahl As Single = PassendeDrehzahl(fan, index)
         If drehzahl <= 0 Then Return
         fan.BP(index).Daten.N = drehzahl
-        If index = fan.BP1 Then fan.Vorgabe.Nb = CDec(drehzahl)
+        If index = fan.BP1 AndAlso fan.Berechnung <> BerechnungAuslegung Then fan.Vorgabe.Nb = CDec(drehzahl)
     End Sub
 
     ''' <summary>
