@@ -24,7 +24,7 @@ Partial Friend Class ItemListForm
         ButtonScreenPr.Enabled = CheckBox12.Checked
     End Sub
     Private Sub OpenHelp(ByVal sender As Object, ByVal e As System.EventArgs)
-        My.Forms.HelpForm.Show()
+        My.Forms.ImpellerVariantsForm.Show()
     End Sub
     Private Sub HandleNoOp(ByVal sender As Object, ByVal e As System.EventArgs)
 

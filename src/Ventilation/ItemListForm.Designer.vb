@@ -1657,6 +1657,9 @@ Partial Friend Class ItemListForm
         AddHandler Me.FormClosing, AddressOf HandleFormClosing
         AddHandler Me.FormClosed, AddressOf HandleFormClosed
         AddHandler Me.HelpRequested, AddressOf OpenHelp
+        ' Mono sends no WM_HELP for F1, so the key itself opens the help there.
+        Me.KeyPreview = True
+        AddHandler Me.KeyDown, Sub(sender, e) If e.KeyCode = Keys.F1 Then OpenHelp(sender, e)
         AddHandler Me.TabCtl.SelectedIndexChanged, AddressOf OnFormLoad2
         AddHandler Me.ToolBar1.ItemClicked, AddressOf OnToolStripItemClicked
         AddHandler Me.BeendenToolStripMenuItem.Click, AddressOf OnShowStatusClicked

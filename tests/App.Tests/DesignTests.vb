@@ -1,9 +1,10 @@
+Imports System.Reflection
 Imports System.Windows.Forms
 Imports Ventilation
 
 ''' <summary>
 ''' The design form (ItemListForm) for a fan chosen on the chart: opening, design type, weight,
-''' report grids, cell editing, recalculation, the motor tab and the LRVO type record, through the
+''' report grids, cell editing, recalculation, the motor tab, the LRVO type record and the F1 help, through the
 ''' form's own handlers. Each test closes the form it opened.
 ''' </summary>
 Public Class DesignTests
@@ -483,6 +484,27 @@ Public Class DesignTests
             design.CheckBox11.Checked = False
             Assert.False(design.ComboBox12.Enabled OrElse design.ComboBox13.Enabled)
         Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub F1ShowsTheImpellerHelp()
+        Dim design As ItemListForm = OpenDesignForm()
+        Dim help As ImpellerVariantsForm = Nothing
+        Try
+            ' F1 in the flow box as the toolkit delivers a key press: WM_KEYDOWN with VK_F1.
+            Dim press As Message = Message.Create(design.TextBox1.Handle, &H100, New IntPtr(&H70), IntPtr.Zero)
+            RunAnswered(Sub() GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(design.TextBox1, New Object() {press}))
+
+            help = Application.OpenForms.OfType(Of ImpellerVariantsForm)().SingleOrDefault()
+            Assert.True(help IsNot Nothing AndAlso help.Visible)
+            ' Its eight pictures (blank placeholders) are loaded and hidden.
+            Dim pictures As List(Of PictureBox) = help.Controls.OfType(Of PictureBox)().ToList()
+            Assert.Equal(8, pictures.Count)
+            Assert.All(pictures, Sub(p) Assert.True(p.Image IsNot Nothing AndAlso Not p.Visible))
+        Finally
+            If help IsNot Nothing Then help.Close()
             design.Close()
         End Try
     End Sub

@@ -164,20 +164,6 @@ Public Class ViewAndBatchTests
     End Sub
 
     <Fact>
-    Public Sub ImpellerHelpHasItsHiddenPicturesAndShowsNoneByLocation()
-        MainWindow()
-        Dim help As New ImpellerVariantsForm
-        help.Show()
-        Dim pictures As List(Of PictureBox) = help.Controls.OfType(Of PictureBox)().ToList()
-        Assert.Equal(8, pictures.Count)
-        Assert.All(pictures, Sub(p) Assert.NotNull(p.Image))
-        ' As written, a picture is found by its ImageLocation, which the designer never sets.
-        help.ArrangeVariants("Laufrad", 10, 10)
-        Assert.All(pictures, Sub(p) Assert.False(p.Visible))
-        help.Close()
-    End Sub
-
-    <Fact>
     Public Sub PickListAppendsTheChosenEntryToTheDesignFormsFlow()
         Dim design As ItemListForm = OpenDesignForm()
         Try
