@@ -118,6 +118,9 @@ Public Class ViewAndBatchTests
             ' The shipped table: three rows, the first and the last flagged.
             Assert.Equal(New Object() {True, False, True}, table.Rows.Cast(Of DataRow)().Select(Function(r) r("13326")).ToArray())
 
+            ' The first row edited to a point where a type of another series would be cheaper.
+            table.Rows(0)("13358") = 1500
+            table.Rows(0)("13365") = 1100
             ' With CheckBox1 ticked the fans are stored released.
             batch.CheckBox1.Checked = True
             RunAnswered(AddressOf batch.Button1.PerformClick)
@@ -128,6 +131,7 @@ Public Class ViewAndBatchTests
             Dim records As DataTable = RVent2.DataFiles.Load("Typen.xml").Tables("LRVO")
             Assert.Equal(2, records.Rows.Count)
             Assert.All(records.Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal(1, CInt(r("Freigabe"))))
+            Assert.All(records.Rows.Cast(Of DataRow)(), Sub(r) Assert.StartsWith("RF1-", CStr(r("TYP"))))
             Assert.Equal(TextResources.GetResource(13002), batch.Button1.Text)
 
             ' Flagged again, a row whose type record exists keeps that record and says so.
