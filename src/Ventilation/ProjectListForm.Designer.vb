@@ -326,7 +326,8 @@ Partial Class ProjectListForm
         AddHandler _projectTextBox.KeyPress, AddressOf HandleEnterKeyPress
         AddHandler _firstButton.Click, AddressOf HandleSettingsClick
         AddHandler _secondButton.Click, AddressOf HandleSearchClick
-        AddHandler _projectGrid.CellClick, AddressOf ExportSelectedPdf
+        ' On mouse up: Mono raises CellClick before it selects the clicked row.
+        AddHandler _projectGrid.CellMouseUp, AddressOf ExportSelectedPdf
         AddHandler _openPdfButton.Click, AddressOf HandleProjectLoad
         AddHandler _deletePdfButton.Click, AddressOf CheckUserAccess
         AddHandler _createPdfButton.Click, AddressOf ExportToPdf

@@ -25,9 +25,14 @@ Public Class ProjectTests
         RunAnswered(AddressOf browser._secondButton.PerformClick)
     End Sub
 
-    Private Shared Sub SelectRow(ByVal browser As ProjectListForm, ByVal row As Integer)
-        browser._projectGrid.Rows(row).Selected = True
-        Raise(browser._projectGrid, "OnCellClick", New DataGridViewCellEventArgs(0, row))
+    ' One left click on the first cell of a listed row.
+    Private Shared Sub ClickRow(ByVal browser As ProjectListForm, ByVal row As Integer)
+        Dim cell As Drawing.Rectangle = browser._projectGrid.GetCellDisplayRectangle(0, row, False)
+        Dim press As New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2, 0)
+        RunAnswered(Sub()
+                        Raise(browser._projectGrid, "OnMouseDown", press)
+                        Raise(browser._projectGrid, "OnMouseUp", press)
+                    End Sub)
     End Sub
 
     ''' <summary>Runs the action and puts the shipped project store back afterwards.</summary>
@@ -120,7 +125,7 @@ Public Class ProjectTests
     Public Sub AnotherUsersProjectIsNotDeletedAndWithoutFanDataNotOpened()
         Dim browser As ProjectListForm = OpenBrowser()
         Search(browser, "Muster")
-        SelectRow(browser, 0)
+        ClickRow(browser, 0)
         OpenedForms.Clear()
 
         RunAnswered(AddressOf browser._deletePdfButton.PerformClick)
@@ -184,7 +189,7 @@ Public Class ProjectTests
                 Assert.Equal(AppState.CurrentUserData.Benutzername, CStr(browser._projectGrid.Rows(0).Cells(3).Value))
 
                 AppState.ShowPreview = False
-                SelectRow(browser, 0)
+                ClickRow(browser, 0)
                 RunAnswered(AddressOf browser._openPdfButton.PerformClick)
                 Assert.True(AppState.ShowPreview)
                 Assert.Equal("P00077", CStr(AppState.FanDataSet.Tables("6545").Rows(0)("6562")))
@@ -280,7 +285,7 @@ Public Class ProjectTests
                 output.Close()
                 Dim browser As ProjectListForm = OpenBrowser()
                 Search(browser, "00002")
-                SelectRow(browser, 0)
+                ClickRow(browser, 0)
                 Assert.True(browser._createPdfButton.Enabled)
 
                 Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
