@@ -1,9 +1,10 @@
+Imports System.Reflection
 Imports System.Windows.Forms
 Imports Ventilation
 
 ''' <summary>
 ''' The design form (ItemListForm) for a fan chosen on the chart: opening, design type, weight,
-''' report grids, cell editing, recalculation, the motor tab and the LRVO type record, through the
+''' report grids, cell editing, recalculation, the motor tab, the LRVO type record and the F1 help, through the
 ''' form's own handlers. Each test closes the form it opened.
 ''' </summary>
 Public Class DesignTests
@@ -226,9 +227,15 @@ Public Class DesignTests
 
     <Fact>
     Public Sub AdminRecalculationGivesANewFanAndRefusesAPointOutOfReach()
-        Dim design As ItemListForm = OpenDesignForm()
+        ' The chart gives RF1-250 its speed for 700 m³/h at 900 Pa, the point that stays the design
+        ' operating point; the recalculation for 600 m³/h at 800 Pa needs less.
+        ChooseFan(700.0F / 3600.0F, 900.0F)
+        AppState.HasAdminRights = True
+        Dim design As ItemListForm = AppServiceHub.Forms.InputForm
+        RunAnswered(AddressOf design.Show)
         Try
             Dim type As String = AppState.ActiveFan.Vorgabe.TYP
+            Dim chartSpeed As Decimal = AppState.ActiveFan.Vorgabe.Nb
             OpenedForms.Clear()
 
             Recalculate(design)
@@ -239,7 +246,7 @@ Public Class DesignTests
                 Assert.Equal(type, .Vorgabe.TYP)
                 Assert.Equal(600D, Math.Round(.Vorgabe.V1 * 3600D, 6))
                 Assert.Equal(800D, .Vorgabe.dPt)
-                Assert.True(.Vorgabe.Nb > 0D)
+                Assert.InRange(.Vorgabe.Nb, 1D, chartSpeed - 1D)
                 Assert.True(.LufttechnischeDaten.PM > 0D)
                 Assert.Equal(.Vorgabe.Nb.ToString("0.###"), Cell(design.GridDaten, 3, 1))
             End With
@@ -477,6 +484,27 @@ Public Class DesignTests
             design.CheckBox11.Checked = False
             Assert.False(design.ComboBox12.Enabled OrElse design.ComboBox13.Enabled)
         Finally
+            design.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub F1ShowsTheImpellerHelp()
+        Dim design As ItemListForm = OpenDesignForm()
+        Dim help As ImpellerVariantsForm = Nothing
+        Try
+            ' F1 in the flow box as the toolkit delivers a key press: WM_KEYDOWN with VK_F1.
+            Dim press As Message = Message.Create(design.TextBox1.Handle, &H100, New IntPtr(&H70), IntPtr.Zero)
+            RunAnswered(Sub() GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(design.TextBox1, New Object() {press}))
+
+            help = Application.OpenForms.OfType(Of ImpellerVariantsForm)().SingleOrDefault()
+            Assert.True(help IsNot Nothing AndAlso help.Visible)
+            ' Its eight pictures (blank placeholders) are loaded and hidden.
+            Dim pictures As List(Of PictureBox) = help.Controls.OfType(Of PictureBox)().ToList()
+            Assert.Equal(8, pictures.Count)
+            Assert.All(pictures, Sub(p) Assert.True(p.Image IsNot Nothing AndAlso Not p.Visible))
+        Finally
+            If help IsNot Nothing Then help.Close()
             design.Close()
         End Try
     End Sub
