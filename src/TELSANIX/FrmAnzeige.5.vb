@@ -113,8 +113,8 @@ Partial Public Class FrmAnzeige
 
         ' The two Process steps run only when this check passes, and always in this order.
         If Sentinel1474.Invoke(Sentinel0292.Invoke(DisplayPanel)) Then
-            DisplayPanel.UpdateChart(PayloadReader.ReadInt32(9104))
-            DisplayPanel.Render(PayloadReader.ReadInt32(9108))
+            DisplayPanel.Process(PayloadReader.ReadInt32(9104))
+            DisplayPanel.Process(PayloadReader.ReadInt32(9108))
         End If
 
     End Sub

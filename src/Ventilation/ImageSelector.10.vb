@@ -127,5 +127,15 @@ Partial Friend Class ImageSelector
         _lastMode = mode
         DrawVentilationPoint(mode)
     End Sub
+
+    ''' <summary>
+    ''' Redraws the chosen fan's point marks and data table without choosing a fan anew: the table
+    ''' of point mode, or of the point last shown where mode is 0. The main window calls it when
+    ''' the output dialog closes while all tables are shown.
+    ''' </summary>
+    Friend Sub Process(ByVal mode As Integer)
+        If mode = 0 Then mode = _lastMode
+        VidriosPlanta_Click(mode)
+    End Sub
 End Class
 End Namespace

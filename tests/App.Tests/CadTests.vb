@@ -93,6 +93,25 @@ Public Class CadTests
         Assert.Equal({"False", "True", "False", "True"}, lists(6))
     End Sub
 
+    ''' <summary>
+    ''' With the chart's "all tables" box checked, the output dialog opened and closed from the
+    ''' toolbar keeps the chosen fan, and the CAD button opens the order for it.
+    ''' </summary>
+    <Fact>
+    Public Sub OutputDialogWithAllTablesKeepsTheFanForTheCadOrder()
+        Dim window As TELSANIX.FrmAnzeige = ChooseFan()
+        Dim type As String = AppState.ActiveFan.Vorgabe.TYP
+        window.DisplayPanel.ChkAlle.Checked = True
+        ClickToolbar(window, window.TSBDrucken)
+
+        Dim ordered As String = ""
+        Dim seen As List(Of String) = OnOrderForm(window, Sub(form) ordered = AppState.ActiveFan.Vorgabe.TYP)
+
+        window.DisplayPanel.ChkAlle.Checked = False
+        Assert.Contains("MainForm2", seen)
+        Assert.Equal(type, ordered)
+    End Sub
+
     <Fact>
     Public Sub RotationRefillsThePositionsOkNeedsAnOrderOrAnOfferWithPositionAndAccessoriesShowTheirList()
         Dim window As TELSANIX.FrmAnzeige = WithDesignedFan()
