@@ -26,7 +26,7 @@ Partial Public Class FrmAnzeige
     Private Sub OnOpenFolderClick(sender As Object, e As EventArgs)
         Try
             ' Unlike the report button, a failure here is caught without any notice to the user.
-            Dim PFp As Process = Process.Start(IO.Path.Combine(AppState.PathSettings.AppPath, My.Resources.Resource1.String13))
+            DocumentViewer.Open(IO.Path.Combine(AppState.PathSettings.AppPath, My.Resources.Resource1.String13))
         Catch ex As Exception
 
         End Try

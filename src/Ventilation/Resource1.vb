@@ -1,6 +1,7 @@
 ' Stand-in. The program reads four strings of a resource file Resource1 (My.Resources.Resource1)
 ' that is missing from the tree: a program file name, a document name and the texts of a notice.
-' Their values are hidden; each property returns its own resource name, never a guess of the text.
+' The document's name is the plainest that the main window needs: the help document Hilfe.pdf (a
+' blank placeholder) beside the program. The others return their own resource names.
 Namespace My.Resources
 Friend Module Resource1
     Friend ReadOnly Property String3 As String
@@ -17,7 +18,7 @@ Friend Module Resource1
 
     Friend ReadOnly Property String13 As String
         Get
-            Return "String13"
+            Return "Hilfe.pdf"
         End Get
     End Property
 

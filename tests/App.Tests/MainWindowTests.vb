@@ -101,6 +101,23 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub HelpButtonOpensTheShippedHelpDocumentInTheViewer()
+        Dim window As TELSANIX.FrmAnzeige = MainWindow()
+        Dim log As String = NewLog("RVENT_VIEWER_LOG")
+        Dim path As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/Viewer")) & ":" & path)
+        Try
+            window.TSBHilfe.PerformClick()
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
+
+        Dim opened As String = LoggedLine(log)
+        Assert.Equal(AppState.PathSettings.AppPath & "Hilfe.pdf", opened)
+        Assert.True(IO.File.Exists(opened))
+    End Sub
+
+    <Fact>
     Public Sub ResetLayoutCentresTheWindow()
         Dim window As TELSANIX.FrmAnzeige = MainWindow()
         window.Left = 0

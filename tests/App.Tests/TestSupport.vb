@@ -72,6 +72,25 @@ Friend Module TestSupport
         target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, New Type() {e.GetType()}, Nothing).Invoke(target, New Object() {e})
     End Sub
 
+    ''' <summary>
+    ''' A new empty log file for a stand-in that the program starts in the background, named to it
+    ''' by the environment variable given.
+    ''' </summary>
+    Friend Function NewLog(ByVal variable As String) As String
+        Dim log As String = IO.Path.GetTempFileName()
+        Environment.SetEnvironmentVariable(variable, log)
+        Return log
+    End Function
+
+    ''' <summary>The first line of such a log once the stand-in has written it (waits up to 5 s).</summary>
+    Friend Function LoggedLine(ByVal log As String) As String
+        For wait As Integer = 1 To 50
+            If New IO.FileInfo(log).Length > 0 Then Return IO.File.ReadAllLines(log)(0)
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
+
     Friend Sub ClickToolbar(ByVal window As TELSANIX.FrmAnzeige, ByVal item As ToolStripItem)
         RunAnswered(Sub() Raise(window.ToolStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(item)))
     End Sub
