@@ -1,7 +1,8 @@
 ' Stand-in. The program reads four strings of a resource file Resource1 (My.Resources.Resource1)
 ' that is missing from the tree: a program file name, a document name and the texts of a notice.
-' The document's name is the plainest that the main window needs: the help document Hilfe.pdf (a
-' blank placeholder) beside the program. The others return their own resource names.
+' The two names are the plainest that the main window needs: the companion program RDE (its
+' stand-in is stubs/Companion) and the help document Hilfe.pdf (a blank placeholder), both beside
+' the program. The texts of the notice return their own resource names.
 Namespace My.Resources
 Friend Module Resource1
     Friend ReadOnly Property String3 As String
@@ -12,7 +13,7 @@ Friend Module Resource1
 
     Friend ReadOnly Property String7 As String
         Get
-            Return "String7"
+            Return "RDE"
         End Get
     End Property
 

@@ -118,6 +118,17 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub CompanionButtonStartsTheCompanionProgram()
+        Dim window As TELSANIX.FrmAnzeige = MainWindow()
+        Dim log As String = NewLog("RVENT_COMPANION_LOG")
+        Assert.True(window.BtnRDE.Enabled)
+
+        RunAnswered(AddressOf window.BtnRDE.PerformClick)
+
+        Assert.Equal("RDE ", LoggedLine(log))
+    End Sub
+
+    <Fact>
     Public Sub ResetLayoutCentresTheWindow()
         Dim window As TELSANIX.FrmAnzeige = MainWindow()
         window.Left = 0

@@ -165,6 +165,18 @@ Public Class OutputTests
     End Sub
 
     <Fact>
+    Public Sub ExportButtonStartsTheCompanionProgram()
+        Dim dialog As PrintOptionsForm = OpenDialog()
+        Dim log As String = NewLog("RVENT_COMPANION_LOG")
+        Assert.True(dialog.ExportButton.Enabled)
+
+        RunAnswered(AddressOf dialog.ExportButton.PerformClick)
+        dialog.Close()
+
+        Assert.Equal("6622 ", LoggedLine(log))
+    End Sub
+
+    <Fact>
     Public Sub SendButtonMailsThePrintedPdf()
         Dim dialog As PrintOptionsForm = OpenDialog()
         dialog.PreviewCheck.Checked = False
