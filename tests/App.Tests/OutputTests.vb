@@ -176,6 +176,30 @@ Public Class OutputTests
         Assert.Equal("6622 ", LoggedLine(log))
     End Sub
 
+    ''' <summary>
+    ''' Printing a saved project after an option change, its save question answered yes, saves it
+    ''' and starts the companion program (found beside the program) with the project.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintingAChangedProjectStartsTheCompanionWithIt()
+        Dim log As String = NewLog("RVENT_COMPANION_LOG")
+        ProjectTests.KeepingProjects(
+            Sub()
+                Dim dialog As PrintOptionsForm = OpenDialog()
+                dialog.FirstComboBox.SelectedIndex = 0
+                ProjectTests.SaveAnswered(AddressOf dialog.ProjectButton.PerformClick, False)
+                dialog.ArchiveCheck.Checked = True
+                RunAnswered(Sub() Raise(dialog.BlocklagerOptionCheck, "OnClick", EventArgs.Empty))
+                dialog.PreviewCheck.Checked = False
+                dialog.PdfCheck.Checked = False
+                OpenedMessages.Clear()
+                RunAnswered(AddressOf dialog.FirstButton.PerformClick, "Yes")
+                dialog.Close()
+            End Sub)
+        Assert.Equal({"11161"}, OpenedMessages)
+        Assert.Equal("44081 A000023343Test", LoggedLine(log))
+    End Sub
+
     <Fact>
     Public Sub SendButtonMailsThePrintedPdf()
         Dim dialog As PrintOptionsForm = OpenDialog()

@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Ventilation
@@ -14,6 +15,8 @@ Friend Module TestSupport
     Friend ReadOnly OpenedForms As New List(Of String)
     ''' <summary>The text of each dialog the answerer closed, in step with OpenedForms.</summary>
     Friend ReadOnly OpenedMessages As New List(Of String)
+    ' The button that the answerer presses where a dialog has one; other dialogs it closes.
+    Private _answer As String = ""
 
     Friend Sub UseNewUserFolder()
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "RadialFansTests", Guid.NewGuid().ToString("N"))
@@ -21,7 +24,8 @@ Friend Module TestSupport
         Environment.SetEnvironmentVariable("RVENT_USERPATH", folder)
     End Sub
 
-    ' Confirms the sign-in and closes any other dialog that opens, noting its type.
+    ' Confirms the sign-in and closes any other dialog that opens (or presses its answer button),
+    ' noting its type.
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each open As Form In Application.OpenForms
             If TypeOf open Is LoginForm Then
@@ -30,7 +34,8 @@ Friend Module TestSupport
             ElseIf open.Modal Then
                 OpenedForms.Add(open.GetType().Name)
                 OpenedMessages.Add(MessageText(open))
-                open.Close()
+                Dim answer As Button = open.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = _answer)
+                If answer IsNot Nothing Then answer.PerformClick() Else open.Close()
                 Exit For
             End If
         Next
@@ -43,12 +48,14 @@ Friend Module TestSupport
         Return CStr(prompt.GetValue(dialog))
     End Function
 
-    Friend Sub RunAnswered(ByVal action As Action)
+    Friend Sub RunAnswered(ByVal action As Action, Optional ByVal answer As String = "")
+        _answer = answer
         AddHandler Application.Idle, AddressOf AnswerDialogs
         Try
             action()
         Finally
             RemoveHandler Application.Idle, AddressOf AnswerDialogs
+            _answer = ""
         End Try
     End Sub
 
