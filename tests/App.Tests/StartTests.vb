@@ -54,6 +54,41 @@ Public Class StartTests
         window.Hide()
     End Sub
 
+    ''' <summary>
+    ''' A user whose run-time counter has gone below zero (as the sign-in reads it from the user
+    ''' table) gets the expiry notice and the start ends, instead of a renewed counter. The end ends
+    ''' the process, so that start runs in a second run of this test alone, which prints the notices
+    ''' it answered.
+    ''' </summary>
+    <Fact>
+    Public Sub CounterBelowZeroEndsTheStart()
+        If Environment.GetEnvironmentVariable("RVENT_SECOND_RUN") = "1" Then
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Console.WriteLine("notices " & String.Join(",", OpenedMessages))
+            StartUp()
+            Console.WriteLine("start went on")
+            Return
+        End If
+        Dim table As String = RVent2.DataFiles.FullName("Benutzer.xml")
+        Dim shipped As Byte() = IO.File.ReadAllBytes(table)
+        Dim users As DataSet = RVent2.DataFiles.Load("Benutzer.xml")
+        users.Tables("Benutzer").Rows(0)("Laufzeit") = "-1"
+        RVent2.DataFiles.Save(users, "Benutzer.xml")
+        Dim secondRun As New ProcessStartInfo(Process.GetCurrentProcess().MainModule.FileName, String.Format("""{0}"" ""{1}"" -method StartTests.CounterBelowZeroEndsTheStart", Environment.GetCommandLineArgs()(0), IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "App.Tests.dll"))) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        secondRun.EnvironmentVariables("RVENT_SECOND_RUN") = "1"
+        Dim output As String
+        Try
+            Using run As Process = Process.Start(secondRun)
+                output = run.StandardOutput.ReadToEnd()
+                run.WaitForExit()
+            End Using
+        Finally
+            IO.File.WriteAllBytes(table, shipped)
+        End Try
+
+        Assert.Contains("notices 43663", output)
+        Assert.DoesNotContain("start went on", output)
+    End Sub
+
     <Fact>
     Public Sub SettingsFileIsWrittenAndReadByTheNextStart()
         StartUp()
