@@ -1,6 +1,8 @@
 ' Stand-in. The program reads four strings of a resource file Resource1 (My.Resources.Resource1)
 ' that is missing from the tree: a program file name, a document name and the texts of a notice.
-' Their values are hidden; each property returns its own resource name, never a guess of the text.
+' The two names are the plainest that the main window needs: the companion program RDE (its
+' stand-in is stubs/Companion) and the help document Hilfe.pdf (a blank placeholder), both beside
+' the program. The texts of the notice return their own resource names.
 Namespace My.Resources
 Friend Module Resource1
     Friend ReadOnly Property String3 As String
@@ -11,13 +13,13 @@ Friend Module Resource1
 
     Friend ReadOnly Property String7 As String
         Get
-            Return "String7"
+            Return "RDE"
         End Get
     End Property
 
     Friend ReadOnly Property String13 As String
         Get
-            Return "String13"
+            Return "Hilfe.pdf"
         End Get
     End Property
 

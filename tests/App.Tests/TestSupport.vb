@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Ventilation
@@ -14,6 +15,8 @@ Friend Module TestSupport
     Friend ReadOnly OpenedForms As New List(Of String)
     ''' <summary>The text of each dialog the answerer closed, in step with OpenedForms.</summary>
     Friend ReadOnly OpenedMessages As New List(Of String)
+    ' The button that the answerer presses where a dialog has one; other dialogs it closes.
+    Private _answer As String = ""
 
     Friend Sub UseNewUserFolder()
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "RadialFansTests", Guid.NewGuid().ToString("N"))
@@ -27,7 +30,7 @@ Friend Module TestSupport
     Private ReadOnly _driving As New List(Of Form)
 
     ' Confirms the sign-in, hands the dialog that Drive waits for its steps and closes any other
-    ' dialog that opens, noting its type.
+    ' dialog that opens (or presses its answer button), noting its type.
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each open As Form In Application.OpenForms
             If _driving.Contains(open) Then Continue For
@@ -49,7 +52,8 @@ Friend Module TestSupport
             ElseIf open.Modal Then
                 OpenedForms.Add(open.GetType().Name)
                 OpenedMessages.Add(MessageText(open))
-                open.Close()
+                Dim answer As Button = open.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = _answer)
+                If answer IsNot Nothing Then answer.PerformClick() Else open.Close()
                 Exit For
             End If
         Next
@@ -62,12 +66,14 @@ Friend Module TestSupport
         Return CStr(prompt.GetValue(dialog))
     End Function
 
-    Friend Sub RunAnswered(ByVal action As Action)
+    Friend Sub RunAnswered(ByVal action As Action, Optional ByVal answer As String = "")
+        _answer = answer
         AddHandler Application.Idle, AddressOf AnswerDialogs
         Try
             action()
         Finally
             RemoveHandler Application.Idle, AddressOf AnswerDialogs
+            _answer = ""
         End Try
     End Sub
 
@@ -132,6 +138,25 @@ Friend Module TestSupport
     Friend Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
         target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, New Type() {e.GetType()}, Nothing).Invoke(target, New Object() {e})
     End Sub
+
+    ''' <summary>
+    ''' A new empty log file for a stand-in that the program starts in the background, named to it
+    ''' by the environment variable given.
+    ''' </summary>
+    Friend Function NewLog(ByVal variable As String) As String
+        Dim log As String = IO.Path.GetTempFileName()
+        Environment.SetEnvironmentVariable(variable, log)
+        Return log
+    End Function
+
+    ''' <summary>The first line of such a log once the stand-in has written it (waits up to 5 s).</summary>
+    Friend Function LoggedLine(ByVal log As String) As String
+        For wait As Integer = 1 To 50
+            If New IO.FileInfo(log).Length > 0 Then Return IO.File.ReadAllLines(log)(0)
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
 
     Friend Sub ClickToolbar(ByVal window As TELSANIX.FrmAnzeige, ByVal item As ToolStripItem)
         RunAnswered(Sub() Raise(window.ToolStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(item)))
