@@ -63,9 +63,9 @@ Partial Friend Class ItemListForm
                 LARGO_HR = SelfHolder135.Invoke(Sentinel1214.Invoke(SingletonHolder0412.Invoke(Me) + SingletonHolder0412.GetValue(Talon.GetValue(Me)) + SingletonHolder0412.GetValue(Sentinel072.GetValue(Me)) + SingletonHolder0412.GetValue(SelfHolder075.GetValue(Me)), SentinelHolder005.Invoke(objeto, Nothing, TextResources.GetResource(22069), New Object(PayloadReader.ReadInt32(38464) - 1) {}, Nothing, Nothing, Nothing)))
             End If
             ' Atd is never given a default, so when none of the item's values match it reaches
-            ' ShowDetail as Nothing. PERIODO and LARGO_HR are always assigned because both of
+            ' ArrangeVariants as Nothing. PERIODO and LARGO_HR are always assigned because both of
             ' their If blocks end in an Else.
-            My.Forms.DetailForm.ShowDetail(Atd, PERIODO, LARGO_HR)
+            My.Forms.ImpellerVariantsForm.ArrangeVariants(Atd, PERIODO, LARGO_HR)
         End If
     End Sub
 

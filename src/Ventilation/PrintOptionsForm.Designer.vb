@@ -1584,6 +1584,7 @@ Partial Class PrintOptionsForm
         AddHandler Me.SendButton.Click, Sub() SendMail(AppState.PathSettings.TempPath & TextResources.GetResource(10708))
         AddHandler Me.ThirdButton.Click, AddressOf FillBPData
         AddHandler Me.MotorButton.Click, AddressOf OnArticleNumberChanged
+        AddHandler Me.MotorButton.Click, AddressOf ReadMotorValuesFromControls
         AddHandler Me.MotorPowerTextBox.Validated, AddressOf ApplyControlsToMotor
         AddHandler Me.MotorSpeedTextBox.Validated, AddressOf ApplyControlsToMotor
         AddHandler Me.MotorWeightTextBox.Validated, AddressOf ApplyControlsToMotor

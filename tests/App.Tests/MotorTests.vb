@@ -65,22 +65,28 @@ Public Class MotorTests
 
     ' The motor dialog opened with the output dialog's motor button, for a fan of the design
     ' whose point (360 m³/h, 700 Pa) is entered in the input form and chosen on the chart; steps
-    ' work in the dialog. The answerer notes the dialog only if the steps left it open.
-    Private Shared Sub InMotorDialog(ByVal design As String, ByVal steps As Action(Of VentilatorForm, TELSANIX.exMListe))
+    ' work in the dialog. The answerer notes the dialog only if the steps left it open. Gives the
+    ' output dialog's motor power box as it stands once the motor dialog has closed.
+    Private Shared Function InMotorDialog(ByVal design As String, ByVal steps As Action(Of VentilatorForm, TELSANIX.exMListe)) As String
+        Dim power As String = Nothing
         Dim window As TELSANIX.FrmAnzeige = MainWindow()
         EnterPoints(window, design, "360", "700")
         ClickFirstFan(window)
         OpenedForms.Clear()
         Drive(Of PrintOptionsForm)(Sub() ClickToolbar(window, window.TSBDrucken),
-            Sub(output) Drive(Of VentilatorForm)(Sub() output.MotorButton.PerformClick(),
-                Sub(dialog)
-                    Dim list As TELSANIX.exMListe = Nothing
-                    For Each control As Control In dialog.Controls
-                        If TypeOf control Is TELSANIX.exMListe Then list = DirectCast(control, TELSANIX.exMListe)
-                    Next
-                    steps(dialog, list)
-                End Sub))
-    End Sub
+            Sub(output)
+                Drive(Of VentilatorForm)(Sub() output.MotorButton.PerformClick(),
+                    Sub(dialog)
+                        Dim list As TELSANIX.exMListe = Nothing
+                        For Each control As Control In dialog.Controls
+                            If TypeOf control Is TELSANIX.exMListe Then list = DirectCast(control, TELSANIX.exMListe)
+                        Next
+                        steps(dialog, list)
+                    End Sub)
+                power = output.MotorPowerTextBox.Text
+            End Sub)
+        Return power
+    End Function
 
     <Fact>
     Public Sub MotorTabListFiltersTheShippedMotorsByTwoAttributesWithTheCountInItsCaption()
@@ -252,17 +258,20 @@ Public Class MotorTests
         Dim chosen As String = Nothing
         Dim before As Decimal
         Dim messages() As String = Nothing
-        InMotorDialog("KR1", Sub(dialog, list)
-                                 before = AppState.ActiveFan.LufttechnischeDaten.M_NM
-                                 chosen = ChooseOther(dialog, list, "M-2-100-A")
-                                 messages = OpenedMessages.ToArray()
-                             End Sub)
+        Dim power As String = InMotorDialog("KR1", Sub(dialog, list)
+                                                       before = AppState.ActiveFan.LufttechnischeDaten.M_NM
+                                                       chosen = ChooseOther(dialog, list, "M-2-100-A")
+                                                       messages = OpenedMessages.ToArray()
+                                                   End Sub)
 
         Assert.Empty(messages)
         Assert.DoesNotContain("VentilatorForm", OpenedForms)
         Assert.Equal(chosen, AppState.ActiveFan.Motor.Artikelnr)
         ' The start-up data follow the larger motor's rated torque.
         Assert.True(AppState.ActiveFan.LufttechnischeDaten.M_NM > before)
+        ' The motor panel shows the new motor's power (M-2-100-A: 3 kW) and keeps it.
+        Assert.Equal(3.0, AppState.TextToDouble(power))
+        Assert.Equal(3.0, AppState.ActiveFan.Motor.Leistung)
     End Sub
 
     ' The design KR1_tZ has the weight check: a motor whose permissible radial force is below the
