@@ -24,6 +24,21 @@ Public Class DesignTests
         Return codes.ToArray()
     End Function
 
+    ' On the material tab, a click on the first part's material cell opens the cell combo, which
+    ' takes the material other than the cell's; gives that material.
+    Private Shared Function ChooseOtherMaterial(ByVal design As ItemListForm) As String
+        RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage3)
+        Dim grid As DataGridView = design.GridLr
+        grid.CurrentCell = grid.Rows(1).Cells(1)
+        RunAnswered(Sub() Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(1, 1)))
+        Dim editor As ComboBox = design.CBox1
+        Assert.True(editor.Visible)
+        Dim other As Integer = If(CStr(editor.Items(0)) = editor.Text, 1, 0)
+        Dim material As String = CStr(editor.Items(other))
+        RunAnswered(Sub() editor.SelectedIndex = other)
+        Return material
+    End Function
+
     Private Shared Function Items(ByVal box As ComboBox) As String()
         Dim list As New List(Of String)
         For Each item As Object In box.Items
@@ -160,20 +175,11 @@ Public Class DesignTests
     Public Sub CellComboSetsTheImpellerMaterialForItsParts()
         Dim design As ItemListForm = OpenDesignForm()
         Try
-            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage3)
-            Dim grid As DataGridView = design.GridLr
-            grid.CurrentCell = grid.Rows(1).Cells(1)
-            RunAnswered(Sub() Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(1, 1)))
-            Dim editor As ComboBox = design.CBox1
-            Assert.True(editor.Visible)
-            Dim other As Integer = If(CStr(editor.Items(0)) = editor.Text, 1, 0)
-            Dim material As String = CStr(editor.Items(other))
+            Dim material As String = ChooseOtherMaterial(design)
 
-            RunAnswered(Sub() editor.SelectedIndex = other)
-
-            Assert.False(editor.Visible)
+            Assert.False(design.CBox1.Visible)
             For row As Integer = 1 To 7
-                Assert.Equal(material, Cell(grid, row, 1))
+                Assert.Equal(material, Cell(design.GridLr, row, 1))
             Next
         Finally
             design.Close()
@@ -207,14 +213,7 @@ Public Class DesignTests
     Public Sub ReportConfirmTakesTheImpellerMaterialOfTheCellCombo()
         Dim design As ItemListForm = OpenDesignForm()
         Try
-            RunAnswered(Sub() design.TabCtl.SelectedTab = design.TabPage3)
-            Dim grid As DataGridView = design.GridLr
-            grid.CurrentCell = grid.Rows(1).Cells(1)
-            RunAnswered(Sub() Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(1, 1)))
-            Dim editor As ComboBox = design.CBox1
-            Dim other As Integer = If(CStr(editor.Items(0)) = editor.Text, 1, 0)
-            Dim material As String = CStr(editor.Items(other))
-            RunAnswered(Sub() editor.SelectedIndex = other)
+            Dim material As String = ChooseOtherMaterial(design)
 
             RunAnswered(AddressOf design.Button1.PerformClick)
 
