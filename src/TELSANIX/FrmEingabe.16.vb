@@ -37,7 +37,7 @@ Partial Public Class FrmEingabe
         _currentIndex = 1
         ReDim _bpDefaults(1)
         ReDim _gasList(1)
-        _bpDefaults(0).EinheitSel = AppState.OperatingPoints(0).Vorgabe.EinheitSel
+        _bpDefaults(0).EinheitSel = DirectCast(AppState.OperatingPoints(0).Vorgabe.EinheitSel.Clone(), obj_Einheit())
         _bpDefaults(0).EinheitSel(2) = bp_Eintrag
         _bpDefaults(0).EinheitSel(0) = bp_EintragB
         ' The one point left gets its own copy of the units of slot 0.
