@@ -107,7 +107,7 @@ Partial Class FrmEingabe
                 If InStr(.EinheitSel(c14Geschw_Vol_Strom).Kürzel, "Nm³") > 0 Then
                     ' Flow given at reference conditions is scaled by reference density over
                     ' operating density.
-                    .Vol = .EinheitSel(c30Druck_ref).BPval * Luftdichte / dPStaub   'Geschwindigkeit aus Standartdruck umrechnen
+                    .Vol = .EinheitSel(c14Geschw_Vol_Strom).BPval * Luftdichte / dPStaub   'Geschwindigkeit aus Standartdruck umrechnen
                 ElseIf InStr(.EinheitSel(c14Geschw_Vol_Strom).Kürzel, "mÄq") > 0 Then
                     .Vol = .EinheitSel(c14Geschw_Vol_Strom).BPval / dPStaub
                 Else
