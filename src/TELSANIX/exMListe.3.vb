@@ -42,10 +42,10 @@ Partial Public Class exMListe
                         Case "" : Rev = True : Exit For
                         Case Is <> TextResources.GetResource(1182)
                             If set1 <> "" Then set1 &= TextResources.GetResource(3087)
-                            If .Tag Is TextResources.GetResource(2490) Then
+                            If CStr(.Tag) = TextResources.GetResource(2490) Then
                                 lz = CInt(.Text)
                                 set1 &= Typ2Name(.Tag) & TextResources.GetResource(3098) & .Text
-                            ElseIf .Tag Is TextResources.GetResource(2566) Then
+                            ElseIf CStr(.Tag) = TextResources.GetResource(2566) Then
                                 Dim fff(3) As String
                                 fff(0) = TextResources.GetResource(561)
                                 fff(1) = TextResources.GetResource(561)
