@@ -18,7 +18,7 @@ Partial Public Class exMListe
         M_CBox06.Text = Mot.Isolationsklasse
         M_CBox07.Text = Mot.Schutzart
         M_CBox08.Text = Mot.Effizienzklasse
-        If Mot.Schaltung Then
+        If Mot.Schaltung = "" Then
             M_CBox09.Text = ""
         Else
             M_CBox09.Text = Mot.Schaltung
