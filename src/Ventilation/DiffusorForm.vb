@@ -60,10 +60,10 @@ Partial Friend Class DiffusorForm
         .s = 0
       Else
         .Nr = 0
-        .B1i = CSng(Me.TBox1.Text) / 100
-        .B2i = CSng(Me.TBox2.Text) / 100
-        .L = CSng(Me.TBox3.Text) / 100
-        .s = CSng(Me.TBox4.Text) / 100
+        .B1i = CSng(AppState.ToNumber(Me.TBox1.Text)) / 100
+        .B2i = CSng(AppState.ToNumber(Me.TBox2.Text)) / 100
+        .L = CSng(AppState.ToNumber(Me.TBox3.Text)) / 100
+        .s = CSng(AppState.ToNumber(Me.TBox4.Text)) / 100
       End If
       ' Only a list number or positive B1i, B2i and L closes the dialog; s may be zero. Otherwise
       ' it stays open with no message.

@@ -124,9 +124,12 @@ Public Class InputTests
         Dim diffusor As New DiffusorForm
         diffusor.Show()
         diffusor.ShowDiffusor(New RVent2.obj_Diffusor)
-        diffusor.TBox1.Text = "40"
+        diffusor.TBox1.Text = ""
         diffusor.TBox2.Text = "50"
         diffusor.TBox3.Text = "100"
+        diffusor.Cmd2.PerformClick()
+        Assert.True(diffusor.Visible)
+        diffusor.TBox1.Text = "40"
 
         diffusor.Cmd2.PerformClick()
 
