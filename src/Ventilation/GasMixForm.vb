@@ -59,6 +59,9 @@ Partial Class GasMixForm
             List1.Items.Add(sumliste(g_count).Gas & " " & CStr(sumliste(g_count).Molmasse) & " " & CStr(sumliste(g_count).Gaskonstante) & " " & CStr(sumliste(g_count).Anteil))
         ElseIf selected_index >= 0 Then
             List1.Items.RemoveAt(selected_index)
+            For i = selected_index To List1.Items.Count - 1
+                sumliste(i) = sumliste(i + 1)
+            Next
         End If
 
         g_count = List1.Items.Count - 1
@@ -75,7 +78,7 @@ Partial Class GasMixForm
             ' summe becomes 2 and each share counts double.
             summe = 100 / summe
 
-            If RadioButton1.Checked Then    'Stoffmengenanteil geben
+            If RadioButton2.Checked Then    'Massenanteil geben
                 itemliste(0).Gaskonstante = 0
                 anteil = 0
                 For i = 0 To g_count
@@ -84,7 +87,7 @@ Partial Class GasMixForm
                     itemliste(0).Gaskonstante = CSng(itemliste(0).Gaskonstante + sumliste(i).Anteil / 100 * summe * 8314.0 / sumliste(i).Molmasse)
                     anteil += sumliste(i).Anteil
                 Next i
-            Else    'Massenanteil geben
+            Else    'Stoffmengenanteil geben
                 sum_a = 0
                 For i = 0 To g_count
                     sum_a += sumliste(i).Anteil / 100 * summe * sumliste(i).Molmasse

@@ -113,8 +113,8 @@ Public Class InputTests
 
         mixture.Button1.PerformClick()
 
-        Assert.StartsWith("242.85", mixture.Label3.Text)
-        Assert.Equal(242.85, Math.Round(input._gasList(0).Gaskonstante, 2))
+        Assert.StartsWith("230.87", mixture.Label3.Text)
+        Assert.Equal(230.87, Math.Round(input._gasList(0).Gaskonstante, 2))
         input.Cmd1.PerformClick()
     End Sub
 
