@@ -62,7 +62,7 @@ Partial Friend Class ImageSelector
         X_Medio_DibujoPlanta = SingletonHolder0412.Invoke(InstanceHolder070.Invoke(Me)) + SingletonHolder0992.Invoke(InstanceHolder070.Invoke(Me))
 
         Y_Punto = Fennel2.Invoke(Sentinel1463.Invoke(Me))
-        X_Punto = HandleSlot092.Invoke(Sentinel1463.Invoke(Me))
+        X_Punto = Fennel2.Invoke(Sentinel1463.Invoke(Me)) + HandleSlot092.Invoke(Sentinel1463.Invoke(Me))
 
         ' Division binds before addition, so only the second term is divided. CInt(Fix(...))
         ' truncates toward zero, so 12.9 becomes 12 and -12.9 becomes -12.
