@@ -24,11 +24,13 @@ Namespace Ventilation
             Grafik = Sentinel0713.Create(Bereich)
             FarbPinsel = HandleSlot108.Create(Sentinel0782.Create())
             Yonder.Invoke(Grafik, FarbPinsel, PayloadReader.ReadInt32(1036), PayloadReader.ReadInt32(1040), _imageWidth, _imageHeight)
+            FarbPinsel.Dispose()
 
             CurrentImage = Bereich  'Hintergrund neu laden
             ' ReferenceHeight is derived from the background's Graphics, so it is updated on every
             ' call, before any chart drawing.
             AppState.ReferenceHeight = InstanceHolder138.Invoke(Grafik) / PayloadReader.ReadSingle(1044)
+            Grafik.Dispose()
 
             ' Each caption box gets a fresh bitmap of its own size, filled with that box's own
             ' colour.
@@ -36,18 +38,24 @@ Namespace Ventilation
             Grafik = Sentinel0713.Create(Bereich)
             FarbPinsel = HandleSlot108.Create(ControlColorReader.Invoke(SelfHolder136.Invoke(Me)))
             Yonder.Invoke(Grafik, FarbPinsel, PayloadReader.ReadInt32(1052), PayloadReader.ReadInt32(1056), SingletonHolder0992.Invoke(SelfHolder136.Invoke(Me)), HandleSlot092.Invoke(SelfHolder136.Invoke(Me)))
+            Grafik.Dispose()
+            FarbPinsel.Dispose()
             InstanceHolder0402.Invoke(SelfHolder136.Invoke(Me), Bereich)
 
             Bereich = CedarSignal.Create(SingletonHolder0992.Invoke(ControlHeightAccessor.Invoke(Me)), HandleSlot092.Invoke(ControlHeightAccessor.Invoke(Me)), PayloadReader.ReadInt32(1060))
             Grafik = Sentinel0713.Create(Bereich)
             FarbPinsel = HandleSlot108.Create(ControlColorReader.Invoke(ControlHeightAccessor.Invoke(Me)))
             Yonder.Invoke(Grafik, FarbPinsel, PayloadReader.ReadInt32(1064), PayloadReader.ReadInt32(1068), SingletonHolder0992.Invoke(ControlHeightAccessor.Invoke(Me)), HandleSlot092.Invoke(ControlHeightAccessor.Invoke(Me)))
+            Grafik.Dispose()
+            FarbPinsel.Dispose()
             InstanceHolder0402.Invoke(ControlHeightAccessor.Invoke(Me), Bereich)
 
             Bereich = CedarSignal.Create(SingletonHolder0992.Invoke(FlintBeacon.Invoke(Me)), HandleSlot092.Invoke(FlintBeacon.Invoke(Me)), PayloadReader.ReadInt32(1072))
             Grafik = Sentinel0713.Create(Bereich)
             FarbPinsel = HandleSlot108.Create(ControlColorReader.Invoke(FlintBeacon.Invoke(Me)))
             Yonder.Invoke(Grafik, FarbPinsel, PayloadReader.ReadInt32(1076), PayloadReader.ReadInt32(1080), SingletonHolder0992.Invoke(FlintBeacon.Invoke(Me)), HandleSlot092.Invoke(FlintBeacon.Invoke(Me)))
+            Grafik.Dispose()
+            FarbPinsel.Dispose()
             InstanceHolder0402.Invoke(FlintBeacon.Invoke(Me), Bereich)
 
             ' The boxes are refreshed once they hold blank backgrounds and before the chart and
@@ -69,6 +77,7 @@ Namespace Ventilation
             Bereich = ImageSourceConverter.Create(SingletonHolder0452.Invoke(Bild))
             Grafik = Sentinel0713.Create(Bereich)
             PlotPainter.Invoke(AppState.OutputService, Grafik, _chartPicture)
+            Grafik.Dispose()
             InstanceHolder0402.Invoke(Bild, Bereich)
             ' One bitmap object is assigned to three controls, so anything later drawn onto it
             ' shows in all three.
@@ -87,6 +96,7 @@ Namespace Ventilation
             Bereich = ImageSourceConverter.Create(SingletonHolder0452.Invoke(Bild))
             Grafik = Sentinel0713.Create(Bereich)
             Sentinel1493.Invoke(AppState.OutputService, Grafik, _chartPicture)
+            Grafik.Dispose()
             InstanceHolder0402.Invoke(Bild, Bereich)
             Bild = Nothing
 
@@ -100,6 +110,7 @@ Namespace Ventilation
             Bereich = ImageSourceConverter.Create(SingletonHolder0452.Invoke(Bild))
             Grafik = Sentinel0713.Create(Bereich)
             Sentinel1092.Invoke(AppState.OutputService, Grafik, _chartPicture)
+            Grafik.Dispose()
             InstanceHolder0402.Invoke(Bild, Bereich)
             Bild = Nothing
 
@@ -117,12 +128,16 @@ Namespace Ventilation
             Grafik = Sentinel0713.Create(Bereich)
             FarbPinsel = HandleSlot108.Create(ControlColorReader.Invoke(SentinelHolder023.Invoke(Me)))
             Yonder.Invoke(Grafik, FarbPinsel, PayloadReader.ReadInt32(1088), PayloadReader.ReadInt32(1092), SingletonHolder0992.Invoke(SentinelHolder023.Invoke(Me)), HandleSlot092.Invoke(SentinelHolder023.Invoke(Me)))
+            Grafik.Dispose()
+            FarbPinsel.Dispose()
             InstanceHolder0402.Invoke(SentinelHolder023.Invoke(Me), Bereich)
 
             Bereich = CedarSignal.Create(SingletonHolder0992.Invoke(Sentinel1472.Invoke(Me)), HandleSlot092.Invoke(Sentinel1472.Invoke(Me)), PayloadReader.ReadInt32(1096))
             Grafik = Sentinel0713.Create(Bereich)
             FarbPinsel = HandleSlot108.Create(ControlColorReader.Invoke(Sentinel1472.Invoke(Me)))
             Yonder.Invoke(Grafik, FarbPinsel, PayloadReader.ReadInt32(1100), PayloadReader.ReadInt32(1104), SingletonHolder0992.Invoke(Sentinel1472.Invoke(Me)), HandleSlot092.Invoke(Sentinel1472.Invoke(Me)))
+            Grafik.Dispose()
+            FarbPinsel.Dispose()
             InstanceHolder0402.Invoke(Sentinel1472.Invoke(Me), Bereich)
 
             FormRefresher.Invoke(Me)
@@ -139,6 +154,7 @@ Namespace Ventilation
             Bereich = ImageSourceConverter.Create(SingletonHolder0452.Invoke(Bild))
             Grafik = Sentinel0713.Create(Bereich)
             SentinelHolder109.Invoke(AppState.OutputService, Grafik, _chartPicture)
+            Grafik.Dispose()
             InstanceHolder0402.Invoke(Bild, Bereich)
             Bild = Nothing
 
@@ -152,6 +168,7 @@ Namespace Ventilation
             Bereich = ImageSourceConverter.Create(SingletonHolder0452.Invoke(Bild))
             Grafik = Sentinel0713.Create(Bereich)
             SingletonHolder052.Invoke(AppState.OutputService, Grafik, _chartPicture)
+            Grafik.Dispose()
             InstanceHolder0402.Invoke(Bild, Bereich)
             Bild = Nothing
 
@@ -217,6 +234,7 @@ Namespace Ventilation
             ' selects both the XPunkt entry and the YPunkt value.
             If AppState.FanList.NVent > PayloadReader.ReadInt32(1144) Then SingletonHolder0852.Invoke(AppState.OutputService, Grafik, _chartPicture, Sentinel0323.Create(AppState.FanList.XPunkt, AppState.FanList.ZY, AppState.FanList.ZX), AppState.FanList.YPunkt(AppState.FanList.ZY))
 
+            Grafik.Dispose()
             InstanceHolder0402.Invoke(Bild, newBitmap)
             ' This clears only the local reference. The box keeps newBitmap.
             Bild = Nothing

@@ -4,7 +4,9 @@ Partial Friend Class ImageSelector
 
     Friend Sub DrawVentilationPoint(ByVal index As Integer)
 
+        Dim altesBild As Image = Bild_Liste.Image
         Bild_Liste.Image = Bild_Liste_BG.Image
+        If altesBild IsNot Nothing AndAlso altesBild IsNot Bild_Liste_BG.Image AndAlso altesBild IsNot PicBuffer.Image Then altesBild.Dispose()
         DrawPoints()
         DrawPoints(index, ChkAlle.Checked)
         Cont0.Visible = PayloadReader.ReadInt32(1528) <> 0
@@ -27,6 +29,8 @@ Partial Friend Class ImageSelector
             textWidth = textSize.Width + PayloadReader.ReadSingle(1544)
             textSize = gr.MeasureString(TextResources.GetResource(1316), .Font)
             lineHeight = textSize.Height
+            gr.Dispose()
+            bmp.Dispose()
             .Left = CInt(textWidth)
             ' The height is a multiple of the line height. For example, factors 2 and 3 with 15 px
             ' lines give 75 px.
@@ -64,6 +68,8 @@ Partial Friend Class ImageSelector
             gr = Graphics.FromImage(bmp)
             backBrush = New SolidBrush(.BackColor)
             gr.FillRectangle(backBrush, PayloadReader.ReadInt32(1648), PayloadReader.ReadInt32(1652), .Width, .Height)
+            gr.Dispose()
+            backBrush.Dispose()
             .Image = bmp
 
             ' DrawPointData draws on a copy made from the filled background, and that copy then
@@ -71,7 +77,10 @@ Partial Friend Class ImageSelector
             bmp = New Bitmap(.Image)
             gr = Graphics.FromImage(bmp)
             AppState.OutputService.DrawPointData(index, AppState.ActiveFan, AppState.SpecificationList(AppState.ActivePointCount).Knr_dp, AppState.SpecificationList(AppState.ActivePointCount).Knr_Pw, gr, Cont0.Width, AppState.PriceList.P_Venti)
+            gr.Dispose()
+            Dim background As Image = .Image
             .Image = bmp
+            background.Dispose()
         End With
 
         ' The mouse handlers compare this flag before acting, so it is set only once the legend is
