@@ -75,10 +75,14 @@ Partial Class ImageSelector
 
             ' b1 and g1 are replaced here, so the drawing below goes onto the image taken from
             ' Tundra, not onto the bitmap built above.
+            g1.Dispose()
+            bl.Dispose()
+            b1.Dispose()
             b1 = ImageSourceConverter.Execute(SingletonHolder0452.Invoke(Tundra.Invoke(Me)))
             g1 = Sentinel0713.Execute(b1)
 
             If x = PayloadReader.ReadInt32(1264) Then InstanceHolder57.Invoke(AppState.OutputService, g1, _chartPicture, AppState.FanList) Else InstanceHolder57.Invoke(AppState.OutputService, g1, _chartPicture, AppState.FanList)
+            g1.Dispose()
             InstanceHolder0402.Invoke(p1, b1)
             InstanceHolder0402.Invoke(InstanceHolder148.Invoke(Me), b1)
             p1 = Nothing
