@@ -20,6 +20,8 @@ Partial Class ImageSelector
         Dim Img As Bitmap = CedarSignal.Invoke(_imageWidth, _imageHeight, CType(PayloadReader.ReadInt32(1272), PixelFormat))
         Dim g As Graphics = Sentinel0713.Invoke(Img)
         Yonder.Execute(g, HandleSlot108.Invoke(Sentinel0782.Invoke()), PayloadReader.ReadInt32(1276), PayloadReader.ReadInt32(1280), _imageWidth, _imageHeight)
+        g.Dispose()
+        Img.Dispose()
 
         'Objektspezifische Variablen zum Bild hinzufügen:
         With _chartPicture
@@ -43,6 +45,7 @@ Partial Class ImageSelector
             BPVorgabe(i) = AppState.OperatingPoints(i).Vorgabe
         Next
         SentinelHolder138.Execute(AppState.OutputService, G1, _chartPicture, BPVorgabe, AppState.MaxPointIndex)
+        G1.Dispose()
 
         'obigen Bild laden:
         InstanceHolder0402.Execute(pbImg, Img1)
@@ -119,6 +122,7 @@ Partial Class ImageSelector
                 FormRefresher.Execute(InstanceHolder136.Execute(Me))
                 'aktuellen Punkt zeichnen:
                 SingletonHolder0852.Execute(AppState.OutputService, gImg, _chartPicture, Sentinel0323.Invoke(.XPunkt, .ZY, .ZX), .YPunkt(.ZY))
+                gImg.Dispose()
             End With
         End If
     End Sub
