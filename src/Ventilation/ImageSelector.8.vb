@@ -26,6 +26,7 @@ Partial Class ImageSelector
             ElseIf HandleSlot001.FormatText(.TypNr, _currentIndex, .ZY, .ZX) = PayloadReader.ReadInt32(1412) Then
                 _currentIndex = PayloadReader.ReadInt32(1416)
             End If
+            GFX.Dispose()
             GFX = SentinelHolder105.Host(Sentinel135.Host(Me))
             Dim textSize As SizeF = SingletonHolder1032.Host(GFX, TextResources.GetResource(1203), InstanceHolder134.Host(Sentinel135.Host(Me)))
             DecimalClearer.FormatText(maxWidth, SingletonHolder090.FormatText(textSize))
@@ -68,9 +69,9 @@ Partial Class ImageSelector
                                 lineCount += PayloadReader.ReadInt32(1472)
                             End If
                             Dim currentWidth As Single = InstanceHolder045.FormatText(maxWidth)
-                            textSize = SingletonHolder1032.Host(GFX, SelfHolder110.FormatText(TextResources.GetResource(1210), AppState.SpecificationList(HandleSlot001.FormatText(.TypNr, PayloadReader.ReadInt32(1476), .ZY, .ZX)).TYP), InstanceHolder134.Host(Sentinel135.Host(Me)))
+                            textSize = SingletonHolder1032.Host(GFX, SelfHolder110.FormatText(TextResources.GetResource(1210), AppState.SpecificationList(HandleSlot001.FormatText(.TypNr, i, .ZY, .ZX)).TYP), InstanceHolder134.Host(Sentinel135.Host(Me)))
                             If currentWidth < SingletonHolder090.FormatText(textSize) Then
-                                textSize = SingletonHolder1032.Host(GFX, SelfHolder110.FormatText(TextResources.GetResource(1210), AppState.SpecificationList(HandleSlot001.FormatText(.TypNr, PayloadReader.ReadInt32(1480), .ZY, .ZX)).TYP), InstanceHolder134.Host(Sentinel135.Host(Me)))
+                                textSize = SingletonHolder1032.Host(GFX, SelfHolder110.FormatText(TextResources.GetResource(1210), AppState.SpecificationList(HandleSlot001.FormatText(.TypNr, i, .ZY, .ZX)).TYP), InstanceHolder134.Host(Sentinel135.Host(Me)))
                                 DecimalClearer.FormatText(maxWidth, SingletonHolder090.FormatText(textSize))
                             End If
                         Else
@@ -81,9 +82,9 @@ Partial Class ImageSelector
                                 lineCount += PayloadReader.ReadInt32(1488)
                             End If
                             Dim currentWidth As Single = InstanceHolder045.FormatText(maxWidth)
-                            textSize = SingletonHolder1032.Host(GFX, SelfHolder110.FormatText(TextResources.GetResource(1224), AppState.SpecificationList(HandleSlot001.FormatText(.TypNr, PayloadReader.ReadInt32(1492), .ZY, .ZX)).TYP), InstanceHolder134.Host(Sentinel135.Host(Me)))
+                            textSize = SingletonHolder1032.Host(GFX, SelfHolder110.FormatText(TextResources.GetResource(1224), AppState.SpecificationList(HandleSlot001.FormatText(.TypNr, i, .ZY, .ZX)).TYP), InstanceHolder134.Host(Sentinel135.Host(Me)))
                             If currentWidth < SingletonHolder090.FormatText(textSize) Then
-                                textSize = SingletonHolder1032.Host(GFX, SelfHolder110.FormatText(TextResources.GetResource(1224), AppState.SpecificationList(HandleSlot001.FormatText(.TypNr, PayloadReader.ReadInt32(1496), .ZY, .ZX)).TYP), InstanceHolder134.Host(Sentinel135.Host(Me)))
+                                textSize = SingletonHolder1032.Host(GFX, SelfHolder110.FormatText(TextResources.GetResource(1224), AppState.SpecificationList(HandleSlot001.FormatText(.TypNr, i, .ZY, .ZX)).TYP), InstanceHolder134.Host(Sentinel135.Host(Me)))
                                 DecimalClearer.FormatText(maxWidth, SingletonHolder090.FormatText(textSize))
                             End If
                         End If
@@ -101,6 +102,7 @@ Partial Class ImageSelector
             ControlSizeSetter.Host(Sentinel135.Host(Me), Keel.FormatText(xPos))
             SelfHolder104.Host(Sentinel135.Host(Me), CInt(SingletonHolder1222.FormatText(Camellia.FormatText(yPos) - PayloadReader.ReadDouble(1516) * HandleSlot092.Host(Sentinel135.Host(Me)))))
             DrawPoints()
+            GFX.Dispose()
         End With
     End Sub
 
