@@ -21,7 +21,7 @@ Partial Friend Class ImpellerVariantsForm
                         .BringToFront()
                         .SizeMode = PictureBoxSizeMode.Zoom
                         .Visible = True
-                        .Location = New Point(Me.Left + Xverschiebung, Yverschiebung)
+                        .Location = New Point(Xverschiebung, Yverschiebung)
                     End With
                     ' Only the first match is shown; BringToFront moves it first in Controls for
                     ' later searches.
