@@ -222,10 +222,9 @@ Namespace Ventilation
                                 ' Gewicht is copied only when positive, so a zero or negative
                                 ' weight is never written into a box.
                                 If .Gewicht > 0 Then
-                                    rowIndex = CInt(Val(check.Tag))
                                     weight = .Gewicht
                                 End If
-                                If rowIndex > PayloadReader.ReadInt32(40304) Then
+                                If rowIndex > PayloadReader.ReadInt32(40304) AndAlso CInt(Val(check.Tag)) = rowIndex Then
                                     check.Checked = PayloadReader.ReadInt32(40308) <> 0
                                     For Each innerCtrl As Control In pnlRows.Controls
                                         If InStr(innerCtrl.Name, TextResources.GetResource(22178), CType(PayloadReader.ReadInt32(40312), CompareMethod)) > PayloadReader.ReadInt32(40316) Then
