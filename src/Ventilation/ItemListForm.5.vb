@@ -15,6 +15,7 @@ Partial Friend Class ItemListForm
         Catch ex As System.Exception
             Dim lastError As System.Exception = ex
             HandleSlot139.Invoke(Ixora.Invoke(Me), TextResources.GetResource(21722))
+            Exit Sub
         End Try
         ' The comparisons are strict, so a value equal to either limit passes. Because of ElseIf,
         ' at most one range message is raised per event.
@@ -31,6 +32,7 @@ Partial Friend Class ItemListForm
         Catch ex As System.Exception
             Dim lastError As System.Exception = ex
             HandleSlot139.Invoke(Sentinel0504.Invoke(Me), TextResources.GetResource(16804))
+            Exit Sub
         End Try
         ' Each field's lower and upper limits sit at consecutive offsets four bytes apart,
         ' matching the size of a Single.
@@ -47,6 +49,7 @@ Partial Friend Class ItemListForm
         Catch ex As System.Exception
             Dim lastError As System.Exception = ex
             HandleSlot139.Invoke(InstanceHolder432.Invoke(Me), TextResources.GetResource(561))
+            Exit Sub
         End Try
         If InstanceHolder452.Execute(ControlHost.Invoke(InstanceHolder432.Invoke(Me))) < PayloadReader.ReadSingle(38204) Then
             HandleSlot139.Invoke(InstanceHolder432.Invoke(Me), TextResources.GetResource(16804))
@@ -61,6 +64,7 @@ Partial Friend Class ItemListForm
         Catch ex As System.Exception
             Dim lastError As System.Exception = ex
             HandleSlot139.Invoke(InstanceHolder87.Invoke(Me), TextResources.GetResource(561))
+            Exit Sub
         End Try
         If InstanceHolder452.Execute(ControlHost.Invoke(InstanceHolder87.Invoke(Me))) < PayloadReader.ReadSingle(38212) Then
             HandleSlot139.Invoke(InstanceHolder87.Invoke(Me), TextResources.GetResource(16804))
@@ -75,6 +79,7 @@ Partial Friend Class ItemListForm
         Catch ex As System.Exception
             Dim lastError As System.Exception = ex
             HandleSlot139.Invoke(Sentinel0034.Invoke(Me), TextResources.GetResource(561))
+            Exit Sub
         End Try
         If InstanceHolder452.Execute(ControlHost.Invoke(Sentinel0034.Invoke(Me))) < PayloadReader.ReadSingle(38220) Then
             HandleSlot139.Invoke(Sentinel0034.Invoke(Me), TextResources.GetResource(776))

@@ -450,15 +450,15 @@ Public Class DesignTests
         Dim design As ItemListForm = OpenDesignForm()
         Try
             Dim boxes() As TextBox = {design.TextBox6, design.TextBox4, design.TxtInput1, design.TxtInput2, design.TxtInput3}
-            Dim entries()() As String = {New String() {"20000", "-1", "1000"}, New String() {"600", "-60", "20"},
-                                         New String() {"200", "-1", "30"}, New String() {"200", "-1", "45"}, New String() {"99", "1", "12"}}
-            Dim messages()() As Integer = {New Integer() {21731, 15937}, New Integer() {21742, 16804},
-                                           New Integer() {10202, 16804}, New Integer() {10202, 16804}, New Integer() {16804, 776}}
+            Dim entries()() As String = {New String() {"20000", "-1", "abc", "1000"}, New String() {"600", "-60", "abc", "20"},
+                                         New String() {"200", "-1", "abc", "30"}, New String() {"200", "-1", "abc", "45"}, New String() {"99", "1", "abc", "12"}}
+            Dim messages()() As Integer = {New Integer() {21731, 15937, 21722}, New Integer() {21742, 16804, 16804},
+                                           New Integer() {10202, 16804, 561}, New Integer() {10202, 16804, 561}, New Integer() {16804, 776, 561}}
             For box As Integer = 0 To 4
-                For entry As Integer = 0 To 2
+                For entry As Integer = 0 To 3
                     boxes(box).Text = entries(box)(entry)
                     RunAnswered(Sub() Raise(boxes(box), "OnValidated", EventArgs.Empty))
-                    Dim expected As String = If(entry < 2, TextResources.GetResource(messages(box)(entry)), entries(box)(entry))
+                    Dim expected As String = If(entry < 3, TextResources.GetResource(messages(box)(entry)), entries(box)(entry))
                     Assert.Equal(expected, boxes(box).Text)
                 Next
             Next
