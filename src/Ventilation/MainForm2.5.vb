@@ -41,9 +41,11 @@ Partial Class MainForm2
                 ' of -1 counts as 4294967295.
                 If CUInt(CLng(SingletonHolder0102.Invoke(kopie, "", PayloadReader.ReadInt32(29756) <> 0)) And &HFFFFFFFFL) > CUInt(CLng(PayloadReader.ReadInt32(29760)) And &HFFFFFFFFL) Then
                     Dim antwort As DialogResult = InstanceHolder078.Run(AppServiceHub.Forms.ConfirmForm)
-                    ' After the confirmation form, the SMTP route runs again and its result
+                    ' If the user confirms, the SMTP route runs again and its result
                     ' replaces the first one.
-                    kopie = InstanceHolder025.Run(AppState.OutputService, AppState.PathSettings.eMail)
+                    If antwort = DialogResult.OK OrElse antwort = DialogResult.Yes Then
+                        kopie = InstanceHolder025.Run(AppState.OutputService, AppState.PathSettings.eMail)
+                    End If
                 End If
             Else
                 kopie = HandleSlot152.Run(AppState.OutputService, AppState.PathSettings.eMail)
