@@ -299,7 +299,7 @@ Namespace Ventilation
                                         wert = ergebnis
                                         anz = anz + PayloadReader.ReadInt32(31612)
                                         _cadDataItems(PayloadReader.ReadInt32(31616)).LBPVariable(anz) = TextResources.GetResource(15951)
-                                        _cadDataItems(PayloadReader.ReadInt32(31620)).CADVariable(anz) = HandleSlot012.Invoke(praefix, TextResources.GetResource(16387), Jigsaw.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), StringComparer.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31624), CompareMethod)) - PayloadReader.ReadInt32(31628)))
+                                        _cadDataItems(PayloadReader.ReadInt32(31620)).CADVariable(anz) = HandleSlot133.Invoke(praefix, TextFormatter.Invoke(SingletonHolder133.Invoke(zeile)), TextResources.GetResource(16387), Jigsaw.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), StringComparer.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31624), CompareMethod)) - PayloadReader.ReadInt32(31628)))
                                         _cadDataItems(PayloadReader.ReadInt32(31632)).CADWert(anz) = wert
                                     End If
                                 End If
