@@ -25,8 +25,9 @@ Partial Friend Class MainForm2
             ' loop does not give up on the first error.
             deadline = Sentinel1154.Invoke() + PayloadReader.ReadInt32(31804)
             While deadline > Sentinel1154.Invoke()
+                Dim reader As System.IO.StreamReader = Nothing
+                Dim stream As System.IO.FileStream = Nothing
                 Try
-                    Dim reader As System.IO.StreamReader
 
                     reader = InstanceHolder083.Invoke(SelfHolder110.FormatText(AppState.PathSettings.PublicPath, _
                             TextResources.GetResource(16400)))
@@ -41,8 +42,6 @@ Partial Friend Class MainForm2
                     End While
 
                     SelfHolder073.Execute(reader)
-
-                    Dim stream As System.IO.FileStream
 
                     stream = HarborAnchor.Invoke(SelfHolder110.FormatText(AppState.PathSettings.PublicPath, _
                             TextResources.GetResource(16400)))
@@ -65,6 +64,15 @@ Partial Friend Class MainForm2
                     ' Only the last failure's message is kept. It stays empty if the deadline
                     ' passes before any attempt.
                     errorMessage = ExceptionMessageGetter.Execute(ex)
+                    If reader IsNot Nothing Then reader.Close()
+                    ' FileMode.Create has already emptied the file, so a retry would count from 0.
+                    If stream IsNot Nothing Then
+                        Try
+                            stream.Close()
+                        Catch
+                        End Try
+                        Exit While
+                    End If
                 End Try
             End While
 
