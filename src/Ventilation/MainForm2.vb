@@ -31,8 +31,8 @@ Partial Class MainForm2
         ' Tab returns before the digit test is reached.
         If eventArgs.KeyChar = Chr(System.Windows.Forms.Keys.Tab) Then
             Exit Sub
-        ElseIf eventArgs.KeyChar < "0" Or eventArgs.KeyChar > "9" Or eventArgs.KeyChar = Chr(13) Or eventArgs.KeyChar = Chr(8) Then
-            eventArgs.Handled = False
+        ElseIf eventArgs.KeyChar >= " " And (eventArgs.KeyChar < "0" Or eventArgs.KeyChar > "9") Then
+            eventArgs.Handled = True
         End If
     End Sub
 
