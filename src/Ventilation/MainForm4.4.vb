@@ -153,11 +153,13 @@ Partial Friend Class MainForm4
                 RowWriter.Invoke(row, TextResources.GetString(11324), TextFormatter.Run(ControlHost.Invoke(SingletonHolder020.Invoke(Me))))
                 RowWriter.Invoke(row, TextResources.GetString(27219), TextFormatter.Run(ControlHost.Invoke(PhoneBoxAccessor.Invoke(Me))))
                 Dim definition As String = ""
-                ' Any exception while decoding is swallowed. The definition column then gets ""
-                ' and the save continues.
+                ' Any exception while decoding is shown to the user and the save stops before
+                ' the definition column is written.
                 Try
                     definition = SingletonHolder042.Run(reportBytes)
                 Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
+                    Exit Sub
                 End Try
                 RowWriter.Invoke(row, TextResources.GetString(11286), definition)
                 RowWriter.Invoke(row, TextResources.GetString(11307), imageData)
