@@ -60,6 +60,7 @@ Namespace Ventilation
                             ' The stream stays open because a GDI+ Bitmap needs its source stream
                             ' for the bitmap's whole lifetime.
                             Dim stream As New System.IO.MemoryStream(obsah)
+                            Images(i).Dispose()
                             Images(i) = New System.Drawing.Bitmap(stream)
                             Exit For
                         End If
