@@ -31,6 +31,7 @@ Partial Class MainForm5
                     Dim bmp As New Bitmap(paquet.Width, paquet.Height)
                     Dim g As Graphics = Graphics.FromImage(bmp)
                     g.DrawImage(paquet, PayloadReader.ReadInt32(63476), PayloadReader.ReadInt32(63480), bmp.Width, bmp.Height)
+                    g.Dispose()
                     ' A zone holding resource 561 moves to 607 and shows the turned image. Any
                     ' other value goes back to 561 and shows the image upright.
                     If .Z_Prop(PayloadReader.ReadInt32(63484), zoneIndex) = TextResources.GetResource(561) Then
