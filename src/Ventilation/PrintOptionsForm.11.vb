@@ -51,9 +51,7 @@ Partial Class PrintOptionsForm
                             OptDruck.SeiteDoc(OptDruck.letzteSeite) = PayloadReader.ReadInt32(&H4884)
                             OptDruck.SeiteBPmin(OptDruck.letzteSeite) = i
                             OptDruck.SeiteBPmax(OptDruck.letzteSeite) = i
-                            ' Only the first selected operating point in this range gets a page;
-                            ' the loop stops at the first match.
-                            Exit For
+                            ' Every selected operating point in this range gets its own page.
                         End If
                     Next
                 ElseIf (OptDruck.DocNP_ESeite Or
@@ -80,7 +78,7 @@ Partial Class PrintOptionsForm
                             OptDruck.SeiteDoc(OptDruck.letzteSeite) = PayloadReader.ReadInt32(&H48DC)
                             OptDruck.SeiteBPmin(OptDruck.letzteSeite) = PayloadReader.ReadInt32(&H48E0)
                             OptDruck.SeiteBPmax(OptDruck.letzteSeite) = PayloadReader.ReadInt32(&H48E4)
-                            ' As in the branch above, one page at most comes from this loop.
+                            ' One page at most comes from this loop.
                             Exit For
                         End If
                     Next
@@ -163,6 +161,7 @@ Partial Class PrintOptionsForm
             SingletonHolder0992.Apply(PicBox), HandleSlot092.Apply(PicBox),
             PayloadReader.ReadSingle(&H4970), PayloadReader.ReadSingle(&H4974),
             SingletonHolder0992.Apply(PicBox), HandleSlot092.Apply(PicBox), HandleSlot020.Invoke())
+        Graf.Dispose()
         ' The bitmap goes to the picture box only after drawing has finished on it.
         InstanceHolder0402.Apply(PicBox, Bitm)
 
