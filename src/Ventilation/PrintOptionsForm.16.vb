@@ -144,11 +144,13 @@ Namespace Ventilation
                                 Dim serialized As Boolean = ProjectSerializer.Execute(AppState.ProjectService, AppState.ProjectFan, AppState.PathSettings, projectBytes, AppState.ActiveFan, AppState.ScreenOptions, AppState.PrintOptions)
                                 Dim row As DataRow = SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20124))
                                 langList = ""
-                                ' If converting projectBytes throws, langList stays empty and an
-                                ' empty value is stored, so the save still goes on.
+                                ' If converting projectBytes throws, a message is shown and the
+                                ' click ends before anything is written to the row.
                                 Try
                                     langList = SingletonHolder042.Run(projectBytes)
                                 Catch ex As Exception
+                                    Call OnyxBeacon.Run(ex.Message, MsgBoxStyle.Critical, TextResources.GetResource(11016))
+                                    Exit Sub
                                 End Try
                                 RowValueSetter.Execute(row, TextResources.GetResource(6596), Sentinel091.Run())
                                 RowValueSetter.Execute(row, TextResources.GetResource(11286), langList)
