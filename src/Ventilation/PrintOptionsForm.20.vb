@@ -86,11 +86,11 @@ Partial Friend Class PrintOptionsForm
         If X.smtp Then
             A = InstanceHolder025.Invoke(AppState.OutputService, X)
 
-            ' A non-empty result triggers the dialog and one retry, and only the second attempt's
-            ' result is kept.
+            ' A non-empty result opens the dialog; only when it is confirmed is the mail sent again
+            ' and the second attempt's result kept.
             If A <> "" Then
                 Dim aw As DialogResult = InstanceHolder078.Invoke(My.Forms.MailAddressForm)
-                A = InstanceHolder025.Invoke(AppState.OutputService, X)
+                If aw = DialogResult.OK Then A = InstanceHolder025.Invoke(AppState.OutputService, X)
             End If
 
 
@@ -102,6 +102,7 @@ Partial Friend Class PrintOptionsForm
             FallbackHolder02.Invoke()
         Else
             FallbackHolder02.Invoke()
+            MsgBox(A, MsgBoxStyle.Exclamation)
         End If
     End Sub
 
