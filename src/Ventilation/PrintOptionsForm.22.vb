@@ -94,7 +94,7 @@ Partial Class PrintOptionsForm
                     .Pnist = Pn
                     .Pnsoll = Pnsoll
 
-                    If Ventilator.Motor.H * Werte.Umrechnung2400 + Werte.Umrechnung2500 <> MaxLimit Or Ventilator.Vorgabe.Ausführung.AKZ3 <> Akz3Text Then
+                    If Ventilator.Motor.H * Werte.Umrechnung2400 + Werte.Umrechnung2500 > MaxLimit Or Ventilator.Vorgabe.Ausführung.AKZ3 <> Akz3Text Then
                         Ventilator.Vorgabe.Ausführung.AKZ3 = ""
                     End If
 
