@@ -37,11 +37,11 @@ Namespace Ventilation
             ' All list filling and option checking below runs only when both conditions on this
             ' control hold. Otherwise the lists keep their earlier contents.
             If SelfHolder064.Invoke(Sentinel0922.Invoke(Me)) And InstanceHolder0712.Invoke(Sentinel0922.Invoke(Me)) Then
-                ' VB's And binds tighter than Or, so the Blocklager test applies only to the
-                ' second BAUFORM comparison. The first comparison alone can reach the two checks
+                ' The two BAUFORM comparisons are grouped, so the Blocklager test applies to both.
+                ' Neither comparison alone can reach the two checks
                 ' below.
-                If SingletonHolder0102.Execute(V.BAUFORM, TextResources.GetResource(1185), PayloadReader.ReadInt32(16164) <> 0) = PayloadReader.ReadInt32(16168) Or _
-                   SingletonHolder0102.Execute(V.BAUFORM, TextResources.GetResource(3269), PayloadReader.ReadInt32(16172) <> 0) = PayloadReader.ReadInt32(16176) _
+                If (SingletonHolder0102.Execute(V.BAUFORM, TextResources.GetResource(1185), PayloadReader.ReadInt32(16164) <> 0) = PayloadReader.ReadInt32(16168) Or _
+                   SingletonHolder0102.Execute(V.BAUFORM, TextResources.GetResource(3269), PayloadReader.ReadInt32(16172) <> 0) = PayloadReader.ReadInt32(16176)) _
                    And V.Ausführung.Blocklager = PayloadReader.ReadInt32(16180) Then
                     ControlChecker.Invoke(SentinelHolder071.Invoke(Me), PayloadReader.ReadInt32(16184) <> 0)
                     ControlChecker.Invoke(SingletonHolder118.Invoke(Me), PayloadReader.ReadInt32(16188) <> 0)
