@@ -106,9 +106,9 @@ Namespace Ventilation
                         Next
 
                     ElseIf .DocNP_ESeite Then
-                        ' A leading page for point 0 alone is added only when point 1 is selected,
+                        ' A leading page for point 0 alone is added only when point 0 is selected,
                         ' before the paired pages.
-                        If .BP(1) Then
+                        If .BP(0) Then
                             .letzteSeite = .letzteSeite + 1
                             ReDim Preserve .SeiteDoc(.letzteSeite)
                             ReDim Preserve .SeiteBPmin(.letzteSeite)
@@ -117,12 +117,12 @@ Namespace Ventilation
                             .SeiteBPmin(.letzteSeite) = 0
                             .SeiteBPmax(.letzteSeite) = 0
                         End If
-                        ' The 1st, 3rd and 5th selected points each open a new page, and the
-                        ' others extend that page's SeiteBPmax. For example, points 0, 2 and 3
-                        ' give pages 0 to 2 and 3 to 3. A 7th selected point extends the page
-                        ' opened by the 5th.
+                        ' The 1st, 3rd and 5th selected points among 1 to 6 each open a new page,
+                        ' and the others extend that page's SeiteBPmax. For example, points 2, 3
+                        ' and 5 give pages 2 to 3 and 5 to 5. A 6th selected point extends the
+                        ' page opened by the 5th.
                         Dim n As Integer = 0
-                        For i As Integer = 0 To 6
+                        For i As Integer = 1 To 6
                             If .BP(i) Then
                                 n = n + 1
                                 If n = 1 Or n = 3 Or n = 5 Then

@@ -31,7 +31,8 @@ Public Class OutputTests
 
     ''' <summary>
     ''' Two points entered through the input form, the second with its new-point button, both
-    ''' ticked in the output dialog: the PDF and the print carry the data sheet of both points.
+    ''' ticked in the output dialog: the PDF and the print carry the data sheet of both points, also
+    ''' with a page of its own for the nominal points, where the unticked point 0 gets no page.
     ''' </summary>
     <Fact>
     Public Sub PrintingTwoPointsEnteredInTheInputFormCoversBoth()
@@ -51,8 +52,18 @@ Public Class OutputTests
                 dialog.FirstButton.PerformClick()
                 dialog.PdfCheck.Checked = False
                 dialog.FirstButton.PerformClick()
+                Assert.Equal(New Integer() {1, 2}, PrintedPoints())
+                dialog.NpeSeiteCheck.Checked = True
+                dialog.FirstButton.PerformClick()
             End Sub)
 
+        Assert.Equal(New Integer() {1, 2}, PrintedPoints())
+        Assert.True(IO.File.Exists(pdf))
+        Assert.NotEmpty(PrinterStandIn.PrintedPages)
+    End Sub
+
+    ' The operating points on the data sheet pages of the last print, in page order.
+    Private Shared Function PrintedPoints() As Integer()
         Dim points As New List(Of Integer)
         With AppState.PrintOptions
             For page As Integer = 1 To .letzteSeite
@@ -63,10 +74,8 @@ Public Class OutputTests
                 End If
             Next
         End With
-        Assert.Equal(New Integer() {1, 2}, points.ToArray())
-        Assert.True(IO.File.Exists(pdf))
-        Assert.NotEmpty(PrinterStandIn.PrintedPages)
-    End Sub
+        Return points.ToArray()
+    End Function
 
     <Fact>
     Public Sub PrintButtonWritesTheTemporaryPdf()
