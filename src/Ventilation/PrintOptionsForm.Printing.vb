@@ -95,13 +95,14 @@ Namespace Ventilation
                     fn10 = fn10 & fileName & TextResources.GetResource(10699)
                     Dim ok10 As Boolean = PayloadReader.ReadInt32(17560) <> 0
                     ' ok10 is reassigned only after Save returns. A failing Save shows its message
-                    ' and is tried again, with no retry count.
+                    ' and is tried again unless the user cancels.
                     Do While ok10 = (PayloadReader.ReadInt32(17572) <> 0)
                         Try
                             pdfDocument.Save(fn10)
                             ok10 = PayloadReader.ReadInt32(17564) <> 0
                         Catch ex10 As System.Exception
-                            Dim dr10 As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(ex10.Message, AppState.Settings.capt(PayloadReader.ReadInt32(17568)))
+                            Dim dr10 As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(ex10.Message, AppState.Settings.capt(PayloadReader.ReadInt32(17568)), System.Windows.Forms.MessageBoxButtons.RetryCancel)
+                            If dr10 = System.Windows.Forms.DialogResult.Cancel Then Exit Do
                         End Try
                     Loop
                 ElseIf AppState.PrintOptions.Vorschau Or AppState.LoadSucceeded = (PayloadReader.ReadInt32(17576) <> 0) Then
