@@ -41,6 +41,9 @@ Partial Class ProjectListForm
                     ' current character is added to stemp.
                     If SingletonHolder0102.Apply(InstanceHolder0662.Apply(strStart, i, PayloadReader.ReadInt32(59164)), TextResources.GetResource(10752), PayloadReader.ReadInt32(59168) <> 0) = PayloadReader.ReadInt32(59172) Or i = SingletonHolder1232.Apply(strStart) Then
 
+                        If i = SingletonHolder1232.Apply(strStart) And SingletonHolder0102.Apply(InstanceHolder0662.Apply(strStart, i, PayloadReader.ReadInt32(59164)), TextResources.GetResource(10752), PayloadReader.ReadInt32(59168) <> 0) <> PayloadReader.ReadInt32(59172) Then
+                            stemp = SelfHolder110.FormatText(stemp, InstanceHolder0662.Apply(strStart, i, PayloadReader.ReadInt32(59240)))
+                        End If
                         stemp = TextFormatter.Apply(stemp)
 
                         Dim sPfad As String
@@ -100,6 +103,7 @@ Partial Class ProjectListForm
                 y = OnyxBeacon.Apply(so, CType(PayloadReader.ReadInt32(59264), MsgBoxStyle), TextResources.GetResource(24985))
             End With
         Catch ex As System.Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class
