@@ -73,8 +73,11 @@ Friend Class RadialVentPanel
         r1.KreisParameterOut(Phi, Theta, RotationImAktBild, Kreis_b)
 
         r1.DrawKreise(g, Kreis_b)
+        g.Dispose()
 
+        Dim oldImg As Image = pic.Image
         pic.Image = bmp
+        If oldImg IsNot Nothing Then oldImg.Dispose()
         pic = Nothing
 
     End Sub
