@@ -40,9 +40,8 @@ Partial Class SettingsForm
   End Sub
 
   Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
-    ' This tests the stored type, not TextBox1, which replaces it below, so an emptied box still
-    ' passes.
-    If LStCombo2.Text <> "" And AppState.ActiveFan.Vorgabe.TYP <> "" Then
+    ' This tests TextBox1, whose trimmed text replaces the stored type below.
+    If LStCombo2.Text <> "" And Trim(TextBox1.Text) <> "" Then
       Me.Cursor = Cursors.WaitCursor
       AppState.ActiveFan.Vorgabe.BAUREIHE = Trim(LStCombo2.Text)
       AppState.ActiveFan.Vorgabe.BAUFORM = Trim(AppState.CompareFan.Vorgabe.BAUFORM)
