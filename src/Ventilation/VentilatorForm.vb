@@ -71,7 +71,7 @@ Partial Class VentilatorForm
                 G = getGewichtLR(AppState.OutputService, .Motor.FQ, CSng(.Laufrad.Gewicht.m_Lr), CSng(.Laufrad.Masse.w_Fdyn63))
                 ' Thresholds are checked from the top down, so G = 300 gets capt(359), not
                 ' capt(361).
-                If (G = 9999) Then
+                If (G = 9999) Or (G <= 100) Then
                   ff = AppState.Settings.capt(364)
                 ElseIf G > 280 Then
                   ff = AppState.Settings.capt(359)
