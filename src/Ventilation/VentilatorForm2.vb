@@ -7,6 +7,7 @@ Namespace Ventilation
     Friend Class VentilatorForm2
         Private Tabellendaten As New System.Data.DataSet
         Private Berechnung_Aktiv As Boolean
+        Private Berechnung_Laeuft As Boolean
 #Region "Allgemeine Berechnungssteuerung"
         ''' <summary>
         ''' Disposing on close releases the form's controls. This instance cannot be shown again
@@ -57,8 +58,11 @@ Namespace Ventilation
                 Button1.Text = TextResources.GetResource(13002)
                 Berechnung_Aktiv = PayloadReader.ReadInt32(22908) <> 0
             Else
+                If Berechnung_Laeuft Then Exit Sub
                 Button1.Text = TextResources.GetResource(13249)
                 Berechnung_Aktiv = PayloadReader.ReadInt32(22912) <> 0
+                Berechnung_Laeuft = True
+                Try
                 Dim Wiederholen As Boolean
                 Dim Datensatz As DataRow
                 Dim strFehler As String
@@ -433,6 +437,9 @@ Namespace Ventilation
                         .AutoResizeColumn(I)
                     Next
                 End With
+                Finally
+                    Berechnung_Laeuft = False
+                End Try
             End If
             Me.Cursor = Cursors.Default
         End Sub
