@@ -116,36 +116,36 @@ Partial Public Class FrmAnzeige
       ' branch runs, so at most one control per group is changed.
       .Btopt(PayloadReader.ReadInt32(8568)) = PayloadReader.ReadInt32(8572)
       If .Btopt(PayloadReader.ReadInt32(8576)) = PayloadReader.ReadInt32(8580) Then
-        VisibleSetter.Apply(SentinelHolder056.GetControl(Me), PayloadReader.ReadInt32(8584) <> 0)
+        CheckedSetter.Apply(SentinelHolder056.GetControl(Me), PayloadReader.ReadInt32(8584) <> 0)
       ElseIf .Btopt(PayloadReader.ReadInt32(8588)) = PayloadReader.ReadInt32(8592) Then
-        VisibleSetter.Apply(OnyxMarker.GetControl(Me), PayloadReader.ReadInt32(8596) <> 0)
+        CheckedSetter.Apply(OnyxMarker.GetControl(Me), PayloadReader.ReadInt32(8596) <> 0)
       ElseIf .Btopt(PayloadReader.ReadInt32(8600)) = PayloadReader.ReadInt32(8604) Then
-        VisibleSetter.Apply(Sentinel0183.GetControl(Me), PayloadReader.ReadInt32(8608) <> 0)
+        CheckedSetter.Apply(Sentinel0183.GetControl(Me), PayloadReader.ReadInt32(8608) <> 0)
       ElseIf .Btopt(PayloadReader.ReadInt32(8612)) = PayloadReader.ReadInt32(8616) Then
-        VisibleSetter.Apply(SelfHolder036.GetControl(Me), PayloadReader.ReadInt32(8620) <> 0)
+        CheckedSetter.Apply(SelfHolder036.GetControl(Me), PayloadReader.ReadInt32(8620) <> 0)
       End If
 
       .Btopt(PayloadReader.ReadInt32(8624)) = PayloadReader.ReadInt32(8628)
       If .Btopt(PayloadReader.ReadInt32(8632)) = PayloadReader.ReadInt32(8636) Then
-        VisibleSetter.Apply(InstanceHolder0722.GetControl(Me), PayloadReader.ReadInt32(8640) <> 0)
+        CheckedSetter.Apply(InstanceHolder0722.GetControl(Me), PayloadReader.ReadInt32(8640) <> 0)
       ElseIf .Btopt(PayloadReader.ReadInt32(8644)) = PayloadReader.ReadInt32(8648) Then
-        VisibleSetter.Apply(Sentinel0122.GetControl(Me), PayloadReader.ReadInt32(8652) <> 0)
+        CheckedSetter.Apply(Sentinel0122.GetControl(Me), PayloadReader.ReadInt32(8652) <> 0)
       ElseIf .Btopt(PayloadReader.ReadInt32(8656)) = PayloadReader.ReadInt32(8660) Then
-        VisibleSetter.Apply(InstanceHolder07.GetControl(Me), PayloadReader.ReadInt32(8664) <> 0)
+        CheckedSetter.Apply(InstanceHolder07.GetControl(Me), PayloadReader.ReadInt32(8664) <> 0)
       End If
 
       ' Unlike the other groups, this chain tests Btopt without writing to it first.
       If .Btopt(PayloadReader.ReadInt32(8668)) = PayloadReader.ReadInt32(8672) Then
-        VisibleSetter.Apply(Gale.GetControl(Me), PayloadReader.ReadInt32(8676) <> 0)
+        CheckedSetter.Apply(Gale.GetControl(Me), PayloadReader.ReadInt32(8676) <> 0)
       ElseIf .Btopt(PayloadReader.ReadInt32(8680)) = PayloadReader.ReadInt32(8684) Then
-        VisibleSetter.Apply(ValueLocator.GetControl(Me), PayloadReader.ReadInt32(8688) <> 0)
+        CheckedSetter.Apply(ValueLocator.GetControl(Me), PayloadReader.ReadInt32(8688) <> 0)
       ElseIf .Btopt(PayloadReader.ReadInt32(8692)) = PayloadReader.ReadInt32(8696) Then
-        VisibleSetter.Apply(InstanceHolder125.GetControl(Me), PayloadReader.ReadInt32(8700) <> 0)
+        CheckedSetter.Apply(InstanceHolder125.GetControl(Me), PayloadReader.ReadInt32(8700) <> 0)
       End If
 
       .Btopt(PayloadReader.ReadInt32(8704)) = PayloadReader.ReadInt32(8708)
       If .Btopt(PayloadReader.ReadInt32(8712)) = PayloadReader.ReadInt32(8716) Then
-        VisibleSetter.Apply(Wicket.GetControl(Me), PayloadReader.ReadInt32(8720) <> 0)
+        CheckedSetter.Apply(Wicket.GetControl(Me), PayloadReader.ReadInt32(8720) <> 0)
       End If
     End With
 

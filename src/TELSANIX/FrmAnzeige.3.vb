@@ -69,19 +69,19 @@ Partial Public Class FrmAnzeige
     Private Sub OnFormResize(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim mainPanel As Panel = InstanceHolder192.Invoke(Me)
         Dim formSize As System.Drawing.Size = Sentinel0012.Execute(Me)
-        LeftSetter.Invoke(mainPanel, Sentinel0033.Execute(formSize) - SingletonHolder0412.Invoke(InstanceHolder192.Invoke(Me)))
+        WidthSetter.Invoke(mainPanel, Sentinel0033.Execute(formSize) - SingletonHolder0412.Invoke(InstanceHolder192.Invoke(Me)))
         Dim chart As ImageSelector = DisplayPanel
-        ControlSizeSetter.Invoke(chart, PayloadReader.ReadInt32(8884))
+        LeftSetter.Invoke(chart, PayloadReader.ReadInt32(8884))
         SelfHolder104.Invoke(chart, HandleSlot092.Invoke(InstanceHolder192.Invoke(Me)) + Fennel2.Invoke(InstanceHolder192.Invoke(Me)) + PayloadReader.ReadInt32(8888))
         ' The size is read again here instead of reusing the earlier value.
         formSize = Sentinel0012.Execute(Me)
         ' If the four chart values sum to 400 and the form value is 600, Left becomes 400. At 300,
         ' Left becomes 300 minus the stored offset.
         If Sentinel0033.Execute(formSize) > SingletonHolder0992.Invoke(Sentinel1472.Invoke(chart)) + SingletonHolder0992.Invoke(SelfHolder136.Invoke(chart)) + SingletonHolder0992.Invoke(InstanceHolder136.Invoke(chart)) + SingletonHolder0992.Invoke(Sentinel1463.Invoke(chart)) Then
-            LeftSetter.Invoke(chart, SingletonHolder0992.Invoke(Sentinel1472.Invoke(chart)) + SingletonHolder0992.Invoke(SelfHolder136.Invoke(chart)) + SingletonHolder0992.Invoke(InstanceHolder136.Invoke(chart)) + SingletonHolder0992.Invoke(Sentinel1463.Invoke(chart)))
+            WidthSetter.Invoke(chart, SingletonHolder0992.Invoke(Sentinel1472.Invoke(chart)) + SingletonHolder0992.Invoke(SelfHolder136.Invoke(chart)) + SingletonHolder0992.Invoke(InstanceHolder136.Invoke(chart)) + SingletonHolder0992.Invoke(Sentinel1463.Invoke(chart)))
         Else
             formSize = Sentinel0012.Execute(Me)
-            LeftSetter.Invoke(chart, Sentinel0033.Execute(formSize) - PayloadReader.ReadInt32(8892))
+            WidthSetter.Invoke(chart, Sentinel0033.Execute(formSize) - PayloadReader.ReadInt32(8892))
         End If
         formSize = Sentinel0012.Execute(Me)
         ' This repeats the same rule on the other measure, after subtracting the two panel values.

@@ -23,7 +23,7 @@ Partial Public Class FrmAnzeige
         SingletonHolder093.Invoke(SentinelHolder056.Invoke(Me), PayloadReader.ReadInt32(8956))
         ControlEnabler.SetEnabled(SentinelHolder056.Invoke(Me), "")
         EnabledSetter.Invoke(SentinelHolder056.Invoke(Me), PayloadReader.ReadInt32(8960) <> 0)
-        VisibleSetter.Invoke(SentinelHolder056.Invoke(Me), PayloadReader.ReadInt32(8964) <> 0)
+        CheckedSetter.Invoke(SentinelHolder056.Invoke(Me), PayloadReader.ReadInt32(8964) <> 0)
 
         ' These four items only get the HandleSlot031 value. No enabled or visible state is set
         ' for them here.
@@ -40,62 +40,62 @@ Partial Public Class FrmAnzeige
         SingletonHolder093.Invoke(OnyxMarker.Invoke(Me), PayloadReader.ReadInt32(8984))
         ControlEnabler.SetEnabled(OnyxMarker.Invoke(Me), "")
         EnabledSetter.Invoke(OnyxMarker.Invoke(Me), PayloadReader.ReadInt32(8988) <> 0)
-        VisibleSetter.Invoke(OnyxMarker.Invoke(Me), PayloadReader.ReadInt32(8992) <> 0)
+        CheckedSetter.Invoke(OnyxMarker.Invoke(Me), PayloadReader.ReadInt32(8992) <> 0)
 
         ItemAdder.Invoke(Sentinel0183.Invoke(Me), SingletonHolder0922.Invoke(SentinelHolder056.Invoke(Me)))
         SingletonHolder093.Invoke(Sentinel0183.Invoke(Me), PayloadReader.ReadInt32(8996))
         ControlEnabler.SetEnabled(Sentinel0183.Invoke(Me), "")
         EnabledSetter.Invoke(Sentinel0183.Invoke(Me), PayloadReader.ReadInt32(9000) <> 0)
-        VisibleSetter.Invoke(Sentinel0183.Invoke(Me), PayloadReader.ReadInt32(9004) <> 0)
+        CheckedSetter.Invoke(Sentinel0183.Invoke(Me), PayloadReader.ReadInt32(9004) <> 0)
 
         ItemAdder.Invoke(SelfHolder036.Invoke(Me), SingletonHolder0922.Invoke(SentinelHolder056.Invoke(Me)))
         SingletonHolder093.Invoke(SelfHolder036.Invoke(Me), PayloadReader.ReadInt32(9008))
         ControlEnabler.SetEnabled(SelfHolder036.Invoke(Me), "")
         EnabledSetter.Invoke(SelfHolder036.Invoke(Me), PayloadReader.ReadInt32(9012) <> 0)
-        VisibleSetter.Invoke(SelfHolder036.Invoke(Me), PayloadReader.ReadInt32(9016) <> 0)
+        CheckedSetter.Invoke(SelfHolder036.Invoke(Me), PayloadReader.ReadInt32(9016) <> 0)
 
         ItemAdder.Invoke(InstanceHolder0722.Invoke(Me), SingletonHolder0922.Invoke(SentinelHolder056.Invoke(Me)))
         SingletonHolder093.Invoke(InstanceHolder0722.Invoke(Me), PayloadReader.ReadInt32(9020))
         ControlEnabler.SetEnabled(InstanceHolder0722.Invoke(Me), "")
         EnabledSetter.Invoke(InstanceHolder0722.Invoke(Me), PayloadReader.ReadInt32(9024) <> 0)
-        VisibleSetter.Invoke(InstanceHolder0722.Invoke(Me), PayloadReader.ReadInt32(9028) <> 0)
+        CheckedSetter.Invoke(InstanceHolder0722.Invoke(Me), PayloadReader.ReadInt32(9028) <> 0)
 
         ItemAdder.Invoke(Sentinel0122.Invoke(Me), SingletonHolder0922.Invoke(SentinelHolder056.Invoke(Me)))
         SingletonHolder093.Invoke(Sentinel0122.Invoke(Me), PayloadReader.ReadInt32(9032))
         ControlEnabler.SetEnabled(Sentinel0122.Invoke(Me), "")
         EnabledSetter.Invoke(Sentinel0122.Invoke(Me), PayloadReader.ReadInt32(9036) <> 0)
-        VisibleSetter.Invoke(Sentinel0122.Invoke(Me), PayloadReader.ReadInt32(9040) <> 0)
+        CheckedSetter.Invoke(Sentinel0122.Invoke(Me), PayloadReader.ReadInt32(9040) <> 0)
 
         ItemAdder.Invoke(InstanceHolder07.Invoke(Me), SingletonHolder0922.Invoke(SentinelHolder056.Invoke(Me)))
         SingletonHolder093.Invoke(InstanceHolder07.Invoke(Me), PayloadReader.ReadInt32(9044))
         ControlEnabler.SetEnabled(InstanceHolder07.Invoke(Me), "")
         EnabledSetter.Invoke(InstanceHolder07.Invoke(Me), PayloadReader.ReadInt32(9048) <> 0)
-        VisibleSetter.Invoke(InstanceHolder07.Invoke(Me), PayloadReader.ReadInt32(9052) <> 0)
+        CheckedSetter.Invoke(InstanceHolder07.Invoke(Me), PayloadReader.ReadInt32(9052) <> 0)
 
         ItemAdder.Invoke(Gale.Invoke(Me), SingletonHolder0922.Invoke(SentinelHolder056.Invoke(Me)))
         SingletonHolder093.Invoke(Gale.Invoke(Me), PayloadReader.ReadInt32(9056))
         ControlEnabler.SetEnabled(Gale.Invoke(Me), "")
         EnabledSetter.Invoke(Gale.Invoke(Me), PayloadReader.ReadInt32(9060) <> 0)
-        VisibleSetter.Invoke(Gale.Invoke(Me), PayloadReader.ReadInt32(9064) <> 0)
+        CheckedSetter.Invoke(Gale.Invoke(Me), PayloadReader.ReadInt32(9064) <> 0)
 
         ItemAdder.Invoke(ValueLocator.Invoke(Me), SingletonHolder0922.Invoke(SentinelHolder056.Invoke(Me)))
         SingletonHolder093.Invoke(ValueLocator.Invoke(Me), PayloadReader.ReadInt32(9068))
         ControlEnabler.SetEnabled(ValueLocator.Invoke(Me), "")
         EnabledSetter.Invoke(ValueLocator.Invoke(Me), PayloadReader.ReadInt32(9072) <> 0)
-        VisibleSetter.Invoke(ValueLocator.Invoke(Me), PayloadReader.ReadInt32(9076) <> 0)
+        CheckedSetter.Invoke(ValueLocator.Invoke(Me), PayloadReader.ReadInt32(9076) <> 0)
 
         ItemAdder.Invoke(InstanceHolder125.Invoke(Me), SingletonHolder0922.Invoke(SentinelHolder056.Invoke(Me)))
         SingletonHolder093.Invoke(InstanceHolder125.Invoke(Me), PayloadReader.ReadInt32(9080))
         ControlEnabler.SetEnabled(InstanceHolder125.Invoke(Me), "")
         EnabledSetter.Invoke(InstanceHolder125.Invoke(Me), PayloadReader.ReadInt32(9084) <> 0)
-        VisibleSetter.Invoke(InstanceHolder125.Invoke(Me), PayloadReader.ReadInt32(9088) <> 0)
+        CheckedSetter.Invoke(InstanceHolder125.Invoke(Me), PayloadReader.ReadInt32(9088) <> 0)
 
         ItemAdder.Invoke(Wicket.Invoke(Me), SingletonHolder0922.Invoke(SentinelHolder056.Invoke(Me)))
         SingletonHolder093.Invoke(Wicket.Invoke(Me), PayloadReader.ReadInt32(9092))
         ' Unlike the items above, this one gets no ControlEnabler.SetEnabled call before its
-        ' enabled and visible flags are set.
+        ' enabled and checked flags are set.
         EnabledSetter.Invoke(Wicket.Invoke(Me), PayloadReader.ReadInt32(9096) <> 0)
-        VisibleSetter.Invoke(Wicket.Invoke(Me), PayloadReader.ReadInt32(9100) <> 0)
+        CheckedSetter.Invoke(Wicket.Invoke(Me), PayloadReader.ReadInt32(9100) <> 0)
 
         ' Added last and left with no further settings.
         ItemAdder.Invoke(ExtraLocator.Invoke(Me), SingletonHolder0922.Invoke(SentinelHolder056.Invoke(Me)))

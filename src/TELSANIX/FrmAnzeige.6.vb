@@ -118,17 +118,17 @@ Namespace TELSANIX
                 .Height = PayloadReader.ReadInt32(9704)
             End With
             IrisVault.SetWindowState(Me, CType(PayloadReader.ReadInt32(9708), FormWindowState))
-            LeftSetter.SetLeft(Me, PayloadReader.ReadInt32(9712))
+            WidthSetter.SetWidth(Me, PayloadReader.ReadInt32(9712))
             DualHolder01.ApplyValue(Me, PayloadReader.ReadInt32(9716))
             Dim area As Rectangle = BoundsReader.GetBounds(SelfHolder147.GetScreen())
             ' Rounds (area width − form width) / divisor, then truncates to an Integer. For
             ' example, area 1920, form 1000 and divisor d give 920 / d. A form wider than the area
             ' gives a negative result.
-            SelfHolder104.ApplyValue(Me, CInt(Fix(SingletonHolder1222.RoundValue((EmberLantern.GetWidth(area) - HandleSlot092.GetWidth(Me)) / PayloadReader.ReadDouble(9720)))))
+            SelfHolder104.ApplyValue(Me, CInt(Fix(SingletonHolder1222.RoundValue((EmberLantern.GetHeight(area) - HandleSlot092.GetHeight(Me)) / PayloadReader.ReadDouble(9720)))))
             ' The screen bounds are read again before the height step instead of reusing the first
             ' read.
             area = BoundsReader.GetBounds(SelfHolder147.GetScreen())
-            ControlSizeSetter.SetSize(Me, CInt(Fix(SingletonHolder1222.RoundValue((HeightReader.GetHeight(area) - SingletonHolder0992.GetHeight(Me)) / PayloadReader.ReadDouble(9728)))))
+            LeftSetter.SetLeft(Me, CInt(Fix(SingletonHolder1222.RoundValue((AreaWidthReader.GetWidth(area) - SingletonHolder0992.GetWidth(Me)) / PayloadReader.ReadDouble(9728)))))
         End Sub
 
         Private Sub OnEmptyHandlerTwo(ByVal sender As Object, ByVal e As EventArgs)

@@ -66,7 +66,7 @@ Partial Public Class FrmEingabe
 
         Dim R As Rectangle = Nothing
         Sentinel0052.Apply(R, HandleSlot092.GetHeight(SentinelHolder044.GetView(Me)))
-        RectangleOffsetter.Offset(R, SingletonHolder0992.GetWidth(SentinelHolder044.GetView(Me)))
+        RectangleWidthSetter.SetWidth(R, SingletonHolder0992.GetWidth(SentinelHolder044.GetView(Me)))
 
         ImageDrawer.Draw(SentinelHolder044.GetView(Me), bm, R)
 
@@ -109,7 +109,7 @@ Partial Public Class FrmEingabe
             End If
         Next
 
-        Hub.SetChecked(ToggleAccessor.GetToggle(Me), PayloadReader.ReadInt32(50168) <> 0)
+        Hub.SetVisible(ToggleAccessor.GetToggle(Me), PayloadReader.ReadInt32(50168) <> 0)
 
     End Sub
 

@@ -104,8 +104,8 @@ Partial Public Class FrmEingabe
 
                     ' Visibility changes only when Sentinel1474 returns True.
                     If Sentinel1474.Invoke(OnyxMarker.Invoke(AppServiceHub.Forms.MainForm)) Then
-                        VisibleSetter.Invoke(SentinelHolder056.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(50784) <> 0)
-                        VisibleSetter.Invoke(OnyxMarker.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(50788) <> 0)
+                        CheckedSetter.Invoke(SentinelHolder056.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(50784) <> 0)
+                        CheckedSetter.Invoke(OnyxMarker.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(50788) <> 0)
 
                     End If
                     Sentinel0672.Invoke(OnyxMarker.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(50792) <> 0)

@@ -1218,9 +1218,9 @@ Partial Module AppState
                             If .Left > x2 - .Width Then .Left = x2 - .Width
 
                             SelfHolder104.Apply(frm, CInt(.Top))
-                            ControlSizeSetter.Apply(frm, CInt(.Left))
+                            LeftSetter.Apply(frm, CInt(.Left))
 
-                            If .Width > PayloadReader.ReadInt32(75888) Then LeftSetter.Apply(frm, CInt(.Width))
+                            If .Width > PayloadReader.ReadInt32(75888) Then WidthSetter.Apply(frm, CInt(.Width))
 
                             If .Height > PayloadReader.ReadInt32(75892) Then DualHolder01.Apply(frm, CInt(.Height))
 
@@ -1235,10 +1235,10 @@ Partial Module AppState
                             If SingletonHolder0102.Invoke(.Name, TextResources.GetResource(6108), PayloadReader.ReadInt32(75904) <> 0) = PayloadReader.ReadInt32(75908) Then
                                 SingletonHolder025.Apply(InstanceHolder070.Apply(My.Forms.FrmAnzeige.DisplayPanel), CInt(.Val1))
                                 SingletonHolder025.Apply(Sentinel1463.Apply(My.Forms.FrmAnzeige.DisplayPanel), CInt(.Val2))
-                                ControlSizeSetter.Apply(InstanceHolder136.Apply(My.Forms.FrmAnzeige.DisplayPanel), _
+                                LeftSetter.Apply(InstanceHolder136.Apply(My.Forms.FrmAnzeige.DisplayPanel), _
                                     PayloadReader.ReadInt32(75912) - SingletonHolder0042.Apply(InstanceHolder070.Apply(My.Forms.FrmAnzeige.DisplayPanel)) + _
                                     SingletonHolder0412.Apply(InstanceHolder070.Apply(My.Forms.FrmAnzeige.DisplayPanel)))
-                                ControlSizeSetter.Apply(ControlHeightAccessor.Apply(My.Forms.FrmAnzeige.DisplayPanel), _
+                                LeftSetter.Apply(ControlHeightAccessor.Apply(My.Forms.FrmAnzeige.DisplayPanel), _
                                     PayloadReader.ReadInt32(75916) - SingletonHolder0042.Apply(InstanceHolder070.Apply(My.Forms.FrmAnzeige.DisplayPanel)) + _
                                     SingletonHolder0412.Apply(InstanceHolder070.Apply(My.Forms.FrmAnzeige.DisplayPanel)))
                                 SelfHolder104.Apply(InstanceHolder136.Apply(My.Forms.FrmAnzeige.DisplayPanel), _

@@ -59,11 +59,11 @@ Partial Module ConsoleMaterials
             i += PayloadReader.ReadInt32(72852)
         End While
         ' Both sums from the loops above feed the grid's size here, so this must follow them.
-        LeftSetter.Invoke(dgv, TextoLinea + FallbackHolder15.Evaluate(InstanceHolder1062.Invoke(dgv)))
+        WidthSetter.Invoke(dgv, TextoLinea + FallbackHolder15.Evaluate(InstanceHolder1062.Invoke(dgv)))
         DualHolder01.Invoke(dgv, TextoColu + InstanceHolder147.Evaluate(InstanceHolder1062.Invoke(dgv)))
         ' Space left equals the form's value minus the grid's minus a margin scaled by
         ' ReferenceHeight. For example, 800 - 600 - 15.36 gives 184 after Fix.
-        ControlSizeSetter.Invoke(dgv, CInt(Fix(SingletonHolder1222.Evaluate(SingletonHolder0992.Invoke(Sentinel072.Invoke(AppServiceHub.Forms.ItemListForm)) - SingletonHolder0992.Invoke(dgv) - PayloadReader.ReadSingle(72856) * AppState.ReferenceHeight))))
+        LeftSetter.Invoke(dgv, CInt(Fix(SingletonHolder1222.Evaluate(SingletonHolder0992.Invoke(Sentinel072.Invoke(AppServiceHub.Forms.ItemListForm)) - SingletonHolder0992.Invoke(dgv) - PayloadReader.ReadSingle(72856) * AppState.ReferenceHeight))))
         SelfHolder104.Invoke(dgv, CInt(Fix(SingletonHolder1222.Evaluate(HandleSlot092.Invoke(Sentinel072.Invoke(AppServiceHub.Forms.ItemListForm)) - HandleSlot092.Invoke(dgv) - PayloadReader.ReadSingle(72860) * AppState.ReferenceHeight))))
         ' This only clears the local reference. The grid stays on the form.
         dgv = Nothing
@@ -71,7 +71,7 @@ Partial Module ConsoleMaterials
 
     Public Sub ApplyColumnWidths()
         Dim ventana As ItemListForm = AppServiceHub.Forms.ItemListForm
-        ControlSizeSetter.Invoke(IrisLantern.Invoke(ventana), SingletonHolder0412.Invoke(DataGridViewFactory.Invoke(ventana)))
+        LeftSetter.Invoke(IrisLantern.Invoke(ventana), SingletonHolder0412.Invoke(DataGridViewFactory.Invoke(ventana)))
         ' This reads the size set in the step above, and the next line reads this position, so
         ' keep the order.
         SelfHolder104.Invoke(IrisLantern.Invoke(ventana), Fennel2.Invoke(DataGridViewFactory.Invoke(ventana)) - HandleSlot092.Invoke(IrisLantern.Invoke(ventana)))

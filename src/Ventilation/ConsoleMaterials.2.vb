@@ -22,7 +22,7 @@ Partial Module ConsoleMaterials
         'Configuración General
         Dim _DatagridView1 As DataGridView = Cedar.Invoke(AppServiceHub.Forms.GridForm)
         InstanceHolder40.Invoke(_DatagridView1, CType(PayloadReader.ReadInt32(65300), ScrollBars))
-        SelfHolder068.Invoke(_DatagridView1, PayloadReader.ReadInt32(65304))
+        ColumnCountSetter.Invoke(_DatagridView1, PayloadReader.ReadInt32(65304))
         GridSelectionModeSetter.Invoke(_DatagridView1, PayloadReader.ReadInt32(65308))
         ' The widths scale with AppState.ReferenceHeight, so the columns keep their share of the
         ' screen. For example, a factor of 0.1 at a height of 768 gives 76.8. CInt then rounds to

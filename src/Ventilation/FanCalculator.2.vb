@@ -35,8 +35,8 @@ Partial Module FanCalculator
                     If AppState.ActiveFan.Vorgabe.D2VAR And (CLng(DecimalComparer.Compare(AppState.ActiveFan.Vorgabe.D2smax, Decimal.Zero)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73572)) And &HFFFFFFFFL) And (CLng(DecimalComparer.Compare(AppState.ActiveFan.Vorgabe.D2smin, Decimal.Zero)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73576)) And &HFFFFFFFFL) Then
                         .Regelung = PayloadReader.ReadInt32(73580)
                     Else
-                        VisibleSetter.Invoke(SelfHolder036.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(73584) <> 0)
-                        VisibleSetter.Invoke(SentinelHolder056.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(73588) <> 0)
+                        CheckedSetter.Invoke(SelfHolder036.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(73584) <> 0)
+                        CheckedSetter.Invoke(SentinelHolder056.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(73588) <> 0)
                         .Regelung = PayloadReader.ReadInt32(73592)
                     End If
                 End If

@@ -263,7 +263,7 @@ Namespace Ventilation
                         If SelfHolder064.IsEmpty(AppServiceHub.Forms.InputForm) Then
                         Else
                             grid = Cedar.GetControl(AppServiceHub.Forms.InputForm)
-                            SelfHolder068.SetRow(grid, PayloadReader.ReadInt32(73252))
+                            ColumnCountSetter.SetColumnCount(grid, PayloadReader.ReadInt32(73252))
                             grid = Nothing
                         End If
                         AppState.IsInitialized = PayloadReader.ReadInt32(73256) <> 0
@@ -307,13 +307,13 @@ Namespace Ventilation
                             AppState.FanList.ZX = PayloadReader.ReadInt32(73360)
                             AppServiceHub.Forms.ResultForm.DisplayPanel.VidriosPlanta_Click(PayloadReader.ReadInt32(73364))
                         End If
-                        ControlChecker.SetChecked(Sentinel0863.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73368) <> 0)
-                        ControlChecker.SetChecked(OptionField.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73372) <> 0)
-                        ControlChecker.SetChecked(SentinelHolder140.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73376) <> 0)
-                        ControlChecker.SetChecked(HandleSlot033.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73380) <> 0)
-                        ControlChecker.SetChecked(HandleSlot013.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73384) <> 0)
-                        ControlChecker.SetChecked(Sentinel0832.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73388) <> 0)
-                        ControlChecker.SetChecked(HandleSlot058.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73392) <> 0)
+                        ControlChecker.SetEnabled(Sentinel0863.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73368) <> 0)
+                        ControlChecker.SetEnabled(OptionField.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73372) <> 0)
+                        ControlChecker.SetEnabled(SentinelHolder140.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73376) <> 0)
+                        ControlChecker.SetEnabled(HandleSlot033.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73380) <> 0)
+                        ControlChecker.SetEnabled(HandleSlot013.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73384) <> 0)
+                        ControlChecker.SetEnabled(Sentinel0832.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73388) <> 0)
+                        ControlChecker.SetEnabled(HandleSlot058.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73392) <> 0)
                         ' BP and BP1 have to be in place before LoadAirData.
                         AppState.ActiveFan.BP = AppState.OperatingPoints
                         AppState.ActiveFan.BP1 = AppState.MaxPointIndex
@@ -338,8 +338,8 @@ Namespace Ventilation
                                     If AppState.ActiveFan.Vorgabe.D2VAR And (CLng(DecimalComparer.Compare(AppState.ActiveFan.Vorgabe.D2smax, Decimal.Zero)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73412)) And &HFFFFFFFFL) And (CLng(DecimalComparer.Compare(AppState.ActiveFan.Vorgabe.D2smin, Decimal.Zero)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73416)) And &HFFFFFFFFL) Then
                                         .Regelung = PayloadReader.ReadInt32(73420)
                                     Else
-                                        VisibleSetter.SetVisible(SelfHolder036.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73424) <> 0)
-                                        VisibleSetter.SetVisible(SentinelHolder056.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73428) <> 0)
+                                        CheckedSetter.SetChecked(SelfHolder036.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73424) <> 0)
+                                        CheckedSetter.SetChecked(SentinelHolder056.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73428) <> 0)
                                         .Regelung = PayloadReader.ReadInt32(73432)
                                     End If
                                 End If

@@ -35,14 +35,14 @@ Partial Friend Class ImageSelector
 
             ' The movement is measured from the press point saved in BeginDrag, not from the
             ' previous move. Without a prior BeginDrag both saved fields are zero.
-            ControlSizeSetter.Invoke(pcbPlantaDibujar, SingletonHolder0412.Invoke(pcbPlantaDibujar) + (HandleSlot042.Invoke(e) - _savedTicksA))
+            LeftSetter.Invoke(pcbPlantaDibujar, SingletonHolder0412.Invoke(pcbPlantaDibujar) + (HandleSlot042.Invoke(e) - _savedTicksA))
             SelfHolder104.Invoke(pcbPlantaDibujar, Fennel2.Invoke(pcbPlantaDibujar) + (PointerYReader.Invoke(e) - _savedTicksB))
             ' The drawing is moved first, so the overlay reads the drawing's updated values. It
             ' then adds fixed offsets to stay aligned with the drawing.
-            LeftSetter.Invoke(ItemBox.Invoke(Me), SingletonHolder0992.Invoke(pcbPlantaDibujar))
+            WidthSetter.Invoke(ItemBox.Invoke(Me), SingletonHolder0992.Invoke(pcbPlantaDibujar))
             DualHolder01.Invoke(ItemBox.Invoke(Me), HandleSlot092.Invoke(pcbPlantaDibujar))
             SelfHolder104.Invoke(ItemBox.Invoke(Me), Fennel2.Invoke(pcbPlantaDibujar) + PayloadReader.ReadInt32(2080))
-            ControlSizeSetter.Invoke(ItemBox.Invoke(Me), SingletonHolder0412.Invoke(pcbPlantaDibujar) + PayloadReader.ReadInt32(2084))
+            LeftSetter.Invoke(ItemBox.Invoke(Me), SingletonHolder0412.Invoke(pcbPlantaDibujar) + PayloadReader.ReadInt32(2084))
 
             ' This only clears the local reference. The control stays on the form and is not
             ' disposed.

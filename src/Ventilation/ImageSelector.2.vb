@@ -47,8 +47,8 @@ Partial Friend Class ImageSelector
         SelfHolder104.Host(InstanceHolder136.Host(Me), SingletonHolder0042.Host(Sentinel1463.Host(Me)) + Fennel2.Host(Sentinel1463.Host(Me)))
         SelfHolder104.Host(SelfHolder136.Host(Me), SingletonHolder0042.Host(Sentinel1463.Host(Me)) + Fennel2.Host(Sentinel1463.Host(Me)))
         ' Same pairing here: both targets get the identical sum.
-        ControlSizeSetter.Host(InstanceHolder136.Host(Me), SingletonHolder0042.Host(InstanceHolder070.Host(Me)) + SingletonHolder0412.Host(InstanceHolder070.Host(Me)))
-        ControlSizeSetter.Host(ControlHeightAccessor.Host(Me), SingletonHolder0042.Host(InstanceHolder070.Host(Me)) + SingletonHolder0412.Host(InstanceHolder070.Host(Me)))
+        LeftSetter.Host(InstanceHolder136.Host(Me), SingletonHolder0042.Host(InstanceHolder070.Host(Me)) + SingletonHolder0412.Host(InstanceHolder070.Host(Me)))
+        LeftSetter.Host(ControlHeightAccessor.Host(Me), SingletonHolder0042.Host(InstanceHolder070.Host(Me)) + SingletonHolder0412.Host(InstanceHolder070.Host(Me)))
     End Sub
 
 End Class

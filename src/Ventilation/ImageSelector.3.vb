@@ -20,7 +20,7 @@ Partial Friend Class ImageSelector
             Sentinel0823.Host(PanelLocator.Host(Me), NectarSignal.Host(Me))
             Sentinel019.Host(PanelLocator.Host(Me), FallbackHolder13.Apply())
             SelfHolder104.Host(PanelLocator.Host(Me), PayloadReader.ReadInt32(780))
-            ControlSizeSetter.Host(PanelLocator.Host(Me), PayloadReader.ReadInt32(784))
+            LeftSetter.Host(PanelLocator.Host(Me), PayloadReader.ReadInt32(784))
             DualHolder01.Host(PanelLocator.Host(Me), HandleSlot092.Host(Sentinel0023.Host(Me)))
 
         End With
@@ -41,7 +41,7 @@ Partial Friend Class ImageSelector
         ' FlintBeacon is laid out first. Most pieces below take their values from it, so moving it
         ' later would size them from stale numbers.
         With FlintBeacon.Host(Me)
-            ControlSizeSetter.Host(FlintBeacon.Host(Me), PayloadReader.ReadInt32(792))
+            LeftSetter.Host(FlintBeacon.Host(Me), PayloadReader.ReadInt32(792))
             ' This puts the piece at the control's HandleSlot092 less its own. For example, 400
             ' and 20 give 380.
             SelfHolder104.Host(FlintBeacon.Host(Me), HandleSlot092.Apply(Me) - HandleSlot092.Host(FlintBeacon.Host(Me)))
@@ -51,17 +51,17 @@ Partial Friend Class ImageSelector
         With OnyxLedger.Host(Me)
             SelfHolder104.Host(OnyxLedger.Host(Me), Fennel2.Host(FlintBeacon.Host(Me)))
             DualHolder01.Host(OnyxLedger.Host(Me), HandleSlot092.Host(FlintBeacon.Host(Me)))
-            LeftSetter.Host(OnyxLedger.Host(Me), SingletonHolder0992.Host(Sentinel1463.Host(Me)))
-            ControlSizeSetter.Host(OnyxLedger.Host(Me), SingletonHolder0992.Apply(Me) - SingletonHolder0992.Host(OnyxLedger.Host(Me)))
+            WidthSetter.Host(OnyxLedger.Host(Me), SingletonHolder0992.Host(Sentinel1463.Host(Me)))
+            LeftSetter.Host(OnyxLedger.Host(Me), SingletonHolder0992.Apply(Me) - SingletonHolder0992.Host(OnyxLedger.Host(Me)))
 
         End With
 
         With InstanceHolder070.Host(Me)
             SelfHolder104.Host(InstanceHolder070.Host(Me), HandleSlot092.Apply(Me) - HandleSlot092.Host(InstanceHolder070.Host(Me)))
-            ControlSizeSetter.Host(InstanceHolder070.Host(Me), SingletonHolder0992.Host(FlintBeacon.Host(Me)))
+            LeftSetter.Host(InstanceHolder070.Host(Me), SingletonHolder0992.Host(FlintBeacon.Host(Me)))
             ' This is what remains after FlintBeacon and OnyxLedger are taken from the control.
             ' For example, 500 − 16 − 16 gives 468.
-            LeftSetter.Host(InstanceHolder070.Host(Me), SingletonHolder0992.Apply(Me) - SingletonHolder0992.Host(FlintBeacon.Host(Me)) - SingletonHolder0992.Host(OnyxLedger.Host(Me)))
+            WidthSetter.Host(InstanceHolder070.Host(Me), SingletonHolder0992.Apply(Me) - SingletonHolder0992.Host(FlintBeacon.Host(Me)) - SingletonHolder0992.Host(OnyxLedger.Host(Me)))
 
         End With
 
@@ -69,26 +69,26 @@ Partial Friend Class ImageSelector
             SelfHolder104.Host(SentinelHolder023.Host(Me), HandleSlot092.Apply(Me) - HandleSlot092.Host(InstanceHolder070.Host(Me)) - HandleSlot092.Host(SentinelHolder023.Host(Me)))
             ' The division is done in Double, using a divisor from the payload. The result is
             ' rounded before CInt narrows it.
-            ControlSizeSetter.Host(SentinelHolder023.Host(Me), CInt(SingletonHolder1222.Apply(SingletonHolder0992.Host(FlintBeacon.Host(Me)) + (SingletonHolder0992.Host(InstanceHolder070.Host(Me)) - SingletonHolder0992.Host(SentinelHolder023.Host(Me))) / PayloadReader.ReadDouble(796))))
+            LeftSetter.Host(SentinelHolder023.Host(Me), CInt(SingletonHolder1222.Apply(SingletonHolder0992.Host(FlintBeacon.Host(Me)) + (SingletonHolder0992.Host(InstanceHolder070.Host(Me)) - SingletonHolder0992.Host(SentinelHolder023.Host(Me))) / PayloadReader.ReadDouble(796))))
 
         End With
 
         With Sentinel1463.Host(Me)
             SelfHolder104.Host(Sentinel1463.Host(Me), PayloadReader.ReadInt32(804))
-            ControlSizeSetter.Host(Sentinel1463.Host(Me), SingletonHolder0992.Apply(Me) - SingletonHolder0992.Host(Sentinel1463.Host(Me)))
+            LeftSetter.Host(Sentinel1463.Host(Me), SingletonHolder0992.Apply(Me) - SingletonHolder0992.Host(Sentinel1463.Host(Me)))
             DualHolder01.Host(Sentinel1463.Host(Me), HandleSlot092.Apply(Me) - HandleSlot092.Host(FlintBeacon.Host(Me)))
         End With
 
         With Sentinel1472.Host(Me)
             SelfHolder104.Host(Sentinel1472.Host(Me), CInt(SingletonHolder1222.Apply((HandleSlot092.Host(Sentinel1463.Host(Me)) - HandleSlot092.Host(Sentinel1472.Host(Me))) / PayloadReader.ReadDouble(808))))
-            ControlSizeSetter.Host(Sentinel1472.Host(Me), PayloadReader.ReadInt32(816))
+            LeftSetter.Host(Sentinel1472.Host(Me), PayloadReader.ReadInt32(816))
         End With
 
         With HandleSlot106.Host(Me)
             SelfHolder104.Host(HandleSlot106.Host(Me), PayloadReader.ReadInt32(820))
-            ControlSizeSetter.Host(HandleSlot106.Host(Me), PayloadReader.ReadInt32(824))
+            LeftSetter.Host(HandleSlot106.Host(Me), PayloadReader.ReadInt32(824))
             DualHolder01.Host(HandleSlot106.Host(Me), HandleSlot092.Host(Sentinel1463.Host(Me)))
-            LeftSetter.Host(HandleSlot106.Host(Me), SingletonHolder0992.Host(Sentinel1472.Host(Me)))
+            WidthSetter.Host(HandleSlot106.Host(Me), SingletonHolder0992.Host(Sentinel1472.Host(Me)))
 
         End With
 
@@ -96,15 +96,15 @@ Partial Friend Class ImageSelector
         ' it.
         With PictureLocator6.Host(Me)
             SelfHolder104.Host(PictureLocator6.Host(Me), Fennel2.Host(SentinelHolder023.Host(Me)))
-            ControlSizeSetter.Host(PictureLocator6.Host(Me), SingletonHolder0412.Host(InstanceHolder070.Host(Me)))
+            LeftSetter.Host(PictureLocator6.Host(Me), SingletonHolder0412.Host(InstanceHolder070.Host(Me)))
             DualHolder01.Host(PictureLocator6.Host(Me), HandleSlot092.Host(SentinelHolder023.Host(Me)))
-            LeftSetter.Host(PictureLocator6.Host(Me), SingletonHolder0992.Host(InstanceHolder070.Host(Me)))
+            WidthSetter.Host(PictureLocator6.Host(Me), SingletonHolder0992.Host(InstanceHolder070.Host(Me)))
 
         End With
 
         With SelfHolder136.Host(Me)
-            ControlSizeSetter.Host(SelfHolder136.Host(Me), SingletonHolder0992.Host(Sentinel1472.Host(Me)))
-            LeftSetter.Host(SelfHolder136.Host(Me), SingletonHolder0992.Host(FlintBeacon.Host(Me)) - SingletonHolder0992.Host(Sentinel1472.Host(Me)))
+            LeftSetter.Host(SelfHolder136.Host(Me), SingletonHolder0992.Host(Sentinel1472.Host(Me)))
+            WidthSetter.Host(SelfHolder136.Host(Me), SingletonHolder0992.Host(FlintBeacon.Host(Me)) - SingletonHolder0992.Host(Sentinel1472.Host(Me)))
 
         End With
 
@@ -129,8 +129,8 @@ Partial Friend Class ImageSelector
         End If
         ' This runs after the horizontal branch because the Else branch can change
         ' InstanceHolder070 first.
-        ControlSizeSetter.Host(InstanceHolder136.Host(Me), PayloadReader.ReadInt32(868) - SingletonHolder0042.Host(InstanceHolder070.Host(Me)) + SingletonHolder0412.Host(InstanceHolder070.Host(Me)))
-        ControlSizeSetter.Host(ControlHeightAccessor.Host(Me), PayloadReader.ReadInt32(872) - SingletonHolder0042.Host(InstanceHolder070.Host(Me)) + SingletonHolder0412.Host(InstanceHolder070.Host(Me)))
+        LeftSetter.Host(InstanceHolder136.Host(Me), PayloadReader.ReadInt32(868) - SingletonHolder0042.Host(InstanceHolder070.Host(Me)) + SingletonHolder0412.Host(InstanceHolder070.Host(Me)))
+        LeftSetter.Host(ControlHeightAccessor.Host(Me), PayloadReader.ReadInt32(872) - SingletonHolder0042.Host(InstanceHolder070.Host(Me)) + SingletonHolder0412.Host(InstanceHolder070.Host(Me)))
         ' This mirrors the horizontal check, using _imageHeight against Sentinel1463.
         If (_imageHeight - HandleSlot092.Host(Sentinel1463.Host(Me))) > PayloadReader.ReadInt32(876) Then
             ControlEnabler.Host(Sentinel1463.Host(Me), PayloadReader.ReadInt32(880) <> 0)

@@ -56,32 +56,32 @@ Partial Friend Class ImageSelector
         ' position. The companion controls below are still realigned to it.
         If Me.ResizeZone = PayloadReader.ReadInt32(960) Then
             tamaño = SingletonHolder0412.Invoke(SelfHolder136.Invoke(Me)) + SingletonHolder0992.Invoke(SelfHolder136.Invoke(Me)) + PayloadReader.ReadInt32(964)
-            ControlSizeSetter.Invoke(imagen, tamaño)
+            LeftSetter.Invoke(imagen, tamaño)
             SelfHolder104.Invoke(imagen, PayloadReader.ReadInt32(968))
         ElseIf Me.ResizeZone = PayloadReader.ReadInt32(972) Then
             tamaño = SingletonHolder0412.Invoke(InstanceHolder070.Invoke(Me)) + SingletonHolder0992.Invoke(InstanceHolder070.Invoke(Me)) - PayloadReader.ReadInt32(976)
             ' Subtracting imagen's own value before it is reassigned makes the result depend on
             ' imagen's state on entry. Calling this twice can therefore give different results.
-            ControlSizeSetter.Invoke(imagen, tamaño - SingletonHolder0992.Invoke(imagen))
+            LeftSetter.Invoke(imagen, tamaño - SingletonHolder0992.Invoke(imagen))
             SelfHolder104.Invoke(imagen, PayloadReader.ReadInt32(980))
         ElseIf Me.ResizeZone = PayloadReader.ReadInt32(984) Then
             tamaño = SingletonHolder0412.Invoke(InstanceHolder070.Invoke(Me)) + PayloadReader.ReadInt32(988)
-            ControlSizeSetter.Invoke(imagen, tamaño)
+            LeftSetter.Invoke(imagen, tamaño)
             SelfHolder104.Invoke(imagen, Fennel2.Invoke(Sentinel1463.Invoke(Me)) + HandleSlot092.Invoke(Sentinel1463.Invoke(Me)) - HandleSlot092.Invoke(imagen) - PayloadReader.ReadInt32(992))
 
         ElseIf Me.ResizeZone = PayloadReader.ReadInt32(996) Then
             tamaño = SingletonHolder0412.Invoke(InstanceHolder070.Invoke(Me)) + SingletonHolder0992.Invoke(InstanceHolder070.Invoke(Me)) - PayloadReader.ReadInt32(1000)
-            ControlSizeSetter.Invoke(imagen, tamaño - SingletonHolder0992.Invoke(imagen))
+            LeftSetter.Invoke(imagen, tamaño - SingletonHolder0992.Invoke(imagen))
             SelfHolder104.Invoke(imagen, Fennel2.Invoke(Sentinel1463.Invoke(Me)) + HandleSlot092.Invoke(Sentinel1463.Invoke(Me)) - HandleSlot092.Invoke(imagen) - PayloadReader.ReadInt32(1004))
         End If
         ' These steps run after the branch because they read the values the branch just gave
         ' imagen. Moving them above would align the controls to the old values.
-        LeftSetter.Invoke(Sentinel0023.Invoke(Me), SingletonHolder0992.Invoke(imagen))
-        LeftSetter.Invoke(ItemBox.Invoke(Me), SingletonHolder0992.Invoke(imagen))
+        WidthSetter.Invoke(Sentinel0023.Invoke(Me), SingletonHolder0992.Invoke(imagen))
+        WidthSetter.Invoke(ItemBox.Invoke(Me), SingletonHolder0992.Invoke(imagen))
         DualHolder01.Invoke(ItemBox.Invoke(Me), HandleSlot092.Invoke(imagen))
         SelfHolder104.Invoke(ItemBox.Invoke(Me), Fennel2.Invoke(imagen) + PayloadReader.ReadInt32(1008))
-        ControlSizeSetter.Invoke(ItemBox.Invoke(Me), SingletonHolder0412.Invoke(imagen) + PayloadReader.ReadInt32(1012))
-        ControlSizeSetter.Invoke(FormHandle.Invoke(Me), SingletonHolder0992.Invoke(imagen) - SingletonHolder0992.Invoke(FormHandle.Invoke(Me)))
+        LeftSetter.Invoke(ItemBox.Invoke(Me), SingletonHolder0412.Invoke(imagen) + PayloadReader.ReadInt32(1012))
+        LeftSetter.Invoke(FormHandle.Invoke(Me), SingletonHolder0992.Invoke(imagen) - SingletonHolder0992.Invoke(FormHandle.Invoke(Me)))
         ' This only drops the local reference. The control itself stays in the form.
         imagen = Nothing
     End Sub
@@ -89,8 +89,8 @@ Partial Friend Class ImageSelector
         ' The target is recomputed from InstanceHolder070's current values on every event rather
         ' than shifted by the event delta. Repeated or skipped scroll events therefore never
         ' accumulate error.
-        ControlSizeSetter.Invoke(InstanceHolder136.Invoke(Me), PayloadReader.ReadInt32(1016) - SingletonHolder0042.Invoke(InstanceHolder070.Invoke(Me)) + SingletonHolder0412.Invoke(InstanceHolder070.Invoke(Me)))
-        ControlSizeSetter.Invoke(ControlHeightAccessor.Invoke(Me), PayloadReader.ReadInt32(1020) - SingletonHolder0042.Invoke(InstanceHolder070.Invoke(Me)) + SingletonHolder0412.Invoke(InstanceHolder070.Invoke(Me)))
+        LeftSetter.Invoke(InstanceHolder136.Invoke(Me), PayloadReader.ReadInt32(1016) - SingletonHolder0042.Invoke(InstanceHolder070.Invoke(Me)) + SingletonHolder0412.Invoke(InstanceHolder070.Invoke(Me)))
+        LeftSetter.Invoke(ControlHeightAccessor.Invoke(Me), PayloadReader.ReadInt32(1020) - SingletonHolder0042.Invoke(InstanceHolder070.Invoke(Me)) + SingletonHolder0412.Invoke(InstanceHolder070.Invoke(Me)))
         FormRefresher.Invoke(InstanceHolder136.Invoke(Me))
         FormRefresher.Invoke(ControlHeightAccessor.Invoke(Me))
     End Sub
@@ -112,16 +112,16 @@ Partial Friend Class ImageSelector
         ' These are only filled in when SingletonHolder0452 returns Nothing, so an existing one
         ' keeps its values.
         If SingletonHolder0452.Invoke(Tundra.Invoke(Me)) Is Nothing Then
-            LeftSetter.Invoke(Tundra.Invoke(Me), Me._imageWidth)
+            WidthSetter.Invoke(Tundra.Invoke(Me), Me._imageWidth)
             DualHolder01.Invoke(Tundra.Invoke(Me), Me._imageHeight)
         End If
         If SingletonHolder0452.Invoke(InstanceHolder148.Invoke(Me)) Is Nothing Then
-            LeftSetter.Invoke(InstanceHolder148.Invoke(Me), Me._imageWidth)
+            WidthSetter.Invoke(InstanceHolder148.Invoke(Me), Me._imageWidth)
             DualHolder01.Invoke(InstanceHolder148.Invoke(Me), Me._imageHeight)
         End If
         Sentinel1172.Invoke(InstanceHolder136.Invoke(Me), New Size(Me._imageWidth, Me._imageHeight))
         DualHolder01.Invoke(SelfHolder136.Invoke(Me), Me._imageHeight)
-        LeftSetter.Invoke(ControlHeightAccessor.Invoke(Me), Me._imageWidth)
+        WidthSetter.Invoke(ControlHeightAccessor.Invoke(Me), Me._imageWidth)
         ' ArrangeControls runs last so that it sees the sizes just assigned above.
         ArrangeControls()
     End Sub

@@ -86,8 +86,8 @@ Partial Class ImageSelector
                 Else
                     SingletonHolder025.Execute(InstanceHolder070.Execute(Me), CInt(Fix(SingletonHolder1222.Invoke(UntenY))))
                 End If
-                ControlSizeSetter.Execute(InstanceHolder136.Execute(Me), PayloadReader.ReadInt32(1344) - SingletonHolder0042.Execute(InstanceHolder070.Execute(Me)) + SingletonHolder0412.Execute(InstanceHolder070.Execute(Me)))
-                ControlSizeSetter.Execute(ControlHeightAccessor.Execute(Me), PayloadReader.ReadInt32(1348) - SingletonHolder0042.Execute(InstanceHolder070.Execute(Me)) + SingletonHolder0412.Execute(InstanceHolder070.Execute(Me)))
+                LeftSetter.Execute(InstanceHolder136.Execute(Me), PayloadReader.ReadInt32(1344) - SingletonHolder0042.Execute(InstanceHolder070.Execute(Me)) + SingletonHolder0412.Execute(InstanceHolder070.Execute(Me)))
+                LeftSetter.Execute(ControlHeightAccessor.Execute(Me), PayloadReader.ReadInt32(1348) - SingletonHolder0042.Execute(InstanceHolder070.Execute(Me)) + SingletonHolder0412.Execute(InstanceHolder070.Execute(Me)))
             End If
 
             If InstanceHolder0712.Execute(Sentinel1463.Execute(Me)) Then

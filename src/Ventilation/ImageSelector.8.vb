@@ -95,11 +95,11 @@ Partial Class ImageSelector
             DecimalClearer.FormatText(xPos, Sentinel0323.FormatText(.XPunkt, .ZY, .ZX))
             ' xPos and yPos are converted in place, because ScaleToPlot takes both ByRef.
             ScaleToPlot(xPos, yPos, PayloadReader.ReadInt32(1504) <> 0)
-            LeftSetter.Host(Sentinel135.Host(Me), Keel.FormatText(Nutmeg.FormatText(maxWidth, Decimal.One)))
+            WidthSetter.Host(Sentinel135.Host(Me), Keel.FormatText(Nutmeg.FormatText(maxWidth, Decimal.One)))
             ' Height is lineCount times a per-line step plus a fixed margin, so it grows by one
             ' step per appended line.
             DualHolder01.Host(Sentinel135.Host(Me), lineCount * PayloadReader.ReadInt32(1508) + PayloadReader.ReadInt32(1512))
-            ControlSizeSetter.Host(Sentinel135.Host(Me), Keel.FormatText(xPos))
+            LeftSetter.Host(Sentinel135.Host(Me), Keel.FormatText(xPos))
             SelfHolder104.Host(Sentinel135.Host(Me), CInt(SingletonHolder1222.FormatText(Camellia.FormatText(yPos) - PayloadReader.ReadDouble(1516) * HandleSlot092.Host(Sentinel135.Host(Me)))))
             DrawPoints()
             GFX.Dispose()

@@ -130,13 +130,13 @@ Namespace Ventilation
                     SentinelHolder124.Invoke(Sentinel1282.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(grid), index)), CType(PayloadReader.ReadInt32(40948), DataGridViewTriState))
                 Next
                 ' The summed column widths plus an amount derived from InstanceHolder1062 go to
-                ' LeftSetter. Both calls rely on the totals above being complete.
-                LeftSetter.Invoke(grid, gridWidth + FallbackHolder15.Evaluate(InstanceHolder1062.Invoke(grid)))
+                ' WidthSetter. Both calls rely on the totals above being complete.
+                WidthSetter.Invoke(grid, gridWidth + FallbackHolder15.Evaluate(InstanceHolder1062.Invoke(grid)))
                 DualHolder01.Invoke(grid, gridHeight + InstanceHolder147.Evaluate(InstanceHolder1062.Invoke(grid)))
                 ' This is the container value minus the grid value, divided by a double. For
                 ' example, 1000 minus 600 divided by 4 gives 100. A divisor of 0 produces
                 ' Infinity, and CInt then raises OverflowException.
-                ControlSizeSetter.Invoke(grid, CInt(SingletonHolder1222.Evaluate((SingletonHolder0992.Invoke(Sentinel072.Invoke(Me)) - SingletonHolder0992.Invoke(grid)) / PayloadReader.ReadDouble(40956))))
+                LeftSetter.Invoke(grid, CInt(SingletonHolder1222.Evaluate((SingletonHolder0992.Invoke(Sentinel072.Invoke(Me)) - SingletonHolder0992.Invoke(grid)) / PayloadReader.ReadDouble(40956))))
                 ' This uses the same ReferenceHeight scaling as the column widths.
                 SelfHolder104.Invoke(grid, CInt(SingletonHolder1222.Evaluate(PayloadReader.ReadSingle(40964) * AppState.ReferenceHeight)))
                 ' Jetty2 is placed from the grid's values as set just above, so these lines must
@@ -144,14 +144,14 @@ Namespace Ventilation
                 SelfHolder104.Invoke(Jetty2.Invoke(Me), Fennel2.Invoke(grid) + HandleSlot092.Invoke(grid) + PayloadReader.ReadInt32(40968))
                 ' Jetty2 is sized so that its value plus its own SingletonHolder0992 equals the
                 ' grid's sum. For example, a grid at 10 with 500 and a Jetty2 with 40 gives 470.
-                ControlSizeSetter.Invoke(Jetty2.Invoke(Me), SingletonHolder0412.Invoke(grid) + SingletonHolder0992.Invoke(grid) - SingletonHolder0992.Invoke(Jetty2.Invoke(Me)))
+                LeftSetter.Invoke(Jetty2.Invoke(Me), SingletonHolder0412.Invoke(grid) + SingletonHolder0992.Invoke(grid) - SingletonHolder0992.Invoke(Jetty2.Invoke(Me)))
                 ' In this one mode, two more controls are laid out. They are positioned from
                 ' Jetty2, so this block must follow the Jetty2 layout.
                 If _currentIndex = PayloadReader.ReadInt32(40972) Then
-                    ControlSizeSetter.Invoke(Nasturtium.Invoke(Me), SingletonHolder0412.Invoke(grid))
+                    LeftSetter.Invoke(Nasturtium.Invoke(Me), SingletonHolder0412.Invoke(grid))
                     SelfHolder104.Invoke(Nasturtium.Invoke(Me), Fennel2.Invoke(Jetty2.Invoke(Me)) + PayloadReader.ReadInt32(40976))
                     ' This reads Nasturtium's values set on the two lines above.
-                    ControlSizeSetter.Invoke(Orchid2.Invoke(Me), SingletonHolder0412.Invoke(Nasturtium.Invoke(Me)) + SingletonHolder0992.Invoke(Nasturtium.Invoke(Me)))
+                    LeftSetter.Invoke(Orchid2.Invoke(Me), SingletonHolder0412.Invoke(Nasturtium.Invoke(Me)) + SingletonHolder0992.Invoke(Nasturtium.Invoke(Me)))
                     SelfHolder104.Invoke(Orchid2.Invoke(Me), Fennel2.Invoke(Jetty2.Invoke(Me)))
                 End If
                 ' These Hub calls read fresh flags and run after all layout, repeating the earlier

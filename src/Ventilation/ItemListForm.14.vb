@@ -79,8 +79,8 @@ Namespace Ventilation
                         ' These four calls take top, left, width and height in that order, the
                         ' same as for the combo box.
                         SelfHolder104.Invoke(textEditor, cellTop)
-                        ControlSizeSetter.Invoke(textEditor, cellLeft)
-                        LeftSetter.Invoke(textEditor, cellWidth)
+                        LeftSetter.Invoke(textEditor, cellLeft)
+                        WidthSetter.Invoke(textEditor, cellWidth)
                         DualHolder01.Invoke(textEditor, cellHeight)
                         HandleSlot139.Invoke(textEditor, StringConvert.Apply(InstanceHolder100.Invoke(Sentinel0042.Invoke(SentinelHolder051.Invoke(Me)))))
                         Hub.Invoke(textEditor, PayloadReader.ReadInt32(41316) <> 0)
@@ -205,8 +205,8 @@ Namespace Ventilation
                     ' text is set to the current cell's value.
                     InstanceHolder50.Invoke(comboEditor, "")
                     SelfHolder104.Invoke(comboEditor, cellTop)
-                    ControlSizeSetter.Invoke(comboEditor, cellLeft)
-                    LeftSetter.Invoke(comboEditor, cellWidth)
+                    LeftSetter.Invoke(comboEditor, cellLeft)
+                    WidthSetter.Invoke(comboEditor, cellWidth)
                     DualHolder01.Invoke(comboEditor, cellHeight)
                     InstanceHolder50.Invoke(comboEditor, StringConvert.Apply(InstanceHolder100.Invoke(Sentinel0042.Invoke(SentinelHolder051.Invoke(Me)))))
                     If SingletonHolder0102.Apply(AkzConverter.Invoke(comboEditor), "", PayloadReader.ReadInt32(41588) <> 0) = PayloadReader.ReadInt32(41592) Then

@@ -55,7 +55,7 @@ Partial Class ItemListForm
         ' ReferenceHeight. For example, 400 - 20 - 2 * 10 = 360. CInt rounds halves to even and
         ' throws on results outside the Integer range.
         SelfHolder104.Invoke(Jetty2.Invoke(Me), CInt(SingletonHolder1222.Evaluate(HandleSlot092.Invoke(tp) - HandleSlot092.Invoke(Jetty2.Invoke(Me)) - PayloadReader.ReadSingle(41684) * AppState.ReferenceHeight)))
-        ControlSizeSetter.Invoke(Jetty2.Invoke(Me), CInt(SingletonHolder1222.Evaluate(SingletonHolder0992.Invoke(tp) - SingletonHolder0992.Invoke(Jetty2.Invoke(Me)) - PayloadReader.ReadSingle(41688) * AppState.ReferenceHeight)))
+        LeftSetter.Invoke(Jetty2.Invoke(Me), CInt(SingletonHolder1222.Evaluate(SingletonHolder0992.Invoke(tp) - SingletonHolder0992.Invoke(Jetty2.Invoke(Me)) - PayloadReader.ReadSingle(41688) * AppState.ReferenceHeight)))
         tp = Nothing
         Velvet.SetContent(Jetty2.Invoke(Me), AppState.Settings.capt(PayloadReader.ReadInt32(41692)))
         Hub.Invoke(Jetty2.Invoke(Me), PayloadReader.ReadInt32(41696) <> 0)
@@ -65,7 +65,7 @@ Partial Class ItemListForm
         Dim tp As TabPage = SingletonHolder061.Invoke(Talon.Invoke(Me))
         Sentinel0503.Invoke(Sentinel0872.Invoke(tp), Jetty2.Invoke(Me))
         SelfHolder104.Invoke(Jetty2.Invoke(Me), CInt(SingletonHolder1222.Evaluate(HandleSlot092.Invoke(tp) - HandleSlot092.Invoke(Jetty2.Invoke(Me)) - PayloadReader.ReadSingle(41704) * AppState.ReferenceHeight)))
-        ControlSizeSetter.Invoke(Jetty2.Invoke(Me), CInt(SingletonHolder1222.Evaluate(SingletonHolder0992.Invoke(tp) - SingletonHolder0992.Invoke(Jetty2.Invoke(Me)) - PayloadReader.ReadSingle(41708) * AppState.ReferenceHeight)))
+        LeftSetter.Invoke(Jetty2.Invoke(Me), CInt(SingletonHolder1222.Evaluate(SingletonHolder0992.Invoke(tp) - SingletonHolder0992.Invoke(Jetty2.Invoke(Me)) - PayloadReader.ReadSingle(41708) * AppState.ReferenceHeight)))
         tp = Nothing
         Hub.Invoke(Jetty2.Invoke(Me), PayloadReader.ReadInt32(41712) <> 0)
         ' The branch depends on whether the motor article number compares equal to the empty

@@ -87,14 +87,14 @@ Partial Friend Class ItemListForm
 		Dim headerPanel As System.Windows.Forms.Panel = SentinelHolder028.Invoke(Me)
 		' The header panel is placed relative to Dianthus, then sized as the client-area extent
 		' minus its own offset, so it ends at the form's edge.
-		LeftSetter.Invoke(headerPanel, SingletonHolder0992.Invoke(Dianthus.Invoke(Me)))
+		WidthSetter.Invoke(headerPanel, SingletonHolder0992.Invoke(Dianthus.Invoke(Me)))
 		DualHolder01.Invoke(headerPanel, HandleSlot092.Invoke(Dianthus.Invoke(Me)))
 		Dim clientArea As System.Drawing.Size = Sentinel0012.GetValue(Me)
-		ControlSizeSetter.Invoke(headerPanel, Sentinel0033.GetValue(clientArea) - SingletonHolder0992.Invoke(headerPanel))
+		LeftSetter.Invoke(headerPanel, Sentinel0033.GetValue(clientArea) - SingletonHolder0992.Invoke(headerPanel))
 		SelfHolder104.Invoke(Dianthus.Invoke(Me), PayloadReader.ReadInt32(37832))
-		ControlSizeSetter.Invoke(Dianthus.Invoke(Me), PayloadReader.ReadInt32(37836))
+		LeftSetter.Invoke(Dianthus.Invoke(Me), PayloadReader.ReadInt32(37836))
 		SelfHolder104.Invoke(Sentinel0014.Invoke(Me), Fennel2.Invoke(Dianthus.Invoke(Me)))
-		ControlSizeSetter.Invoke(Sentinel0014.Invoke(Me), SingletonHolder0412.Invoke(Dianthus.Invoke(Me)))
+		LeftSetter.Invoke(Sentinel0014.Invoke(Me), SingletonHolder0412.Invoke(Dianthus.Invoke(Me)))
 		Hub.Invoke(Dianthus.Invoke(Me), PayloadReader.ReadInt32(37840) <> 0)
 		Hub.Invoke(headerPanel, PayloadReader.ReadInt32(37844) <> 0)
 		
@@ -110,14 +110,14 @@ Partial Friend Class ItemListForm
 		SelfHolder104.Invoke(_calculator, CInt(SingletonHolder1222.GetValue(PayloadReader.ReadSingle(37856) * AppState.ReferenceHeight)))
 		' The calculator's extent is the sum of Sentinel0543's offset and size plus a scaled
 		' margin. The next line subtracts the same sum, so change the two together.
-		ControlSizeSetter.Invoke(_calculator, CInt(SingletonHolder1222.GetValue(SingletonHolder0992.Invoke(Sentinel0543.Invoke(Me)) + SingletonHolder0412.Invoke(Sentinel0543.Invoke(Me)) + PayloadReader.ReadSingle(37860) * AppState.ReferenceHeight)))
-		LeftSetter.Invoke(_calculator, CInt(SingletonHolder1222.GetValue(SingletonHolder0992.Invoke(Sentinel072.Invoke(Me)) - (SingletonHolder0992.Invoke(Sentinel0543.Invoke(Me)) + SingletonHolder0412.Invoke(Sentinel0543.Invoke(Me)) + PayloadReader.ReadSingle(37864) * AppState.ReferenceHeight))))
+		LeftSetter.Invoke(_calculator, CInt(SingletonHolder1222.GetValue(SingletonHolder0992.Invoke(Sentinel0543.Invoke(Me)) + SingletonHolder0412.Invoke(Sentinel0543.Invoke(Me)) + PayloadReader.ReadSingle(37860) * AppState.ReferenceHeight)))
+		WidthSetter.Invoke(_calculator, CInt(SingletonHolder1222.GetValue(SingletonHolder0992.Invoke(Sentinel072.Invoke(Me)) - (SingletonHolder0992.Invoke(Sentinel0543.Invoke(Me)) + SingletonHolder0412.Invoke(Sentinel0543.Invoke(Me)) + PayloadReader.ReadSingle(37864) * AppState.ReferenceHeight))))
 		DualHolder01.Invoke(_calculator, CInt(SingletonHolder1222.GetValue(Fennel2.Invoke(MenuAccessor.Invoke(Me)) - PayloadReader.ReadSingle(37868) * AppState.ReferenceHeight)))
 		
 		Dim listPage As System.Windows.Forms.TabPage = Sentinel0854.Invoke(Me)
 		Sentinel0503.Invoke(Sentinel0872.Invoke(listPage), _list)
 		SelfHolder104.Invoke(_list, CInt(SingletonHolder1222.GetValue(PayloadReader.ReadSingle(37872) * AppState.ReferenceHeight)))
-		ControlSizeSetter.Invoke(_list, CInt(SingletonHolder1222.GetValue(PayloadReader.ReadSingle(37876) * AppState.ReferenceHeight)))
+		LeftSetter.Invoke(_list, CInt(SingletonHolder1222.GetValue(PayloadReader.ReadSingle(37876) * AppState.ReferenceHeight)))
 		
 		Hub.Invoke(_list, PayloadReader.ReadInt32(37880) <> 0)
 		Hub.Invoke(_calculator, PayloadReader.ReadInt32(37884) <> 0)
@@ -162,7 +162,7 @@ Partial Friend Class ItemListForm
 		Dim headerPanel As System.Windows.Forms.Panel = SentinelHolder028.Invoke(Me)
 		SelfHolder104.Invoke(headerPanel, CInt(SingletonHolder1222.GetValue(HandleSlot092.Invoke(Sentinel077.Invoke(Me)) + HandleSlot092.Invoke(Sentinel016.Invoke(Me)) + PayloadReader.ReadSingle(37920) * AppState.ReferenceHeight)))
 		Dim clientArea As System.Drawing.Size = Sentinel0012.GetValue(Me)
-		ControlSizeSetter.Invoke(headerPanel, Sentinel0033.GetValue(clientArea) - SingletonHolder0992.Invoke(headerPanel))
+		LeftSetter.Invoke(headerPanel, Sentinel0033.GetValue(clientArea) - SingletonHolder0992.Invoke(headerPanel))
 	End Sub
 
 End Class

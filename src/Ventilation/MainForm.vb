@@ -25,10 +25,10 @@ Friend Class MainForm
         ' Both dimensions scale with AppState.ReferenceHeight, and CInt rounds the result half to
         ' even.
         SelfHolder104.Apply(panel, CInt(SingletonHolder1222.Invoke(PayloadReader.ReadSingle(56100) * AppState.ReferenceHeight)))
-        ControlSizeSetter.Apply(panel, CInt(SingletonHolder1222.Invoke(PayloadReader.ReadSingle(56104) * AppState.ReferenceHeight)))
+        LeftSetter.Apply(panel, CInt(SingletonHolder1222.Invoke(PayloadReader.ReadSingle(56104) * AppState.ReferenceHeight)))
 
         Dim bounds As System.Drawing.Rectangle = Sentinel0552.Apply(Me)
-        LeftSetter.Apply(panel, RectangleLocationReader.Invoke(bounds))
+        WidthSetter.Apply(panel, RectangleLocationReader.Invoke(bounds))
         bounds = Sentinel0552.Apply(Me)
         DualHolder01.Apply(panel, EmberLantern.Invoke(bounds))
         panel = Nothing
@@ -47,7 +47,7 @@ Friend Class MainForm
         Dim panel As RadialVentPanel = Me.ventPanel
 
         Dim bounds As System.Drawing.Rectangle = Sentinel0552.Apply(Me)
-        LeftSetter.Apply(panel, RectangleLocationReader.Invoke(bounds))
+        WidthSetter.Apply(panel, RectangleLocationReader.Invoke(bounds))
         bounds = Sentinel0552.Apply(Me)
         DualHolder01.Apply(panel, EmberLantern.Invoke(bounds))
         panel = Nothing

@@ -81,7 +81,7 @@ Partial Friend Class MainForm5
 
             ' This subtracts the overlay's own current value, so the result depends on where the
             ' overlay stands at this moment.
-            ControlSizeSetter.Invoke(SingletonHolder1172.Invoke(Me), CInt(SingletonHolder1222.Execute(SingletonHolder0412.Invoke(FlintRelay) + PayloadReader.ReadDouble(64340) * SingletonHolder0992.Invoke(FlintRelay) - SingletonHolder0992.Invoke(SingletonHolder1172.Invoke(Me)))))
+            LeftSetter.Invoke(SingletonHolder1172.Invoke(Me), CInt(SingletonHolder1222.Execute(SingletonHolder0412.Invoke(FlintRelay) + PayloadReader.ReadDouble(64340) * SingletonHolder0992.Invoke(FlintRelay) - SingletonHolder0992.Invoke(SingletonHolder1172.Invoke(Me)))))
 
             Hub.Invoke(SingletonHolder1172.Invoke(Me), PayloadReader.ReadInt32(64348) <> 0)
             InstanceHolder035.Invoke(SingletonHolder1172.Invoke(Me))
@@ -159,10 +159,10 @@ Partial Friend Class MainForm5
                 ' frame, so a second call leaves them as they are.
                 Select Case CInt(SizeModeReader.Invoke(Btn_Go))
                     Case PayloadReader.ReadInt32(64468)
-                        LeftSetter.Invoke(Btn_Go, SingletonHolder0992.Invoke(Btn_Go) - PayloadReader.ReadInt32(64472))
+                        WidthSetter.Invoke(Btn_Go, SingletonHolder0992.Invoke(Btn_Go) - PayloadReader.ReadInt32(64472))
                         DualHolder01.Invoke(Btn_Go, HandleSlot092.Invoke(Btn_Go) - PayloadReader.ReadInt32(64476))
                         SelfHolder104.Invoke(Btn_Go, Fennel2.Invoke(Btn_Go) + PayloadReader.ReadInt32(64480))
-                        ControlSizeSetter.Invoke(Btn_Go, SingletonHolder0412.Invoke(Btn_Go) + PayloadReader.ReadInt32(64484))
+                        LeftSetter.Invoke(Btn_Go, SingletonHolder0412.Invoke(Btn_Go) + PayloadReader.ReadInt32(64484))
                         BorderStyleSetter.Invoke(Btn_Go, CType(PayloadReader.ReadInt32(64488), Windows.Forms.BorderStyle))
                 End Select
             End If

@@ -153,18 +153,18 @@ Namespace Ventilation
                                                 ' The chain below then changes at most one of them,
                                                 ' chosen by Btopt, so the order of reset and
                                                 ' selection matters.
-                                                VisibleSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76676) <> 0)
-                                                VisibleSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76680) <> 0)
-                                                VisibleSetter.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76684) <> 0)
-                                                VisibleSetter.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76688) <> 0)
+                                                CheckedSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76676) <> 0)
+                                                CheckedSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76680) <> 0)
+                                                CheckedSetter.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76684) <> 0)
+                                                CheckedSetter.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76688) <> 0)
                                                 If .Btopt(PayloadReader.ReadInt32(76692)) = PayloadReader.ReadInt32(76696) Then
-                                                    VisibleSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76700) <> 0)
+                                                    CheckedSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76700) <> 0)
                                                 ElseIf .Btopt(PayloadReader.ReadInt32(76704)) = PayloadReader.ReadInt32(76708) Then
-                                                    VisibleSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76712) <> 0)
+                                                    CheckedSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76712) <> 0)
                                                 ElseIf .Btopt(PayloadReader.ReadInt32(76716)) = PayloadReader.ReadInt32(76720) Then
-                                                    VisibleSetter.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76724) <> 0)
+                                                    CheckedSetter.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76724) <> 0)
                                                 ElseIf .Btopt(PayloadReader.ReadInt32(76728)) = PayloadReader.ReadInt32(76732) Then
-                                                    VisibleSetter.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76736) <> 0)
+                                                    CheckedSetter.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(76736) <> 0)
                                                 End If
                                             End With
                                             If SingletonHolder0102.Invoke(AppState.ActiveFan.Vorgabe.BAUFORM, TextResources.GetResource(1185), PayloadReader.ReadInt32(76740) <> 0) = PayloadReader.ReadInt32(76744) Then
@@ -291,18 +291,18 @@ Namespace Ventilation
                                                     My.Forms.FrmAnzeige.DisplayPanel.DrawChart(typeIndex - PayloadReader.ReadInt32(77056))
                                                     My.Forms.FrmAnzeige.DisplayPanel.LoadSettings(PayloadReader.ReadInt32(77060) <> 0)
                                                     With .Screenoptionen
-                                                        VisibleSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77064) <> 0)
-                                                        VisibleSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77068) <> 0)
-                                                        VisibleSetter.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77072) <> 0)
-                                                        VisibleSetter.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77076) <> 0)
+                                                        CheckedSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77064) <> 0)
+                                                        CheckedSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77068) <> 0)
+                                                        CheckedSetter.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77072) <> 0)
+                                                        CheckedSetter.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77076) <> 0)
                                                         If .Btopt(PayloadReader.ReadInt32(77080)) = PayloadReader.ReadInt32(77084) Then
-                                                            VisibleSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77088) <> 0)
+                                                            CheckedSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77088) <> 0)
                                                         ElseIf .Btopt(PayloadReader.ReadInt32(77092)) = PayloadReader.ReadInt32(77096) Then
-                                                            VisibleSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77100) <> 0)
+                                                            CheckedSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77100) <> 0)
                                                         ElseIf .Btopt(PayloadReader.ReadInt32(77104)) = PayloadReader.ReadInt32(77108) Then
-                                                            VisibleSetter.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77112) <> 0)
+                                                            CheckedSetter.Invoke(Sentinel0183.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77112) <> 0)
                                                         ElseIf .Btopt(PayloadReader.ReadInt32(77116)) = PayloadReader.ReadInt32(77120) Then
-                                                            VisibleSetter.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77124) <> 0)
+                                                            CheckedSetter.Invoke(SelfHolder036.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(77124) <> 0)
                                                         End If
                                                     End With
                                                     If SingletonHolder0102.Invoke(AppState.ActiveFan.Vorgabe.BAUFORM, TextResources.GetResource(1185), PayloadReader.ReadInt32(77128) <> 0) = PayloadReader.ReadInt32(77132) Then

@@ -40,7 +40,7 @@ Friend NotInheritable Class ControlChecker
     Friend Shared Sub Invoke(ByVal control As Control, ByVal value As Boolean)
         Host(control, value)
     End Sub
-    Friend Shared Sub SetChecked(ByVal control As Control, ByVal value As Boolean)
+    Friend Shared Sub SetEnabled(ByVal control As Control, ByVal value As Boolean)
         Host(control, value)
     End Sub
     Friend Shared Sub Apply(ByVal control As Control, ByVal value As Boolean)

@@ -461,12 +461,12 @@ Friend NotInheritable Class SelfHolder065
     End Function
 End Class
 
-' DataGridView.ColumnCount set (the name misleads).
-Friend NotInheritable Class SelfHolder068
+' DataGridView.ColumnCount set.
+Friend NotInheritable Class ColumnCountSetter
     Friend Shared Sub Invoke(ByVal grid As DataGridView, ByVal count As Integer)
         grid.ColumnCount = count
     End Sub
-    Friend Shared Sub SetRow(ByVal grid As DataGridView, ByVal count As Integer)
+    Friend Shared Sub SetColumnCount(ByVal grid As DataGridView, ByVal count As Integer)
         Invoke(grid, count)
     End Sub
 End Class

@@ -574,9 +574,9 @@ Friend NotInheritable Class Pike
     End Function
 End Class
 
-''' <summary>Rectangle.Width set (the name misleads).</summary>
-Friend NotInheritable Class RectangleOffsetter
-    Friend Shared Sub Offset(ByRef bounds As Rectangle, ByVal width As Integer)
+''' <summary>Rectangle.Width set.</summary>
+Friend NotInheritable Class RectangleWidthSetter
+    Friend Shared Sub SetWidth(ByRef bounds As Rectangle, ByVal width As Integer)
         bounds.Width = width
     End Sub
 End Class

@@ -113,12 +113,9 @@ Friend NotInheritable Class HandleSlot031
     End Sub
 End Class
 
-''' <summary>
-''' The name lies: RestoreWindowLayout centres the window horizontally with it, so it reads the
-''' width.
-''' </summary>
-Friend NotInheritable Class HeightReader
-    Friend Shared Function GetHeight(ByVal area As Rectangle) As Integer
+''' <summary>Rectangle.Width read (RestoreWindowLayout centres the window horizontally with it).</summary>
+Friend NotInheritable Class AreaWidthReader
+    Friend Shared Function GetWidth(ByVal area As Rectangle) As Integer
         Return area.Width
     End Function
 End Class
@@ -139,7 +136,7 @@ Friend NotInheritable Class Hub
     Friend Shared Sub Invoke(ByVal target As Control, ByVal value As Boolean)
         Apply(target, value)
     End Sub
-    Friend Shared Sub SetChecked(ByVal target As Control, ByVal value As Boolean)
+    Friend Shared Sub SetVisible(ByVal target As Control, ByVal value As Boolean)
         Apply(target, value)
     End Sub
 End Class
@@ -755,17 +752,16 @@ Friend NotInheritable Class ValueLocator
 End Class
 
 ''' <summary>
-''' The name lies: it sets Checked of a view button (FanCalculator moves it from one button of a
-''' group to another).
+''' ToolStripButton.Checked set (FanCalculator moves it from one button of a group to another).
 ''' </summary>
-Friend NotInheritable Class VisibleSetter
+Friend NotInheritable Class CheckedSetter
     Friend Shared Sub Apply(ByVal button As ToolStripButton, ByVal value As Boolean)
         button.Checked = value
     End Sub
     Friend Shared Sub Invoke(ByVal button As ToolStripButton, ByVal value As Boolean)
         Apply(button, value)
     End Sub
-    Friend Shared Sub SetVisible(ByVal button As ToolStripButton, ByVal value As Boolean)
+    Friend Shared Sub SetChecked(ByVal button As ToolStripButton, ByVal value As Boolean)
         Apply(button, value)
     End Sub
 End Class

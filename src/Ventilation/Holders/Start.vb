@@ -70,7 +70,7 @@ Friend NotInheritable Class ControlHeightAccessor
 End Class
 
 ''' <summary>Control.Left set (not a size, despite the name).</summary>
-Friend NotInheritable Class ControlSizeSetter
+Friend NotInheritable Class LeftSetter
     Friend Shared Sub Invoke(ByVal control As Control, ByVal value As Integer)
         control.Left = value
     End Sub
@@ -83,7 +83,7 @@ Friend NotInheritable Class ControlSizeSetter
     Friend Shared Sub Host(ByVal control As Control, ByVal value As Integer)
         Invoke(control, value)
     End Sub
-    Friend Shared Sub SetSize(ByVal control As Control, ByVal value As Integer)
+    Friend Shared Sub SetLeft(ByVal control As Control, ByVal value As Integer)
         Invoke(control, value)
     End Sub
 End Class
@@ -123,7 +123,7 @@ Friend NotInheritable Class EmberLantern
     Friend Shared Function Invoke(ByVal area As Rectangle) As Integer
         Return area.Height
     End Function
-    Friend Shared Function GetWidth(ByVal area As Rectangle) As Integer
+    Friend Shared Function GetHeight(ByVal area As Rectangle) As Integer
         Return Invoke(area)
     End Function
 End Class
@@ -309,9 +309,6 @@ Friend NotInheritable Class HandleSlot092
         Return Invoke(control)
     End Function
     Friend Shared Function GetHeight(ByVal control As Control) As Integer
-        Return Invoke(control)
-    End Function
-    Friend Shared Function GetWidth(ByVal control As Control) As Integer
         Return Invoke(control)
     End Function
     Friend Shared Function Host(ByVal control As Control) As Integer
@@ -511,7 +508,7 @@ Friend NotInheritable Class IrisVault
 End Class
 
 ''' <summary>Control.Width set (not Left, despite the name).</summary>
-Friend NotInheritable Class LeftSetter
+Friend NotInheritable Class WidthSetter
     Friend Shared Sub Invoke(ByVal control As Control, ByVal value As Integer)
         control.Width = value
     End Sub
@@ -521,7 +518,7 @@ Friend NotInheritable Class LeftSetter
     Friend Shared Sub Host(ByVal control As Control, ByVal value As Integer)
         Invoke(control, value)
     End Sub
-    Friend Shared Sub SetLeft(ByVal control As Control, ByVal value As Integer)
+    Friend Shared Sub SetWidth(ByVal control As Control, ByVal value As Integer)
         Invoke(control, value)
     End Sub
 End Class
@@ -1162,9 +1159,6 @@ Friend NotInheritable Class SingletonHolder0992
         Return Invoke(control)
     End Function
     Friend Shared Function Execute(ByVal control As Control) As Integer
-        Return Invoke(control)
-    End Function
-    Friend Shared Function GetHeight(ByVal control As Control) As Integer
         Return Invoke(control)
     End Function
     Friend Shared Function GetWidth(ByVal control As Control) As Integer
