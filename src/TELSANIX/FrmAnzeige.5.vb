@@ -109,7 +109,7 @@ Partial Public Class FrmAnzeige
         SentinelHolder149.Run()
     End Sub
     Private Sub ConfirmAndPrint()
-        Dim c As DialogResult = InstanceHolder078.Invoke(AppServiceHub.Forms.PrintConfirmForm)
+        Dim c As DialogResult = InstanceHolder078.Invoke(My.Forms.PrintOptionsForm)
 
         ' The two Process steps run only when this check passes, and always in this order.
         If Sentinel1474.Invoke(Sentinel0292.Invoke(DisplayPanel)) Then
@@ -119,7 +119,7 @@ Partial Public Class FrmAnzeige
 
     End Sub
     Private Sub ConfirmCancel()
-        Dim c As DialogResult = InstanceHolder078.Invoke(AppServiceHub.Forms.CancelConfirmForm)
+        Dim c As DialogResult = InstanceHolder078.Invoke(My.Forms.FrmEingabe)
 
         BuildReportText()
     End Sub
@@ -134,7 +134,7 @@ Partial Public Class FrmAnzeige
                 ' other result shows the warning.
                 If SingletonHolder0102.Run(AppState.ActiveFan.Vorgabe.BAUFORM, TextResources.GetResource(3248), PayloadReader.ReadInt32(9116) <> 0) = PayloadReader.ReadInt32(9120) Then
                 Else
-                    Dim h As DialogResult = InstanceHolder078.Invoke(AppServiceHub.Forms.CalcTypeWarningForm)
+                    Dim h As DialogResult = InstanceHolder078.Invoke(My.Forms.ItemListForm)
                 End If
             End If
         End If

@@ -136,7 +136,7 @@ Namespace TELSANIX
 
         Private Sub OnLoadCheckProject(ByVal sender As Object, ByVal e As EventArgs)
             ' The main view is activated before this window's label is filled.
-            InstanceHolder078.Activate(AppServiceHub.Forms.MainView)
+            InstanceHolder078.Activate(My.Forms.ProjectListForm)
             If AppState.ShowPreview Then
                 ' Joins two columns from two rows of the same named table. The table is looked up
                 ' again for each row.

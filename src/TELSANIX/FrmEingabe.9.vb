@@ -85,7 +85,7 @@ Partial Public Class FrmEingabe
                 SaveToSettings()
                 AppState.ShowLicenseWarning()
                 Dim TC As ImageSelector
-                TC = AppServiceHub.Forms.MainForm.DisplayPanel
+                TC = My.Forms.FrmAnzeige.DisplayPanel
                 ' These flags are set before the chart calls below.
                 AppState.UseStandardAir = PayloadReader.ReadInt32(50748) <> 0
                 AppState.ShowDetails = PayloadReader.ReadInt32(50752) <> 0
@@ -99,16 +99,16 @@ Partial Public Class FrmEingabe
 
                 ' Both branches end with the same Sentinel0672 call on the main form.
                 If SingletonHolder0102.Run(_bpDefaults(PayloadReader.ReadInt32(50768)).BAUFORM, TextResources.GetResource(1185), PayloadReader.ReadInt32(50772) <> 0) = PayloadReader.ReadInt32(50776) Then
-                    Sentinel0672.Invoke(OnyxMarker.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(50780) <> 0)
+                    Sentinel0672.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(50780) <> 0)
                 Else
 
                     ' Visibility changes only when Sentinel1474 returns True.
-                    If Sentinel1474.Invoke(OnyxMarker.Invoke(AppServiceHub.Forms.MainForm)) Then
-                        CheckedSetter.Invoke(SentinelHolder056.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(50784) <> 0)
-                        CheckedSetter.Invoke(OnyxMarker.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(50788) <> 0)
+                    If Sentinel1474.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige)) Then
+                        CheckedSetter.Invoke(SentinelHolder056.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(50784) <> 0)
+                        CheckedSetter.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(50788) <> 0)
 
                     End If
-                    Sentinel0672.Invoke(OnyxMarker.Invoke(AppServiceHub.Forms.MainForm), PayloadReader.ReadInt32(50792) <> 0)
+                    Sentinel0672.Invoke(OnyxMarker.Invoke(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(50792) <> 0)
                 End If
                 ' This is the same call the form makes on load, and it runs again after a save.
                 InstanceHolder019.Run(Me)
@@ -118,8 +118,8 @@ Partial Public Class FrmEingabe
     Private Sub OnNoOp(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
     Private Sub OnGasSelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AppServiceHub.Forms.GasForm.SetSelectedIndex(_selectedIndex)
-        InstanceHolder078.Invoke(AppServiceHub.Forms.GasForm)
+        My.Forms.GasMixForm.SetSelectedIndex(_selectedIndex)
+        InstanceHolder078.Invoke(My.Forms.GasMixForm)
         ' The gas constant is written only above the threshold; otherwise the box keeps its old
         ' text.
         If _gasList(_selectedIndex).Gaskonstante > PayloadReader.ReadSingle(50796) Then

@@ -1,6 +1,6 @@
 Namespace Ventilation
 ''' <summary>
-''' The one member of the accessory editor (MainForm5, AppServiceHub.Forms.DetailForm/ListForm)
+''' The one member of the accessory editor (MainForm5, My.Forms.MainForm5/ListForm)
 ''' that the CAD order form calls and that none of MainForm5's pieces has: a flange combo with a
 ''' flange chosen (MainForm2.OnComboSelectionChanged) opens the editor as a dialog over the order
 ''' form, which disposes it when it closes (MainForm2.OnFormClosed); the editor loads its slots once

@@ -31,7 +31,7 @@ Partial Friend Class CadDataForm
 
     Private Sub HandleCancelClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        Dim result As DialogResult = InstanceHolder078.Invoke(AppServiceHub.Forms.Prompt)
+        Dim result As DialogResult = InstanceHolder078.Invoke(My.Forms.CadPromptForm)
 
     End Sub
 

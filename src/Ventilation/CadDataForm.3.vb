@@ -33,7 +33,7 @@ Partial Class CadDataForm
                 If SingletonHolder0102.Invoke(Adr, "", PayloadReader.ReadInt32(25752) <> 0) <> PayloadReader.ReadInt32(25756) Then
                     ' The address is read once more however the setup dialog was closed, so
                     ' settings that are still incomplete end up in the status branch below.
-                    Dim antwort As DialogResult = InstanceHolder078.Execute(AppServiceHub.Forms.MailSetup)
+                    Dim antwort As DialogResult = InstanceHolder078.Execute(My.Forms.MailAddressForm)
                     Adr = InstanceHolder025.Execute(AppState.OutputService, AppState.PathSettings.eMail)
                 End If
             Else

@@ -1,7 +1,7 @@
 Namespace Ventilation
 ''' <summary>
 ''' The prompt that the CAD order form's cancel button shows (MainForm2.OnCloseClicked,
-''' AppServiceHub.ControlKeys.Prompt); the form takes no action on its answer. No class of it is in
+''' My.Forms.CadPromptForm); the form takes no action on its answer. No class of it is in
 ''' the tree, so this is the plainest working form: FrmDialog's empty notice with a Cancel button
 ''' beside OK. Its texts are unknown and not guessed.
 ''' </summary>

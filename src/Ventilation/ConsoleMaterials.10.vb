@@ -2,7 +2,7 @@ Namespace Ventilation
 Partial Module ConsoleMaterials
 
     Public Sub ConfigureGridLayout()
-        Dim dgv = DataGridViewFactory.Invoke(AppServiceHub.Forms.ItemListForm)
+        Dim dgv = DataGridViewFactory.Invoke(My.Forms.ItemListForm)
         Hub.Invoke(dgv, PayloadReader.ReadInt32(72704) <> 0)
         InstanceHolder40.Invoke(dgv, CType(PayloadReader.ReadInt32(72708), ScrollBars))
         ' VB array bounds are upper indexes, so this holds the read count of slots, each starting
@@ -63,14 +63,14 @@ Partial Module ConsoleMaterials
         DualHolder01.Invoke(dgv, TextoColu + InstanceHolder147.Evaluate(InstanceHolder1062.Invoke(dgv)))
         ' Space left equals the form's value minus the grid's minus a margin scaled by
         ' ReferenceHeight. For example, 800 - 600 - 15.36 gives 184 after Fix.
-        LeftSetter.Invoke(dgv, CInt(Fix(SingletonHolder1222.Evaluate(SingletonHolder0992.Invoke(Sentinel072.Invoke(AppServiceHub.Forms.ItemListForm)) - SingletonHolder0992.Invoke(dgv) - PayloadReader.ReadSingle(72856) * AppState.ReferenceHeight))))
-        SelfHolder104.Invoke(dgv, CInt(Fix(SingletonHolder1222.Evaluate(HandleSlot092.Invoke(Sentinel072.Invoke(AppServiceHub.Forms.ItemListForm)) - HandleSlot092.Invoke(dgv) - PayloadReader.ReadSingle(72860) * AppState.ReferenceHeight))))
+        LeftSetter.Invoke(dgv, CInt(Fix(SingletonHolder1222.Evaluate(SingletonHolder0992.Invoke(Sentinel072.Invoke(My.Forms.ItemListForm)) - SingletonHolder0992.Invoke(dgv) - PayloadReader.ReadSingle(72856) * AppState.ReferenceHeight))))
+        SelfHolder104.Invoke(dgv, CInt(Fix(SingletonHolder1222.Evaluate(HandleSlot092.Invoke(Sentinel072.Invoke(My.Forms.ItemListForm)) - HandleSlot092.Invoke(dgv) - PayloadReader.ReadSingle(72860) * AppState.ReferenceHeight))))
         ' This only clears the local reference. The grid stays on the form.
         dgv = Nothing
     End Sub
 
     Public Sub ApplyColumnWidths()
-        Dim ventana As ItemListForm = AppServiceHub.Forms.ItemListForm
+        Dim ventana As ItemListForm = My.Forms.ItemListForm
         LeftSetter.Invoke(IrisLantern.Invoke(ventana), SingletonHolder0412.Invoke(DataGridViewFactory.Invoke(ventana)))
         ' This reads the size set in the step above, and the next line reads this position, so
         ' keep the order.

@@ -9,18 +9,18 @@ Partial Module ConsoleMaterials
     Public Sub ConfigureGrid()
         Dim _Columna As Integer
         '
-        Dim Celda As DataGridViewCellStyle = Sentinel090.Invoke(Cedar.Invoke(AppServiceHub.Forms.GridForm))
+        Dim Celda As DataGridViewCellStyle = Sentinel090.Invoke(Cedar.Invoke(My.Forms.ItemListForm))
         '
         'Grilla
         'Configuración de Cabeceras 
         Sentinel0734.Invoke(Celda, SingletonHolder153.Evaluate())
         SelfHolder011.Invoke(Celda, Sentinel0782.Evaluate())
         Sentinel097.Invoke(Celda, CType(PayloadReader.ReadInt32(65292), DataGridViewContentAlignment))
-        SentinelHolder083.Invoke(Celda, FontStyleProvider.Evaluate(HandleSlot128.Invoke(Cedar.Invoke(AppServiceHub.Forms.GridForm)), CType(PayloadReader.ReadInt32(65296), FontStyle)))
+        SentinelHolder083.Invoke(Celda, FontStyleProvider.Evaluate(HandleSlot128.Invoke(Cedar.Invoke(My.Forms.ItemListForm)), CType(PayloadReader.ReadInt32(65296), FontStyle)))
         ' This clears only the local reference.
         Celda = Nothing
         'Configuración General
-        Dim _DatagridView1 As DataGridView = Cedar.Invoke(AppServiceHub.Forms.GridForm)
+        Dim _DatagridView1 As DataGridView = Cedar.Invoke(My.Forms.ItemListForm)
         InstanceHolder40.Invoke(_DatagridView1, CType(PayloadReader.ReadInt32(65300), ScrollBars))
         ColumnCountSetter.Invoke(_DatagridView1, PayloadReader.ReadInt32(65304))
         GridSelectionModeSetter.Invoke(_DatagridView1, PayloadReader.ReadInt32(65308))

@@ -24,7 +24,7 @@ Partial Module ConsoleMaterials
         If SingletonHolder0102.Invoke(Jigsaw.Invoke(TextFormatter.Invoke(name), PayloadReader.ReadInt32(69444)), TextResources.GetResource(14516), PayloadReader.ReadInt32(69448) <> 0) <> PayloadReader.ReadInt32(69452) Then
             highlight = PayloadReader.ReadInt32(69456)
         End If
-        Dim dg As DataGridView = Cedar.Apply(AppServiceHub.Forms.ResultsForm)
+        Dim dg As DataGridView = Cedar.Apply(My.Forms.ItemListForm)
         Dim i As Integer
         Sentinel0523.Apply(dg)
         ' The row must be added before the cell settings below, because they find their row by
@@ -35,7 +35,7 @@ Partial Module ConsoleMaterials
         ' font.
         If highlight = PayloadReader.ReadInt32(69460) Then
             Sentinel097.Apply(Sentinel1032.Apply(Sentinel098.Apply(SingletonHolder1092.Apply(HandleSlot048.Apply(Sentinel0812.Apply(dg), InstanceHolder153.Apply(dg) - PayloadReader.ReadInt32(69464))), PayloadReader.ReadInt32(69468))), PayloadReader.ReadInt32(69472))
-            SentinelHolder083.Apply(Sentinel1032.Apply(Sentinel098.Apply(SingletonHolder1092.Apply(HandleSlot048.Apply(Sentinel0812.Apply(dg), InstanceHolder153.Apply(dg) - PayloadReader.ReadInt32(69476))), PayloadReader.ReadInt32(69480))), FontStyleProvider.Invoke(HandleSlot128.Apply(SentinelHolder051.Apply(AppServiceHub.Forms.ResultsForm)), PayloadReader.ReadInt32(69484)))
+            SentinelHolder083.Apply(Sentinel1032.Apply(Sentinel098.Apply(SingletonHolder1092.Apply(HandleSlot048.Apply(Sentinel0812.Apply(dg), InstanceHolder153.Apply(dg) - PayloadReader.ReadInt32(69476))), PayloadReader.ReadInt32(69480))), FontStyleProvider.Invoke(HandleSlot128.Apply(SentinelHolder051.Apply(My.Forms.ItemListForm)), PayloadReader.ReadInt32(69484)))
         Else
             Sentinel097.Apply(Sentinel1032.Apply(Sentinel098.Apply(SingletonHolder1092.Apply(HandleSlot048.Apply(Sentinel0812.Apply(dg), InstanceHolder153.Apply(dg) - PayloadReader.ReadInt32(69488))), PayloadReader.ReadInt32(69492))), PayloadReader.ReadInt32(69496))
         End If

@@ -8,7 +8,7 @@ Partial Module ConsoleMaterials
         ' range needs its own branch.
         Dim A(PayloadReader.ReadInt32(69560) - 1) As String
 
-        With SentinelHolder051.Invoke(AppServiceHub.Forms.ItemListForm)
+        With SentinelHolder051.Invoke(My.Forms.ItemListForm)
 
             ' Removes rows one by one until the count falls to the threshold. A rebuild then
             ' starts from the same rows instead of appending a second set.
@@ -183,20 +183,20 @@ Partial Module ConsoleMaterials
             End With
             ' The row is appended only after scaling, formatting and blanking are done. Any change
             ' to A after this point does not reach this row.
-            SentinelHolder051.Invoke(AppServiceHub.Forms.ItemListForm).Rows.Add(A)
+            SentinelHolder051.Invoke(My.Forms.ItemListForm).Rows.Add(A)
             i = i + PayloadReader.ReadInt32(70124)
         Loop While i <= PayloadReader.ReadInt32(70128)
 
         ' The bold or other style applies to one fixed row only. The new Font is derived from the
         ' grid's font, so family and size follow it.
-        For i = PayloadReader.ReadInt32(70140) To SentinelHolder051.Invoke(AppServiceHub.Forms.ItemListForm).Rows(PayloadReader.ReadInt32(70132)).Cells.Count - PayloadReader.ReadInt32(70136) Step PayloadReader.ReadInt32(70152)
-            With SentinelHolder051.Invoke(AppServiceHub.Forms.ItemListForm).Rows(PayloadReader.ReadInt32(70144)).Cells(i).Style
-                .Font = New Font(SentinelHolder051.Invoke(AppServiceHub.Forms.ItemListForm).Font, CType(PayloadReader.ReadInt32(70148), FontStyle))
+        For i = PayloadReader.ReadInt32(70140) To SentinelHolder051.Invoke(My.Forms.ItemListForm).Rows(PayloadReader.ReadInt32(70132)).Cells.Count - PayloadReader.ReadInt32(70136) Step PayloadReader.ReadInt32(70152)
+            With SentinelHolder051.Invoke(My.Forms.ItemListForm).Rows(PayloadReader.ReadInt32(70144)).Cells(i).Style
+                .Font = New Font(SentinelHolder051.Invoke(My.Forms.ItemListForm).Font, CType(PayloadReader.ReadInt32(70148), FontStyle))
             End With
         Next
 
 
-        With SentinelHolder051.Invoke(AppServiceHub.Forms.ItemListForm)
+        With SentinelHolder051.Invoke(My.Forms.ItemListForm)
             ' Alignment is set per cell after all rows exist. Rows added later by other code keep
             ' the default alignment.
             For i = PayloadReader.ReadInt32(70160) To .ColumnCount - PayloadReader.ReadInt32(70156) Step PayloadReader.ReadInt32(70180)

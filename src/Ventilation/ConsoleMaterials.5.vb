@@ -13,9 +13,9 @@ Partial Module ConsoleMaterials
             ' Each pass copies three cells of one table row into values as text. The row is the
             ' loop counter shifted by a fixed offset, so the same counter also picks the branch
             ' below.
-            values(PayloadReader.ReadInt32(70224)) = StringConvert.Convert(InstanceHolder100.Resolve(Sentinel098.Resolve(SingletonHolder1092.Resolve(HandleSlot048.Resolve(Sentinel0812.Resolve(SentinelHolder051.Resolve(AppServiceHub.Forms.MaterialForm)), index - PayloadReader.ReadInt32(70228))), PayloadReader.ReadInt32(70232))))
-            values(PayloadReader.ReadInt32(70236)) = StringConvert.Convert(InstanceHolder100.Resolve(Sentinel098.Resolve(SingletonHolder1092.Resolve(HandleSlot048.Resolve(Sentinel0812.Resolve(SentinelHolder051.Resolve(AppServiceHub.Forms.MaterialForm)), index - PayloadReader.ReadInt32(70240))), PayloadReader.ReadInt32(70244))))
-            values(PayloadReader.ReadInt32(70248)) = StringConvert.Convert(InstanceHolder100.Resolve(Sentinel098.Resolve(SingletonHolder1092.Resolve(HandleSlot048.Resolve(Sentinel0812.Resolve(SentinelHolder051.Resolve(AppServiceHub.Forms.MaterialForm)), index - PayloadReader.ReadInt32(70252))), PayloadReader.ReadInt32(70256))))
+            values(PayloadReader.ReadInt32(70224)) = StringConvert.Convert(InstanceHolder100.Resolve(Sentinel098.Resolve(SingletonHolder1092.Resolve(HandleSlot048.Resolve(Sentinel0812.Resolve(SentinelHolder051.Resolve(My.Forms.ItemListForm)), index - PayloadReader.ReadInt32(70228))), PayloadReader.ReadInt32(70232))))
+            values(PayloadReader.ReadInt32(70236)) = StringConvert.Convert(InstanceHolder100.Resolve(Sentinel098.Resolve(SingletonHolder1092.Resolve(HandleSlot048.Resolve(Sentinel0812.Resolve(SentinelHolder051.Resolve(My.Forms.ItemListForm)), index - PayloadReader.ReadInt32(70240))), PayloadReader.ReadInt32(70244))))
+            values(PayloadReader.ReadInt32(70248)) = StringConvert.Convert(InstanceHolder100.Resolve(Sentinel098.Resolve(SingletonHolder1092.Resolve(HandleSlot048.Resolve(Sentinel0812.Resolve(SentinelHolder051.Resolve(My.Forms.ItemListForm)), index - PayloadReader.ReadInt32(70252))), PayloadReader.ReadInt32(70256))))
             ' Only rows past this threshold have two cells rescaled. Earlier rows keep one cell,
             ' just re-formatted. Single division by a zero divisor gives Infinity or NaN instead
             ' of throwing.

@@ -18,7 +18,7 @@ Partial Module ConsoleMaterials
         ' holds the text from the previous pass.
         Dim Zei_Capt(PayloadReader.ReadInt32(70472) - 1) As String
 
-        Dim dgv_capt = SentinelHolder051.Invoke(AppServiceHub.Forms.MaterialForm)
+        Dim dgv_capt = SentinelHolder051.Invoke(My.Forms.ItemListForm)
 
         Do While dgv_capt.Rows.Count > PayloadReader.ReadInt32(70480)
             ' Rows are always removed at the same fixed index until the count falls to the limit,
@@ -173,18 +173,18 @@ Partial Module ConsoleMaterials
 
             ' The row is added right after the array has been formatted, before the next pass
             ' overwrites the array.
-            SentinelHolder051.Invoke(AppServiceHub.Forms.MaterialForm).Rows.Add(Zei_Capt)
+            SentinelHolder051.Invoke(My.Forms.ItemListForm).Rows.Add(Zei_Capt)
         Next i
 
         ' Each cell of this one row gets its own Font, built from the grid font with a style read
         ' from the payload.
-        For i = PayloadReader.ReadInt32(70968) To SentinelHolder051.Invoke(AppServiceHub.Forms.MaterialForm).Rows(PayloadReader.ReadInt32(70960)).Cells.Count - PayloadReader.ReadInt32(70964) Step PayloadReader.ReadInt32(70980)
-            With SentinelHolder051.Invoke(AppServiceHub.Forms.MaterialForm).Rows(PayloadReader.ReadInt32(70972)).Cells(i).Style
-                .Font = New Font(SentinelHolder051.Invoke(AppServiceHub.Forms.MaterialForm).Font, CType(PayloadReader.ReadInt32(70976), FontStyle))
+        For i = PayloadReader.ReadInt32(70968) To SentinelHolder051.Invoke(My.Forms.ItemListForm).Rows(PayloadReader.ReadInt32(70960)).Cells.Count - PayloadReader.ReadInt32(70964) Step PayloadReader.ReadInt32(70980)
+            With SentinelHolder051.Invoke(My.Forms.ItemListForm).Rows(PayloadReader.ReadInt32(70972)).Cells(i).Style
+                .Font = New Font(SentinelHolder051.Invoke(My.Forms.ItemListForm).Font, CType(PayloadReader.ReadInt32(70976), FontStyle))
             End With
         Next i
 
-        With SentinelHolder051.Invoke(AppServiceHub.Forms.MaterialForm)
+        With SentinelHolder051.Invoke(My.Forms.ItemListForm)
             ' Alignment is set cell by cell over the column and row ranges, after all rows exist,
             ' so rows added later keep the default alignment.
             For i = PayloadReader.ReadInt32(70988) To .ColumnCount - PayloadReader.ReadInt32(70984) Step PayloadReader.ReadInt32(71008)

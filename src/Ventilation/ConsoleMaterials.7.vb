@@ -10,9 +10,9 @@ Partial Module ConsoleMaterials
         Do
             ' The table row read is Attr minus a stored offset, so Attr is a row key and not a
             ' direct grid index.
-            AttrArr(PayloadReader.ReadInt32(71036)) = StringConvert.Convert(InstanceHolder100.Resolve(Sentinel098.Resolve(SingletonHolder1092.Resolve(HandleSlot048.Resolve(Sentinel0812.Resolve(SentinelHolder051.Resolve(AppServiceHub.Forms.MaterialForm)), CInt(Attr - PayloadReader.ReadInt32(71040)))), PayloadReader.ReadInt32(71044))))
-            AttrArr(PayloadReader.ReadInt32(71048)) = StringConvert.Convert(InstanceHolder100.Resolve(Sentinel098.Resolve(SingletonHolder1092.Resolve(HandleSlot048.Resolve(Sentinel0812.Resolve(SentinelHolder051.Resolve(AppServiceHub.Forms.MaterialForm)), CInt(Attr - PayloadReader.ReadInt32(71052)))), PayloadReader.ReadInt32(71056))))
-            AttrArr(PayloadReader.ReadInt32(71060)) = StringConvert.Convert(InstanceHolder100.Resolve(Sentinel098.Resolve(SingletonHolder1092.Resolve(HandleSlot048.Resolve(Sentinel0812.Resolve(SentinelHolder051.Resolve(AppServiceHub.Forms.MaterialForm)), CInt(Attr - PayloadReader.ReadInt32(71064)))), PayloadReader.ReadInt32(71068))))
+            AttrArr(PayloadReader.ReadInt32(71036)) = StringConvert.Convert(InstanceHolder100.Resolve(Sentinel098.Resolve(SingletonHolder1092.Resolve(HandleSlot048.Resolve(Sentinel0812.Resolve(SentinelHolder051.Resolve(My.Forms.ItemListForm)), CInt(Attr - PayloadReader.ReadInt32(71040)))), PayloadReader.ReadInt32(71044))))
+            AttrArr(PayloadReader.ReadInt32(71048)) = StringConvert.Convert(InstanceHolder100.Resolve(Sentinel098.Resolve(SingletonHolder1092.Resolve(HandleSlot048.Resolve(Sentinel0812.Resolve(SentinelHolder051.Resolve(My.Forms.ItemListForm)), CInt(Attr - PayloadReader.ReadInt32(71052)))), PayloadReader.ReadInt32(71056))))
+            AttrArr(PayloadReader.ReadInt32(71060)) = StringConvert.Convert(InstanceHolder100.Resolve(Sentinel098.Resolve(SingletonHolder1092.Resolve(HandleSlot048.Resolve(Sentinel0812.Resolve(SentinelHolder051.Resolve(My.Forms.ItemListForm)), CInt(Attr - PayloadReader.ReadInt32(71064)))), PayloadReader.ReadInt32(71068))))
             ' Rows above the threshold have two entries divided by the stored factor. Other rows
             ' only have one entry reformatted. The array is created once outside the loop, so any
             ' slot not written on this pass keeps its value from an earlier row.

@@ -10,7 +10,7 @@ Partial Module ConsoleMaterials
     Public Sub FillWeightReport()
         Dim i, b As Integer
         Dim txte(SZ_01EX) As String
-        With SentinelHolder051.Invoke(AppServiceHub.Forms.MaterialForm)
+        With SentinelHolder051.Invoke(My.Forms.ItemListForm)
             ' All rows from index SZ_EX_Config01 onward are removed and the rows before it are
             ' kept. This lets repeated calls rebuild the report without appending duplicate rows.
             Do While .Rows.Count > SZ_EX_Config01
@@ -216,11 +216,11 @@ Partial Module ConsoleMaterials
                 If i = SZ_EX_Config14 Then txte(SZ_EX_Config04_D3) = TextResources.GetResource(42827) & txte(SZ_EX_Config04_D3).Trim() & TextResources.GetResource(27242)
                 ' Each row takes the values the array holds at the time of this call, so refilling
                 ' the array for the next row leaves the added row unchanged.
-                SentinelHolder051.Invoke(AppServiceHub.Forms.MaterialForm).Rows.Add(txte)
+                SentinelHolder051.Invoke(My.Forms.ItemListForm).Rows.Add(txte)
             End With
         Next i
 
-        With SentinelHolder051.Invoke(AppServiceHub.Forms.MaterialForm)
+        With SentinelHolder051.Invoke(My.Forms.ItemListForm)
             ' Only the row at SZ_EX_ConfigColHeaders - 3 is set in italics. Its font is built from
             ' the grid's own font.
             For i = 0 To .Rows(SZ_EX_ConfigColHeaders - 3).Cells.Count - 1
@@ -231,7 +231,7 @@ Partial Module ConsoleMaterials
 
         'OPTIONALE EXMOT-Inhalte anpassen
         'this dataGrid
-        With SentinelHolder051.Invoke(AppServiceHub.Forms.MaterialForm)
+        With SentinelHolder051.Invoke(My.Forms.ItemListForm)
             ' The range starts after the Config02 row and ends SZ_EX_Config01 rows before the row
             ' count.
             For b = SZ_EX_Config02 + 1 To .RowCount - SZ_EX_Config01
@@ -253,7 +253,7 @@ Partial Module ConsoleMaterials
         End With
 
         'this dataGrid
-        With SentinelHolder051.Invoke(AppServiceHub.Forms.MaterialForm)
+        With SentinelHolder051.Invoke(My.Forms.ItemListForm)
             ' Wrapping is set for every row from this index through the last one.
             For i = SZ_EX_ConfigColHeaders To .RowCount - 1
                 .Rows(i).DefaultCellStyle.WrapMode = DataGridViewTriState.True

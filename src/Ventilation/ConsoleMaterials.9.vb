@@ -9,7 +9,7 @@ Partial Module ConsoleMaterials
         ' below must therefore assign every slot the row shows, or text from the previous row
         ' carries over.
         Dim values(PayloadReader.ReadInt32(72228) - 1) As String
-        Dim dataGridView As DataGridView = DataGridViewFactory.Invoke(AppServiceHub.Forms.StressTableForm)
+        Dim dataGridView As DataGridView = DataGridViewFactory.Invoke(My.Forms.ItemListForm)
         ' Old rows are trimmed before any new row is added, so the rows written by the loop below
         ' are never removed here. The condition is re-evaluated after each removal.
         Do While Quassia.Invoke(Sentinel0812.Invoke(dataGridView)) > PayloadReader.ReadInt32(72236)
@@ -87,11 +87,11 @@ Partial Module ConsoleMaterials
             values(PayloadReader.ReadInt32(72676)) = ObjectConverter.Apply(AppState.ParseNumber(values(PayloadReader.ReadInt32(72680))), TextResources.GetResource(43132))
             ' The row is added from the array as it stands at this point. The next pass overwrites
             ' the same array.
-            RowAssigner.Invoke(Sentinel0812.Invoke(DataGridViewFactory.Invoke(AppServiceHub.Forms.StressTableForm)), values)
+            RowAssigner.Invoke(Sentinel0812.Invoke(DataGridViewFactory.Invoke(My.Forms.ItemListForm)), values)
         Next
         ' Runs once after all rows are added and sets the flag of a single cell. The flag is True
         ' only when the stored value is nonzero.
-        Sable2.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(DataGridViewFactory.Invoke(AppServiceHub.Forms.StressTableForm)), PayloadReader.ReadInt32(72692))), PayloadReader.ReadInt32(72696)), PayloadReader.ReadInt32(72700) <> 0)
+        Sable2.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(DataGridViewFactory.Invoke(My.Forms.ItemListForm)), PayloadReader.ReadInt32(72692))), PayloadReader.ReadInt32(72696)), PayloadReader.ReadInt32(72700) <> 0)
     End Sub
 End Module
 End Namespace

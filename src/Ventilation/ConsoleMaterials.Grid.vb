@@ -9,7 +9,7 @@ Partial Module ConsoleMaterials
     ''' ends with the weight rows (see RefreshTotals).
     ''' </summary>
     Public Sub RefreshGrid()
-        Cedar.Invoke(AppServiceHub.Forms.GridForm).Rows.Clear()
+        Cedar.Invoke(My.Forms.ItemListForm).Rows.Clear()
         With AppState.CompareFan
             AddFormattedColumn(AppState.Settings.capt(900), .Vorgabe.TYP)
             AddFormattedColumn(AppState.Settings.capt(901), Zahl(.Vorgabe.V1 * 3600D), "m³/h")
@@ -33,7 +33,7 @@ Partial Module ConsoleMaterials
     ''' whole.
     ''' </summary>
     Public Sub RefreshTotals()
-        Dim grid As DataGridView = Cedar.Invoke(AppServiceHub.Forms.GridForm)
+        Dim grid As DataGridView = Cedar.Invoke(My.Forms.ItemListForm)
         If grid.Rows.Count < 2 Then
             RefreshGrid()
             Return
@@ -56,7 +56,7 @@ Partial Module ConsoleMaterials
     ''' LoadMaterials2 for the housing.
     ''' </summary>
     Public Sub ApplyMaterialNames()
-        Dim grid As DataGridView = SentinelHolder051.Invoke(AppServiceHub.Forms.MaterialForm)
+        Dim grid As DataGridView = SentinelHolder051.Invoke(My.Forms.ItemListForm)
         With AppState.CompareFan.Konsole.Gewicht
             .Mat_Kon = KonsolenText(grid, SZ_EX_Config02, SZ_EX_ConfigGew)
             .Mat_GRahmen = KonsolenText(grid, SZ_EX_Config05, SZ_EX_ConfigGew)

@@ -105,31 +105,31 @@ Namespace Ventilation
         ''' </summary>
         Sub WriteAirDataParameters()
             With AppState.CompareFan.LufttechnischeDaten
-                Call HandleSlot139.Invoke(Sentinel0093.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_NM, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(Sentinel1334.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_As, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(ParamAd.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_Ad, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(Sentinel0843.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_Lnp, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(ParamLMnp.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_LMnp, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(Sentinel0054.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_Lzu, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(ParamLMzu.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_LMzu, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(BasaltVault.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_BMnps, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(SingletonHolder0732.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_BMzus, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(SentinelHolder009.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_BMnpd, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(Sentinel031.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_BMzud, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(Sentinel0093.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_NM, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(Sentinel1334.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_As, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(ParamAd.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_Ad, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(Sentinel0843.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_Lnp, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(ParamLMnp.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_LMnp, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(Sentinel0054.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_Lzu, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(ParamLMzu.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_LMzu, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(BasaltVault.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_BMnps, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(SingletonHolder0732.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_BMzus, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(SentinelHolder009.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_BMnpd, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(Sentinel031.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_BMzud, TextResources.GetResource(28618)))
                 ' M_i uses its own format resource instead of the one shared by the rows around
                 ' it.
-                Call HandleSlot139.Invoke(Sentinel088.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_i, TextResources.GetResource(28627)))
-                Call HandleSlot139.Invoke(Sentinel1344.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_Inm, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(IrisTide.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_tAnps, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(ParamTAzus.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_tAzus, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(DriftVault.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_tAnpd, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(SentinelHolder014.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_tAzud, TextResources.GetResource(28618)))
-                Call HandleSlot139.Invoke(Ivory.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_tAth, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(Sentinel088.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_i, TextResources.GetResource(28627)))
+                Call HandleSlot139.Invoke(Sentinel1344.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_Inm, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(IrisTide.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_tAnps, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(ParamTAzus.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_tAzus, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(DriftVault.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_tAnpd, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(SentinelHolder014.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_tAzud, TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(Ivory.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_tAth, TextResources.GetResource(28618)))
                 ' M_cA has its own format resource as well.
-                Call HandleSlot139.Invoke(ParamCA.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(.M_cA, TextResources.GetResource(28638)))
+                Call HandleSlot139.Invoke(ParamCA.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(.M_cA, TextResources.GetResource(28638)))
                 ' M_PA is the only value combined with a constant through DecimalArithmetic before
                 ' formatting, so the printed number is not the raw field.
-                Call HandleSlot139.Invoke(InstanceHolder47.Invoke(AppServiceHub.Forms.PrintForm), ObjectConverter.Execute(DecimalArithmetic.Execute(.M_PA, PayloadReader.ReadInt32(65288)), TextResources.GetResource(28618)))
+                Call HandleSlot139.Invoke(InstanceHolder47.Invoke(My.Forms.ItemListForm), ObjectConverter.Execute(DecimalArithmetic.Execute(.M_PA, PayloadReader.ReadInt32(65288)), TextResources.GetResource(28618)))
             End With
 
         End Sub

@@ -23,31 +23,31 @@ Namespace Ventilation
                 ' keeps the reference value. ActiveFan keeps its fan until one is accepted below.
                 AppState.CompareFan = AppState.ReferenceFan
                 ' Validation runs before the first field is read.
-                AppServiceHub.Forms.InputForm.ValidateInput()
+                My.Forms.ItemListForm.ValidateInput()
                 ' IsPrinting is captured here because the dPt adjustment below and the retry test
                 ' in the loop both depend on it.
-                AppState.IsPrinting = SentinelHolder030.IsChecked(Sentinel0863.GetControl(AppServiceHub.Forms.InputForm))
+                AppState.IsPrinting = SentinelHolder030.IsChecked(Sentinel0863.GetControl(My.Forms.ItemListForm))
                 With AppState.CompareFan.Vorgabe
                     ' Flow is divided by a stored factor and pressure is multiplied by one. Both
                     ' are converted to Decimal only after the Double arithmetic.
-                    .V1 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(FlowRateField.GetControl(AppServiceHub.Forms.InputForm))) / PayloadReader.ReadSingle(72876))
-                    .dPt = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(NectarAnchor.GetControl(AppServiceHub.Forms.InputForm))) * PayloadReader.ReadSingle(72880))
+                    .V1 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(FlowRateField.GetControl(My.Forms.ItemListForm))) / PayloadReader.ReadSingle(72876))
+                    .dPt = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(NectarAnchor.GetControl(My.Forms.ItemListForm))) * PayloadReader.ReadSingle(72880))
                     ' The speed text is compared with the empty string before parsing. The
                     ' matching branch stores 0 instead of converting the text.
-                    If SingletonHolder0102.Compare(ControlHost.GetText(Ixora.GetControl(AppServiceHub.Forms.InputForm)), "", PayloadReader.ReadInt32(72884) <> 0) = PayloadReader.ReadInt32(72888) Then
+                    If SingletonHolder0102.Compare(ControlHost.GetText(Ixora.GetControl(My.Forms.ItemListForm)), "", PayloadReader.ReadInt32(72884) <> 0) = PayloadReader.ReadInt32(72888) Then
                         .Nb = 0
                     Else
-                        .Nb = CDec(Sentinel0802.ToInteger(ControlHost.GetText(Ixora.GetControl(AppServiceHub.Forms.InputForm))))
+                        .Nb = CDec(Sentinel0802.ToInteger(ControlHost.GetText(Ixora.GetControl(My.Forms.ItemListForm))))
                     End If
-                    .T1 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(InstanceHolder0910.GetControl(AppServiceHub.Forms.InputForm))))
-                    .TBmax = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(Sentinel0504.GetControl(AppServiceHub.Forms.InputForm))))
+                    .T1 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(InstanceHolder0910.GetControl(My.Forms.ItemListForm))))
+                    .TBmax = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(Sentinel0504.GetControl(My.Forms.ItemListForm))))
                     ' The frequency is rounded before the integer conversion, so a fractional
                     ' entry never reaches CInt unrounded.
-                    .Frequenz = CInt(SingletonHolder1222.Round(InstanceHolder452.ToDouble(ControlHost.GetText(FrequencyField.GetControl(AppServiceHub.Forms.InputForm)))))
-                    .Polpaarzahl = Sentinel0802.ToInteger(AkzConverter.GetText(SingletonHolder0952.GetControl(AppServiceHub.Forms.InputForm)))
+                    .Frequenz = CInt(SingletonHolder1222.Round(InstanceHolder452.ToDouble(ControlHost.GetText(FrequencyField.GetControl(My.Forms.ItemListForm)))))
+                    .Polpaarzahl = Sentinel0802.ToInteger(AkzConverter.GetText(SingletonHolder0952.GetControl(My.Forms.ItemListForm)))
                     ' BAUFORM must be stored first because Antriebsart is taken from its leading
                     ' characters.
-                    AppState.CompareFan.Vorgabe.BAUFORM = AkzConverter.GetText(DesignField.GetControl(AppServiceHub.Forms.InputForm))
+                    AppState.CompareFan.Vorgabe.BAUFORM = AkzConverter.GetText(DesignField.GetControl(My.Forms.ItemListForm))
                     .Antriebsart = Jigsaw.LeftPart(AppState.CompareFan.Vorgabe.BAUFORM, PayloadReader.ReadInt32(72892))
                     ' Two drive codes are mapped to other resource codes. Any other prefix is kept
                     ' as it stands.
@@ -58,13 +58,13 @@ Namespace Ventilation
                     End If
                     ' D2VAR later decides, together with D2smax and D2smin, whether the last
                     ' control-mode option can be applied.
-                    .D2VAR = SentinelHolder030.IsChecked(Reef.GetControl(AppServiceHub.Forms.InputForm))
+                    .D2VAR = SentinelHolder030.IsChecked(Reef.GetControl(My.Forms.ItemListForm))
                 End With
 
                 With AppState.CompareFan.Vorgabe.Ausführung
-                    .LBA = AkzConverter.GetText(SentinelHolder103.GetControl(AppServiceHub.Forms.InputForm))
-                    .EVar = AkzConverter.GetText(Iris2.GetControl(AppServiceHub.Forms.InputForm))
-                    .LVRE = AkzConverter.GetText(Sentinel1444.GetControl(AppServiceHub.Forms.InputForm))
+                    .LBA = AkzConverter.GetText(SentinelHolder103.GetControl(My.Forms.ItemListForm))
+                    .EVar = AkzConverter.GetText(Iris2.GetControl(My.Forms.ItemListForm))
+                    .LVRE = AkzConverter.GetText(Sentinel1444.GetControl(My.Forms.ItemListForm))
                     ' Transport follows the prefix of LVRE, not a checkbox of its own.
                     If SingletonHolder0102.Compare(Jigsaw.LeftPart(.LVRE, PayloadReader.ReadInt32(72912)), TextResources.GetResource(13420), PayloadReader.ReadInt32(72916) <> 0) = PayloadReader.ReadInt32(72920) Then
                         .Transport = PayloadReader.ReadInt32(72924) <> 0
@@ -73,85 +73,85 @@ Namespace Ventilation
                     End If
                     ' These three flags are assigned only when their box is checked. An unchecked
                     ' box leaves the value inherited from ReferenceFan.
-                    If SentinelHolder030.IsChecked(SentinelHolder058.GetControl(AppServiceHub.Forms.InputForm)) Then .LVRE1x = PayloadReader.ReadInt32(72932) <> 0
-                    If SentinelHolder030.IsChecked(SecondCheckBoxRef.GetControl(AppServiceHub.Forms.InputForm)) Then .LVRE2x = PayloadReader.ReadInt32(72936) <> 0
-                    If SentinelHolder030.IsChecked(BasaltLedger.GetControl(AppServiceHub.Forms.InputForm)) Then .LVRE3x = PayloadReader.ReadInt32(72940) <> 0
-                    If If(SentinelHolder030.IsChecked(AtexField.GetControl(AppServiceHub.Forms.InputForm)), 1, 0) = PayloadReader.ReadInt32(72944) Then
+                    If SentinelHolder030.IsChecked(SentinelHolder058.GetControl(My.Forms.ItemListForm)) Then .LVRE1x = PayloadReader.ReadInt32(72932) <> 0
+                    If SentinelHolder030.IsChecked(SecondCheckBoxRef.GetControl(My.Forms.ItemListForm)) Then .LVRE2x = PayloadReader.ReadInt32(72936) <> 0
+                    If SentinelHolder030.IsChecked(BasaltLedger.GetControl(My.Forms.ItemListForm)) Then .LVRE3x = PayloadReader.ReadInt32(72940) <> 0
+                    If If(SentinelHolder030.IsChecked(AtexField.GetControl(My.Forms.ItemListForm)), 1, 0) = PayloadReader.ReadInt32(72944) Then
                         .ATEX = PayloadReader.ReadInt32(72948)
                     Else
                         .ATEX = PayloadReader.ReadInt32(72952)
                     End If
-                    If If(SentinelHolder030.IsChecked(FepaField.GetControl(AppServiceHub.Forms.InputForm)), 1, 0) = PayloadReader.ReadInt32(72956) Then
+                    If If(SentinelHolder030.IsChecked(FepaField.GetControl(My.Forms.ItemListForm)), 1, 0) = PayloadReader.ReadInt32(72956) Then
                         .FEPA = PayloadReader.ReadInt32(72960)
                     Else
                         .FEPA = PayloadReader.ReadInt32(72964)
                     End If
-                    If If(SentinelHolder030.IsChecked(Sentinel0134.GetControl(AppServiceHub.Forms.InputForm)), 1, 0) = PayloadReader.ReadInt32(72968) Then
+                    If If(SentinelHolder030.IsChecked(Sentinel0134.GetControl(My.Forms.ItemListForm)), 1, 0) = PayloadReader.ReadInt32(72968) Then
                         .Blocklager = PayloadReader.ReadInt32(72972)
                     Else
                         .Blocklager = PayloadReader.ReadInt32(72976)
                     End If
-                    .LVSR1 = SentinelHolder030.IsChecked(FourthCheckBoxRef.GetControl(AppServiceHub.Forms.InputForm))
-                    .LVSR2 = SentinelHolder030.IsChecked(FifthCheckBoxRef.GetControl(AppServiceHub.Forms.InputForm))
-                    .SFVar = AkzConverter.GetText(InstanceHolder047.GetControl(AppServiceHub.Forms.InputForm))
+                    .LVSR1 = SentinelHolder030.IsChecked(FourthCheckBoxRef.GetControl(My.Forms.ItemListForm))
+                    .LVSR2 = SentinelHolder030.IsChecked(FifthCheckBoxRef.GetControl(My.Forms.ItemListForm))
+                    .SFVar = AkzConverter.GetText(InstanceHolder047.GetControl(My.Forms.ItemListForm))
 
                     ' SFVar decides which blade inputs are read. The second variant uses beta1 for
                     ' both angles, and only the second and third set n_log. If nothing matches,
                     ' beta1, beta2 and SZ keep their earlier values.
                     If SingletonHolder0102.Compare(.SFVar, TextResources.GetResource(13497), PayloadReader.ReadInt32(72980) <> 0) = PayloadReader.ReadInt32(72984) Then
-                        .beta1 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(InstanceHolder432.GetControl(AppServiceHub.Forms.InputForm))))
-                        .beta2 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(InstanceHolder87.GetControl(AppServiceHub.Forms.InputForm))))
-                        AppState.CompareFan.Vorgabe.SZ = Sentinel0802.ToInteger(ControlHost.GetText(Sentinel0034.GetControl(AppServiceHub.Forms.InputForm)))
+                        .beta1 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(InstanceHolder432.GetControl(My.Forms.ItemListForm))))
+                        .beta2 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(InstanceHolder87.GetControl(My.Forms.ItemListForm))))
+                        AppState.CompareFan.Vorgabe.SZ = Sentinel0802.ToInteger(ControlHost.GetText(Sentinel0034.GetControl(My.Forms.ItemListForm)))
                     ElseIf SingletonHolder0102.Compare(.SFVar, TextResources.GetResource(13537), PayloadReader.ReadInt32(72988) <> 0) = PayloadReader.ReadInt32(72992) Then
-                        .beta1 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(InstanceHolder432.GetControl(AppServiceHub.Forms.InputForm))))
+                        .beta1 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(InstanceHolder432.GetControl(My.Forms.ItemListForm))))
                         .beta2 = .beta1
-                        AppState.CompareFan.Vorgabe.SZ = Sentinel0802.ToInteger(ControlHost.GetText(Sentinel0034.GetControl(AppServiceHub.Forms.InputForm)))
+                        AppState.CompareFan.Vorgabe.SZ = Sentinel0802.ToInteger(ControlHost.GetText(Sentinel0034.GetControl(My.Forms.ItemListForm)))
                         .n_log = PayloadReader.ReadInt32(72996)
                     ElseIf SingletonHolder0102.Compare(.SFVar, TextResources.GetResource(13550), PayloadReader.ReadInt32(73000) <> 0) = PayloadReader.ReadInt32(73004) Then
-                        .beta1 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(InstanceHolder432.GetControl(AppServiceHub.Forms.InputForm))))
-                        .beta2 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(InstanceHolder87.GetControl(AppServiceHub.Forms.InputForm))))
-                        AppState.CompareFan.Vorgabe.SZ = Sentinel0802.ToInteger(ControlHost.GetText(Sentinel0034.GetControl(AppServiceHub.Forms.InputForm)))
+                        .beta1 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(InstanceHolder432.GetControl(My.Forms.ItemListForm))))
+                        .beta2 = CDec(InstanceHolder452.ToDouble(ControlHost.GetText(InstanceHolder87.GetControl(My.Forms.ItemListForm))))
+                        AppState.CompareFan.Vorgabe.SZ = Sentinel0802.ToInteger(ControlHost.GetText(Sentinel0034.GetControl(My.Forms.ItemListForm)))
                         .n_log = PayloadReader.ReadInt32(73008)
-                    ElseIf SentinelHolder030.IsChecked(Eaves.GetControl(AppServiceHub.Forms.InputForm)) Then
-                        AppState.CompareFan.Vorgabe.SZ = Sentinel0802.ToInteger(ControlHost.GetText(Sentinel0034.GetControl(AppServiceHub.Forms.InputForm)))
+                    ElseIf SentinelHolder030.IsChecked(Eaves.GetControl(My.Forms.ItemListForm)) Then
+                        AppState.CompareFan.Vorgabe.SZ = Sentinel0802.ToInteger(ControlHost.GetText(Sentinel0034.GetControl(My.Forms.ItemListForm)))
                     End If
-                    .Ansaugkasten = SentinelHolder030.IsChecked(Sentinel113.GetControl(AppServiceHub.Forms.InputForm))
-                    .Welle = SentinelHolder030.IsChecked(HandleSlot119.GetControl(AppServiceHub.Forms.InputForm))
+                    .Ansaugkasten = SentinelHolder030.IsChecked(Sentinel113.GetControl(My.Forms.ItemListForm))
+                    .Welle = SentinelHolder030.IsChecked(HandleSlot119.GetControl(My.Forms.ItemListForm))
                     If SingletonHolder0102.Compare(Jigsaw.LeftPart(.LBA, PayloadReader.ReadInt32(73012)), TextResources.GetResource(13588), PayloadReader.ReadInt32(73016) <> 0) = PayloadReader.ReadInt32(73020) Then
                         .Doppelseitig = PayloadReader.ReadInt32(73024) <> 0
                     Else
                         .Doppelseitig = PayloadReader.ReadInt32(73028) <> 0
                     End If
-                    .AK_Nr = Sentinel0802.ToInteger(AkzConverter.GetText(SingletonHolder0792.GetControl(AppServiceHub.Forms.InputForm)))
-                    .Zeta_AK = CDec(InstanceHolder452.ToDouble(AkzConverter.GetText(Sentinel0424.GetControl(AppServiceHub.Forms.InputForm))))
-                    .Geh_Nr = Sentinel0802.ToInteger(AkzConverter.GetText(JasperAnchor.GetControl(AppServiceHub.Forms.InputForm)))
-                    .Modell = SentinelHolder030.IsChecked(Sentinel1484.GetControl(AppServiceHub.Forms.InputForm))
-                    .Normdüse = SentinelHolder030.IsChecked(SelfHolder063.GetControl(AppServiceHub.Forms.InputForm))
-                    .SZgerade = SentinelHolder030.IsChecked(HandleSlot097.GetControl(AppServiceHub.Forms.InputForm))
-                    .SZVorgabe = SentinelHolder030.IsChecked(Eaves.GetControl(AppServiceHub.Forms.InputForm))
-                    .Temp1 = SentinelHolder030.IsChecked(InletTempField.GetControl(AppServiceHub.Forms.InputForm))
-                    .Temp2 = SentinelHolder030.IsChecked(InstanceHolder087.GetControl(AppServiceHub.Forms.InputForm))
-                    .VL = AkzConverter.GetText(InstanceHolder0192.GetControl(AppServiceHub.Forms.InputForm))
-                    .Dif_Nr = Sentinel0802.ToInteger(AkzConverter.GetText(Mire.GetControl(AppServiceHub.Forms.InputForm)))
-                    .Zeta_Dif = CDec(InstanceHolder452.ToDouble(AkzConverter.GetText(DiffuserZetaField.GetControl(AppServiceHub.Forms.InputForm))))
-                    .Diffusor = SentinelHolder030.IsChecked(Jib.GetControl(AppServiceHub.Forms.InputForm))
+                    .AK_Nr = Sentinel0802.ToInteger(AkzConverter.GetText(SingletonHolder0792.GetControl(My.Forms.ItemListForm)))
+                    .Zeta_AK = CDec(InstanceHolder452.ToDouble(AkzConverter.GetText(Sentinel0424.GetControl(My.Forms.ItemListForm))))
+                    .Geh_Nr = Sentinel0802.ToInteger(AkzConverter.GetText(JasperAnchor.GetControl(My.Forms.ItemListForm)))
+                    .Modell = SentinelHolder030.IsChecked(Sentinel1484.GetControl(My.Forms.ItemListForm))
+                    .Normdüse = SentinelHolder030.IsChecked(SelfHolder063.GetControl(My.Forms.ItemListForm))
+                    .SZgerade = SentinelHolder030.IsChecked(HandleSlot097.GetControl(My.Forms.ItemListForm))
+                    .SZVorgabe = SentinelHolder030.IsChecked(Eaves.GetControl(My.Forms.ItemListForm))
+                    .Temp1 = SentinelHolder030.IsChecked(InletTempField.GetControl(My.Forms.ItemListForm))
+                    .Temp2 = SentinelHolder030.IsChecked(InstanceHolder087.GetControl(My.Forms.ItemListForm))
+                    .VL = AkzConverter.GetText(InstanceHolder0192.GetControl(My.Forms.ItemListForm))
+                    .Dif_Nr = Sentinel0802.ToInteger(AkzConverter.GetText(Mire.GetControl(My.Forms.ItemListForm)))
+                    .Zeta_Dif = CDec(InstanceHolder452.ToDouble(AkzConverter.GetText(DiffuserZetaField.GetControl(My.Forms.ItemListForm))))
+                    .Diffusor = SentinelHolder030.IsChecked(Jib.GetControl(My.Forms.ItemListForm))
                     ' CInt of a True comparison is -1 in Visual Basic, so subtracting it adds one.
                     ' For example, a stored base of 2 gives Zsch = 2 - (-1) = 3 when the unsigned
                     ' comparison holds, and 2 otherwise.
-                    .Zsch = PayloadReader.ReadInt32(73032) - CInt(If(SentinelHolder030.IsChecked(InstanceHolder092.GetControl(AppServiceHub.Forms.InputForm)), 1L, 0L) > (CLng(PayloadReader.ReadInt32(73036)) And &HFFFFFFFFL))
+                    .Zsch = PayloadReader.ReadInt32(73032) - CInt(If(SentinelHolder030.IsChecked(InstanceHolder092.GetControl(My.Forms.ItemListForm)), 1L, 0L) > (CLng(PayloadReader.ReadInt32(73036)) And &HFFFFFFFFL))
                     ' An AKZ code is kept only when its prefix matches resource 13750. Otherwise
                     ' it is cleared, and the same rule applies to AKZ2 and AKZ3.
-                    If SingletonHolder0102.Compare(Jigsaw.LeftPart(AkzConverter.GetText(InstanceHolder0032.GetControl(AppServiceHub.Forms.InputForm)), PayloadReader.ReadInt32(73040)), TextResources.GetResource(13750), PayloadReader.ReadInt32(73044) <> 0) = PayloadReader.ReadInt32(73048) Then
-                        .AKZ1 = AkzConverter.GetText(InstanceHolder0032.GetControl(AppServiceHub.Forms.InputForm))
+                    If SingletonHolder0102.Compare(Jigsaw.LeftPart(AkzConverter.GetText(InstanceHolder0032.GetControl(My.Forms.ItemListForm)), PayloadReader.ReadInt32(73040)), TextResources.GetResource(13750), PayloadReader.ReadInt32(73044) <> 0) = PayloadReader.ReadInt32(73048) Then
+                        .AKZ1 = AkzConverter.GetText(InstanceHolder0032.GetControl(My.Forms.ItemListForm))
                     Else
                         .AKZ1 = ""
                     End If
-                    If SingletonHolder0102.Compare(Jigsaw.LeftPart(AkzConverter.GetText(InstanceHolder242.GetControl(AppServiceHub.Forms.InputForm)), PayloadReader.ReadInt32(73052)), TextResources.GetResource(13750), PayloadReader.ReadInt32(73056) <> 0) = PayloadReader.ReadInt32(73060) Then
-                        .AKZ2 = AkzConverter.GetText(InstanceHolder242.GetControl(AppServiceHub.Forms.InputForm))
+                    If SingletonHolder0102.Compare(Jigsaw.LeftPart(AkzConverter.GetText(InstanceHolder242.GetControl(My.Forms.ItemListForm)), PayloadReader.ReadInt32(73052)), TextResources.GetResource(13750), PayloadReader.ReadInt32(73056) <> 0) = PayloadReader.ReadInt32(73060) Then
+                        .AKZ2 = AkzConverter.GetText(InstanceHolder242.GetControl(My.Forms.ItemListForm))
                     Else
                         .AKZ2 = ""
                     End If
-                    .MaterialGruppe = AkzConverter.GetText(Wainscot.GetControl(AppServiceHub.Forms.InputForm))
+                    .MaterialGruppe = AkzConverter.GetText(Wainscot.GetControl(My.Forms.ItemListForm))
                 End With
 
                 With AppState.CompareFan.LufttechnischeDaten
@@ -170,14 +170,14 @@ Namespace Ventilation
                 End With
             Else
                 With AppState.CompareFan.Vorgabe
-                    .Polpaarzahl = Sentinel0802.ToInteger(AkzConverter.GetText(SingletonHolder0952.GetControl(AppServiceHub.Forms.InputForm)))
+                    .Polpaarzahl = Sentinel0802.ToInteger(AkzConverter.GetText(SingletonHolder0952.GetControl(My.Forms.ItemListForm)))
                 End With
             End If
 
             With AppState.CompareFan.Vorgabe.Ausführung
                 ' AKZ3 is read on both branches of the option test above.
-                If SingletonHolder0102.Compare(Jigsaw.LeftPart(AkzConverter.GetText(Sentinel1102.GetControl(AppServiceHub.Forms.InputForm)), PayloadReader.ReadInt32(73096)), TextResources.GetResource(13750), PayloadReader.ReadInt32(73100) <> 0) = PayloadReader.ReadInt32(73104) Then
-                    .AKZ3 = AkzConverter.GetText(Sentinel1102.GetControl(AppServiceHub.Forms.InputForm))
+                If SingletonHolder0102.Compare(Jigsaw.LeftPart(AkzConverter.GetText(Sentinel1102.GetControl(My.Forms.ItemListForm)), PayloadReader.ReadInt32(73096)), TextResources.GetResource(13750), PayloadReader.ReadInt32(73100) <> 0) = PayloadReader.ReadInt32(73104) Then
+                    .AKZ3 = AkzConverter.GetText(Sentinel1102.GetControl(My.Forms.ItemListForm))
                 Else
                     .AKZ3 = ""
                 End If
@@ -260,42 +260,42 @@ Namespace Ventilation
                         Next
                         Dim grid As DataGridView
                         ' The grid row is set only when the input form does not report empty.
-                        If SelfHolder064.IsEmpty(AppServiceHub.Forms.InputForm) Then
+                        If SelfHolder064.IsEmpty(My.Forms.ItemListForm) Then
                         Else
-                            grid = Cedar.GetControl(AppServiceHub.Forms.InputForm)
+                            grid = Cedar.GetControl(My.Forms.ItemListForm)
                             ColumnCountSetter.SetColumnCount(grid, PayloadReader.ReadInt32(73252))
                             grid = Nothing
                         End If
                         AppState.IsInitialized = PayloadReader.ReadInt32(73256) <> 0
                         AppState.ShowDetails = PayloadReader.ReadInt32(73260) <> 0
                         AppState.IsValid = PayloadReader.ReadInt32(73264) <> 0
-                        Sentinel0672.SetEnabled(Sentinel1004.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73268) <> 0)
-                        Sentinel0672.SetEnabled(Sentinel1262.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73272) <> 0)
-                        Sentinel0672.SetEnabled(HandleSlot010.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73276) <> 0)
-                        Sentinel0672.SetEnabled(Wicket.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73280) <> 0)
-                        Sentinel0672.SetEnabled(SentinelHolder056.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73284) <> 0)
-                        Sentinel0672.SetEnabled(OnyxMarker.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73288) <> 0)
-                        Sentinel0672.SetEnabled(Sentinel0183.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73292) <> 0)
-                        Sentinel0672.SetEnabled(SelfHolder036.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73296) <> 0)
-                        Sentinel0672.SetEnabled(Gale.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73300) <> 0)
-                        Sentinel0672.SetEnabled(ValueLocator.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73304) <> 0)
-                        Sentinel0672.SetEnabled(InstanceHolder125.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73308) <> 0)
+                        Sentinel0672.SetEnabled(Sentinel1004.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73268) <> 0)
+                        Sentinel0672.SetEnabled(Sentinel1262.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73272) <> 0)
+                        Sentinel0672.SetEnabled(HandleSlot010.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73276) <> 0)
+                        Sentinel0672.SetEnabled(Wicket.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73280) <> 0)
+                        Sentinel0672.SetEnabled(SentinelHolder056.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73284) <> 0)
+                        Sentinel0672.SetEnabled(OnyxMarker.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73288) <> 0)
+                        Sentinel0672.SetEnabled(Sentinel0183.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73292) <> 0)
+                        Sentinel0672.SetEnabled(SelfHolder036.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73296) <> 0)
+                        Sentinel0672.SetEnabled(Gale.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73300) <> 0)
+                        Sentinel0672.SetEnabled(ValueLocator.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73304) <> 0)
+                        Sentinel0672.SetEnabled(InstanceHolder125.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73308) <> 0)
                         ' ActiveFan takes the evaluated CompareFan, and the write-backs below read
                         ' from it.
                         AppState.ActiveFan = AppState.CompareFan
                         ' Each code is written back to its field only when its comparison with the
                         ' empty string passes.
-                        If (CLng(SingletonHolder0102.Compare(AppState.ActiveFan.Vorgabe.Ausführung.AKZ1, "", PayloadReader.ReadInt32(73312) <> 0)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73316)) And &HFFFFFFFFL) Then InstanceHolder50.SetText(InstanceHolder0032.GetControl(AppServiceHub.Forms.InputForm), AppState.ActiveFan.Vorgabe.Ausführung.AKZ1)
-                        If (CLng(SingletonHolder0102.Compare(AppState.ActiveFan.Vorgabe.Ausführung.AKZ2, "", PayloadReader.ReadInt32(73320) <> 0)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73324)) And &HFFFFFFFFL) Then InstanceHolder50.SetText(InstanceHolder242.GetControl(AppServiceHub.Forms.InputForm), AppState.ActiveFan.Vorgabe.Ausführung.AKZ2)
+                        If (CLng(SingletonHolder0102.Compare(AppState.ActiveFan.Vorgabe.Ausführung.AKZ1, "", PayloadReader.ReadInt32(73312) <> 0)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73316)) And &HFFFFFFFFL) Then InstanceHolder50.SetText(InstanceHolder0032.GetControl(My.Forms.ItemListForm), AppState.ActiveFan.Vorgabe.Ausführung.AKZ1)
+                        If (CLng(SingletonHolder0102.Compare(AppState.ActiveFan.Vorgabe.Ausführung.AKZ2, "", PayloadReader.ReadInt32(73320) <> 0)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73324)) And &HFFFFFFFFL) Then InstanceHolder50.SetText(InstanceHolder242.GetControl(My.Forms.ItemListForm), AppState.ActiveFan.Vorgabe.Ausführung.AKZ2)
                         If (CLng(SingletonHolder0102.Compare(AppState.ActiveFan.Vorgabe.Ausführung.AKZ3, "", PayloadReader.ReadInt32(73328) <> 0)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73332)) And &HFFFFFFFFL) Then
                             ' AKZ3 is written to two fields so that both show the same code.
-                            InstanceHolder50.SetText(Sentinel1102.GetControl(AppServiceHub.Forms.InputForm), AppState.ActiveFan.Vorgabe.Ausführung.AKZ3)
-                            InstanceHolder50.SetText(Orchid2.GetControl(AppServiceHub.Forms.InputForm), AppState.ActiveFan.Vorgabe.Ausführung.AKZ3)
+                            InstanceHolder50.SetText(Sentinel1102.GetControl(My.Forms.ItemListForm), AppState.ActiveFan.Vorgabe.Ausführung.AKZ3)
+                            InstanceHolder50.SetText(Orchid2.GetControl(My.Forms.ItemListForm), AppState.ActiveFan.Vorgabe.Ausführung.AKZ3)
                         End If
                         With AppState.CompareFan.Vorgabe.Ausführung
                             ' LBA is written back only when the form text and the evaluated value
                             ' compare as required.
-                            If (CLng(SingletonHolder0102.Compare(AkzConverter.GetText(SentinelHolder103.GetControl(AppServiceHub.Forms.InputForm)), .LBA, PayloadReader.ReadInt32(73336) <> 0)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73340)) And &HFFFFFFFFL) Then InstanceHolder50.SetText(SentinelHolder103.GetControl(AppServiceHub.Forms.InputForm), .LBA)
+                            If (CLng(SingletonHolder0102.Compare(AkzConverter.GetText(SentinelHolder103.GetControl(My.Forms.ItemListForm)), .LBA, PayloadReader.ReadInt32(73336) <> 0)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73340)) And &HFFFFFFFFL) Then InstanceHolder50.SetText(SentinelHolder103.GetControl(My.Forms.ItemListForm), .LBA)
                         End With
                         ' For the special series the specification entry is replaced by the
                         ' evaluated data. The fan list, its cursor and the diagram point are
@@ -305,15 +305,15 @@ Namespace Ventilation
                             Larch.UpdateList(AppState.OutputService, AppState.SpecificationList, AppState.FanList)
                             AppState.FanList.ZY = PayloadReader.ReadInt32(73356)
                             AppState.FanList.ZX = PayloadReader.ReadInt32(73360)
-                            AppServiceHub.Forms.ResultForm.DisplayPanel.VidriosPlanta_Click(PayloadReader.ReadInt32(73364))
+                            My.Forms.FrmAnzeige.DisplayPanel.VidriosPlanta_Click(PayloadReader.ReadInt32(73364))
                         End If
-                        ControlChecker.SetEnabled(Sentinel0863.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73368) <> 0)
-                        ControlChecker.SetEnabled(OptionField.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73372) <> 0)
-                        ControlChecker.SetEnabled(SentinelHolder140.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73376) <> 0)
-                        ControlChecker.SetEnabled(HandleSlot033.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73380) <> 0)
-                        ControlChecker.SetEnabled(HandleSlot013.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73384) <> 0)
-                        ControlChecker.SetEnabled(Sentinel0832.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73388) <> 0)
-                        ControlChecker.SetEnabled(HandleSlot058.GetControl(AppServiceHub.Forms.InputForm), PayloadReader.ReadInt32(73392) <> 0)
+                        ControlChecker.SetEnabled(Sentinel0863.GetControl(My.Forms.ItemListForm), PayloadReader.ReadInt32(73368) <> 0)
+                        ControlChecker.SetEnabled(OptionField.GetControl(My.Forms.ItemListForm), PayloadReader.ReadInt32(73372) <> 0)
+                        ControlChecker.SetEnabled(SentinelHolder140.GetControl(My.Forms.ItemListForm), PayloadReader.ReadInt32(73376) <> 0)
+                        ControlChecker.SetEnabled(HandleSlot033.GetControl(My.Forms.ItemListForm), PayloadReader.ReadInt32(73380) <> 0)
+                        ControlChecker.SetEnabled(HandleSlot013.GetControl(My.Forms.ItemListForm), PayloadReader.ReadInt32(73384) <> 0)
+                        ControlChecker.SetEnabled(Sentinel0832.GetControl(My.Forms.ItemListForm), PayloadReader.ReadInt32(73388) <> 0)
+                        ControlChecker.SetEnabled(HandleSlot058.GetControl(My.Forms.ItemListForm), PayloadReader.ReadInt32(73392) <> 0)
                         ' BP and BP1 have to be in place before LoadAirData.
                         AppState.ActiveFan.BP = AppState.OperatingPoints
                         AppState.ActiveFan.BP1 = AppState.MaxPointIndex
@@ -325,21 +325,21 @@ Namespace Ventilation
                             With AppState.OperatingPoints(index).Vorgabe
                                 ' The checked radio button sets the control mode. If none is
                                 ' checked, Regelung is left unchanged.
-                                If Sentinel1474.IsChecked(SentinelHolder056.GetControl(AppServiceHub.Forms.ResultForm)) Then
+                                If Sentinel1474.IsChecked(SentinelHolder056.GetControl(My.Forms.FrmAnzeige)) Then
                                     .Regelung = PayloadReader.ReadInt32(73400)
-                                ElseIf Sentinel1474.IsChecked(OnyxMarker.GetControl(AppServiceHub.Forms.ResultForm)) Then
+                                ElseIf Sentinel1474.IsChecked(OnyxMarker.GetControl(My.Forms.FrmAnzeige)) Then
                                     .Regelung = PayloadReader.ReadInt32(73404)
-                                ElseIf Sentinel1474.IsChecked(Sentinel0183.GetControl(AppServiceHub.Forms.ResultForm)) Then
+                                ElseIf Sentinel1474.IsChecked(Sentinel0183.GetControl(My.Forms.FrmAnzeige)) Then
                                     .Regelung = PayloadReader.ReadInt32(73408)
-                                ElseIf Sentinel1474.IsChecked(SelfHolder036.GetControl(AppServiceHub.Forms.ResultForm)) Then
+                                ElseIf Sentinel1474.IsChecked(SelfHolder036.GetControl(My.Forms.FrmAnzeige)) Then
                                     ' The last mode needs D2VAR and both diameter limits to pass
                                     ' their comparisons with zero. Otherwise two option controls
                                     ' are hidden and a fallback mode is stored.
                                     If AppState.ActiveFan.Vorgabe.D2VAR And (CLng(DecimalComparer.Compare(AppState.ActiveFan.Vorgabe.D2smax, Decimal.Zero)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73412)) And &HFFFFFFFFL) And (CLng(DecimalComparer.Compare(AppState.ActiveFan.Vorgabe.D2smin, Decimal.Zero)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73416)) And &HFFFFFFFFL) Then
                                         .Regelung = PayloadReader.ReadInt32(73420)
                                     Else
-                                        CheckedSetter.SetChecked(SelfHolder036.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73424) <> 0)
-                                        CheckedSetter.SetChecked(SentinelHolder056.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73428) <> 0)
+                                        CheckedSetter.SetChecked(SelfHolder036.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73424) <> 0)
+                                        CheckedSetter.SetChecked(SentinelHolder056.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73428) <> 0)
                                         .Regelung = PayloadReader.ReadInt32(73432)
                                     End If
                                 End If
@@ -350,13 +350,13 @@ Namespace Ventilation
                         ' the loop above, the fallback here does not hide any control.
                         For index = AppState.MaxPointIndex To AppState.MaxPointIndex Step PayloadReader.ReadInt32(73472)
                             With AppState.OperatingPoints(index).Vorgabe
-                                If Sentinel1474.IsChecked(SentinelHolder056.GetControl(AppServiceHub.Forms.ResultForm)) Then
+                                If Sentinel1474.IsChecked(SentinelHolder056.GetControl(My.Forms.FrmAnzeige)) Then
                                     .Regelung = PayloadReader.ReadInt32(73444)
-                                ElseIf Sentinel1474.IsChecked(OnyxMarker.GetControl(AppServiceHub.Forms.ResultForm)) Then
+                                ElseIf Sentinel1474.IsChecked(OnyxMarker.GetControl(My.Forms.FrmAnzeige)) Then
                                     .Regelung = PayloadReader.ReadInt32(73448)
-                                ElseIf Sentinel1474.IsChecked(Sentinel0183.GetControl(AppServiceHub.Forms.ResultForm)) Then
+                                ElseIf Sentinel1474.IsChecked(Sentinel0183.GetControl(My.Forms.FrmAnzeige)) Then
                                     .Regelung = PayloadReader.ReadInt32(73452)
-                                ElseIf Sentinel1474.IsChecked(SelfHolder036.GetControl(AppServiceHub.Forms.ResultForm)) Then
+                                ElseIf Sentinel1474.IsChecked(SelfHolder036.GetControl(My.Forms.FrmAnzeige)) Then
                                     If AppState.ActiveFan.Vorgabe.D2VAR And (CLng(DecimalComparer.Compare(AppState.ActiveFan.Vorgabe.D2smax, Decimal.Zero)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73456)) And &HFFFFFFFFL) And (CLng(DecimalComparer.Compare(AppState.ActiveFan.Vorgabe.D2smin, Decimal.Zero)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73460)) And &HFFFFFFFFL) Then
                                         .Regelung = PayloadReader.ReadInt32(73464)
                                     Else
@@ -376,24 +376,24 @@ Namespace Ventilation
                     AppState.UseStandardAir = PayloadReader.ReadInt32(73480) <> 0
                     AppState.ShowDetails = PayloadReader.ReadInt32(73484) <> 0
                     AppState.IsValid = PayloadReader.ReadInt32(73488) <> 0
-                    Sentinel0672.SetEnabled(Sentinel1004.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73492) <> 0)
-                    Sentinel0672.SetEnabled(Sentinel1262.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73496) <> 0)
-                    Sentinel0672.SetEnabled(HandleSlot010.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73500) <> 0)
-                    Sentinel0672.SetEnabled(Wicket.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73504) <> 0)
-                    Sentinel0672.SetEnabled(SentinelHolder056.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73508) <> 0)
-                    Sentinel0672.SetEnabled(OnyxMarker.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73512) <> 0)
-                    Sentinel0672.SetEnabled(Sentinel0183.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73516) <> 0)
-                    Sentinel0672.SetEnabled(SelfHolder036.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73520) <> 0)
-                    Sentinel0672.SetEnabled(Gale.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73524) <> 0)
-                    Sentinel0672.SetEnabled(ValueLocator.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73528) <> 0)
-                    Sentinel0672.SetEnabled(InstanceHolder125.GetControl(AppServiceHub.Forms.ResultForm), PayloadReader.ReadInt32(73532) <> 0)
-                    AppServiceHub.Forms.ResultForm.DisplayPanel.Enabled = PayloadReader.ReadInt32(73536) <> 0
+                    Sentinel0672.SetEnabled(Sentinel1004.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73492) <> 0)
+                    Sentinel0672.SetEnabled(Sentinel1262.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73496) <> 0)
+                    Sentinel0672.SetEnabled(HandleSlot010.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73500) <> 0)
+                    Sentinel0672.SetEnabled(Wicket.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73504) <> 0)
+                    Sentinel0672.SetEnabled(SentinelHolder056.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73508) <> 0)
+                    Sentinel0672.SetEnabled(OnyxMarker.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73512) <> 0)
+                    Sentinel0672.SetEnabled(Sentinel0183.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73516) <> 0)
+                    Sentinel0672.SetEnabled(SelfHolder036.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73520) <> 0)
+                    Sentinel0672.SetEnabled(Gale.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73524) <> 0)
+                    Sentinel0672.SetEnabled(ValueLocator.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73528) <> 0)
+                    Sentinel0672.SetEnabled(InstanceHolder125.GetControl(My.Forms.FrmAnzeige), PayloadReader.ReadInt32(73532) <> 0)
+                    My.Forms.FrmAnzeige.DisplayPanel.Enabled = PayloadReader.ReadInt32(73536) <> 0
                 End If
             Loop
             ' Ticks are taken after the loop on every path, so the label also reports a failed
             ' selection.
             endTicks = Sentinel1154.GetTicks()
-            GaleVault.SetLabelText(Edelweiss.GetControl(AppServiceHub.Forms.InputForm), HandleSlot012.Concat(TextResources.GetResource(43141), TextFormatter.Format(SingletonHolder133.ToText(endTicks - startTicks)), TextResources.GetResource(43154)))
+            GaleVault.SetLabelText(Edelweiss.GetControl(My.Forms.ItemListForm), HandleSlot012.Concat(TextResources.GetResource(43141), TextFormatter.Format(SingletonHolder133.ToText(endTicks - startTicks)), TextResources.GetResource(43154)))
         End Sub
     End Module
 End Namespace

@@ -50,10 +50,10 @@ Friend Class ImageSelectForm
     ' Lists the accessories each time the picker is shown.
     Private Sub OnVisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Return
-        Dim editor As MainForm5 = AppServiceHub.Forms.ListForm
+        Dim editor As MainForm5 = My.Forms.MainForm5
         AccessoryView.Items.Clear()
         _images.Images.Clear()
-        With AppServiceHub.Forms.CadForm.CadListItems(0)
+        With My.Forms.MainForm2.CadListItems(0)
             For i As Integer = 1 To UBound(.Zub_List, 2)
                 If String.IsNullOrEmpty(.Zub_List(1, i)) OrElse i > UBound(editor.Images) Then Continue For
                 _images.Images.Add(editor.Images(i))
@@ -66,7 +66,7 @@ Friend Class ImageSelectForm
 
     Private Sub OnOkClick(ByVal sender As Object, ByVal e As EventArgs) Handles OkButton.Click, AccessoryView.DoubleClick
         If AccessoryView.SelectedItems.Count = 0 Then Return
-        AppServiceHub.Forms.ListForm.SelectedIndex = CInt(AccessoryView.SelectedItems(0).Tag)
+        My.Forms.MainForm5.SelectedIndex = CInt(AccessoryView.SelectedItems(0).Tag)
         DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 End Class

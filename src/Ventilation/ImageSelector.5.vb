@@ -210,11 +210,11 @@ Namespace Ventilation
 
                     ' The first switch that is set wins. If none is set, Maskenfarbe keeps the
                     ' previous point's colour, or 0 on the first pass.
-                    If Sentinel1474.Invoke(Gale.Invoke(AppServiceHub.Forms.MainForm)) Then
+                    If Sentinel1474.Invoke(Gale.Invoke(My.Forms.FrmAnzeige)) Then
                         Maskenfarbe = PayloadReader.ReadInt32(1120)
-                    ElseIf Sentinel1474.Invoke(ValueLocator.Invoke(AppServiceHub.Forms.MainForm)) Then
+                    ElseIf Sentinel1474.Invoke(ValueLocator.Invoke(My.Forms.FrmAnzeige)) Then
                         Maskenfarbe = PayloadReader.ReadInt32(1124)
-                    ElseIf Sentinel1474.Invoke(InstanceHolder125.Invoke(AppServiceHub.Forms.MainForm)) Then
+                    ElseIf Sentinel1474.Invoke(InstanceHolder125.Invoke(My.Forms.FrmAnzeige)) Then
                         Maskenfarbe = PayloadReader.ReadInt32(1128)
                     End If
 

@@ -103,7 +103,7 @@ Namespace Ventilation
 
             ' The chart is refreshed after every click, from whatever the two text boxes now hold,
             ' whether or not a row was found.
-            Dim chart As ImageSelector = AppServiceHub.Forms.MainForm.DisplayPanel
+            Dim chart As ImageSelector = My.Forms.FrmAnzeige.DisplayPanel
             ' The price box value goes into XPunkt and the NectarAnchor value into YPunkt, so both
             ' must hold values that InstanceHolder452 can read.
             Sentinel1314.Invoke(AppState.FanList.XPunkt, PayloadReader.ReadInt32(43156), PayloadReader.ReadInt32(43160), InstanceHolder452.Invoke(ControlHost.InvokeOn(PriceBoxAccessor.InvokeOn(Me))))

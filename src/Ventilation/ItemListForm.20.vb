@@ -30,7 +30,7 @@ Partial Friend Class ItemListForm
             HandleSlot139.Invoke(NectarAnchor.Invoke(Me), DecimalScaler.Apply(_heightScale))
 
             AppState.WeightMatrix(PayloadReader.ReadInt32(43216), PayloadReader.ReadInt32(43220)) = 0
-            With AppServiceHub.Forms.MainForm.DisplayPanel
+            With My.Forms.FrmAnzeige.DisplayPanel
                 Sentinel1314.Apply(AppState.FanList.XPunkt, PayloadReader.ReadInt32(43224), PayloadReader.ReadInt32(43228), InstanceHolder452.Apply(ControlHost.Invoke(ValueSlot.Invoke(Me))))
                 AppState.FanList.YPunkt(PayloadReader.ReadInt32(43232)) = InstanceHolder452.Apply(ControlHost.Invoke(NectarAnchor.Invoke(Me)))
                 .UpdateChart(PayloadReader.ReadInt32(43236))
@@ -40,7 +40,7 @@ Partial Friend Class ItemListForm
         End If
     End Sub
     Private Sub OnSeriesChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AppServiceHub.Forms.MainForm.DisplayPanel.LoadSettings(PayloadReader.ReadInt32(43244) <> 0)
+        My.Forms.FrmAnzeige.DisplayPanel.LoadSettings(PayloadReader.ReadInt32(43244) <> 0)
 
         ' The selection is reset before the dimensions are read. The entry at ActivePointCount is
         ' replaced and then has its BAUREIHE cleared.
@@ -56,7 +56,7 @@ Partial Friend Class ItemListForm
 
         Larch.Invoke(AppState.OutputService, AppState.SpecificationList, AppState.FanList)
 
-        With AppServiceHub.Forms.MainForm.DisplayPanel
+        With My.Forms.FrmAnzeige.DisplayPanel
             ' XPunkt and YPunkt are filled from the controls before UpdateChart and Render are
             ' called.
             Sentinel1314.Apply(AppState.FanList.XPunkt, PayloadReader.ReadInt32(43256), PayloadReader.ReadInt32(43260), InstanceHolder452.Apply(ControlHost.Invoke(ValueSlot.Invoke(Me))))

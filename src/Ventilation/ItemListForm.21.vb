@@ -85,7 +85,7 @@ Partial Friend Class ItemListForm
             .Kopftext(PayloadReader.ReadInt32(43412)) = SelfHolder110.FormatText(.Bauform, Sentinel053.Invoke(AppState.ActiveFan.Vorgabe.TYP, SingletonHolder1232.Invoke(AppState.ActiveFan.Vorgabe.TYP) - PayloadReader.ReadInt32(43416)))
         End With
         ' Runs only after Kopfdaten is fully written, so the footer editor sees the new texts.
-        InstanceHolder078.Apply(AppServiceHub.Forms.PrintConfirmForm)
+        InstanceHolder078.Apply(My.Forms.PrintOptionsForm)
     End Sub
 
     Private Sub OnFormLoad3(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -149,7 +149,7 @@ Partial Friend Class ItemListForm
     End Sub
 
     Private Sub OnCloseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        InstanceHolder078.Apply(AppServiceHub.Forms.CancelConfirmForm)
+        InstanceHolder078.Apply(My.Forms.FrmEingabe)
     End Sub
 
     ''' <summary>

@@ -13,7 +13,7 @@ Partial Friend Class ItemListForm
 	
 	Private Sub HandleFormLoad2(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		' The same value is applied to the main form and to this form.
-		HandleSlot118.Invoke(AppServiceHub.Forms.MainForm, Sentinel0923.GetValue())
+		HandleSlot118.Invoke(My.Forms.FrmAnzeige, Sentinel0923.GetValue())
 		HandleSlot118.Invoke(Me, Sentinel0923.GetValue())
 		AppState.ClampFormToScreen(Me, PayloadReader.ReadInt32(37720))
 		BuildToolbar()
@@ -129,7 +129,7 @@ Partial Friend Class ItemListForm
 		
 		' This undoes the cursor change made at the top of the method on both forms. Any early
 		' exit added above would leave it unchanged.
-		HandleSlot118.Invoke(AppServiceHub.Forms.MainForm, HandleSlot146.GetValue())
+		HandleSlot118.Invoke(My.Forms.FrmAnzeige, HandleSlot146.GetValue())
 		HandleSlot118.Invoke(Me, HandleSlot146.GetValue())
 		
 		' Settings are set up only when state is dirty, before the two limit fields are read, so

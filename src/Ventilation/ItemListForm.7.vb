@@ -27,7 +27,7 @@ Partial Friend Class ItemListForm
         Try
 
 
-            SingletonHolder135.Invoke(AppServiceHub.ControlKeys.SelectedKey)
+            SingletonHolder135.Invoke(My.Forms.ItemListForm2)
 
 
         Catch ex As Exception

@@ -58,7 +58,7 @@ Namespace Ventilation
 
         Private Sub OnCloseClicked(ByVal sender As Object, ByVal e As System.EventArgs)
 
-            Dim result As System.Windows.Forms.DialogResult = InstanceHolder078.Invoke(AppServiceHub.ControlKeys.Prompt)
+            Dim result As System.Windows.Forms.DialogResult = InstanceHolder078.Invoke(My.Forms.CadPromptForm)
 
         End Sub
 

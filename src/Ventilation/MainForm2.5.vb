@@ -40,7 +40,7 @@ Partial Class MainForm2
                 ' Masking with &HFFFFFFFF and CUInt makes this an unsigned comparison, so a result
                 ' of -1 counts as 4294967295.
                 If CUInt(CLng(SingletonHolder0102.Invoke(kopie, "", PayloadReader.ReadInt32(29756) <> 0)) And &HFFFFFFFFL) > CUInt(CLng(PayloadReader.ReadInt32(29760)) And &HFFFFFFFFL) Then
-                    Dim antwort As DialogResult = InstanceHolder078.Run(AppServiceHub.Forms.ConfirmForm)
+                    Dim antwort As DialogResult = InstanceHolder078.Run(My.Forms.MailAddressForm)
                     ' If the user confirms, the SMTP route runs again and its result
                     ' replaces the first one.
                     If antwort = DialogResult.OK OrElse antwort = DialogResult.Yes Then

@@ -6,7 +6,7 @@ Partial Friend Class MainForm2
         ' Both sides are masked to their low 32 bits so the comparison is unsigned. The linked
         ' form opens only when the first value is strictly greater.
         If (CLng(SingletonHolder0102.Invoke(SingletonHolder100.Execute(HandleSlot103.Execute(Me)), TextResources.GetResource(3248), PayloadReader.ReadInt32(31792) <> 0)) And &HFFFFFFFFL) > _
-            (CLng(PayloadReader.ReadInt32(31796)) And &HFFFFFFFFL) Then InstanceHolder078.Execute(AppServiceHub.Forms.LinkedForm)
+            (CLng(PayloadReader.ReadInt32(31796)) And &HFFFFFFFFL) Then InstanceHolder078.Execute(My.Forms.CadNoticeForm)
     End Sub
 
     ''' <summary>

@@ -44,14 +44,14 @@ Partial Class MainForm2
         UpdateControlStates()
         ' The detail form opens only for these two index values, and only when the box's value is
         ' above the threshold.
-        If (index = PayloadReader.ReadInt32(27948) Or index = PayloadReader.ReadInt32(27952)) And Sentinel023.Invoke(box) > PayloadReader.ReadInt32(27956) Then AppServiceHub.Forms.DetailForm.ShowEntry(index)
+        If (index = PayloadReader.ReadInt32(27948) Or index = PayloadReader.ReadInt32(27952)) And Sentinel023.Invoke(box) > PayloadReader.ReadInt32(27956) Then My.Forms.MainForm5.ShowEntry(index)
     End Sub
 
     Private Sub OnFormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs)
         ' The list form is handled and the item array is replaced only when the entry's Zubloaded
         ' value matches. Otherwise the existing items are kept.
         If CadListItems(PayloadReader.ReadInt32(27960)).Zubloaded = PayloadReader.ReadInt32(27964) Then
-            SingletonHolder135.Invoke(AppServiceHub.Forms.ListForm)
+            SingletonHolder135.Invoke(My.Forms.MainForm5)
             ' The declaration gives the upper bound, so the new array holds exactly the read count
             ' of empty entries.
             CadListItems = New RVent2.Obj_CADListe(PayloadReader.ReadInt32(27968) - 1) {}

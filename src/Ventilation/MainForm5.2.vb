@@ -12,7 +12,7 @@ Namespace Ventilation
             Dim i As Integer
             Dim j As Integer
 
-            With AppServiceHub.Forms.CadForm.CadListItems(0)
+            With My.Forms.MainForm2.CadListItems(0)
                 .N_Zub = 0
 
                 dt = AppState.ControlDataSet.Tables(TextResources.GetResource(28371))
@@ -77,7 +77,7 @@ Namespace Ventilation
             Dim i As Integer
             Dim ctrl As Control
 
-            With AppServiceHub.Forms.CadForm.CadListItems(0)
+            With My.Forms.MainForm2.CadListItems(0)
                 If .Z_Prop(1, no) = TextResources.GetResource(561) Then
                     ' Slots 0–3 and 4–7 form two groups. The choice is stored on the first
                     ' reserved slot of the clicked group, which may not be the clicked one.
@@ -104,7 +104,7 @@ Namespace Ventilation
                     If SelectedIndex > -1 Then
                         Call Zone.Invoke(.Z_Prop, 13, i, TextResources.GetResource(607))
                         Call Zone.Invoke(.Z_Prop, 14, i, Trim(Str(SelectedIndex)))
-                        Call AppState.OutputService.UpdateZone(AppServiceHub.Forms.CadForm.CadListItems(0), i, AppState.ControlDataSet)
+                        Call AppState.OutputService.UpdateZone(My.Forms.MainForm2.CadListItems(0), i, AppState.ControlDataSet)
 
                         Call CheckAccessoryErrors()
                         For Each ctrl In Me.Controls
@@ -129,7 +129,7 @@ Namespace Ventilation
 
             ' The BorderStyle check stops repeated events from shrinking the box again. Each 4 px
             ' inset keeps it centred: 100×80 at (10,10) becomes 92×72 at (14,14).
-            If AppServiceHub.Forms.CadForm.CadListItems(0).Z_Prop(1, CInt(pb.Tag)) <> TextResources.GetResource(561) And pb.BorderStyle = BorderStyle.None Then
+            If My.Forms.MainForm2.CadListItems(0).Z_Prop(1, CInt(pb.Tag)) <> TextResources.GetResource(561) And pb.BorderStyle = BorderStyle.None Then
                 pb.Top = pb.Top + 4
                 pb.Left = pb.Left + 4
                 pb.Width = pb.Width - 8

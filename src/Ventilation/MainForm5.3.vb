@@ -13,7 +13,7 @@ Partial Class MainForm5
         ' Runs on every press, before any zone check.
         OnPictureLayout(sender, e)
         Dim temp As String
-        With AppServiceHub.Forms.CadForm.CadListItems(PayloadReader.ReadInt32(63408))
+        With My.Forms.MainForm2.CadListItems(PayloadReader.ReadInt32(63408))
             '1ere zone a effacer
             If .Z_Prop(PayloadReader.ReadInt32(63412), zoneIndex) <> TextResources.GetResource(561) Then
                 If zoneIndex = PayloadReader.ReadInt32(63424) Or zoneIndex = PayloadReader.ReadInt32(63428) Then
@@ -45,7 +45,7 @@ Partial Class MainForm5
                     pic.BackColor = SystemColors.Highlight
                     ' Called after the toggle but before the neighbour properties are changed
                     ' below.
-                    AppState.OutputService.UpdateZone(AppServiceHub.Forms.CadForm.CadListItems(PayloadReader.ReadInt32(63508)), zoneIndex, AppState.ControlDataSet)
+                    AppState.OutputService.UpdateZone(My.Forms.MainForm2.CadListItems(PayloadReader.ReadInt32(63508)), zoneIndex, AppState.ControlDataSet)
                     '2e zone a effacer ?
                     If zoneIndex < PayloadReader.ReadInt32(63512) And .Z_Prop(PayloadReader.ReadInt32(63516), zoneIndex) <> .Z_Prop(PayloadReader.ReadInt32(63520), zoneIndex) Or zoneIndex >= PayloadReader.ReadInt32(63532) And .Z_Prop(PayloadReader.ReadInt32(63540), zoneIndex) = .Z_Prop(PayloadReader.ReadInt32(63544), zoneIndex) Then
                         ' Blank properties count as 0 in these comparisons.

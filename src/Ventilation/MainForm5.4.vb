@@ -6,7 +6,7 @@ Namespace Ventilation
             Dim WertNo As Integer
 
             '** voreinstellen, daas kein Wert gefunden wurde
-            With AppServiceHub.Forms.CadForm.CadListItems(PayloadReader.ReadInt32(63804))
+            With My.Forms.MainForm2.CadListItems(PayloadReader.ReadInt32(63804))
                 ' The flag is preset on every call, so an error recorded by an earlier check does
                 ' not survive into this pass.
                 .Zubehor_Fehler = PayloadReader.ReadInt32(63808)

@@ -7,7 +7,7 @@ Partial Friend Class MainForm5
         Dim TAG As Integer
 
         ' Every .Z_Prop, .Zub_Selected and .Zub_List below refers to this single CadLists entry.
-        With AppServiceHub.Forms.CadForm.CadListItems(PayloadReader.ReadInt32(64192))
+        With My.Forms.MainForm2.CadListItems(PayloadReader.ReadInt32(64192))
             ' The two controls swap the same two texts depending on which side of the threshold
             ' the selected column falls.
             If .Zub_Selected < PayloadReader.ReadInt32(64196) Then
@@ -94,7 +94,7 @@ Partial Friend Class MainForm5
         Dim btn_ent, btn_tot As Windows.Forms.PictureBox
         Dim ctrl As Windows.Forms.Control
 
-        With AppServiceHub.Forms.CadForm.CadListItems(PayloadReader.ReadInt32(64352))
+        With My.Forms.MainForm2.CadListItems(PayloadReader.ReadInt32(64352))
             ' Both boxes are found by name prefix and tag; each variable is set only on a match
             ' and stays Nothing otherwise.
             For Each ctrl In Sentinel0872.Execute(Me)

@@ -13,7 +13,7 @@ Partial Friend Class MainForm5
     ' sizes are checked again.
     Private Sub ApplyTextEdit(ByVal sender As Object, ByVal e As EventArgs)
         Dim box As TextBox = CType(sender, TextBox)
-        With AppServiceHub.Forms.CadForm.CadListItems(0)
+        With My.Forms.MainForm2.CadListItems(0)
             Zone.Invoke(.Z_Prop, CInt(box.Tag), .Zub_Selected, box.Text)
         End With
         CheckAccessoryErrors()
@@ -21,7 +21,7 @@ Partial Friend Class MainForm5
 
     ' The remove button takes the selected slot's accessory out.
     Private Sub OnRemoveClick(ByVal sender As Object, ByVal e As EventArgs)
-        ApplyPictureSelection(AppServiceHub.Forms.CadForm.CadListItems(0).Zub_Selected)
+        ApplyPictureSelection(My.Forms.MainForm2.CadListItems(0).Zub_Selected)
     End Sub
 End Class
 End Namespace

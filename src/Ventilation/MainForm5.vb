@@ -7,7 +7,7 @@ Partial Friend Class MainForm5
 
     Private Sub HandleLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Call ApplyCapture()
-        With AppServiceHub.Forms.CadForm.CadListItems(PayloadReader.ReadInt32(62940))
+        With My.Forms.MainForm2.CadListItems(PayloadReader.ReadInt32(62940))
             ' Everything below, including the TextChanged handlers and image loading, runs only
             ' when this check passes; otherwise the form keeps its designer layout and has no edit
             ' handlers.

@@ -11,16 +11,16 @@ Public Class AccessoryTests
     ' list, as the order form's load makes it (one entry with its property table).
     Private Shared Function OpenEditor() As MainForm5
         ChooseFan()
-        Dim cad As MainForm2 = AppServiceHub.Forms.CadForm
+        Dim cad As MainForm2 = My.Forms.MainForm2
         ReDim cad.CadListItems(0)
         cad.CadListItems(0).Z_Prop = New String(14, 7) {}
-        Dim editor As MainForm5 = AppServiceHub.Forms.ListForm
+        Dim editor As MainForm5 = My.Forms.MainForm5
         RunAnswered(AddressOf editor.Show)
         Return editor
     End Function
 
     Private Shared Function List() As RVent2.Obj_CADListe
-        Return AppServiceHub.Forms.CadForm.CadListItems(0)
+        Return My.Forms.MainForm2.CadListItems(0)
     End Function
 
     Private Shared Function Box(ByVal editor As MainForm5, ByVal name As String) As PictureBox

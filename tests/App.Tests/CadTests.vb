@@ -13,7 +13,7 @@ Public Class CadTests
     ' CAD button opens the order only for a fan with a weight).
     Private Shared Function WithDesignedFan() As TELSANIX.FrmAnzeige
         Dim window As TELSANIX.FrmAnzeige = ChooseFan()
-        Dim dialog As PrintOptionsForm = AppServiceHub.Forms.PrintConfirmForm
+        Dim dialog As PrintOptionsForm = My.Forms.PrintOptionsForm
         RunAnswered(AddressOf dialog.Show)
         dialog.Close()
         Return window

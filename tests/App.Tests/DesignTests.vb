@@ -230,7 +230,7 @@ Public Class DesignTests
         ' operating point; the recalculation for 600 m³/h at 800 Pa needs less.
         ChooseFan(700.0F / 3600.0F, 900.0F)
         AppState.HasAdminRights = True
-        Dim design As ItemListForm = AppServiceHub.Forms.InputForm
+        Dim design As ItemListForm = My.Forms.ItemListForm
         RunAnswered(AddressOf design.Show)
         Try
             Dim type As String = AppState.ActiveFan.Vorgabe.TYP
@@ -527,7 +527,7 @@ Public Class DesignTests
         ' recalculates the same point with that speed as the limit.
         ChooseFan(600.0F / 3600.0F, 800.0F, design:="KR1")
         AppState.HasAdminRights = True
-        Dim design As ItemListForm = AppServiceHub.Forms.InputForm
+        Dim design As ItemListForm = My.Forms.ItemListForm
         RunAnswered(AddressOf design.Show)
         Try
             Assert.Equal(AppState.ActiveFan.Vorgabe.Nb, CDec(Val(design.TextBox6.Text)))

@@ -8,7 +8,7 @@ Public Class InputTests
 
     Private Shared Function OpenInput() As TELSANIX.FrmEingabe
         MainWindow()
-        Dim input As TELSANIX.FrmEingabe = AppServiceHub.Forms.CancelConfirmForm
+        Dim input As TELSANIX.FrmEingabe = My.Forms.FrmEingabe
         RunAnswered(AddressOf input.Show)
         Return input
     End Function
@@ -102,7 +102,7 @@ Public Class InputTests
     Public Sub GasMixtureGivesItsGasConstantToTheInput()
         Dim input As TELSANIX.FrmEingabe = OpenInput()
         input.CBox1.SelectedIndex = 1
-        Dim mixture As GasMixForm = AppServiceHub.Forms.GasForm
+        Dim mixture As GasMixForm = My.Forms.GasMixForm
         mixture.Show()
         mixture.RadioButton1.Checked = True
         For Each gas As Integer In New Integer() {0, 2}

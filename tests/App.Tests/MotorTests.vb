@@ -32,7 +32,7 @@ Public Class MotorTests
     ' A fan chosen on the chart that the output dialog gave its motor, the dialog left open.
     Private Shared Function OutputDialogWithMotor() As PrintOptionsForm
         ChooseFan(0.1F, 700.0F, 0.12F, 800.0F)
-        Dim output As PrintOptionsForm = AppServiceHub.Forms.PrintConfirmForm
+        Dim output As PrintOptionsForm = My.Forms.PrintOptionsForm
         RunAnswered(AddressOf output.Show)
         Application.DoEvents()
         Return output

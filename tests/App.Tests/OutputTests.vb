@@ -14,7 +14,7 @@ Public Class OutputTests
 
     Private Shared Function OpenDialog() As PrintOptionsForm
         WithFan()
-        Dim dialog As PrintOptionsForm = AppServiceHub.Forms.PrintConfirmForm
+        Dim dialog As PrintOptionsForm = My.Forms.PrintOptionsForm
         RunAnswered(AddressOf dialog.Show)
         Application.DoEvents()
         Return dialog

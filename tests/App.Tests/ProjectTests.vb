@@ -11,7 +11,7 @@ Public Class ProjectTests
 
     Private Shared Function OpenBrowser() As ProjectListForm
         MainWindow()
-        Dim browser As ProjectListForm = AppServiceHub.Forms.MainView
+        Dim browser As ProjectListForm = My.Forms.ProjectListForm
         RunAnswered(AddressOf browser.Show)
         Return browser
     End Function
@@ -278,7 +278,7 @@ Public Class ProjectTests
         KeepingProjects(
             Sub()
                 ChooseFan(0.1F, 700.0F, 0.12F, 800.0F)
-                Dim output As PrintOptionsForm = AppServiceHub.Forms.PrintConfirmForm
+                Dim output As PrintOptionsForm = My.Forms.PrintOptionsForm
                 RunAnswered(AddressOf output.Show)
                 output.FirstComboBox.SelectedIndex = 0
                 SaveAnswered(AddressOf output.ProjectButton.PerformClick, False)

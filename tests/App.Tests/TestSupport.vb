@@ -125,7 +125,7 @@ Friend Module TestSupport
     End Sub
 
     Friend Function MainWindow() As TELSANIX.FrmAnzeige
-        Dim window As TELSANIX.FrmAnzeige = AppServiceHub.Forms.MainForm
+        Dim window As TELSANIX.FrmAnzeige = My.Forms.FrmAnzeige
         If Not window.Visible Then
             UseNewUserFolder()
             RunAnswered(AddressOf window.Show)
@@ -227,7 +227,7 @@ Friend Module TestSupport
     Friend Function OpenDesignForm() As ItemListForm
         ChooseFan()
         AppState.HasAdminRights = True
-        Dim design As ItemListForm = AppServiceHub.Forms.InputForm
+        Dim design As ItemListForm = My.Forms.ItemListForm
         RunAnswered(AddressOf design.Show)
         Return design
     End Function

@@ -92,7 +92,7 @@ Public Class ViewAndBatchTests
         ' The output dialog shows the panel only for a fan that carries a weight (the design form's
         ' weight entry is reset when it loads again, so the weight is given here).
         AppState.ActiveFan.Vorgabe.Gewicht = 250D
-        Dim dialog As PrintOptionsForm = AppServiceHub.Forms.PrintConfirmForm
+        Dim dialog As PrintOptionsForm = My.Forms.PrintOptionsForm
         RunAnswered(AddressOf dialog.Show)
         Application.DoEvents()
         Dim view As RadialVentPanel = dialog.FourthTabPage.Controls.OfType(Of RadialVentPanel)().Single()
@@ -172,7 +172,7 @@ Public Class ViewAndBatchTests
         Dim design As ItemListForm = OpenDesignForm()
         Try
             Dim typed As String = design.TextBox1.Text
-            Dim pick As ItemListForm2 = AppServiceHub.ControlKeys.SelectedKey
+            Dim pick As ItemListForm2 = My.Forms.ItemListForm2
             pick.PopulateList(1)
             Assert.False(design.Enabled)
             Assert.Equal(85, pick.List1.Items.Count)
