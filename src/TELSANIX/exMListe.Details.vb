@@ -1,4 +1,4 @@
-' Moved from exMListe.4.vb: the captions of a motor-detail panel that the motor list doesn't
+' Moved from exMListe.AttributeBoxes.vb: the captions of a motor-detail panel that the motor list doesn't
 ' have (30 labels and 4 boxes: the attributes, power, speed, frame size, brake, dimensions, load,
 ' weight, capacitor, shaft end, key, internal number); never called. It stays out of the build.
 Imports Ventilation

@@ -315,7 +315,7 @@ Partial Friend Class MainForm4
         ' The handlers of the pieces: at load a new offer number and the defaults, then the stored
         ' project; the offer/order switch; the company; the customer name and number; the number
         ' fields' key filter; disposing when closed. ValidateInputs is attached at load; the OK
-        ' button's handler (saving) carries its own Handles clause in MainForm4.4.
+        ' button's handler (saving) carries its own Handles clause in MainForm4.SaveProject.
         AddHandler Load, AddressOf InitializeControls
         AddHandler Load, AddressOf FormLoad
         AddHandler FormClosed, AddressOf OnFormClosed

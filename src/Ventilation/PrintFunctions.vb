@@ -95,7 +95,7 @@ Friend Module PrintFunctions
 
 End Module
 
-''' <summary>The footer text joiner of the output engine (PrintOptionsForm.7).</summary>
+''' <summary>The footer text joiner of the output engine (PrintOptionsForm.PagePlanning).</summary>
 Friend NotInheritable Class vbc
     Friend Shared Function AddStrCR(ByVal text As String, ByVal addition As String) As String
         Return String.Concat(text, addition)

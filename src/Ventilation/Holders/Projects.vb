@@ -1,4 +1,4 @@
-' Holders of the project and fan-calculation area (ProjectOperations, FanCalculator.2/.3): each
+' Holders of the project and fan-calculation area (ProjectOperations, FanCalculator.FanLoading/.CharacteristicCurves): each
 ' forwards one call, to a .NET/VB member, to a control of the fan design form or to an RVent member.
 Namespace Ventilation
 
@@ -160,7 +160,7 @@ Friend NotInheritable Class ProjectKeyReader
     End Function
 End Class
 
-' RVent2ClsProjekt.VentilatorLaden (plain twin in ProjectListForm.4).
+' RVent2ClsProjekt.VentilatorLaden (plain twin in ProjectListForm.OpenProject).
 Friend NotInheritable Class ProjectLoader
     Friend Shared Function Invoke(ByVal service As RVent2.RVent2ClsProjekt, ByVal data As DataSet, ByRef fan As RVent2.obj_ProjektVentilator, ByVal paths As RVent2.obj_Daten, ByVal units() As RVent2.obj_Einheit, ByVal keepUnits As Boolean) As Boolean
         Return service.VentilatorLaden(data, fan, paths, units, keepUnits)

@@ -1,5 +1,5 @@
 ' Stand-in for the maker's RVent1 library, written from its callers in the program: the page
-' kinds of a printed document (RVent1.BO.IO), which the output dialog (PrintOptionsForm.7) plans
+' kinds of a printed document (RVent1.BO.IO), which the output dialog (PrintOptionsForm.PagePlanning) plans
 ' into obj_DruckOptionen.SeiteDoc and the sheet renderer (Ausgabe.Output.vb) draws.
 Namespace RVent1.BO
 Public Module IO

@@ -1,5 +1,5 @@
 ' Stand-in for the maker's RVent2 library (class RVent2ClsProjekt), written from its callers in
-' the program: the project steps of the output dialog's save before printing (PrintOptionsForm.16,
+' the program: the project steps of the output dialog's save before printing (PrintOptionsForm.PrintButton,
 ' .20): the check whether the fan differs from the stored project (compared as the XML that
 ' ProjektSerialisieren writes), a picture of the fan's curve as text and the project's PDF folder.
 Imports System.IO
