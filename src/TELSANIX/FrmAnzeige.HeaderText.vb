@@ -8,7 +8,7 @@ Namespace TELSANIX
         ''' Sets the window title from the series, design and frequency of one operating point, then
         ''' writes the summary caption for the point at MaxPointIndex; the two points can differ.
         ''' </summary>
-        Private Sub BuildReportText()
+        Private Sub BuildWindowCaption()
             DisplayPanel.ArrangeItems(AppState.MaxPointIndex)
             Dim caption As String
             With AppState.OperatingPoints(PayloadReader.ReadInt32(9468)).Vorgabe
@@ -141,10 +141,10 @@ Namespace TELSANIX
                 ' Joins two columns from two rows of the same named table. The table is looked up
                 ' again for each row.
                 GaleVault.SetLabelText(Elm2.GetLabel(Me), TextConverter.ConvertText(Sentinel1214.JoinValues(Sentinel1214.JoinValues(RowReader.GetItem(SingletonHolder0582.GetRow(Sentinel1274.GetRows(Gravel.GetTable(SentinelHolder065.GetTables(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(9736)), TextResources.GetResource(6562)), TextResources.GetResource(3343)), RowReader.GetItem(SingletonHolder0582.GetRow(Sentinel1274.GetRows(Gravel.GetTable(SentinelHolder065.GetTables(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(9740)), TextResources.GetResource(6589)))))
-                BuildReportText()
+                BuildWindowCaption()
             Else
                 ' When there is no preview, the label shows only the translated fallback text, and
-                ' BuildReportText is not called.
+                ' BuildWindowCaption is not called.
                 GaleVault.SetLabelText(Elm2.GetLabel(Me), AppState.TranslateText(TextResources.GetResource(5075)))
             End If
         End Sub

@@ -33,7 +33,7 @@ Partial Public Class FrmAnzeige
         If OK Then EinheitOK = AppState.UpdateSeriesEntry(AppState.OperatingPoints(PayloadReader.ReadInt32(8824)).Vorgabe.BAUREIHE, AppState.OperatingPoints(PayloadReader.ReadInt32(8828)).Vorgabe.BAUFORM, AppState.OperatingPoints(PayloadReader.ReadInt32(8832)).Vorgabe.Freq, 0D, 0D, 0D, PayloadReader.ReadInt32(8836), "", "")
         ' This result decides whether the window is cancelled or the chart is drawn.
         If EinheitOK = PayloadReader.ReadInt32(8840) Then
-            ConfirmCancel()
+            ShowInputForm()
         Else
             If SingletonHolder0102.Execute(AppState.OperatingPoints(PayloadReader.ReadInt32(8844)).Vorgabe.BAUREIHE, TextResources.GetResource(6226), PayloadReader.ReadInt32(8848) <> 0) = PayloadReader.ReadInt32(8852) Then AppState.ActivePointCount = PayloadReader.ReadInt32(8856)
             DisplayPanel.UpdateChart(PayloadReader.ReadInt32(8860))

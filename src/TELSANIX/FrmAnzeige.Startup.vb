@@ -160,7 +160,7 @@ Partial Public Class FrmAnzeige
       SelfHolder091.SetState(Elm2.GetControl(Me), PayloadReader.ReadInt32(8748) <> 0)
     End If
     ' Builds the report text once all status bar, menu and view steps are done.
-    BuildReportText()
+    BuildWindowCaption()
     AppState.IsRetry = PayloadReader.ReadInt32(8752) <> 0
     InstanceHolder1043.Apply(Me)
     LoadDefaults()

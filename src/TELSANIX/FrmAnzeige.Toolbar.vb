@@ -108,8 +108,8 @@ Partial Public Class FrmAnzeige
         InstanceHolder019.Run(Me)
         SentinelHolder149.Run()
     End Sub
-    Private Sub ConfirmAndPrint()
-        Dim c As DialogResult = InstanceHolder078.Invoke(My.Forms.PrintOptionsForm)
+    Private Sub ShowOutputDialog()
+        InstanceHolder078.Invoke(My.Forms.PrintOptionsForm)
 
         ' The two Process steps run only when this check passes, and always in this order.
         If Sentinel1474.Invoke(Sentinel0292.Invoke(DisplayPanel)) Then
@@ -118,10 +118,10 @@ Partial Public Class FrmAnzeige
         End If
 
     End Sub
-    Private Sub ConfirmCancel()
-        Dim c As DialogResult = InstanceHolder078.Invoke(My.Forms.FrmEingabe)
+    Private Sub ShowInputForm()
+        InstanceHolder078.Invoke(My.Forms.FrmEingabe)
 
-        BuildReportText()
+        BuildWindowCaption()
     End Sub
     ''' <summary>
     ''' Shows the calculation-type warning only to users with admin rights, and only for the one

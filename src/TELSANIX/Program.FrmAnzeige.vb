@@ -83,11 +83,11 @@ Partial Public Class FrmAnzeige
 
         ' Exact Double equality, so a Tag must parse to exactly one of these values.
         If Wahlpos = PayloadReader.ReadDouble(9224) Then
-            ConfirmCancel()
+            ShowInputForm()
         ElseIf Wahlpos = PayloadReader.ReadDouble(9232) Then
             ValidateCalculationType()
         ElseIf Wahlpos = PayloadReader.ReadDouble(9240) Then
-            ConfirmAndPrint()
+            ShowOutputDialog()
         ElseIf Wahlpos = PayloadReader.ReadDouble(9248) Then
             EmptyHandlerOne()
         ElseIf Wahlpos = PayloadReader.ReadDouble(9256) Then

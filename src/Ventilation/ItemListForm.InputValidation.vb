@@ -13,7 +13,6 @@ Partial Friend Class ItemListForm
             ' be converted.
             Dim parsedValue As New Decimal(InstanceHolder452.Execute(ControlHost.Invoke(Ixora.Invoke(Me))))
         Catch ex As System.Exception
-            Dim lastError As System.Exception = ex
             HandleSlot139.Invoke(Ixora.Invoke(Me), TextResources.GetResource(21722))
             Exit Sub
         End Try
@@ -30,7 +29,6 @@ Partial Friend Class ItemListForm
         Try
             Dim parsedValue As New Decimal(InstanceHolder452.Execute(ControlHost.Invoke(Sentinel0504.Invoke(Me))))
         Catch ex As System.Exception
-            Dim lastError As System.Exception = ex
             HandleSlot139.Invoke(Sentinel0504.Invoke(Me), TextResources.GetResource(16804))
             Exit Sub
         End Try
@@ -47,7 +45,6 @@ Partial Friend Class ItemListForm
         Try
             Dim parsedValue As New Decimal(InstanceHolder452.Execute(ControlHost.Invoke(InstanceHolder432.Invoke(Me))))
         Catch ex As System.Exception
-            Dim lastError As System.Exception = ex
             HandleSlot139.Invoke(InstanceHolder432.Invoke(Me), TextResources.GetResource(561))
             Exit Sub
         End Try
@@ -62,7 +59,6 @@ Partial Friend Class ItemListForm
         Try
             Dim parsedValue As New Decimal(InstanceHolder452.Execute(ControlHost.Invoke(InstanceHolder87.Invoke(Me))))
         Catch ex As System.Exception
-            Dim lastError As System.Exception = ex
             HandleSlot139.Invoke(InstanceHolder87.Invoke(Me), TextResources.GetResource(561))
             Exit Sub
         End Try
@@ -77,7 +73,6 @@ Partial Friend Class ItemListForm
         Try
             Dim parsedValue As New Decimal(InstanceHolder452.Execute(ControlHost.Invoke(Sentinel0034.Invoke(Me))))
         Catch ex As System.Exception
-            Dim lastError As System.Exception = ex
             HandleSlot139.Invoke(Sentinel0034.Invoke(Me), TextResources.GetResource(561))
             Exit Sub
         End Try
