@@ -163,7 +163,7 @@ Namespace TELSANIX
                 Dim row As DataRow = SingletonHolder0582.GetRow(Sentinel1274.GetRows(Gravel.GetTable(SentinelHolder065.GetTables(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(9756))
                 ' Formats one column of the row, then replaces a marker in it with the text of a
                 ' second column.
-                AppState.ActiveFan.Kopfdaten.Kopftext(PayloadReader.ReadInt32(9760)) = HandleSlot012.ReplaceText(ObjectConverter.FormatObject(ControlHandleProvider.GetValue(RowReader.GetItem(row, TextResources.GetResource(6596))), TextResources.GetResource(6607)), TextResources.GetResource(6610), CedarLedger.ToText(RowReader.GetItem(row, TextResources.GetResource(6617))))
+                AppState.ActiveFan.Kopfdaten.Kopftext(PayloadReader.ReadInt32(9760)) = HandleSlot012.ReplaceText(ObjectConverter.FormatObject(ObjectValueGetter.GetValue(RowReader.GetItem(row, TextResources.GetResource(6596))), TextResources.GetResource(6607)), TextResources.GetResource(6610), CedarLedger.ToText(RowReader.GetItem(row, TextResources.GetResource(6617))))
                 row = Nothing
                 ' Unlike the fallback in OnLoadCheckProject, this text is set without
                 ' AppState.TranslateText.

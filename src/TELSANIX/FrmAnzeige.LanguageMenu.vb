@@ -85,8 +85,8 @@ Partial Public Class FrmAnzeige
         End If
         formSize = Sentinel0012.Execute(Me)
         ' This repeats the same rule on the other measure, after subtracting the two panel values.
-        If SizeReader.Execute(formSize) - HandleSlot092.Invoke(InstanceHolder192.Invoke(Me)) - HandleSlot092.Invoke(InstanceHolder75.Invoke(Me)) > HandleSlot092.Invoke(SentinelHolder023.Invoke(chart)) + HandleSlot092.Invoke(PanelAccessor.Invoke(chart)) + HandleSlot092.Invoke(InstanceHolder136.Invoke(chart)) + HandleSlot092.Invoke(InstanceHolder070.Invoke(chart)) Then
-            DualHolder01.Invoke(chart, HandleSlot092.Invoke(SentinelHolder023.Invoke(chart)) + HandleSlot092.Invoke(PanelAccessor.Invoke(chart)) + HandleSlot092.Invoke(InstanceHolder136.Invoke(chart)) + HandleSlot092.Invoke(InstanceHolder070.Invoke(chart)))
+        If SizeReader.Execute(formSize) - HandleSlot092.Invoke(InstanceHolder192.Invoke(Me)) - HandleSlot092.Invoke(InstanceHolder75.Invoke(Me)) > HandleSlot092.Invoke(SentinelHolder023.Invoke(chart)) + HandleSlot092.Invoke(TextHAccessor.Invoke(chart)) + HandleSlot092.Invoke(InstanceHolder136.Invoke(chart)) + HandleSlot092.Invoke(InstanceHolder070.Invoke(chart)) Then
+            DualHolder01.Invoke(chart, HandleSlot092.Invoke(SentinelHolder023.Invoke(chart)) + HandleSlot092.Invoke(TextHAccessor.Invoke(chart)) + HandleSlot092.Invoke(InstanceHolder136.Invoke(chart)) + HandleSlot092.Invoke(InstanceHolder070.Invoke(chart)))
         Else
             formSize = Sentinel0012.Execute(Me)
             DualHolder01.Invoke(chart, SizeReader.Execute(formSize) - HandleSlot092.Invoke(InstanceHolder192.Invoke(Me)) - HandleSlot092.Invoke(InstanceHolder75.Invoke(Me)) - PayloadReader.ReadInt32(8896))

@@ -22,7 +22,7 @@ Partial Public Class FrmAnzeige
     DisplayPanel.DrawPlot()
     ' Calls the resize handler directly, so the layout is applied once at load and does not wait
     ' for a real resize event.
-    OnFormResize(ControlHandleProvider.GetSender(eventSender), eventArgs)
+    OnFormResize(ObjectValueGetter.GetSender(eventSender), eventArgs)
     InstanceHolder0852.SetText(InstanceHolder99.GetPanel(InstanceHolder108.GetPanels(InstanceHolder75.GetControl(Me)), PayloadReader.ReadInt32(8428)), SelfHolder110.FormatText(TextResources.GetResource(6129), HandleSlot020.GetText()))
     FormRefresher.Refresh(Me)
     ' Every read of AppState.Settings and ScreenOptions below comes after this call; keep such
@@ -103,7 +103,7 @@ Partial Public Class FrmAnzeige
     Next
 
     With AppState.ScreenOptions
-      SingletonHolder1262.Apply(FormHandle.GetControl(DisplayPanel), .TabellenAlle)
+      SingletonHolder1262.Apply(AllPointsBoxAccessor.GetControl(DisplayPanel), .TabellenAlle)
       DisplayPanel.ResizeZone = .TabellenPos
 
       If SingletonHolder0102.Compare(AppState.OperatingPoints(PayloadReader.ReadInt32(8548)).Vorgabe.BAUFORM, TextResources.GetResource(1185), PayloadReader.ReadInt32(8552) <> 0) = PayloadReader.ReadInt32(8556) Then

@@ -18,7 +18,7 @@ Partial Public Class FrmAnzeige
         InstanceHolder1502.Invoke(SentinelHolder056.Invoke(Me), PayloadReader.ReadInt32(8936) <> 0)
         ' Fix truncates toward zero before CInt, so CInt never rounds. For example, 2.9 becomes 2
         ' and -2.9 becomes -2, where CInt alone would give 3 and -3.
-        ControlSetter.Invoke(SentinelHolder056.Invoke(Me), CInt(Fix(SingletonHolder1222.Run(HandleSlot092.Invoke(InstanceHolder192.Invoke(Me)) / PayloadReader.ReadDouble(8940) - PayloadReader.ReadDouble(8948)))))
+        ToolStripItemWidthSetter.Invoke(SentinelHolder056.Invoke(Me), CInt(Fix(SingletonHolder1222.Run(HandleSlot092.Invoke(InstanceHolder192.Invoke(Me)) / PayloadReader.ReadDouble(8940) - PayloadReader.ReadDouble(8948)))))
         ItemAdder.Invoke(SentinelHolder056.Invoke(Me), SingletonHolder0922.Invoke(SentinelHolder056.Invoke(Me)))
         SingletonHolder093.Invoke(SentinelHolder056.Invoke(Me), PayloadReader.ReadInt32(8956))
         ControlEnabler.SetEnabled(SentinelHolder056.Invoke(Me), "")

@@ -108,8 +108,8 @@ Namespace TELSANIX
 
                 ' These labels are built from FieldHolder02 and FieldHolder04, so they must come
                 ' after the loops that set those two lists.
-                TextSetter.Invoke(Sentinel0733.Invoke(Me), AkzConverter.Invoke(FieldHolder02.Invoke(Me)))
-                TextSetter.Invoke(SingletonHolder063.Invoke(Me), AkzConverter.Invoke(FieldHolder04.Invoke(Me)))
+                TextSetter.Invoke(Sentinel0733.Invoke(Me), ControlTextReader.Invoke(FieldHolder02.Invoke(Me)))
+                TextSetter.Invoke(SingletonHolder063.Invoke(Me), ControlTextReader.Invoke(FieldHolder04.Invoke(Me)))
 
                 ' Only one control of each pair is written, the one that matches the stored
                 ' Boolean.
@@ -183,17 +183,17 @@ Namespace TELSANIX
                     End If
 
                     'Diffusor
-                    SingletonHolder1262.Invoke(ControlFinder.Invoke(Me), .Diff_Selected)
+                    SingletonHolder1262.Invoke(ChkBox6Accessor.Invoke(Me), .Diff_Selected)
                     ' The caption is built only when the checkbox is checked after taking
                     ' .Diff_Selected. When it is not checked, a fixed caption from the table is
                     ' used.
-                    If SentinelHolder030.Invoke(ControlFinder.Invoke(Me)) Then
+                    If SentinelHolder030.Invoke(ChkBox6Accessor.Invoke(Me)) Then
                         ' The diffusor data also comes from a fixed entry, not from nr.
                         With _bpDefaults(PayloadReader.ReadInt32(48688)).Diffusor
                             ' A diffusor number above the threshold is shown by number. Otherwise
                             ' the caption lists B1i, B2i and L.
                             If .Nr > PayloadReader.ReadInt32(48692) Then
-                                Dim target As CheckBox = ControlFinder.Invoke(Me)
+                                Dim target As CheckBox = ChkBox6Accessor.Invoke(Me)
                                 ' New String(n - 1) {} makes n elements, so a read value of 5
                                 ' gives slots 0 to 4. Five slots are filled here. Any extra slot
                                 ' stays Nothing when the parts are joined.
@@ -205,7 +205,7 @@ Namespace TELSANIX
                                 parts(PayloadReader.ReadInt32(48724)) = TextFormatter.Apply(SingletonHolder133.Apply(.Nr))
                                 Velvet.SetContent(target, Sentinel073.Apply(parts))
                             Else
-                                Dim target As CheckBox = ControlFinder.Invoke(Me)
+                                Dim target As CheckBox = ChkBox6Accessor.Invoke(Me)
                                 ' The same sizing rule applies here, with nine slots filled.
                                 Dim parts As String() = New String(PayloadReader.ReadInt32(48728) - 1) {}
                                 parts(PayloadReader.ReadInt32(48732)) = AppState.CaptionTable.capt(PayloadReader.ReadInt32(48736))
@@ -222,7 +222,7 @@ Namespace TELSANIX
                             End If
                         End With
                     Else
-                        Velvet.SetContent(ControlFinder.Invoke(Me), AppState.CaptionTable.capt(PayloadReader.ReadInt32(48780)))
+                        Velvet.SetContent(ChkBox6Accessor.Invoke(Me), AppState.CaptionTable.capt(PayloadReader.ReadInt32(48780)))
                     End If
                 End If
 

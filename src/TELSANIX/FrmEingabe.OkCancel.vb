@@ -25,7 +25,7 @@ Partial Public Class FrmEingabe
                 ' previous value.
                 If CheckedReader.Invoke(Dogwood.Invoke(Me)) = True Then
                     _currentIndex = PayloadReader.ReadInt32(50640)
-                ElseIf CheckedReader.Invoke(PanelFinder.Invoke(Me)) = True Then
+                ElseIf CheckedReader.Invoke(PointRadio2Accessor.Invoke(Me)) = True Then
                     _currentIndex = PayloadReader.ReadInt32(50644)
                 ElseIf CheckedReader.Invoke(HandleSlot035.Invoke(Me)) = True Then
                     _currentIndex = PayloadReader.ReadInt32(50648)
@@ -42,7 +42,7 @@ Partial Public Class FrmEingabe
                 For Zaehler = PayloadReader.ReadInt32(50664) To _lastIndex Step PayloadReader.ReadInt32(50700)
                     With _bpDefaults(Zaehler)
                         .BAUREIHE = InstanceHolder044.Invoke(SingletonHolder0352.Invoke(Me))
-                        .BAUFORM = AkzConverter.Invoke(BauformAccessor.Invoke(Me))
+                        .BAUFORM = ControlTextReader.Invoke(BauformAccessor.Invoke(Me))
 
                         If CheckedReader.Invoke(InstanceHolder1183.Invoke(Me)) = True Then
                             .Freq = PayloadReader.ReadInt32(50668)
@@ -55,7 +55,7 @@ Partial Public Class FrmEingabe
                         ' The comparison turns a Boolean into 1 or 0. Regelung is written only for
                         ' entries that pass it; the others keep their earlier value.
                         If If(Zaehler = _currentIndex - PayloadReader.ReadInt32(50680), 1, 0) = PayloadReader.ReadInt32(50684) Then
-                            If CheckedReader.Invoke(ButtonAccessor.Invoke(Me)) = True Then
+                            If CheckedReader.Invoke(OBox13Accessor.Invoke(Me)) = True Then
                                 .Regelung = PayloadReader.ReadInt32(50688)
                             ElseIf CheckedReader.Invoke(SelfHolder139.Invoke(Me)) = True Then
                                 .Regelung = PayloadReader.ReadInt32(50692)
@@ -64,7 +64,7 @@ Partial Public Class FrmEingabe
                             End If
                         End If
                         ' Diff_Selected is written for every entry in the loop, unlike Regelung.
-                        .Diff_Selected = SentinelHolder030.Invoke(ControlFinder.Invoke(Me))
+                        .Diff_Selected = SentinelHolder030.Invoke(ChkBox6Accessor.Invoke(Me))
                     End With
                 Next Zaehler
                 TCDat1 = PayloadReader.ReadInt32(50704)

@@ -84,7 +84,7 @@ Partial Public Class FrmEingabe
         RebuildSeriesMenu()
 
         ' This sets a default check state, which the loop may override.
-        Sentinel0953.SetChecked(ButtonAccessor.GetButton(Me), PayloadReader.ReadInt32(50128) <> 0)
+        Sentinel0953.SetChecked(OBox13Accessor.GetButton(Me), PayloadReader.ReadInt32(50128) <> 0)
 
         Dim iBP As Integer = SentinelHolder141.GetUpperBound(_bpDefaults, PayloadReader.ReadInt32(50132))
 
@@ -96,7 +96,7 @@ Partial Public Class FrmEingabe
                     ' Regelung chooses which of three controls is set, and any other value falls
                     ' through to the last one.
                     If .Regelung = PayloadReader.ReadInt32(50144) Then
-                        Sentinel0953.SetChecked(ButtonAccessor.GetButton(Me), PayloadReader.ReadInt32(50148) <> 0)
+                        Sentinel0953.SetChecked(OBox13Accessor.GetButton(Me), PayloadReader.ReadInt32(50148) <> 0)
 
                     ElseIf .Regelung = PayloadReader.ReadInt32(50152) Then
                         Sentinel0953.SetChecked(SelfHolder139.GetControl(Me), PayloadReader.ReadInt32(50156) <> 0)

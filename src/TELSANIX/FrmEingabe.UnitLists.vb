@@ -69,7 +69,7 @@ Partial Public Class FrmEingabe
             Call Velvet.SetContent(SingletonHolder0192.Invoke(Me), .capt(PayloadReader.ReadInt32(50468)))
             Call Velvet.SetContent(FieldHolder10.Invoke(Me), .capt(PayloadReader.ReadInt32(50472)))
             Call Velvet.SetContent(SelfHolder126.Invoke(Me), .capt(PayloadReader.ReadInt32(50476)))
-            Call Velvet.SetContent(ControlFinder.Invoke(Me), .capt(PayloadReader.ReadInt32(50480)))
+            Call Velvet.SetContent(ChkBox6Accessor.Invoke(Me), .capt(PayloadReader.ReadInt32(50480)))
             Call Velvet.SetContent(Sentinel0373.Invoke(Me), .capt(PayloadReader.ReadInt32(50484)))
             Call Velvet.SetContent(FieldHolder08.Invoke(Me), .capt(PayloadReader.ReadInt32(50488)))
             Call Velvet.SetContent(SingletonHolder022.Invoke(Me), .capt(PayloadReader.ReadInt32(50492)))
@@ -84,7 +84,7 @@ Partial Public Class FrmEingabe
             Call Velvet.SetContent(Sentinel0772.Invoke(Me), .capt(PayloadReader.ReadInt32(50528)))
             Call Velvet.SetContent(InstanceHolder1183.Invoke(Me), .capt(PayloadReader.ReadInt32(50532)))
             Call Velvet.SetContent(SelfHolder041.Invoke(Me), .capt(PayloadReader.ReadInt32(50536)))
-            Call Velvet.SetContent(ButtonAccessor.Invoke(Me), .capt(PayloadReader.ReadInt32(50540)))
+            Call Velvet.SetContent(OBox13Accessor.Invoke(Me), .capt(PayloadReader.ReadInt32(50540)))
             Call Velvet.SetContent(SelfHolder139.Invoke(Me), .capt(PayloadReader.ReadInt32(50544)))
             Call Velvet.SetContent(InstanceHolder059.Invoke(Me), .capt(PayloadReader.ReadInt32(50548)))
             ' This block uses TextSetter instead of Velvet.SetContent.

@@ -1186,8 +1186,8 @@ Partial Module AppState
                     ' example, screens with (0, 1920) and (-1280, 1280) give x0 = -1280 and x2 =
                     ' 1920.
                     If x0 > InstanceHolder0332.Invoke(bounds) Then x0 = InstanceHolder0332.Invoke(bounds)
-                    If x2 < InstanceHolder0332.Invoke(bounds) + RectangleLocationReader.Invoke(bounds) Then
-                        x2 = InstanceHolder0332.Invoke(bounds) + RectangleLocationReader.Invoke(bounds)
+                    If x2 < InstanceHolder0332.Invoke(bounds) + RectangleWidthReader.Invoke(bounds) Then
+                        x2 = InstanceHolder0332.Invoke(bounds) + RectangleWidthReader.Invoke(bounds)
                     End If
 
                     If y0 > Sentinel076.Invoke(bounds) Then y0 = Sentinel076.Invoke(bounds)
@@ -1293,15 +1293,15 @@ Partial Module AppState
     End Function
     Public Function ToFormattedText(ByVal value As Object) As String
         Return _
-        ObjectConverter.Invoke(ControlHandleProvider.Invoke(value), TextResources.GetResource(43712))
+        ObjectConverter.Invoke(ObjectValueGetter.Invoke(value), TextResources.GetResource(43712))
 
     End Function
     Public Function ToPlainText(ByVal value As Object) As String
-        Dim res As String = ObjectConverter.Invoke(ControlHandleProvider.Invoke(value), TextResources.GetResource(43727))
+        Dim res As String = ObjectConverter.Invoke(ObjectValueGetter.Invoke(value), TextResources.GetResource(43727))
         Return res
     End Function
     Public Function ToNumberText(ByVal value As Object) As String
-        Return ObjectConverter.Invoke(ControlHandleProvider.Invoke(value), TextResources.GetResource(43744))
+        Return ObjectConverter.Invoke(ObjectValueGetter.Invoke(value), TextResources.GetResource(43744))
     End Function
 
     ''' <summary>

@@ -20,13 +20,13 @@ Partial Friend Class CadDataForm
 		With _cadRecords(PayloadReader.ReadInt32(26188))
 			.Baureihe = AppState.ActiveFan.Vorgabe.BAUREIHE
 			.Typ = AppState.ActiveFan.Vorgabe.TYP
-			.Bauform = AkzConverter.GetValue(InstanceHolder077.GetValue(Me))
-			.Stell = AkzConverter.GetValue(Sentinel021.GetValue(Me))
+			.Bauform = ControlTextReader.GetValue(InstanceHolder077.GetValue(Me))
+			.Stell = ControlTextReader.GetValue(Sentinel021.GetValue(Me))
 			.Dreh = TextFormatter.Apply(SingletonHolder133.Apply(Sentinel023.GetValue(SingletonHolder1002.GetValue(Me))))
 			' The control value is taken only when this check passes. Otherwise Akstell falls back
 			' to a converted stored number.
 			If SelfHolder064.GetValue(Vine.GetValue(Me)) = True Then
-				.Akstell = AkzConverter.GetValue(Vine.GetValue(Me))
+				.Akstell = ControlTextReader.GetValue(Vine.GetValue(Me))
 			Else
 				.Akstell = SingletonHolder133.Apply(PayloadReader.ReadInt32(26192))
 			End If
@@ -48,10 +48,10 @@ Partial Friend Class CadDataForm
 				.eMail = TextResources.GetResource(607)
 			End If
 			.Sprache = TextFormatter.Apply(SingletonHolder133.Apply(PayloadReader.ReadInt32(26200)))
-			.Projekt = Sentinel053.Apply(SingletonHolder133.Apply(PlanNumberSource.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26204))
-			.jahr = Sentinel053.Apply(SingletonHolder133.Apply(PlanNumberSource.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26208))
-			.monat = Sentinel053.Apply(SingletonHolder133.Apply(PlanMonthSource.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26212))
-			.tage = Sentinel053.Apply(SingletonHolder133.Apply(Inlet.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26216))
+			.Projekt = Sentinel053.Apply(SingletonHolder133.Apply(YearOfDateReader.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26204))
+			.jahr = Sentinel053.Apply(SingletonHolder133.Apply(YearOfDateReader.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26208))
+			.monat = Sentinel053.Apply(SingletonHolder133.Apply(MonthReader.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26212))
+			.tage = Sentinel053.Apply(SingletonHolder133.Apply(DayReader.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26216))
 			' If(…, 1, 0) turns the check into a number so it can be compared with the stored
 			' value. The branch decides which controls supply AN and aufn1.
 			If If(InstanceHolder0712.GetValue(InstanceHolder78.GetValue(Me)), 1, 0) = PayloadReader.ReadInt32(26220) Then
@@ -81,7 +81,7 @@ Partial Friend Class CadDataForm
 			' the limit, VB leaves index one step past the end bound, and the next line uses that
 			' value.
 			For index = PayloadReader.ReadInt32(26248) To SingletonHolder1232.Apply(AppState.ActiveFan.Vorgabe.TYP) Step PayloadReader.ReadInt32(26264)
-				If StringComparer.Apply(Suchbegriff, InstanceHolder0662.Apply(AppState.ActiveFan.Vorgabe.TYP, index, PayloadReader.ReadInt32(26252)), CType(PayloadReader.ReadInt32(26256), CompareMethod)) > PayloadReader.ReadInt32(26260) Then Exit For
+				If TextPositionFinder.Apply(Suchbegriff, InstanceHolder0662.Apply(AppState.ActiveFan.Vorgabe.TYP, index, PayloadReader.ReadInt32(26252)), CType(PayloadReader.ReadInt32(26256), CompareMethod)) > PayloadReader.ReadInt32(26260) Then Exit For
 			Next 
 			' The length taken from TYP is its measured size minus index plus an offset, so it
 			' shrinks the later the match is found. This must follow the loop directly, since

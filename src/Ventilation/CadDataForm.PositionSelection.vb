@@ -58,7 +58,7 @@ Partial Friend Class CadDataForm
         Dim available() As String
         ' Stays Nothing when the rotation value matches neither case.
         Dim rotation As String = Nothing
-        Dim typeText As String = AkzConverter.Invoke(InstanceHolder077.Invoke(Me))
+        Dim typeText As String = ControlTextReader.Invoke(InstanceHolder077.Invoke(Me))
 
         If Sentinel023.Invoke(SingletonHolder1002.Invoke(Me)) = PayloadReader.ReadInt32(24976) Then
             rotation = TextResources.GetResource(14459)
@@ -74,7 +74,7 @@ Partial Friend Class CadDataForm
 
             ' The current text is read before the items are cleared, since clearing loses it and
             ' the restore loop needs it.
-            housingText = AkzConverter.Invoke(Sentinel021.Invoke(Me))
+            housingText = ControlTextReader.Invoke(Sentinel021.Invoke(Me))
             ' An empty text falls back to a default, so the first load still gets a selection.
             If SingletonHolder0102.Apply(housingText, "", PayloadReader.ReadInt32(25004) <> 0) = PayloadReader.ReadInt32(25008) Then housingText = TextResources.GetResource(10221)
 
@@ -102,7 +102,7 @@ Partial Friend Class CadDataForm
                     End If
                 Next
                 If If(found, 1, 0) = PayloadReader.ReadInt32(25104) Then
-                    IntReader.Invoke(Sentinel0372.Invoke(Sentinel021.Invoke(Me)), options(index))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(Sentinel021.Invoke(Me)), options(index))
                 End If
             Next
 
@@ -120,14 +120,14 @@ Partial Friend Class CadDataForm
 
             ' The piping list depends on the housing combo's current value, so the housing combo
             ' must be filled and selected first.
-            pipingText = AkzConverter.Invoke(Vine.Invoke(Me))
+            pipingText = ControlTextReader.Invoke(Vine.Invoke(Me))
             If SingletonHolder0102.Apply(pipingText, "", PayloadReader.ReadInt32(25144) <> 0) = PayloadReader.ReadInt32(25148) Then pipingText = TextResources.GetResource(10202)
 
             For index = PayloadReader.ReadInt32(25160) To SentinelHolder141.Apply(CadLists(PayloadReader.ReadInt32(25152)).GHAuschluss, PayloadReader.ReadInt32(25156)) Step PayloadReader.ReadInt32(25204)
                 With CadLists(PayloadReader.ReadInt32(25164)).GHAuschluss(index)
                     ' A piping entry counts when its GHst equals the chosen housing or a fixed
                     ' value.
-                    If SingletonHolder0102.Apply(typeText, .Typ, PayloadReader.ReadInt32(25168) <> 0) = PayloadReader.ReadInt32(25172) And SingletonHolder0102.Apply(rotation, .Drehrichtung, PayloadReader.ReadInt32(25176) <> 0) = PayloadReader.ReadInt32(25180) And (.GHst = FallbackHolder18.Apply(AkzConverter.Invoke(Sentinel021.Invoke(Me))) Or .GHst = PayloadReader.ReadInt32(25184)) Then
+                    If SingletonHolder0102.Apply(typeText, .Typ, PayloadReader.ReadInt32(25168) <> 0) = PayloadReader.ReadInt32(25172) And SingletonHolder0102.Apply(rotation, .Drehrichtung, PayloadReader.ReadInt32(25176) <> 0) = PayloadReader.ReadInt32(25180) And (.GHst = FallbackHolder18.Apply(ControlTextReader.Invoke(Sentinel021.Invoke(Me))) Or .GHst = PayloadReader.ReadInt32(25184)) Then
                         available = InstanceHolder011.Apply(available, New String(SentinelHolder141.Apply(available, PayloadReader.ReadInt32(25188)) + PayloadReader.ReadInt32(25192) + PayloadReader.ReadInt32(25196) - 1) {})
                         available(SentinelHolder141.Apply(available, PayloadReader.ReadInt32(25200))) = SingletonHolder133.Apply(.AKst)
                     End If
@@ -145,7 +145,7 @@ Partial Friend Class CadDataForm
                     End If
                 Next
                 If If(found, 1, 0) = PayloadReader.ReadInt32(25244) Then
-                    Dim addedIndex As Integer = IntReader.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me)), options(index))
+                    Dim addedIndex As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me)), options(index))
                 End If
             Next
 

@@ -75,10 +75,10 @@ Partial Friend Class CadDataForm
 
             ' The user's entry is added before the selection is set, so the list holds at least
             ' that item when the index is applied.
-            IntReader.AddItem(Sentinel0372.GetItems(SingletonHolder101.GetControl(Me)), AppState.CurrentUserData.Drucker)
+            ItemAdderWithIndex.AddItem(Sentinel0372.GetItems(SingletonHolder101.GetControl(Me)), AppState.CurrentUserData.Drucker)
             InstanceHolder1142.SetSelectedIndex(SingletonHolder101.GetControl(Me), PayloadReader.ReadInt32(24724))
 
-            IntReader.AddItem(Sentinel0372.GetItems(InstanceHolder0732.GetControl(Me)), AppState.CurrentUserData.Name)
+            ItemAdderWithIndex.AddItem(Sentinel0372.GetItems(InstanceHolder0732.GetControl(Me)), AppState.CurrentUserData.Name)
             InstanceHolder1142.SetSelectedIndex(InstanceHolder0732.GetControl(Me), PayloadReader.ReadInt32(24728))
 
             ' This must run before the selection is set on the same list below. It may add the
@@ -86,8 +86,8 @@ Partial Friend Class CadDataForm
             ' that point.
             CheckWeightAndShowForm()
             With AppState.Settings
-                Dim n As Integer = IntReader.AddItem(Sentinel0372.GetItems(SingletonHolder1002.GetControl(Me)), .capt(PayloadReader.ReadInt32(24732)))
-                Dim m As Integer = IntReader.AddItem(Sentinel0372.GetItems(SingletonHolder1002.GetControl(Me)), .capt(PayloadReader.ReadInt32(24736)))
+                Dim n As Integer = ItemAdderWithIndex.AddItem(Sentinel0372.GetItems(SingletonHolder1002.GetControl(Me)), .capt(PayloadReader.ReadInt32(24732)))
+                Dim m As Integer = ItemAdderWithIndex.AddItem(Sentinel0372.GetItems(SingletonHolder1002.GetControl(Me)), .capt(PayloadReader.ReadInt32(24736)))
 
                 InstanceHolder1142.SetSelectedIndex(InstanceHolder077.GetControl(Me), PayloadReader.ReadInt32(24740))
                 InstanceHolder1142.SetSelectedIndex(SingletonHolder1002.GetControl(Me), PayloadReader.ReadInt32(24744))
@@ -105,7 +105,7 @@ Partial Friend Class CadDataForm
     Public Sub CheckWeightAndShowForm()
         With AppState.ActiveFan.Vorgabe
             If DecimalComparer.Compare(.Gewicht, 0D) > PayloadReader.ReadInt32(24752) Then
-                Dim n As Integer = IntReader.AddItem(Sentinel0372.GetItems(InstanceHolder077.GetControl(Me)), .BAUFORM)
+                Dim n As Integer = ItemAdderWithIndex.AddItem(Sentinel0372.GetItems(InstanceHolder077.GetControl(Me)), .BAUFORM)
             End If
         End With
     End Sub

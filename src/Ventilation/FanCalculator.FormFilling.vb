@@ -7,13 +7,13 @@ Namespace Ventilation
         ''' </summary>
         Public Sub ExportDefaults()
             Dim dVorgabe As RVent2.obj_VorgabeListe = AppState.ActiveFan.Vorgabe
-            HandleSlot139.Invoke(VolumeFlowRef.Invoke(My.Forms.ItemListForm), DecimalScaler.Execute(Sentinel1532.Execute(Sentinel0454.Execute(dVorgabe.V1, PayloadReader.ReadInt32(73884)), PayloadReader.ReadInt32(73888))))
-            HandleSlot139.Invoke(NectarAnchor.Invoke(My.Forms.ItemListForm), DecimalScaler.Execute(DecimalArithmetic.Execute(dVorgabe.dPt, PayloadReader.ReadInt32(73892))))
+            HandleSlot139.Invoke(VolumeFlowRef.Invoke(My.Forms.ItemListForm), DecimalToText.Execute(Sentinel1532.Execute(Sentinel0454.Execute(dVorgabe.V1, PayloadReader.ReadInt32(73884)), PayloadReader.ReadInt32(73888))))
+            HandleSlot139.Invoke(NectarAnchor.Invoke(My.Forms.ItemListForm), DecimalToText.Execute(DecimalArithmetic.Execute(dVorgabe.dPt, PayloadReader.ReadInt32(73892))))
             ' This field gets a fixed value, not one taken from dVorgabe.
             HandleSlot139.Invoke(InstanceHolder0910.Invoke(My.Forms.ItemListForm), SingletonHolder133.Execute(PayloadReader.ReadInt32(73896)))
-            HandleSlot139.Invoke(Sentinel0504.Invoke(My.Forms.ItemListForm), DecimalScaler.Execute(dVorgabe.TBmax))
+            HandleSlot139.Invoke(Sentinel0504.Invoke(My.Forms.ItemListForm), DecimalToText.Execute(dVorgabe.TBmax))
             HandleSlot139.Invoke(FrequencyRef.Invoke(My.Forms.ItemListForm), SingletonHolder133.Execute(dVorgabe.Frequenz))
-            HandleSlot139.Invoke(Ixora.Invoke(My.Forms.ItemListForm), DecimalScaler.Execute(dVorgabe.Nb))
+            HandleSlot139.Invoke(Ixora.Invoke(My.Forms.ItemListForm), DecimalToText.Execute(dVorgabe.Nb))
             ' Which of the three states these controls get depends on NVent in the fan list, not
             ' on the active fan.
             If AppState.FanList.NVent = PayloadReader.ReadInt32(73900) Then
@@ -50,16 +50,16 @@ Namespace Ventilation
                 My.Forms.ItemListForm.IsUpdating = PayloadReader.ReadInt32(73976) <> 0
                 InstanceHolder50.Invoke(InstanceHolder047.Invoke(My.Forms.ItemListForm), .SFVar)
                 If SingletonHolder0102.Execute(.SFVar, TextResources.GetString(13497), PayloadReader.ReadInt32(73980) <> 0) = PayloadReader.ReadInt32(73984) Then
-                    HandleSlot139.Invoke(InstanceHolder432.Invoke(My.Forms.ItemListForm), DecimalScaler.Execute(.beta1))
-                    HandleSlot139.Invoke(InstanceHolder87.Invoke(My.Forms.ItemListForm), DecimalScaler.Execute(.beta2))
+                    HandleSlot139.Invoke(InstanceHolder432.Invoke(My.Forms.ItemListForm), DecimalToText.Execute(.beta1))
+                    HandleSlot139.Invoke(InstanceHolder87.Invoke(My.Forms.ItemListForm), DecimalToText.Execute(.beta2))
                     HandleSlot139.Invoke(Sentinel0034.Invoke(My.Forms.ItemListForm), SingletonHolder133.Execute(AppState.ActiveFan.Vorgabe.SZ))
                 ElseIf SingletonHolder0102.Execute(.SFVar, TextResources.GetString(13537), PayloadReader.ReadInt32(73988) <> 0) = PayloadReader.ReadInt32(73992) Then
-                    HandleSlot139.Invoke(InstanceHolder432.Invoke(My.Forms.ItemListForm), DecimalScaler.Execute(.beta1))
-                    HandleSlot139.Invoke(InstanceHolder87.Invoke(My.Forms.ItemListForm), DecimalScaler.Execute(.beta1))
+                    HandleSlot139.Invoke(InstanceHolder432.Invoke(My.Forms.ItemListForm), DecimalToText.Execute(.beta1))
+                    HandleSlot139.Invoke(InstanceHolder87.Invoke(My.Forms.ItemListForm), DecimalToText.Execute(.beta1))
                     HandleSlot139.Invoke(Sentinel0034.Invoke(My.Forms.ItemListForm), SingletonHolder133.Execute(AppState.ActiveFan.Vorgabe.SZ))
                 ElseIf SingletonHolder0102.Execute(.SFVar, TextResources.GetString(13550), PayloadReader.ReadInt32(73996) <> 0) = PayloadReader.ReadInt32(74000) Then
-                    HandleSlot139.Invoke(InstanceHolder432.Invoke(My.Forms.ItemListForm), DecimalScaler.Execute(.beta1))
-                    HandleSlot139.Invoke(InstanceHolder87.Invoke(My.Forms.ItemListForm), DecimalScaler.Execute(.beta2))
+                    HandleSlot139.Invoke(InstanceHolder432.Invoke(My.Forms.ItemListForm), DecimalToText.Execute(.beta1))
+                    HandleSlot139.Invoke(InstanceHolder87.Invoke(My.Forms.ItemListForm), DecimalToText.Execute(.beta2))
                     HandleSlot139.Invoke(Sentinel0034.Invoke(My.Forms.ItemListForm), SingletonHolder133.Execute(AppState.ActiveFan.Vorgabe.SZ))
                 ElseIf SentinelHolder030.Invoke(Eaves.Invoke(My.Forms.ItemListForm)) Then
                     HandleSlot139.Invoke(Sentinel0034.Invoke(My.Forms.ItemListForm), SingletonHolder133.Execute(AppState.ActiveFan.Vorgabe.SZ))
@@ -68,7 +68,7 @@ Namespace Ventilation
                 SingletonHolder1262.Invoke(Sentinel113.Invoke(My.Forms.ItemListForm), .Ansaugkasten)
                 SingletonHolder1262.Invoke(HandleSlot119.Invoke(My.Forms.ItemListForm), .Welle)
                 InstanceHolder50.Invoke(SingletonHolder0792.Invoke(My.Forms.ItemListForm), SingletonHolder133.Execute(.AK_Nr))
-                InstanceHolder50.Invoke(Sentinel0424.Invoke(My.Forms.ItemListForm), DecimalScaler.Execute(.Zeta_AK))
+                InstanceHolder50.Invoke(Sentinel0424.Invoke(My.Forms.ItemListForm), DecimalToText.Execute(.Zeta_AK))
                 InstanceHolder50.Invoke(JasperAnchor.Invoke(My.Forms.ItemListForm), SingletonHolder133.Execute(.Geh_Nr))
                 SingletonHolder1262.Invoke(Sentinel1484.Invoke(My.Forms.ItemListForm), .Modell)
                 SingletonHolder1262.Invoke(SelfHolder063.Invoke(My.Forms.ItemListForm), .Normdüse)
@@ -79,13 +79,13 @@ Namespace Ventilation
                 InstanceHolder50.Invoke(Sentinel1102.Invoke(My.Forms.ItemListForm), .AKZ3)
                 InstanceHolder50.Invoke(Orchid2.Invoke(My.Forms.ItemListForm), .AKZ3)
                 InstanceHolder50.Invoke(Wainscot.Invoke(My.Forms.ItemListForm), .MaterialGruppe)
-                If SingletonHolder0102.Execute(AkzConverter.Invoke(Wainscot.Invoke(My.Forms.ItemListForm)), "", PayloadReader.ReadInt32(74008) <> 0) = PayloadReader.ReadInt32(74012) Then
+                If SingletonHolder0102.Execute(ControlTextReader.Invoke(Wainscot.Invoke(My.Forms.ItemListForm)), "", PayloadReader.ReadInt32(74008) <> 0) = PayloadReader.ReadInt32(74012) Then
                 End If
                 ' Depending on how VL compares with the empty string, the list either gets a fixed
                 ' index or the stored VL text.
                 If SingletonHolder0102.Execute(.VL, "", PayloadReader.ReadInt32(74016) <> 0) = PayloadReader.ReadInt32(74020) Then InstanceHolder1142.Invoke(InstanceHolder0192.Invoke(My.Forms.ItemListForm), PayloadReader.ReadInt32(74024)) Else InstanceHolder50.Invoke(InstanceHolder0192.Invoke(My.Forms.ItemListForm), .VL)
                 InstanceHolder50.Invoke(DiffusorNumberRef.Invoke(My.Forms.ItemListForm), SingletonHolder133.Execute(.Dif_Nr))
-                InstanceHolder50.Invoke(DiffuserZetaField.Invoke(My.Forms.ItemListForm), DecimalScaler.Execute(.Zeta_Dif))
+                InstanceHolder50.Invoke(DiffuserZetaField.Invoke(My.Forms.ItemListForm), DecimalToText.Execute(.Zeta_Dif))
                 SingletonHolder1262.Invoke(Jib.Invoke(My.Forms.ItemListForm), .Diffusor)
                 ' Masking with &HFFFFFFFF makes the difference an unsigned 32-bit value. A Zsch
                 ' above the first constant gives a negative difference, for example -1, which
@@ -118,7 +118,7 @@ Namespace Ventilation
                             ' Every item whose text compares past the fixed resource string is
                             ' selected in turn, so the last such item in the list ends up
                             ' selected.
-                            If StringComparer.Execute(SentinelHolder081.Execute(CedarLedger.Invoke(Sentinel1294.Invoke(Sentinel0372.Invoke(Wainscot.Invoke(My.Forms.ItemListForm)), index))), TextResources.GetString(43161), CType(PayloadReader.ReadInt32(74140), CompareMethod)) > PayloadReader.ReadInt32(74144) Then InstanceHolder1142.Invoke(Wainscot.Invoke(My.Forms.ItemListForm), index)
+                            If TextPositionFinder.Execute(SentinelHolder081.Execute(CedarLedger.Invoke(Sentinel1294.Invoke(Sentinel0372.Invoke(Wainscot.Invoke(My.Forms.ItemListForm)), index))), TextResources.GetString(43161), CType(PayloadReader.ReadInt32(74140), CompareMethod)) > PayloadReader.ReadInt32(74144) Then InstanceHolder1142.Invoke(Wainscot.Invoke(My.Forms.ItemListForm), index)
                         Next
                     End If
                 Catch ex As Exception

@@ -44,10 +44,10 @@ Namespace Ventilation
                     ' The frequency is rounded before the integer conversion, so a fractional
                     ' entry never reaches CInt unrounded.
                     .Frequenz = CInt(SingletonHolder1222.Round(InstanceHolder452.ToDouble(ControlHost.GetText(FrequencyField.GetControl(My.Forms.ItemListForm)))))
-                    .Polpaarzahl = Sentinel0802.ToInteger(AkzConverter.GetText(SingletonHolder0952.GetControl(My.Forms.ItemListForm)))
+                    .Polpaarzahl = Sentinel0802.ToInteger(ControlTextReader.GetText(SingletonHolder0952.GetControl(My.Forms.ItemListForm)))
                     ' BAUFORM must be stored first because Antriebsart is taken from its leading
                     ' characters.
-                    AppState.CompareFan.Vorgabe.BAUFORM = AkzConverter.GetText(DesignField.GetControl(My.Forms.ItemListForm))
+                    AppState.CompareFan.Vorgabe.BAUFORM = ControlTextReader.GetText(DesignField.GetControl(My.Forms.ItemListForm))
                     .Antriebsart = Jigsaw.LeftPart(AppState.CompareFan.Vorgabe.BAUFORM, PayloadReader.ReadInt32(72892))
                     ' Two drive codes are mapped to other resource codes. Any other prefix is kept
                     ' as it stands.
@@ -62,9 +62,9 @@ Namespace Ventilation
                 End With
 
                 With AppState.CompareFan.Vorgabe.Ausführung
-                    .LBA = AkzConverter.GetText(SentinelHolder103.GetControl(My.Forms.ItemListForm))
-                    .EVar = AkzConverter.GetText(Iris2.GetControl(My.Forms.ItemListForm))
-                    .LVRE = AkzConverter.GetText(Sentinel1444.GetControl(My.Forms.ItemListForm))
+                    .LBA = ControlTextReader.GetText(SentinelHolder103.GetControl(My.Forms.ItemListForm))
+                    .EVar = ControlTextReader.GetText(Iris2.GetControl(My.Forms.ItemListForm))
+                    .LVRE = ControlTextReader.GetText(Sentinel1444.GetControl(My.Forms.ItemListForm))
                     ' Transport follows the prefix of LVRE, not a checkbox of its own.
                     If SingletonHolder0102.Compare(Jigsaw.LeftPart(.LVRE, PayloadReader.ReadInt32(72912)), TextResources.GetResource(13420), PayloadReader.ReadInt32(72916) <> 0) = PayloadReader.ReadInt32(72920) Then
                         .Transport = PayloadReader.ReadInt32(72924) <> 0
@@ -93,7 +93,7 @@ Namespace Ventilation
                     End If
                     .LVSR1 = SentinelHolder030.IsChecked(FourthCheckBoxRef.GetControl(My.Forms.ItemListForm))
                     .LVSR2 = SentinelHolder030.IsChecked(FifthCheckBoxRef.GetControl(My.Forms.ItemListForm))
-                    .SFVar = AkzConverter.GetText(InstanceHolder047.GetControl(My.Forms.ItemListForm))
+                    .SFVar = ControlTextReader.GetText(InstanceHolder047.GetControl(My.Forms.ItemListForm))
 
                     ' SFVar decides which blade inputs are read. The second variant uses beta1 for
                     ' both angles, and only the second and third set n_log. If nothing matches,
@@ -122,18 +122,18 @@ Namespace Ventilation
                     Else
                         .Doppelseitig = PayloadReader.ReadInt32(73028) <> 0
                     End If
-                    .AK_Nr = Sentinel0802.ToInteger(AkzConverter.GetText(SingletonHolder0792.GetControl(My.Forms.ItemListForm)))
-                    .Zeta_AK = CDec(InstanceHolder452.ToDouble(AkzConverter.GetText(Sentinel0424.GetControl(My.Forms.ItemListForm))))
-                    .Geh_Nr = Sentinel0802.ToInteger(AkzConverter.GetText(JasperAnchor.GetControl(My.Forms.ItemListForm)))
+                    .AK_Nr = Sentinel0802.ToInteger(ControlTextReader.GetText(SingletonHolder0792.GetControl(My.Forms.ItemListForm)))
+                    .Zeta_AK = CDec(InstanceHolder452.ToDouble(ControlTextReader.GetText(Sentinel0424.GetControl(My.Forms.ItemListForm))))
+                    .Geh_Nr = Sentinel0802.ToInteger(ControlTextReader.GetText(JasperAnchor.GetControl(My.Forms.ItemListForm)))
                     .Modell = SentinelHolder030.IsChecked(Sentinel1484.GetControl(My.Forms.ItemListForm))
                     .Normdüse = SentinelHolder030.IsChecked(SelfHolder063.GetControl(My.Forms.ItemListForm))
                     .SZgerade = SentinelHolder030.IsChecked(HandleSlot097.GetControl(My.Forms.ItemListForm))
                     .SZVorgabe = SentinelHolder030.IsChecked(Eaves.GetControl(My.Forms.ItemListForm))
                     .Temp1 = SentinelHolder030.IsChecked(InletTempField.GetControl(My.Forms.ItemListForm))
                     .Temp2 = SentinelHolder030.IsChecked(InstanceHolder087.GetControl(My.Forms.ItemListForm))
-                    .VL = AkzConverter.GetText(InstanceHolder0192.GetControl(My.Forms.ItemListForm))
-                    .Dif_Nr = Sentinel0802.ToInteger(AkzConverter.GetText(Mire.GetControl(My.Forms.ItemListForm)))
-                    .Zeta_Dif = CDec(InstanceHolder452.ToDouble(AkzConverter.GetText(DiffuserZetaField.GetControl(My.Forms.ItemListForm))))
+                    .VL = ControlTextReader.GetText(InstanceHolder0192.GetControl(My.Forms.ItemListForm))
+                    .Dif_Nr = Sentinel0802.ToInteger(ControlTextReader.GetText(Mire.GetControl(My.Forms.ItemListForm)))
+                    .Zeta_Dif = CDec(InstanceHolder452.ToDouble(ControlTextReader.GetText(DiffuserZetaField.GetControl(My.Forms.ItemListForm))))
                     .Diffusor = SentinelHolder030.IsChecked(Jib.GetControl(My.Forms.ItemListForm))
                     ' CInt of a True comparison is -1 in Visual Basic, so subtracting it adds one.
                     ' For example, a stored base of 2 gives Zsch = 2 - (-1) = 3 when the unsigned
@@ -141,17 +141,17 @@ Namespace Ventilation
                     .Zsch = PayloadReader.ReadInt32(73032) - CInt(If(SentinelHolder030.IsChecked(InstanceHolder092.GetControl(My.Forms.ItemListForm)), 1L, 0L) > (CLng(PayloadReader.ReadInt32(73036)) And &HFFFFFFFFL))
                     ' An AKZ code is kept only when its prefix matches resource 13750. Otherwise
                     ' it is cleared, and the same rule applies to AKZ2 and AKZ3.
-                    If SingletonHolder0102.Compare(Jigsaw.LeftPart(AkzConverter.GetText(InstanceHolder0032.GetControl(My.Forms.ItemListForm)), PayloadReader.ReadInt32(73040)), TextResources.GetResource(13750), PayloadReader.ReadInt32(73044) <> 0) = PayloadReader.ReadInt32(73048) Then
-                        .AKZ1 = AkzConverter.GetText(InstanceHolder0032.GetControl(My.Forms.ItemListForm))
+                    If SingletonHolder0102.Compare(Jigsaw.LeftPart(ControlTextReader.GetText(InstanceHolder0032.GetControl(My.Forms.ItemListForm)), PayloadReader.ReadInt32(73040)), TextResources.GetResource(13750), PayloadReader.ReadInt32(73044) <> 0) = PayloadReader.ReadInt32(73048) Then
+                        .AKZ1 = ControlTextReader.GetText(InstanceHolder0032.GetControl(My.Forms.ItemListForm))
                     Else
                         .AKZ1 = ""
                     End If
-                    If SingletonHolder0102.Compare(Jigsaw.LeftPart(AkzConverter.GetText(InstanceHolder242.GetControl(My.Forms.ItemListForm)), PayloadReader.ReadInt32(73052)), TextResources.GetResource(13750), PayloadReader.ReadInt32(73056) <> 0) = PayloadReader.ReadInt32(73060) Then
-                        .AKZ2 = AkzConverter.GetText(InstanceHolder242.GetControl(My.Forms.ItemListForm))
+                    If SingletonHolder0102.Compare(Jigsaw.LeftPart(ControlTextReader.GetText(InstanceHolder242.GetControl(My.Forms.ItemListForm)), PayloadReader.ReadInt32(73052)), TextResources.GetResource(13750), PayloadReader.ReadInt32(73056) <> 0) = PayloadReader.ReadInt32(73060) Then
+                        .AKZ2 = ControlTextReader.GetText(InstanceHolder242.GetControl(My.Forms.ItemListForm))
                     Else
                         .AKZ2 = ""
                     End If
-                    .MaterialGruppe = AkzConverter.GetText(Wainscot.GetControl(My.Forms.ItemListForm))
+                    .MaterialGruppe = ControlTextReader.GetText(Wainscot.GetControl(My.Forms.ItemListForm))
                 End With
 
                 With AppState.CompareFan.LufttechnischeDaten
@@ -170,14 +170,14 @@ Namespace Ventilation
                 End With
             Else
                 With AppState.CompareFan.Vorgabe
-                    .Polpaarzahl = Sentinel0802.ToInteger(AkzConverter.GetText(SingletonHolder0952.GetControl(My.Forms.ItemListForm)))
+                    .Polpaarzahl = Sentinel0802.ToInteger(ControlTextReader.GetText(SingletonHolder0952.GetControl(My.Forms.ItemListForm)))
                 End With
             End If
 
             With AppState.CompareFan.Vorgabe.Ausführung
                 ' AKZ3 is read on both branches of the option test above.
-                If SingletonHolder0102.Compare(Jigsaw.LeftPart(AkzConverter.GetText(Sentinel1102.GetControl(My.Forms.ItemListForm)), PayloadReader.ReadInt32(73096)), TextResources.GetResource(13750), PayloadReader.ReadInt32(73100) <> 0) = PayloadReader.ReadInt32(73104) Then
-                    .AKZ3 = AkzConverter.GetText(Sentinel1102.GetControl(My.Forms.ItemListForm))
+                If SingletonHolder0102.Compare(Jigsaw.LeftPart(ControlTextReader.GetText(Sentinel1102.GetControl(My.Forms.ItemListForm)), PayloadReader.ReadInt32(73096)), TextResources.GetResource(13750), PayloadReader.ReadInt32(73100) <> 0) = PayloadReader.ReadInt32(73104) Then
+                    .AKZ3 = ControlTextReader.GetText(Sentinel1102.GetControl(My.Forms.ItemListForm))
                 Else
                     .AKZ3 = ""
                 End If
@@ -295,7 +295,7 @@ Namespace Ventilation
                         With AppState.CompareFan.Vorgabe.Ausführung
                             ' LBA is written back only when the form text and the evaluated value
                             ' compare as required.
-                            If (CLng(SingletonHolder0102.Compare(AkzConverter.GetText(SentinelHolder103.GetControl(My.Forms.ItemListForm)), .LBA, PayloadReader.ReadInt32(73336) <> 0)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73340)) And &HFFFFFFFFL) Then InstanceHolder50.SetText(SentinelHolder103.GetControl(My.Forms.ItemListForm), .LBA)
+                            If (CLng(SingletonHolder0102.Compare(ControlTextReader.GetText(SentinelHolder103.GetControl(My.Forms.ItemListForm)), .LBA, PayloadReader.ReadInt32(73336) <> 0)) And &HFFFFFFFFL) > (CLng(PayloadReader.ReadInt32(73340)) And &HFFFFFFFFL) Then InstanceHolder50.SetText(SentinelHolder103.GetControl(My.Forms.ItemListForm), .LBA)
                         End With
                         ' For the special series the specification entry is replaced by the
                         ' evaluated data. The fan list, its cursor and the diagram point are

@@ -10,7 +10,7 @@ Partial Friend Class ImageSelector
         End If
     End Sub
     Private Sub ForwardMouseEvent(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        HandleMouseUp(ControlHandleProvider.Resolve(sender), e)
+        HandleMouseUp(ObjectValueGetter.Resolve(sender), e)
     End Sub
 
     Private Sub BeginDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)

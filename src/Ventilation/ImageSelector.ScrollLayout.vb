@@ -12,9 +12,9 @@ Partial Friend Class ImageSelector
                 ' Only the label whose value equals tipo gets resource text 1182 appended. If tipo
                 ' matches none of the six, every label is left unmarked.
                 If tipo = x Then
-                    GaleVault.SetLabelText(TopPanel.Invoke(Me), SelfHolder110.FormatText(TextFormatter.FormatText(SingletonHolder133.FormatText(x)), TextResources.GetResource(1182)))
+                    GaleVault.SetLabelText(PointButton0Accessor.Invoke(Me), SelfHolder110.FormatText(TextFormatter.FormatText(SingletonHolder133.FormatText(x)), TextResources.GetResource(1182)))
                 Else
-                    GaleVault.SetLabelText(TopPanel.Invoke(Me), TextFormatter.FormatText(SingletonHolder133.FormatText(x)))
+                    GaleVault.SetLabelText(PointButton0Accessor.Invoke(Me), TextFormatter.FormatText(SingletonHolder133.FormatText(x)))
                 End If
             ElseIf x = PayloadReader.ReadInt32(932) Then
                 If tipo = x Then
@@ -36,9 +36,9 @@ Partial Friend Class ImageSelector
                 End If
             ElseIf x = PayloadReader.ReadInt32(944) Then
                 If tipo = x Then
-                    GaleVault.SetLabelText(ControlPanel.Invoke(Me), SelfHolder110.FormatText(TextFormatter.FormatText(SingletonHolder133.FormatText(x)), TextResources.GetResource(1182)))
+                    GaleVault.SetLabelText(PointButton4Accessor.Invoke(Me), SelfHolder110.FormatText(TextFormatter.FormatText(SingletonHolder133.FormatText(x)), TextResources.GetResource(1182)))
                 Else
-                    GaleVault.SetLabelText(ControlPanel.Invoke(Me), TextFormatter.FormatText(SingletonHolder133.FormatText(x)))
+                    GaleVault.SetLabelText(PointButton4Accessor.Invoke(Me), TextFormatter.FormatText(SingletonHolder133.FormatText(x)))
                 End If
             ElseIf x = PayloadReader.ReadInt32(948) Then
                 If tipo = x Then
@@ -81,7 +81,7 @@ Partial Friend Class ImageSelector
         DualHolder01.Invoke(ItemBox.Invoke(Me), HandleSlot092.Invoke(imagen))
         SelfHolder104.Invoke(ItemBox.Invoke(Me), Fennel2.Invoke(imagen) + PayloadReader.ReadInt32(1008))
         LeftSetter.Invoke(ItemBox.Invoke(Me), SingletonHolder0412.Invoke(imagen) + PayloadReader.ReadInt32(1012))
-        LeftSetter.Invoke(FormHandle.Invoke(Me), SingletonHolder0992.Invoke(imagen) - SingletonHolder0992.Invoke(FormHandle.Invoke(Me)))
+        LeftSetter.Invoke(AllPointsBoxAccessor.Invoke(Me), SingletonHolder0992.Invoke(imagen) - SingletonHolder0992.Invoke(AllPointsBoxAccessor.Invoke(Me)))
         ' This only drops the local reference. The control itself stays in the form.
         imagen = Nothing
     End Sub

@@ -22,7 +22,7 @@ Namespace Ventilation
                 If (column = PayloadReader.ReadInt32(41004) Or column = PayloadReader.ReadInt32(41008) And (row = PayloadReader.ReadInt32(41012) Or row = PayloadReader.ReadInt32(41016) Or row = PayloadReader.ReadInt32(41020) Or row = PayloadReader.ReadInt32(41024) Or row = PayloadReader.ReadInt32(41028)) Or column = PayloadReader.ReadInt32(41032)) And row > PayloadReader.ReadInt32(41036) Or column = PayloadReader.ReadInt32(41040) And row = PayloadReader.ReadInt32(41044) Then
                     ' The value read here comes from the edited row but a fixed column, not from
                     ' the edited cell.
-                    If SentinelHolder008.Apply(ControlHandleProvider.Apply(InstanceHolder100.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), row)), PayloadReader.ReadInt32(41048))))) > PayloadReader.ReadDouble(41052) Then showEditor = PayloadReader.ReadInt32(41060) <> 0
+                    If SentinelHolder008.Apply(ObjectValueGetter.Apply(InstanceHolder100.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), row)), PayloadReader.ReadInt32(41048))))) > PayloadReader.ReadDouble(41052) Then showEditor = PayloadReader.ReadInt32(41060) <> 0
                     ' The second If on this line is nested, so the comparison runs only for this
                     ' one cell.
                     If column = PayloadReader.ReadInt32(41064) And row = PayloadReader.ReadInt32(41068) Then If SingletonHolder0102.Apply(AppState.CompareFan.Vorgabe.Ausführung.VL, TextResources.GetResource(22260), PayloadReader.ReadInt32(41072) <> 0) = PayloadReader.ReadInt32(41076) Then showEditor = PayloadReader.ReadInt32(41080) <> 0
@@ -32,15 +32,15 @@ Namespace Ventilation
                     If row = PayloadReader.ReadInt32(41100) And column = PayloadReader.ReadInt32(41104) And SingletonHolder0102.Apply(Jigsaw.Apply(AppState.CompareFan.Vorgabe.Ausführung.LVRE, PayloadReader.ReadInt32(41108)), TextResources.GetResource(22321), PayloadReader.ReadInt32(41112) <> 0) = PayloadReader.ReadInt32(41116) Then showEditor = PayloadReader.ReadInt32(41120) <> 0
                     ' Both arguments are evaluated on every call. The cell read here is at a fixed
                     ' row and column, whatever cell was edited.
-                    If EmptyCheck.Apply(Aspen2.Apply(column = PayloadReader.ReadInt32(41132) And row = PayloadReader.ReadInt32(41136), InstanceHolder0562.Apply(InstanceHolder100.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41140))), PayloadReader.ReadInt32(41144))), "", PayloadReader.ReadInt32(41148) <> 0))) Then showEditor = PayloadReader.ReadInt32(41152) <> 0
+                    If BooleanConverter.Apply(Aspen2.Apply(column = PayloadReader.ReadInt32(41132) And row = PayloadReader.ReadInt32(41136), InstanceHolder0562.Apply(InstanceHolder100.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41140))), PayloadReader.ReadInt32(41144))), "", PayloadReader.ReadInt32(41148) <> 0))) Then showEditor = PayloadReader.ReadInt32(41152) <> 0
                 End If
             ElseIf _currentIndex = PayloadReader.ReadInt32(41156) Then
                 ' Each check only assigns showEditor, so when several match, the last one decides.
-                If column = PayloadReader.ReadInt32(41160) And row = PayloadReader.ReadInt32(41164) Then If SentinelHolder008.Apply(ControlHandleProvider.Apply(InstanceHolder100.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), row)), column)))) > PayloadReader.ReadDouble(41168) Then showEditor = PayloadReader.ReadInt32(41176) <> 0
-                If (column = PayloadReader.ReadInt32(41180) Or column = PayloadReader.ReadInt32(41184)) And row > PayloadReader.ReadInt32(41188) And row < PayloadReader.ReadInt32(41192) Then If SentinelHolder008.Apply(ControlHandleProvider.Apply(InstanceHolder100.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), row)), PayloadReader.ReadInt32(41196))))) > PayloadReader.ReadDouble(41200) Then showEditor = PayloadReader.ReadInt32(41208) <> 0
+                If column = PayloadReader.ReadInt32(41160) And row = PayloadReader.ReadInt32(41164) Then If SentinelHolder008.Apply(ObjectValueGetter.Apply(InstanceHolder100.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), row)), column)))) > PayloadReader.ReadDouble(41168) Then showEditor = PayloadReader.ReadInt32(41176) <> 0
+                If (column = PayloadReader.ReadInt32(41180) Or column = PayloadReader.ReadInt32(41184)) And row > PayloadReader.ReadInt32(41188) And row < PayloadReader.ReadInt32(41192) Then If SentinelHolder008.Apply(ObjectValueGetter.Apply(InstanceHolder100.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), row)), PayloadReader.ReadInt32(41196))))) > PayloadReader.ReadDouble(41200) Then showEditor = PayloadReader.ReadInt32(41208) <> 0
                 ' Same column and row test as the line above, but this one reads a fixed cell
                 ' instead of the edited row.
-                If (column = PayloadReader.ReadInt32(41212) Or column = PayloadReader.ReadInt32(41216)) And row > PayloadReader.ReadInt32(41220) And row < PayloadReader.ReadInt32(41224) Then If SentinelHolder008.Apply(ControlHandleProvider.Apply(InstanceHolder100.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41228))), PayloadReader.ReadInt32(41232))))) > PayloadReader.ReadDouble(41236) Then showEditor = PayloadReader.ReadInt32(41244) <> 0
+                If (column = PayloadReader.ReadInt32(41212) Or column = PayloadReader.ReadInt32(41216)) And row > PayloadReader.ReadInt32(41220) And row < PayloadReader.ReadInt32(41224) Then If SentinelHolder008.Apply(ObjectValueGetter.Apply(InstanceHolder100.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41228))), PayloadReader.ReadInt32(41232))))) > PayloadReader.ReadDouble(41236) Then showEditor = PayloadReader.ReadInt32(41244) <> 0
             ElseIf _currentIndex = PayloadReader.ReadInt32(41248) Then
                 If column = PayloadReader.ReadInt32(41252) And row = PayloadReader.ReadInt32(41256) Then showEditor = PayloadReader.ReadInt32(41260) <> 0
             End If
@@ -101,7 +101,7 @@ Namespace Ventilation
                                 ' Only materials whose ReihenfolgeGeh equals the fixed value are
                                 ' listed. Each item joins WstNr, a resource separator and Bez.
                                 If If(AppState.FilteredMaterials(index).ReihenfolgeGeh = PayloadReader.ReadInt32(41336), 1, 0) = PayloadReader.ReadInt32(41340) Then
-                                    IntReader.Invoke(Sentinel0372.Invoke(comboEditor), HandleSlot012.Apply(AppState.FilteredMaterials(index).WstNr, TextResources.GetResource(1224), AppState.FilteredMaterials(index).Bez))
+                                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(comboEditor), HandleSlot012.Apply(AppState.FilteredMaterials(index).WstNr, TextResources.GetResource(1224), AppState.FilteredMaterials(index).Bez))
                                 End If
                             Next
                         Else
@@ -112,7 +112,7 @@ Namespace Ventilation
                                     ' material appears once even when several nozzles share it.
                                     For nozzleIndex As Integer = PayloadReader.ReadInt32(41368) To SentinelHolder141.Apply(AppState.Nozzles, PayloadReader.ReadInt32(41364)) Step PayloadReader.ReadInt32(41380)
                                         If SingletonHolder0102.Apply(AppState.FilteredMaterials(index).WstNr, AppState.Nozzles(nozzleIndex).Mat, PayloadReader.ReadInt32(41372) <> 0) = PayloadReader.ReadInt32(41376) Then
-                                            IntReader.Invoke(Sentinel0372.Invoke(comboEditor), HandleSlot012.Apply(AppState.FilteredMaterials(index).WstNr, TextResources.GetResource(1224), AppState.FilteredMaterials(index).Bez))
+                                            ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(comboEditor), HandleSlot012.Apply(AppState.FilteredMaterials(index).WstNr, TextResources.GetResource(1224), AppState.FilteredMaterials(index).Bez))
                                             Exit For
                                         End If
                                     Next
@@ -121,7 +121,7 @@ Namespace Ventilation
                                 ' Without the nozzle filter, every material left after the group
                                 ' filter is listed.
                                 For index = PayloadReader.ReadInt32(41392) To SentinelHolder141.Apply(AppState.FilteredMaterials, PayloadReader.ReadInt32(41388)) Step PayloadReader.ReadInt32(41396)
-                                    IntReader.Invoke(Sentinel0372.Invoke(comboEditor), HandleSlot012.Apply(AppState.FilteredMaterials(index).WstNr, TextResources.GetResource(1224), AppState.FilteredMaterials(index).Bez))
+                                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(comboEditor), HandleSlot012.Apply(AppState.FilteredMaterials(index).WstNr, TextResources.GetResource(1224), AppState.FilteredMaterials(index).Bez))
                                 Next
                             End If
                         End If
@@ -142,7 +142,7 @@ Namespace Ventilation
                                 ' entry is added only when its comparison with zero gives the
                                 ' required result.
                                 If If(DecimalComparer.Apply(Nutmeg.Apply(value, New Decimal(PayloadReader.ReadInt32(41428) * index)), Decimal.Zero) < PayloadReader.ReadInt32(41432), 1, 0) = PayloadReader.ReadInt32(41436) Then
-                                    IntReader.Invoke(Sentinel0372.Invoke(comboEditor), Nutmeg.Apply(value, New Decimal(PayloadReader.ReadInt32(41440) * index)))
+                                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(comboEditor), Nutmeg.Apply(value, New Decimal(PayloadReader.ReadInt32(41440) * index)))
                                 End If
                                 index += PayloadReader.ReadInt32(41444)
                             Loop While index <= PayloadReader.ReadInt32(41448)
@@ -157,7 +157,7 @@ Namespace Ventilation
                             ' multiplier.
                             Do
                                 If If(DecimalComparer.Apply(Nutmeg.Apply(value, New Decimal(PayloadReader.ReadInt32(41476) * index)), Decimal.Zero) < PayloadReader.ReadInt32(41480), 1, 0) = PayloadReader.ReadInt32(41484) Then
-                                    IntReader.Invoke(Sentinel0372.Invoke(comboEditor), Nutmeg.Apply(value, New Decimal(PayloadReader.ReadInt32(41488) * index)))
+                                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(comboEditor), Nutmeg.Apply(value, New Decimal(PayloadReader.ReadInt32(41488) * index)))
                                 End If
                                 index += PayloadReader.ReadInt32(41492)
                             Loop While index <= PayloadReader.ReadInt32(41496)
@@ -180,7 +180,7 @@ Namespace Ventilation
                             ' call are what the loop below lists.
                             InstanceHolder024.Invoke(impeller, value, AppState.CompareFan.Vorgabe.Ausführung.Doppelseitig, values, AppState.PathSettings)
                             For index = PayloadReader.ReadInt32(41532) To SentinelHolder141.Apply(values, PayloadReader.ReadInt32(41528)) Step PayloadReader.ReadInt32(41536)
-                                IntReader.Invoke(Sentinel0372.Invoke(comboEditor), values(index))
+                                ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(comboEditor), values(index))
                             Next
                         Else
                             If _currentIndex = PayloadReader.ReadInt32(41540) And row = PayloadReader.ReadInt32(41544) Then
@@ -189,14 +189,14 @@ Namespace Ventilation
                                     ' For keeps each price to a single entry.
                                     For nozzleIndex As Integer = PayloadReader.ReadInt32(41560) To SentinelHolder141.Apply(AppState.Nozzles, PayloadReader.ReadInt32(41556)) Step PayloadReader.ReadInt32(41568)
                                         If DecimalComparer.Apply(AppState.Prices(index), AppState.Nozzles(nozzleIndex).s) = PayloadReader.ReadInt32(41564) Then
-                                            IntReader.Invoke(Sentinel0372.Invoke(comboEditor), AppState.Prices(index))
+                                            ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(comboEditor), AppState.Prices(index))
                                             Exit For
                                         End If
                                     Next
                                 Next
                             Else
                                 For index = PayloadReader.ReadInt32(41580) To SentinelHolder141.Apply(AppState.Prices, PayloadReader.ReadInt32(41576)) Step PayloadReader.ReadInt32(41584)
-                                    IntReader.Invoke(Sentinel0372.Invoke(comboEditor), AppState.Prices(index))
+                                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(comboEditor), AppState.Prices(index))
                                 Next
                             End If
                         End If
@@ -209,7 +209,7 @@ Namespace Ventilation
                     WidthSetter.Invoke(comboEditor, cellWidth)
                     DualHolder01.Invoke(comboEditor, cellHeight)
                     InstanceHolder50.Invoke(comboEditor, StringConvert.Apply(InstanceHolder100.Invoke(Sentinel0042.Invoke(SentinelHolder051.Invoke(Me)))))
-                    If SingletonHolder0102.Apply(AkzConverter.Invoke(comboEditor), "", PayloadReader.ReadInt32(41588) <> 0) = PayloadReader.ReadInt32(41592) Then
+                    If SingletonHolder0102.Apply(ControlTextReader.Invoke(comboEditor), "", PayloadReader.ReadInt32(41588) <> 0) = PayloadReader.ReadInt32(41592) Then
                         Try
                             ' Any exception from this call is swallowed, and the editor is still
                             ' sized and shown.

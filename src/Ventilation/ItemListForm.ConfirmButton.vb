@@ -17,7 +17,7 @@ Partial Class ItemListForm
         If AppState.LoadSucceeded Then
             ' When this check succeeds, the user gets a message and proceed comes from stored data
             ' instead of LoadProjectData.
-            If EmptyCheck.Invoke(Aspen2.Invoke(AppState.ShowPreview, InstanceHolder0562.Invoke(PasswordBytesGetter.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(42004)), TextResources.GetResource(6617)), AppState.CurrentUserData.Benutzername, CBool(PayloadReader.ReadInt32(42008))))) Then
+            If BooleanConverter.Invoke(Aspen2.Invoke(AppState.ShowPreview, InstanceHolder0562.Invoke(RowValueReader.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(42004)), TextResources.GetResource(6617)), AppState.CurrentUserData.Benutzername, CBool(PayloadReader.ReadInt32(42008))))) Then
                 OnyxBeacon.Invoke(TextResources.GetResource(22332), CType(PayloadReader.ReadInt32(42012), MsgBoxStyle), TextResources.GetResource(11345))
                 proceed = CBool(PayloadReader.ReadInt32(42016))
             Else
@@ -108,24 +108,24 @@ Partial Class ItemListForm
                             ' Not (x <= limit) is also True when x is NaN. A box that reads as NaN
                             ' therefore gets its value rewritten from the stored dimension.
                             If If(Not (InstanceHolder1292.Invoke(ControlHost.Execute(OnyxAnchor.Execute(Me))) <= PayloadReader.ReadDouble(42256)), 1, 0) = PayloadReader.ReadInt32(42264) Then
-                                HandleSlot139.Execute(OnyxAnchor.Execute(Me), DecimalScaler.Invoke(Sentinel0454.Invoke(.D1s, CDec(PayloadReader.ReadInt32(42268)))))
+                                HandleSlot139.Execute(OnyxAnchor.Execute(Me), DecimalToText.Invoke(Sentinel0454.Invoke(.D1s, CDec(PayloadReader.ReadInt32(42268)))))
                             End If
-                            If If(Not (InstanceHolder1292.Invoke(ControlHost.Execute(UnitOf.Execute(Me))) <= PayloadReader.ReadDouble(42272)), 1, 0) = PayloadReader.ReadInt32(42280) Then
-                                HandleSlot139.Execute(UnitOf.Execute(Me), DecimalScaler.Invoke(Sentinel0454.Invoke(.D2s, CDec(PayloadReader.ReadInt32(42284)))))
+                            If If(Not (InstanceHolder1292.Invoke(ControlHost.Execute(TxtLrd2sAccessor.Execute(Me))) <= PayloadReader.ReadDouble(42272)), 1, 0) = PayloadReader.ReadInt32(42280) Then
+                                HandleSlot139.Execute(TxtLrd2sAccessor.Execute(Me), DecimalToText.Invoke(Sentinel0454.Invoke(.D2s, CDec(PayloadReader.ReadInt32(42284)))))
                             End If
                             If If(Not (InstanceHolder1292.Invoke(ControlHost.Execute(CedarVault.Execute(Me))) <= PayloadReader.ReadDouble(42288)), 1, 0) = PayloadReader.ReadInt32(42296) Then
-                                HandleSlot139.Execute(CedarVault.Execute(Me), DecimalScaler.Invoke(Sentinel0454.Invoke(.b1, CDec(PayloadReader.ReadInt32(42300)))))
+                                HandleSlot139.Execute(CedarVault.Execute(Me), DecimalToText.Invoke(Sentinel0454.Invoke(.b1, CDec(PayloadReader.ReadInt32(42300)))))
                             End If
                             If If(Not (InstanceHolder1292.Invoke(ControlHost.Execute(SingletonHolder001.Execute(Me))) <= PayloadReader.ReadDouble(42304)), 1, 0) = PayloadReader.ReadInt32(42312) Then
-                                HandleSlot139.Execute(SingletonHolder001.Execute(Me), DecimalScaler.Invoke(Sentinel0454.Invoke(.b2, CDec(PayloadReader.ReadInt32(42316)))))
+                                HandleSlot139.Execute(SingletonHolder001.Execute(Me), DecimalToText.Invoke(Sentinel0454.Invoke(.b2, CDec(PayloadReader.ReadInt32(42316)))))
                             End If
                             ' This uses Or rather than OrElse, so all four comparisons run every
                             ' time. If any box differs from its stored dimension, all four
                             ' dimensions are read back from the boxes, not only the one that
                             ' changed.
-                            If DecimalComparer.Invoke(SelfHolder113.Invoke(ControlHost.Execute(OnyxAnchor.Execute(Me))), Sentinel0454.Invoke(.D1s, CDec(PayloadReader.ReadInt32(42320)))) <> 0 Or DecimalComparer.Invoke(SelfHolder113.Invoke(ControlHost.Execute(UnitOf.Execute(Me))), Sentinel0454.Invoke(.D2s, CDec(PayloadReader.ReadInt32(42328)))) <> 0 Or DecimalComparer.Invoke(SelfHolder113.Invoke(ControlHost.Execute(CedarVault.Execute(Me))), Sentinel0454.Invoke(.b1, CDec(PayloadReader.ReadInt32(42336)))) <> 0 Or DecimalComparer.Invoke(SelfHolder113.Invoke(ControlHost.Execute(SingletonHolder001.Execute(Me))), Sentinel0454.Invoke(.b2, CDec(PayloadReader.ReadInt32(42344)))) <> 0 Then
+                            If DecimalComparer.Invoke(SelfHolder113.Invoke(ControlHost.Execute(OnyxAnchor.Execute(Me))), Sentinel0454.Invoke(.D1s, CDec(PayloadReader.ReadInt32(42320)))) <> 0 Or DecimalComparer.Invoke(SelfHolder113.Invoke(ControlHost.Execute(TxtLrd2sAccessor.Execute(Me))), Sentinel0454.Invoke(.D2s, CDec(PayloadReader.ReadInt32(42328)))) <> 0 Or DecimalComparer.Invoke(SelfHolder113.Invoke(ControlHost.Execute(CedarVault.Execute(Me))), Sentinel0454.Invoke(.b1, CDec(PayloadReader.ReadInt32(42336)))) <> 0 Or DecimalComparer.Invoke(SelfHolder113.Invoke(ControlHost.Execute(SingletonHolder001.Execute(Me))), Sentinel0454.Invoke(.b2, CDec(PayloadReader.ReadInt32(42344)))) <> 0 Then
                                 .D1s = CDec(InstanceHolder452.Invoke(ControlHost.Execute(OnyxAnchor.Execute(Me))) / PayloadReader.ReadSingle(42352))
-                                .D2s = CDec(InstanceHolder452.Invoke(ControlHost.Execute(UnitOf.Execute(Me))) / PayloadReader.ReadSingle(42356))
+                                .D2s = CDec(InstanceHolder452.Invoke(ControlHost.Execute(TxtLrd2sAccessor.Execute(Me))) / PayloadReader.ReadSingle(42356))
                                 .b1 = CDec(InstanceHolder452.Invoke(ControlHost.Execute(CedarVault.Execute(Me))) / PayloadReader.ReadSingle(42360))
                                 .b2 = CDec(InstanceHolder452.Invoke(ControlHost.Execute(SingletonHolder001.Execute(Me))) / PayloadReader.ReadSingle(42364))
                                 _checkStates(PayloadReader.ReadInt32(42368)) = CBool(PayloadReader.ReadInt32(42372))

@@ -9,9 +9,9 @@ Partial Class ItemListForm
     ''' </summary>
     Public Sub LoadSelection(ByVal bauform As String)
         Call InstanceHolder0832.Invoke(Sentinel0372.Invoke(InstanceHolder0032.Invoke(Me)))
-        Dim LBA As Integer = IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder0032.Invoke(Me)), TextResources.GetResource(22126))
-        Dim ZÄhler As Integer = IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder0032.Invoke(Me)), TextResources.GetResource(10270))
-        IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder0032.Invoke(Me)), TextResources.GetResource(10283))
+        Dim LBA As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder0032.Invoke(Me)), TextResources.GetResource(22126))
+        Dim ZÄhler As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder0032.Invoke(Me)), TextResources.GetResource(10270))
+        ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder0032.Invoke(Me)), TextResources.GetResource(10283))
         InstanceHolder1142.Invoke(InstanceHolder0032.Invoke(Me), PayloadReader.ReadInt32(39252))
         FormRefresher.Invoke(InstanceHolder0032.Invoke(Me))
         InstanceHolder0832.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)))
@@ -21,21 +21,21 @@ Partial Class ItemListForm
         If SingletonHolder0102.Execute(Sentinel053.Execute(bauform, PayloadReader.ReadInt32(39256)), TextResources.GetResource(10296), PayloadReader.ReadInt32(39260) <> 0) = PayloadReader.ReadInt32(39264) Or
            SingletonHolder0102.Execute(Sentinel053.Execute(bauform, PayloadReader.ReadInt32(39268)), TextResources.GetResource(7453), PayloadReader.ReadInt32(39272) <> 0) = PayloadReader.ReadInt32(39276) Or
            SingletonHolder0102.Execute(Sentinel053.Execute(bauform, PayloadReader.ReadInt32(39280)), TextResources.GetResource(3311), PayloadReader.ReadInt32(39284) <> 0) = PayloadReader.ReadInt32(39288) Then
-            IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(22126))
-            IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10299))
-            Dim IHAhöhe As Integer = IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10312))
-            Dim IHAbreite As Integer = IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10327))
-            Dim IHATiefe As Integer = IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10342))
-            Dim AHAhöhe As Integer = IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10357))
-            Dim AHAbreite As Integer = IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10372))
+            ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(22126))
+            ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10299))
+            Dim IHAhöhe As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10312))
+            Dim IHAbreite As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10327))
+            Dim IHATiefe As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10342))
+            Dim AHAhöhe As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10357))
+            Dim AHAbreite As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10372))
         Else
-            Dim IHAhöhe As Integer = IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(22126))
-            Dim IHAbreite As Integer = IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10299))
-            Dim IHATiefe As Integer = IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10387))
-            Dim AHAhöhe As Integer = IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10402))
-            Dim AHAbreite As Integer = IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10417))
-            IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10432))
-            IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10447))
+            Dim IHAhöhe As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(22126))
+            Dim IHAbreite As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10299))
+            Dim IHATiefe As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10387))
+            Dim AHAhöhe As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10402))
+            Dim AHAbreite As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10417))
+            ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10432))
+            ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder242.Invoke(Me)), TextResources.GetResource(10447))
         End If
         InstanceHolder1142.Invoke(InstanceHolder242.Invoke(Me), PayloadReader.ReadInt32(39292))
         'Tabellenköpfe erzeugen:
@@ -65,8 +65,8 @@ Partial Class ItemListForm
                 If If(Einzel, 1, 0) = PayloadReader.ReadInt32(39336) Then
                     ' Both header lists are filled together so that positions in one match
                     ' positions in the other.
-                    IntReader.Invoke(Sentinel0372.Invoke(Sentinel1102.Invoke(Me)), AppState.ControlCodes(i).AKZ3)
-                    IntReader.Invoke(Sentinel0372.Invoke(Orchid2.Invoke(Me)), AppState.ControlCodes(i).AKZ3)
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(Sentinel1102.Invoke(Me)), AppState.ControlCodes(i).AKZ3)
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(Orchid2.Invoke(Me)), AppState.ControlCodes(i).AKZ3)
                 End If
             End If
         Next
@@ -82,12 +82,12 @@ Partial Class ItemListForm
         Dim AuftraggLast As String = StringConvert.Execute(Sentinel0312.Invoke(ClientFieldHolder.Invoke(Me)))
         ' This leaves only two possible states for the filter in the next loop: resource 22135 or
         ' an empty string.
-        If StringComparer.Execute(AuftraggLast, TextResources.GetResource(22135), CType(PayloadReader.ReadInt32(39368), Microsoft.VisualBasic.CompareMethod)) > PayloadReader.ReadInt32(39372) Then
+        If TextPositionFinder.Execute(AuftraggLast, TextResources.GetResource(22135), CType(PayloadReader.ReadInt32(39368), Microsoft.VisualBasic.CompareMethod)) > PayloadReader.ReadInt32(39372) Then
             AuftraggLast = TextResources.GetResource(22135)
         Else
             AuftraggLast = ""
         End If
-        ' If an error happens here, it is passed to Lantern and Sentinel0833 is called. The method
+        ' If an error happens here, it is passed to ProjectErrorSetter and Sentinel0833 is called. The method
         ' then carries on, and the list keeps any entries added before the error.
         Try
             With AppState.ExecutionList
@@ -101,17 +101,17 @@ Partial Class ItemListForm
                     ' operator short-circuits, so all four comparisons run and .LBA(i) is compared
                     ' twice on every pass.
                     If SingletonHolder0102.Execute(AuftraggLast, TextResources.GetResource(22135), PayloadReader.ReadInt32(39384) <> 0) = PayloadReader.ReadInt32(39388) And
-                                StringComparer.Execute(.LBA(i), TextResources.GetResource(22135), CType(PayloadReader.ReadInt32(39392), Microsoft.VisualBasic.CompareMethod)) > PayloadReader.ReadInt32(39396) Or
+                                TextPositionFinder.Execute(.LBA(i), TextResources.GetResource(22135), CType(PayloadReader.ReadInt32(39392), Microsoft.VisualBasic.CompareMethod)) > PayloadReader.ReadInt32(39396) Or
                         SingletonHolder0102.Execute(AuftraggLast, "", PayloadReader.ReadInt32(39400) <> 0) = PayloadReader.ReadInt32(39404) And
-                                StringComparer.Execute(.LBA(i), TextResources.GetResource(22135), CType(PayloadReader.ReadInt32(39408), Microsoft.VisualBasic.CompareMethod)) = PayloadReader.ReadInt32(39412) Then
-                        IntReader.Invoke(Sentinel0372.Invoke(SentinelHolder103.Invoke(Me)), .LBA(i))
+                                TextPositionFinder.Execute(.LBA(i), TextResources.GetResource(22135), CType(PayloadReader.ReadInt32(39408), Microsoft.VisualBasic.CompareMethod)) = PayloadReader.ReadInt32(39412) Then
+                        ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SentinelHolder103.Invoke(Me)), .LBA(i))
                     End If
                     i = i + PayloadReader.ReadInt32(39416)
                 Loop
                 InstanceHolder1142.Invoke(SentinelHolder103.Invoke(Me), PayloadReader.ReadInt32(39420))
             End With
         Catch ex As Exception
-            Lantern.Execute(ex)
+            ProjectErrorSetter.Execute(ex)
             Dim s As Exception = ex
             Call Sentinel0833.Execute()
         End Try
@@ -211,14 +211,14 @@ Partial Class ItemListForm
                     If Sentinel065.Execute(.AK_Nr, i, PayloadReader.ReadInt32(39724)) = PayloadReader.ReadInt32(39728) And
                             If(SentinelHolder030.Invoke(HandleSlot119.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(39732) Or
                        Sentinel065.Execute(.AK_Nr, i, PayloadReader.ReadInt32(39736)) = PayloadReader.ReadInt32(39740) And SentinelHolder030.Invoke(HandleSlot119.Invoke(Me)) Then
-                        Dim Text As Integer = IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0792.Invoke(Me)), Sentinel065.Execute(.AK_Nr, i, PayloadReader.ReadInt32(39744)))
+                        Dim Text As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0792.Invoke(Me)), Sentinel065.Execute(.AK_Nr, i, PayloadReader.ReadInt32(39744)))
                     End If
                     i = i + PayloadReader.ReadInt32(39748)
                 Loop
                 InstanceHolder1142.Invoke(SingletonHolder0792.Invoke(Me), PayloadReader.ReadInt32(39752))
             End With
         Catch ex As Exception
-            Lantern.Execute(ex)
+            ProjectErrorSetter.Execute(ex)
             Dim s As Exception = ex
             Call Sentinel0833.Execute()
         End Try
@@ -228,11 +228,11 @@ Partial Class ItemListForm
         If SingletonHolder0102.Execute(AuftraggLast, TextResources.GetResource(10263), PayloadReader.ReadInt32(39756) <> 0) = PayloadReader.ReadInt32(39760) Or
                     SingletonHolder0102.Execute(AuftraggLast, TextResources.GetResource(10256), PayloadReader.ReadInt32(39764) <> 0) = PayloadReader.ReadInt32(39768) Then
             ' If setting the picture fails, JasperAnchor gets the InstanceHolder1142 call instead
-            ' and the error is passed on to Lantern and Sentinel0833.
+            ' and the error is passed on to ProjectErrorSetter and Sentinel0833.
             Try
                 InstanceHolder50.Invoke(JasperAnchor.Invoke(Me), TextResources.GetResource(12523))
             Catch ex As Exception
-                Lantern.Execute(ex)
+                ProjectErrorSetter.Execute(ex)
                 Dim s As Exception = ex
                 InstanceHolder1142.Invoke(JasperAnchor.Invoke(Me), PayloadReader.ReadInt32(39772))
                 Call Sentinel0833.Execute()

@@ -76,8 +76,8 @@ Partial Friend Class ItemListForm
             ' When the comparison result exceeds the threshold, only part of the user text is
             ' kept, with its length taken as the full length minus that result. Otherwise the
             ' whole user text is used.
-            If StringComparer.Invoke(UserText.Apply(My.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(43396), CompareMethod)) > PayloadReader.ReadInt32(43400) Then
-                s_Datum = Sentinel053.Invoke(UserText.Apply(My.User), SingletonHolder1232.Invoke(UserText.Apply(My.User)) - StringComparer.Invoke(UserText.Apply(My.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(43404), CompareMethod)))
+            If TextPositionFinder.Invoke(UserText.Apply(My.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(43396), CompareMethod)) > PayloadReader.ReadInt32(43400) Then
+                s_Datum = Sentinel053.Invoke(UserText.Apply(My.User), SingletonHolder1232.Invoke(UserText.Apply(My.User)) - TextPositionFinder.Invoke(UserText.Apply(My.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(43404), CompareMethod)))
             Else
                 s_Datum = UserText.Apply(My.User)
             End If
@@ -159,14 +159,14 @@ Partial Friend Class ItemListForm
     Private Sub OnFirstCheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If BoolValueReader.Apply(Sentinel052.Apply(Me)) Then
             SentinelHolder111.Apply(OnyxAnchor.Apply(Me), PayloadReader.ReadInt32(43524) <> 0)
-            SentinelHolder111.Apply(UnitOf.Apply(Me), PayloadReader.ReadInt32(43528) <> 0)
+            SentinelHolder111.Apply(TxtLrd2sAccessor.Apply(Me), PayloadReader.ReadInt32(43528) <> 0)
         End If
     End Sub
 
     Private Sub OnSecondCheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If BoolValueReader.Apply(Gulf.Apply(Me)) Then
             SentinelHolder111.Apply(OnyxAnchor.Apply(Me), PayloadReader.ReadInt32(43532) <> 0)
-            SentinelHolder111.Apply(UnitOf.Apply(Me), PayloadReader.ReadInt32(43536) <> 0)
+            SentinelHolder111.Apply(TxtLrd2sAccessor.Apply(Me), PayloadReader.ReadInt32(43536) <> 0)
         End If
     End Sub
 End Class

@@ -20,7 +20,7 @@ Partial Friend Class ItemListForm
 		ApplyResources()
 		
 		' user rights
-		ControlChecker.Invoke(MenuAccessor.Invoke(Me), AppState.CurrentUserData.UserRechte(PayloadReader.ReadInt32(37724)))
+		ControlChecker.Invoke(CheckBox16Accessor.Invoke(Me), AppState.CurrentUserData.UserRechte(PayloadReader.ReadInt32(37724)))
 		ControlChecker.Invoke(InstanceHolder087.Invoke(Me), AppState.CurrentUserData.UserRechte(PayloadReader.ReadInt32(37728)))
 		ControlChecker.Invoke(IrisLantern.Invoke(Me), AppState.CurrentUserData.UserRechte(PayloadReader.ReadInt32(37732)))
 		ControlChecker.Invoke(Eaves.Invoke(Me), AppState.CurrentUserData.UserRechte(PayloadReader.ReadInt32(37736)))
@@ -112,7 +112,7 @@ Partial Friend Class ItemListForm
 		' margin. The next line subtracts the same sum, so change the two together.
 		LeftSetter.Invoke(_calculator, CInt(SingletonHolder1222.GetValue(SingletonHolder0992.Invoke(Sentinel0543.Invoke(Me)) + SingletonHolder0412.Invoke(Sentinel0543.Invoke(Me)) + PayloadReader.ReadSingle(37860) * AppState.ReferenceHeight)))
 		WidthSetter.Invoke(_calculator, CInt(SingletonHolder1222.GetValue(SingletonHolder0992.Invoke(Sentinel072.Invoke(Me)) - (SingletonHolder0992.Invoke(Sentinel0543.Invoke(Me)) + SingletonHolder0412.Invoke(Sentinel0543.Invoke(Me)) + PayloadReader.ReadSingle(37864) * AppState.ReferenceHeight))))
-		DualHolder01.Invoke(_calculator, CInt(SingletonHolder1222.GetValue(Fennel2.Invoke(MenuAccessor.Invoke(Me)) - PayloadReader.ReadSingle(37868) * AppState.ReferenceHeight)))
+		DualHolder01.Invoke(_calculator, CInt(SingletonHolder1222.GetValue(Fennel2.Invoke(CheckBox16Accessor.Invoke(Me)) - PayloadReader.ReadSingle(37868) * AppState.ReferenceHeight)))
 		
 		Dim listPage As System.Windows.Forms.TabPage = Sentinel0854.Invoke(Me)
 		Sentinel0503.Invoke(Sentinel0872.Invoke(listPage), _list)
@@ -142,9 +142,9 @@ Partial Friend Class ItemListForm
 		' This is the same test that skips the compare step earlier. The saved selection is
 		' reloaded and these controls are toggled only in that case.
 		If SingletonHolder0102.GetValue(AppState.SpecificationList(PayloadReader.ReadInt32(37892)).BAUREIHE, TextResources.GetResource(6226), PayloadReader.ReadInt32(37896) <> 0) = PayloadReader.ReadInt32(37900) And AppState.FanList.NVent = PayloadReader.ReadInt32(37904) Then
-			LoadSelection(AkzConverter.Invoke(SelectionAccessor.Invoke(Me)))
+			LoadSelection(ControlTextReader.Invoke(SelectionAccessor.Invoke(Me)))
 			SingletonHolder1262.Invoke(SelfHolder063.Invoke(Me), PayloadReader.ReadInt32(37908) <> 0)
-			SingletonHolder1262.Invoke(MenuAccessor.Invoke(Me), PayloadReader.ReadInt32(37912) <> 0)
+			SingletonHolder1262.Invoke(CheckBox16Accessor.Invoke(Me), PayloadReader.ReadInt32(37912) <> 0)
 			SingletonHolder1262.Invoke(InstanceHolder087.Invoke(Me), PayloadReader.ReadInt32(37916) <> 0)
 		End If
 	End Sub

@@ -17,18 +17,18 @@ Partial Class ItemListForm
         Dim cb As ComboBox = Sentinel0024.Invoke(Me)
         ' Nothing is written unless this check on the combo box passes.
         If SelfHolder064.Invoke(cb) Then
-            InstanceHolder120.Invoke(Sentinel0042.Invoke(SentinelHolder051.Invoke(Me)), AkzConverter.Invoke(cb))
+            InstanceHolder120.Invoke(Sentinel0042.Invoke(SentinelHolder051.Invoke(Me)), ControlTextReader.Invoke(cb))
             ' VB's And does not short-circuit, so all three conditions are evaluated even when the
             ' index does not match.
             If _currentIndex = PayloadReader.ReadInt32(41612) And SingletonHolder035.Invoke(Sentinel0042.Invoke(SentinelHolder051.Invoke(Me))) = PayloadReader.ReadInt32(41616) And SingletonHolder094.Invoke(Sentinel0042.Invoke(SentinelHolder051.Invoke(Me))) = PayloadReader.ReadInt32(41620) Then
                 ' Only when all three match is the same value also copied into these six further
                 ' entries.
-                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41624))), PayloadReader.ReadInt32(41628)), AkzConverter.Invoke(cb))
-                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41632))), PayloadReader.ReadInt32(41636)), AkzConverter.Invoke(cb))
-                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41640))), PayloadReader.ReadInt32(41644)), AkzConverter.Invoke(cb))
-                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41648))), PayloadReader.ReadInt32(41652)), AkzConverter.Invoke(cb))
-                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41656))), PayloadReader.ReadInt32(41660)), AkzConverter.Invoke(cb))
-                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41664))), PayloadReader.ReadInt32(41668)), AkzConverter.Invoke(cb))
+                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41624))), PayloadReader.ReadInt32(41628)), ControlTextReader.Invoke(cb))
+                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41632))), PayloadReader.ReadInt32(41636)), ControlTextReader.Invoke(cb))
+                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41640))), PayloadReader.ReadInt32(41644)), ControlTextReader.Invoke(cb))
+                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41648))), PayloadReader.ReadInt32(41652)), ControlTextReader.Invoke(cb))
+                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41656))), PayloadReader.ReadInt32(41660)), ControlTextReader.Invoke(cb))
+                InstanceHolder120.Invoke(Sentinel098.Invoke(SingletonHolder1092.Invoke(HandleSlot048.Invoke(Sentinel0812.Invoke(SentinelHolder051.Invoke(Me)), PayloadReader.ReadInt32(41664))), PayloadReader.ReadInt32(41668)), ControlTextReader.Invoke(cb))
             End If
             ' The field state is set only after the value has been written.
             Hub.Invoke(cb, PayloadReader.ReadInt32(41672) <> 0)

@@ -7,7 +7,7 @@ Partial Friend Class ItemListForm
     ''' here needs a line in each branch.
     ''' </summary>
     Private Sub ApplyAccessState(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If SingletonHolder0102.Execute(Jigsaw.Execute(AkzConverter.Invoke(Sentinel1444.Invoke(Me)), PayloadReader.ReadInt32(37924)), TextResources.GetResource(13420), PayloadReader.ReadInt32(37928) <> 0) = PayloadReader.ReadInt32(37932) Then
+        If SingletonHolder0102.Execute(Jigsaw.Execute(ControlTextReader.Invoke(Sentinel1444.Invoke(Me)), PayloadReader.ReadInt32(37924)), TextResources.GetResource(13420), PayloadReader.ReadInt32(37928) <> 0) = PayloadReader.ReadInt32(37932) Then
             ControlChecker.Invoke(SentinelHolder058.Invoke(Me), PayloadReader.ReadInt32(37936) <> 0)
             ControlChecker.Invoke(SecondCheckBoxRef.Invoke(Me), PayloadReader.ReadInt32(37940) <> 0)
             ControlChecker.Invoke(BasaltLedger.Invoke(Me), PayloadReader.ReadInt32(37944) <> 0)
@@ -48,17 +48,17 @@ Partial Friend Class ItemListForm
     Private Sub RefreshActionButtons(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Or does not short-circuit in Visual Basic, so all three comparisons run on every call,
         ' even after one has matched.
-        If SingletonHolder0102.Execute(AkzConverter.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(13497), PayloadReader.ReadInt32(38004) <> 0) = PayloadReader.ReadInt32(38008) Or SingletonHolder0102.Execute(AkzConverter.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(13550), PayloadReader.ReadInt32(38012) <> 0) = PayloadReader.ReadInt32(38016) Or SingletonHolder0102.Execute(AkzConverter.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(13537), PayloadReader.ReadInt32(38020) <> 0) = PayloadReader.ReadInt32(38024) Then
+        If SingletonHolder0102.Execute(ControlTextReader.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(13497), PayloadReader.ReadInt32(38004) <> 0) = PayloadReader.ReadInt32(38008) Or SingletonHolder0102.Execute(ControlTextReader.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(13550), PayloadReader.ReadInt32(38012) <> 0) = PayloadReader.ReadInt32(38016) Or SingletonHolder0102.Execute(ControlTextReader.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(13537), PayloadReader.ReadInt32(38020) <> 0) = PayloadReader.ReadInt32(38024) Then
             Hub.Invoke(DriftBeacon.Invoke(Me), PayloadReader.ReadInt32(38028) <> 0)
-            Hub.Invoke(SecondButtonRef.Invoke(Me), PayloadReader.ReadInt32(38032) <> 0)
-            Hub.Invoke(ThirdButtonRef.Invoke(Me), PayloadReader.ReadInt32(38036) <> 0)
+            Hub.Invoke(Label16Accessor.Invoke(Me), PayloadReader.ReadInt32(38032) <> 0)
+            Hub.Invoke(Label17Accessor.Invoke(Me), PayloadReader.ReadInt32(38036) <> 0)
             Hub.Invoke(InstanceHolder432.Invoke(Me), PayloadReader.ReadInt32(38040) <> 0)
             Hub.Invoke(InstanceHolder87.Invoke(Me), PayloadReader.ReadInt32(38044) <> 0)
             Hub.Invoke(Sentinel0034.Invoke(Me), PayloadReader.ReadInt32(38048) <> 0)
             HandleSlot139.Invoke(InstanceHolder432.Invoke(Me), SingletonHolder133.Execute(PayloadReader.ReadInt32(38052)))
             ' Resource 13537 is also one of the three outer tests. This inner check therefore only
             ' picks the caption and check value once the outer condition already holds.
-            If SingletonHolder0102.Execute(AkzConverter.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(13537), PayloadReader.ReadInt32(38056) <> 0) = PayloadReader.ReadInt32(38060) Then
+            If SingletonHolder0102.Execute(ControlTextReader.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(13537), PayloadReader.ReadInt32(38056) <> 0) = PayloadReader.ReadInt32(38060) Then
                 HandleSlot139.Invoke(InstanceHolder87.Invoke(Me), TextResources.GetResource(13510))
                 ControlChecker.Invoke(InstanceHolder87.Invoke(Me), PayloadReader.ReadInt32(38064) <> 0)
             Else
@@ -68,7 +68,7 @@ Partial Friend Class ItemListForm
             HandleSlot139.Invoke(Sentinel0034.Invoke(Me), SingletonHolder133.Execute(PayloadReader.ReadInt32(38076)))
             ' These two tests are a subset of the outer three. The remaining outer case (13497)
             ' always reaches the Else here.
-            If SingletonHolder0102.Execute(AkzConverter.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(13550), PayloadReader.ReadInt32(38080) <> 0) = PayloadReader.ReadInt32(38084) Or SingletonHolder0102.Execute(AkzConverter.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(13537), PayloadReader.ReadInt32(38088) <> 0) = PayloadReader.ReadInt32(38092) Then
+            If SingletonHolder0102.Execute(ControlTextReader.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(13550), PayloadReader.ReadInt32(38080) <> 0) = PayloadReader.ReadInt32(38084) Or SingletonHolder0102.Execute(ControlTextReader.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(13537), PayloadReader.ReadInt32(38088) <> 0) = PayloadReader.ReadInt32(38092) Then
                 Hub.Invoke(InstanceHolder092.Invoke(Me), PayloadReader.ReadInt32(38096) <> 0)
                 SingletonHolder1262.Invoke(InstanceHolder092.Invoke(Me), PayloadReader.ReadInt32(38100) <> 0)
             Else
@@ -79,8 +79,8 @@ Partial Friend Class ItemListForm
             ' This branch sets values on the buttons but assigns no captions. Captions keep
             ' whatever was last written by the other branch.
             Hub.Invoke(DriftBeacon.Invoke(Me), PayloadReader.ReadInt32(38112) <> 0)
-            Hub.Invoke(SecondButtonRef.Invoke(Me), PayloadReader.ReadInt32(38116) <> 0)
-            Hub.Invoke(ThirdButtonRef.Invoke(Me), PayloadReader.ReadInt32(38120) <> 0)
+            Hub.Invoke(Label16Accessor.Invoke(Me), PayloadReader.ReadInt32(38116) <> 0)
+            Hub.Invoke(Label17Accessor.Invoke(Me), PayloadReader.ReadInt32(38120) <> 0)
             Hub.Invoke(InstanceHolder432.Invoke(Me), PayloadReader.ReadInt32(38124) <> 0)
             Hub.Invoke(InstanceHolder87.Invoke(Me), PayloadReader.ReadInt32(38128) <> 0)
             Hub.Invoke(Sentinel0034.Invoke(Me), PayloadReader.ReadInt32(38132) <> 0)
@@ -93,24 +93,24 @@ Partial Friend Class ItemListForm
             ' The tests are tried in order and the first match wins. The third and fourth compare
             ' the value after Jigsaw.Execute rather than the raw value, so reordering can change
             ' which branch runs.
-            If SingletonHolder0102.Execute(AkzConverter.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(21633), PayloadReader.ReadInt32(38148) <> 0) = PayloadReader.ReadInt32(38152) Then
+            If SingletonHolder0102.Execute(ControlTextReader.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(21633), PayloadReader.ReadInt32(38148) <> 0) = PayloadReader.ReadInt32(38152) Then
                 ' Any exception from this call is caught and discarded, so a failure here is never
                 ' reported.
                 Try
                     InstanceHolder50.Invoke(Iris2.Invoke(Me), TextResources.GetResource(21646))
                 Catch ex As Exception
                 End Try
-            ElseIf SingletonHolder0102.Execute(AkzConverter.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(21661), PayloadReader.ReadInt32(38156) <> 0) = PayloadReader.ReadInt32(38160) Then
+            ElseIf SingletonHolder0102.Execute(ControlTextReader.Invoke(InstanceHolder047.Invoke(Me)), TextResources.GetResource(21661), PayloadReader.ReadInt32(38156) <> 0) = PayloadReader.ReadInt32(38160) Then
                 Try
                     InstanceHolder50.Invoke(Iris2.Invoke(Me), TextResources.GetResource(21678))
                 Catch ex As Exception
                 End Try
-            ElseIf SingletonHolder0102.Execute(Jigsaw.Execute(AkzConverter.Invoke(InstanceHolder047.Invoke(Me)), PayloadReader.ReadInt32(38164)), TextResources.GetResource(21689), PayloadReader.ReadInt32(38168) <> 0) = PayloadReader.ReadInt32(38172) Then
+            ElseIf SingletonHolder0102.Execute(Jigsaw.Execute(ControlTextReader.Invoke(InstanceHolder047.Invoke(Me)), PayloadReader.ReadInt32(38164)), TextResources.GetResource(21689), PayloadReader.ReadInt32(38168) <> 0) = PayloadReader.ReadInt32(38172) Then
                 Try
                     InstanceHolder50.Invoke(Iris2.Invoke(Me), TextResources.GetResource(21698))
                 Catch ex As Exception
                 End Try
-            ElseIf SingletonHolder0102.Execute(Jigsaw.Execute(AkzConverter.Invoke(InstanceHolder047.Invoke(Me)), PayloadReader.ReadInt32(38176)), TextResources.GetResource(21713), PayloadReader.ReadInt32(38180) <> 0) = PayloadReader.ReadInt32(38184) Then
+            ElseIf SingletonHolder0102.Execute(Jigsaw.Execute(ControlTextReader.Invoke(InstanceHolder047.Invoke(Me)), PayloadReader.ReadInt32(38176)), TextResources.GetResource(21713), PayloadReader.ReadInt32(38180) <> 0) = PayloadReader.ReadInt32(38184) Then
                 Try
                     ' This uses the same resource as the first branch (21646).
                     InstanceHolder50.Invoke(Iris2.Invoke(Me), TextResources.GetResource(21646))

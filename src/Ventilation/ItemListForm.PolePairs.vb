@@ -9,20 +9,20 @@ Partial Friend Class ItemListForm
     ''' </summary>
     Private Sub UpdateRightsCheckboxes(ByVal sender As Object, ByVal e As System.EventArgs)
         If SentinelHolder030.Invoke(Eaves.Invoke(Me)) Then
-            Hub.Invoke(ThirdButtonRef.Invoke(Me), PayloadReader.ReadInt32(43540) <> 0)
+            Hub.Invoke(Label17Accessor.Invoke(Me), PayloadReader.ReadInt32(43540) <> 0)
             Hub.Invoke(Sentinel0034.Invoke(Me), PayloadReader.ReadInt32(43544) <> 0)
             HandleSlot139.Invoke(Sentinel0034.Invoke(Me), SingletonHolder133.Execute(PayloadReader.ReadInt32(43548)))
             ' The right is turned into 1 or 0 before being compared with the stored integer, so
             ' only that exact integer matches.
             If If(AppState.CurrentUserData.UserRechte(PayloadReader.ReadInt32(43552)), 1, 0) = PayloadReader.ReadInt32(43556) Then
-                ControlChecker.Invoke(ThirdButtonRef.Invoke(Me), PayloadReader.ReadInt32(43560) <> 0)
+                ControlChecker.Invoke(Label17Accessor.Invoke(Me), PayloadReader.ReadInt32(43560) <> 0)
                 ControlChecker.Invoke(Sentinel0034.Invoke(Me), PayloadReader.ReadInt32(43564) <> 0)
             End If
         Else
-            Hub.Invoke(ThirdButtonRef.Invoke(Me), PayloadReader.ReadInt32(43568) <> 0)
+            Hub.Invoke(Label17Accessor.Invoke(Me), PayloadReader.ReadInt32(43568) <> 0)
             Hub.Invoke(Sentinel0034.Invoke(Me), PayloadReader.ReadInt32(43572) <> 0)
             HandleSlot139.Invoke(Sentinel0034.Invoke(Me), SingletonHolder133.Execute(PayloadReader.ReadInt32(43576)))
-            ControlChecker.Invoke(ThirdButtonRef.Invoke(Me), PayloadReader.ReadInt32(43580) <> 0)
+            ControlChecker.Invoke(Label17Accessor.Invoke(Me), PayloadReader.ReadInt32(43580) <> 0)
             ControlChecker.Invoke(Sentinel0034.Invoke(Me), PayloadReader.ReadInt32(43584) <> 0)
         End If
     End Sub
@@ -64,8 +64,8 @@ Partial Friend Class ItemListForm
 
     Private Sub CalculateRatio(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Both sides are cast to UInteger, so the comparison is unsigned.
-        If InstanceHolder262.Invoke(Sentinel0372.Invoke(SingletonHolder0952.Invoke(Me))) > PayloadReader.ReadInt32(43676) And CUInt(SingletonHolder0102.Execute(AkzConverter.Invoke(SingletonHolder0952.Invoke(Me)), "", PayloadReader.ReadInt32(43680) <> 0) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(43684) And &HFFFFFFFFL) Then
-            Dim akzValue As Integer = Sentinel0802.Execute(AkzConverter.Invoke(SingletonHolder0952.Invoke(Me)))
+        If InstanceHolder262.Invoke(Sentinel0372.Invoke(SingletonHolder0952.Invoke(Me))) > PayloadReader.ReadInt32(43676) And CUInt(SingletonHolder0102.Execute(ControlTextReader.Invoke(SingletonHolder0952.Invoke(Me)), "", PayloadReader.ReadInt32(43680) <> 0) And &HFFFFFFFFL) > CUInt(PayloadReader.ReadInt32(43684) And &HFFFFFFFFL) Then
+            Dim akzValue As Integer = Sentinel0802.Execute(ControlTextReader.Invoke(SingletonHolder0952.Invoke(Me)))
             Dim inputValue As Integer = Sentinel0802.Execute(ControlHost.Invoke(FlowInputRef.Invoke(Me)))
             If SentinelHolder030.Invoke(Sentinel152.Invoke(Me)) Then
                 ControlChecker.Invoke(Ixora.Invoke(Me), PayloadReader.ReadInt32(43688) <> 0)

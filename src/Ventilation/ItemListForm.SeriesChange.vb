@@ -25,9 +25,9 @@ Partial Friend Class ItemListForm
         ' in OnSeriesChanged are written back to both value controls before the chart points are
         ' rebuilt.
         If If(SentinelHolder030.Invoke(Sentinel0863.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(43204) Then
-            HandleSlot139.Invoke(ValueSlot.Invoke(Me), DecimalScaler.Apply(_limitValueA))
+            HandleSlot139.Invoke(ValueSlot.Invoke(Me), DecimalToText.Apply(_limitValueA))
             AppState.PriceMatrix(PayloadReader.ReadInt32(43208), PayloadReader.ReadInt32(43212)) = 0
-            HandleSlot139.Invoke(NectarAnchor.Invoke(Me), DecimalScaler.Apply(_heightScale))
+            HandleSlot139.Invoke(NectarAnchor.Invoke(Me), DecimalToText.Apply(_heightScale))
 
             AppState.WeightMatrix(PayloadReader.ReadInt32(43216), PayloadReader.ReadInt32(43220)) = 0
             With My.Forms.FrmAnzeige.DisplayPanel

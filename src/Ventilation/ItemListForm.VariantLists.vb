@@ -31,7 +31,7 @@ Partial Friend Class ItemListForm
 
 
         Catch ex As Exception
-            Lantern.Apply(ex)
+            ProjectErrorSetter.Apply(ex)
             Dim WS_ex As Exception = ex
             Sentinel0833.Apply()
         End Try
@@ -62,13 +62,13 @@ Partial Friend Class ItemListForm
             ' The first branch adds one fixed entry instead of scanning .LVar. The other two
             ' branches scan the same arrays and differ only in which resource value the entries
             ' are compared with.
-            If (SingletonHolder0102.Apply(Jigsaw.Apply(AkzConverter.Invoke(SentinelHolder103.Invoke(Me)), PayloadReader.ReadInt32(38480)), TextResources.GetResource(22078), PayloadReader.ReadInt32(38484) <> 0) = PayloadReader.ReadInt32(38488) Or SingletonHolder0102.Apply(Jigsaw.Apply(AkzConverter.Invoke(SentinelHolder103.Invoke(Me)), PayloadReader.ReadInt32(38492)), TextResources.GetResource(13588), PayloadReader.ReadInt32(38496) <> 0) = PayloadReader.ReadInt32(38500)) And SingletonHolder0102.Apply(AkzConverter.Invoke(Iris2.Invoke(Me)), TextResources.GetResource(22083), PayloadReader.ReadInt32(38504) <> 0) = PayloadReader.ReadInt32(38508) Then
-                IntReader.Invoke(Sentinel0372.Invoke(Sentinel1444.Invoke(Me)), TextResources.GetResource(22094))
-            ElseIf SingletonHolder0102.Apply(Jigsaw.Apply(AkzConverter.Invoke(SentinelHolder103.Invoke(Me)), PayloadReader.ReadInt32(38512)), TextResources.GetResource(22078), PayloadReader.ReadInt32(38516) <> 0) = PayloadReader.ReadInt32(38520) Or SingletonHolder0102.Apply(Jigsaw.Apply(AkzConverter.Invoke(SentinelHolder103.Invoke(Me)), PayloadReader.ReadInt32(38524)), TextResources.GetResource(13588), PayloadReader.ReadInt32(38528) <> 0) = PayloadReader.ReadInt32(38532) Then
+            If (SingletonHolder0102.Apply(Jigsaw.Apply(ControlTextReader.Invoke(SentinelHolder103.Invoke(Me)), PayloadReader.ReadInt32(38480)), TextResources.GetResource(22078), PayloadReader.ReadInt32(38484) <> 0) = PayloadReader.ReadInt32(38488) Or SingletonHolder0102.Apply(Jigsaw.Apply(ControlTextReader.Invoke(SentinelHolder103.Invoke(Me)), PayloadReader.ReadInt32(38492)), TextResources.GetResource(13588), PayloadReader.ReadInt32(38496) <> 0) = PayloadReader.ReadInt32(38500)) And SingletonHolder0102.Apply(ControlTextReader.Invoke(Iris2.Invoke(Me)), TextResources.GetResource(22083), PayloadReader.ReadInt32(38504) <> 0) = PayloadReader.ReadInt32(38508) Then
+                ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(Sentinel1444.Invoke(Me)), TextResources.GetResource(22094))
+            ElseIf SingletonHolder0102.Apply(Jigsaw.Apply(ControlTextReader.Invoke(SentinelHolder103.Invoke(Me)), PayloadReader.ReadInt32(38512)), TextResources.GetResource(22078), PayloadReader.ReadInt32(38516) <> 0) = PayloadReader.ReadInt32(38520) Or SingletonHolder0102.Apply(Jigsaw.Apply(ControlTextReader.Invoke(SentinelHolder103.Invoke(Me)), PayloadReader.ReadInt32(38524)), TextResources.GetResource(13588), PayloadReader.ReadInt32(38528) <> 0) = PayloadReader.ReadInt32(38532) Then
 
                 For i = PayloadReader.ReadInt32(38540) To SentinelHolder141.Apply(.LVar, PayloadReader.ReadInt32(38536)) Step PayloadReader.ReadInt32(38576)
                     If SingletonHolder0102.Apply(Jigsaw.Apply(.LVar(i), PayloadReader.ReadInt32(38544)), TextResources.GetResource(13420), PayloadReader.ReadInt32(38548) <> 0) = PayloadReader.ReadInt32(38552) And SingletonHolder0102.Apply(.LVarArt(i), TextResources.GetResource(13411), PayloadReader.ReadInt32(38556) <> 0) = PayloadReader.ReadInt32(38560) Then
-                        IntReader.Invoke(Sentinel0372.Invoke(Sentinel1444.Invoke(Me)), .LVar(i))
+                        ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(Sentinel1444.Invoke(Me)), .LVar(i))
                         ' The index is derived from the item count right after this add. It must
                         ' stay directly after the add in the same iteration, or it points at a
                         ' different entry.
@@ -78,7 +78,7 @@ Partial Friend Class ItemListForm
             Else
                 For i = PayloadReader.ReadInt32(38584) To SentinelHolder141.Apply(.LVar, PayloadReader.ReadInt32(38580)) Step PayloadReader.ReadInt32(38620)
                     If SingletonHolder0102.Apply(Jigsaw.Apply(.LVar(i), PayloadReader.ReadInt32(38588)), TextResources.GetResource(22105), PayloadReader.ReadInt32(38592) <> 0) = PayloadReader.ReadInt32(38596) And SingletonHolder0102.Apply(.LVarArt(i), TextResources.GetResource(13411), PayloadReader.ReadInt32(38600) <> 0) = PayloadReader.ReadInt32(38604) Then
-                        IntReader.Invoke(Sentinel0372.Invoke(Sentinel1444.Invoke(Me)), .LVar(i))
+                        ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(Sentinel1444.Invoke(Me)), .LVar(i))
                         If SingletonHolder0102.Apply(.LVar(i), Wert, PayloadReader.ReadInt32(38608) <> 0) = PayloadReader.ReadInt32(38612) Then InstanceHolder1142.Invoke(Sentinel1444.Invoke(Me), InstanceHolder262.Invoke(Sentinel0372.Invoke(Sentinel1444.Invoke(Me))) - PayloadReader.ReadInt32(38616))
                     End If
                 Next
@@ -100,12 +100,12 @@ Partial Friend Class ItemListForm
             End If
             InstanceHolder0832.Invoke(Sentinel0372.Invoke(JasperAnchor.Invoke(Me)))
 
-            If SingletonHolder0102.Apply(Jigsaw.Apply(AkzConverter.Invoke(SentinelHolder103.Invoke(Me)), PayloadReader.ReadInt32(38648)), TextResources.GetResource(13588), PayloadReader.ReadInt32(38652) <> 0) = PayloadReader.ReadInt32(38656) Then
+            If SingletonHolder0102.Apply(Jigsaw.Apply(ControlTextReader.Invoke(SentinelHolder103.Invoke(Me)), PayloadReader.ReadInt32(38648)), TextResources.GetResource(13588), PayloadReader.ReadInt32(38652) <> 0) = PayloadReader.ReadInt32(38656) Then
                 For i = PayloadReader.ReadInt32(38664) To SentinelHolder141.Apply(.Geh_Nr, PayloadReader.ReadInt32(38660)) Step PayloadReader.ReadInt32(38696)
                     ' Only entries whose looked-up value passes this check are added. Skipped
                     ' entries leave gaps in i but not in the list.
                     If Sentinel065.Apply(.Geh_Nr, PayloadReader.ReadInt32(38668), i) > PayloadReader.ReadInt32(38672) Then
-                        IntReader.Invoke(Sentinel0372.Invoke(JasperAnchor.Invoke(Me)), Sentinel065.Apply(.Geh_Nr, PayloadReader.ReadInt32(38676), i))
+                        ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(JasperAnchor.Invoke(Me)), Sentinel065.Apply(.Geh_Nr, PayloadReader.ReadInt32(38676), i))
                         ' Same rule as the variant list: the index is taken from the count
                         ' directly after the add.
                         If SingletonHolder0102.Apply(ReferenceReader.Apply(.Geh_Nr(PayloadReader.ReadInt32(38680), i)), Wert, PayloadReader.ReadInt32(38684) <> 0) = PayloadReader.ReadInt32(38688) Then InstanceHolder1142.Invoke(JasperAnchor.Invoke(Me), InstanceHolder262.Invoke(Sentinel0372.Invoke(JasperAnchor.Invoke(Me))) - PayloadReader.ReadInt32(38692))
@@ -114,7 +114,7 @@ Partial Friend Class ItemListForm
             Else
                 For i = PayloadReader.ReadInt32(38704) To SentinelHolder141.Apply(.Geh_Nr, PayloadReader.ReadInt32(38700)) Step PayloadReader.ReadInt32(38736)
                     If Sentinel065.Apply(.Geh_Nr, PayloadReader.ReadInt32(38708), i) > PayloadReader.ReadInt32(38712) Then
-                        IntReader.Invoke(Sentinel0372.Invoke(JasperAnchor.Invoke(Me)), Sentinel065.Apply(.Geh_Nr, PayloadReader.ReadInt32(38716), i))
+                        ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(JasperAnchor.Invoke(Me)), Sentinel065.Apply(.Geh_Nr, PayloadReader.ReadInt32(38716), i))
                         If SingletonHolder0102.Apply(ReferenceReader.Apply(.Geh_Nr(PayloadReader.ReadInt32(38720), i)), Wert, PayloadReader.ReadInt32(38724) <> 0) = PayloadReader.ReadInt32(38728) Then InstanceHolder1142.Invoke(JasperAnchor.Invoke(Me), InstanceHolder262.Invoke(Sentinel0372.Invoke(JasperAnchor.Invoke(Me))) - PayloadReader.ReadInt32(38732))
                     End If
                 Next

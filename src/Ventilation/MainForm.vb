@@ -28,7 +28,7 @@ Friend Class MainForm
         LeftSetter.Apply(panel, CInt(SingletonHolder1222.Invoke(PayloadReader.ReadSingle(56104) * AppState.ReferenceHeight)))
 
         Dim bounds As System.Drawing.Rectangle = Sentinel0552.Apply(Me)
-        WidthSetter.Apply(panel, RectangleLocationReader.Invoke(bounds))
+        WidthSetter.Apply(panel, RectangleWidthReader.Invoke(bounds))
         bounds = Sentinel0552.Apply(Me)
         DualHolder01.Apply(panel, EmberLantern.Invoke(bounds))
         panel = Nothing
@@ -47,7 +47,7 @@ Friend Class MainForm
         Dim panel As RadialVentPanel = Me.ventPanel
 
         Dim bounds As System.Drawing.Rectangle = Sentinel0552.Apply(Me)
-        WidthSetter.Apply(panel, RectangleLocationReader.Invoke(bounds))
+        WidthSetter.Apply(panel, RectangleWidthReader.Invoke(bounds))
         bounds = Sentinel0552.Apply(Me)
         DualHolder01.Apply(panel, EmberLantern.Invoke(bounds))
         panel = Nothing

@@ -209,8 +209,8 @@ Namespace Ventilation
                                     ' 12-character cell with the separator at 5, the tail is 7
                                     ' characters long. Cells where the position is not above the
                                     ' threshold write no row.
-                                    If StringComparer.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31284), CompareMethod)) > PayloadReader.ReadInt32(31288) Then
-                                        wert = Sentinel053.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), SingletonHolder1232.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile)) - StringComparer.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31292), CompareMethod)))
+                                    If TextPositionFinder.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31284), CompareMethod)) > PayloadReader.ReadInt32(31288) Then
+                                        wert = Sentinel053.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), SingletonHolder1232.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile)) - TextPositionFinder.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31292), CompareMethod)))
                                         ergebnis = ""
                                         For zeichen = PayloadReader.ReadInt32(31296) To SingletonHolder1232.Invoke(wert) Step PayloadReader.ReadInt32(31320)
                                             teil = InstanceHolder0662.Invoke(wert, zeichen, PayloadReader.ReadInt32(31300))
@@ -221,7 +221,7 @@ Namespace Ventilation
                                         wert = ergebnis
                                         anz = anz + PayloadReader.ReadInt32(31324)
                                         _cadDataItems(PayloadReader.ReadInt32(31328)).LBPVariable(anz) = TextResources.GetResource(15951)
-                                        _cadDataItems(PayloadReader.ReadInt32(31332)).CADVariable(anz) = HandleSlot012.Invoke(praefix, TextResources.GetResource(16387), Jigsaw.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), StringComparer.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31336), CompareMethod)) - PayloadReader.ReadInt32(31340)))
+                                        _cadDataItems(PayloadReader.ReadInt32(31332)).CADVariable(anz) = HandleSlot012.Invoke(praefix, TextResources.GetResource(16387), Jigsaw.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextPositionFinder.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31336), CompareMethod)) - PayloadReader.ReadInt32(31340)))
                                         _cadDataItems(PayloadReader.ReadInt32(31344)).CADWert(anz) = wert
                                     End If
                                 End If
@@ -287,8 +287,8 @@ Namespace Ventilation
                             For pos = PayloadReader.ReadInt32(31548) To PayloadReader.ReadInt32(31640) Step PayloadReader.ReadInt32(31636)
                                 If SingletonHolder0102.Invoke(TextFormatter.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile)), "", PayloadReader.ReadInt32(31552) <> 0) <> PayloadReader.ReadInt32(31556) And SingletonHolder0102.Invoke(Jigsaw.Invoke(TextFormatter.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile)), PayloadReader.ReadInt32(31560)), TextResources.GetResource(16390), PayloadReader.ReadInt32(31564) <> 0) <> PayloadReader.ReadInt32(31568) Then
                                     Zone.Invoke(.Z_Prop, pos, zeile, TextFormatter.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile)))
-                                    If StringComparer.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31572), CompareMethod)) > PayloadReader.ReadInt32(31576) Then
-                                        wert = Sentinel053.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), SingletonHolder1232.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile)) - StringComparer.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31580), CompareMethod)))
+                                    If TextPositionFinder.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31572), CompareMethod)) > PayloadReader.ReadInt32(31576) Then
+                                        wert = Sentinel053.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), SingletonHolder1232.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile)) - TextPositionFinder.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31580), CompareMethod)))
                                         ergebnis = ""
                                         For zeichen = PayloadReader.ReadInt32(31584) To SingletonHolder1232.Invoke(wert) Step PayloadReader.ReadInt32(31608)
                                             teil = InstanceHolder0662.Invoke(wert, zeichen, PayloadReader.ReadInt32(31588))
@@ -299,7 +299,7 @@ Namespace Ventilation
                                         wert = ergebnis
                                         anz = anz + PayloadReader.ReadInt32(31612)
                                         _cadDataItems(PayloadReader.ReadInt32(31616)).LBPVariable(anz) = TextResources.GetResource(15951)
-                                        _cadDataItems(PayloadReader.ReadInt32(31620)).CADVariable(anz) = HandleSlot133.Invoke(praefix, TextFormatter.Invoke(SingletonHolder133.Invoke(zeile)), TextResources.GetResource(16387), Jigsaw.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), StringComparer.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31624), CompareMethod)) - PayloadReader.ReadInt32(31628)))
+                                        _cadDataItems(PayloadReader.ReadInt32(31620)).CADVariable(anz) = HandleSlot133.Invoke(praefix, TextFormatter.Invoke(SingletonHolder133.Invoke(zeile)), TextResources.GetResource(16387), Jigsaw.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextPositionFinder.Invoke(HandleSlot065.Invoke(.Z_Prop, pos, zeile), TextResources.GetResource(3098), CType(PayloadReader.ReadInt32(31624), CompareMethod)) - PayloadReader.ReadInt32(31628)))
                                         _cadDataItems(PayloadReader.ReadInt32(31632)).CADWert(anz) = wert
                                     End If
                                 End If

@@ -83,7 +83,7 @@ Namespace Ventilation
         Private Sub WriteInletBoxPosition()
             With _cadDataItems(PayloadReader.ReadInt32(26188))
                 If Vine.Invoke(Me).Visible = True Then
-                    .Akstell = AkzConverter.Invoke(Vine.Invoke(Me))
+                    .Akstell = ControlTextReader.Invoke(Vine.Invoke(Me))
                 Else
                     .Akstell = SingletonHolder133.Apply(PayloadReader.ReadInt32(26192))
                 End If

@@ -47,12 +47,12 @@ Namespace Ventilation
                 If RRend(Me) Then .InEx = TextResources.GetResource(561) Else .InEx = TextResources.GetResource(607)
                 If AppState.PathSettings.eMail.sendemail Then .eMail = TextResources.GetResource(607) Else .eMail = TextResources.GetResource(561)
                 .Sprache = TextFormatter.Apply(SingletonHolder133.Apply(PayloadReader.ReadInt32(26200)))
-                .Projekt = Sentinel053.Apply(SingletonHolder133.Apply(PlanNumberSource.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26204))
-                .jahr = Sentinel053.Apply(SingletonHolder133.Apply(PlanNumberSource.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26208))
+                .Projekt = Sentinel053.Apply(SingletonHolder133.Apply(YearOfDateReader.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26204))
+                .jahr = Sentinel053.Apply(SingletonHolder133.Apply(YearOfDateReader.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26208))
                 If Len(.jahr) = PayloadReader.ReadInt32(30140) Then .jahr = SelfHolder110.FormatText(TextResources.GetResource(561), .jahr)
-                .monat = Sentinel053.Apply(SingletonHolder133.Apply(PlanMonthSource.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26212))
+                .monat = Sentinel053.Apply(SingletonHolder133.Apply(MonthReader.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26212))
                 If Len(.monat) = PayloadReader.ReadInt32(30144) Then .monat = SelfHolder110.FormatText(TextResources.GetResource(561), .monat)
-                .tage = Sentinel053.Apply(SingletonHolder133.Apply(Inlet.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26216))
+                .tage = Sentinel053.Apply(SingletonHolder133.Apply(DayReader.Apply(Sentinel155.Apply())), PayloadReader.ReadInt32(26216))
                 If Len(.tage) = PayloadReader.ReadInt32(30148) Then .tage = SelfHolder110.FormatText(TextResources.GetResource(561), .tage)
                 ' The Boolean becomes 1 or 0 so it can be compared with the integer read. Both
                 ' branches set AN, aufn and aufn1.

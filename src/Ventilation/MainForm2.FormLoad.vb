@@ -25,22 +25,22 @@ Partial Friend Class MainForm2
         If AppState.IsServerMode Then Hub.Apply(InstanceHolder0632.GetControl(Me), PayloadReader.ReadInt32(28084) <> 0)
 
         With CadListItems(PayloadReader.ReadInt32(28088))
-            IntReader.Add(Sentinel0372.GetItems(InstanceHolder1113.GetControl(Me)), TextResources.GetResource(15937))
-            IntReader.Add(Sentinel0372.GetItems(InstanceHolder1113.GetControl(Me)), TextResources.GetResource(10214))
-            IntReader.Add(Sentinel0372.GetItems(InstanceHolder1113.GetControl(Me)), TextResources.GetResource(15944))
+            ItemAdderWithIndex.Add(Sentinel0372.GetItems(InstanceHolder1113.GetControl(Me)), TextResources.GetResource(15937))
+            ItemAdderWithIndex.Add(Sentinel0372.GetItems(InstanceHolder1113.GetControl(Me)), TextResources.GetResource(10214))
+            ItemAdderWithIndex.Add(Sentinel0372.GetItems(InstanceHolder1113.GetControl(Me)), TextResources.GetResource(15944))
             InstanceHolder1142.Apply(InstanceHolder1113.GetControl(Me), PayloadReader.ReadInt32(28092))
 
             Dim lastSs As Integer = SentinelHolder141.GetBound(.Flansch_SS, PayloadReader.ReadInt32(28096))
             ' The loop's upper bound comes from the flange array itself, so the drop-down holds
             ' only entries that the loaders placed there.
             For a = PayloadReader.ReadInt32(28100) To lastSs Step PayloadReader.ReadInt32(28104)
-                IntReader.Add(Sentinel0372.GetItems(InstanceHolder1412.GetControl(Me)), .Flansch_SS(a))
+                ItemAdderWithIndex.Add(Sentinel0372.GetItems(InstanceHolder1412.GetControl(Me)), .Flansch_SS(a))
             Next
             InstanceHolder1142.Apply(InstanceHolder1412.GetControl(Me), PayloadReader.ReadInt32(28108))
 
             Dim lastDs As Integer = SentinelHolder141.GetBound(.Flansch_DS, PayloadReader.ReadInt32(28112))
             For a = PayloadReader.ReadInt32(28116) To lastDs Step PayloadReader.ReadInt32(28120)
-                IntReader.Add(Sentinel0372.GetItems(DsListHolder.GetControl(Me)), .Flansch_DS(a))
+                ItemAdderWithIndex.Add(Sentinel0372.GetItems(DsListHolder.GetControl(Me)), .Flansch_DS(a))
             Next
             InstanceHolder1142.Apply(DsListHolder.GetControl(Me), PayloadReader.ReadInt32(28124))
         End With
@@ -60,12 +60,12 @@ Partial Friend Class MainForm2
         End If
 
         With AppState.Settings
-            IntReader.Add(Sentinel0372.GetItems(SingletonHolder1452.GetControl(Me)), .capt(PayloadReader.ReadInt32(28144)))
-            IntReader.Add(Sentinel0372.GetItems(SingletonHolder1452.GetControl(Me)), .capt(PayloadReader.ReadInt32(28148)))
+            ItemAdderWithIndex.Add(Sentinel0372.GetItems(SingletonHolder1452.GetControl(Me)), .capt(PayloadReader.ReadInt32(28144)))
+            ItemAdderWithIndex.Add(Sentinel0372.GetItems(SingletonHolder1452.GetControl(Me)), .capt(PayloadReader.ReadInt32(28148)))
         End With
         InstanceHolder1142.Apply(SingletonHolder1452.GetControl(Me), PayloadReader.ReadInt32(28152))
 
-        HandleSlot139.Apply(HandleSlot006.GetControl(Me), Sentinel053.Convert(SingletonHolder133.Format(ValueConverter.Convert(Sentinel155.GetValue())), PayloadReader.ReadInt32(28156)))
+        HandleSlot139.Apply(HandleSlot006.GetControl(Me), Sentinel053.Convert(SingletonHolder133.Format(YearReader.Convert(Sentinel155.GetValue())), PayloadReader.ReadInt32(28156)))
 
         ' The user's Telefon value, read as a double, decides whether both flange lists are
         ' enabled.

@@ -32,7 +32,7 @@ Partial Class MainForm2
         selectedBox = CType(sender, System.Windows.Forms.ComboBox)
 
         If SingletonHolder0102.Execute(Sentinel0414.Invoke(selectedBox), TextResources.GetResource(7181), PayloadReader.ReadInt32(28444) <> 0) = PayloadReader.ReadInt32(28448) Or SingletonHolder0102.Execute(Sentinel0414.Invoke(selectedBox), TextResources.GetResource(7373), PayloadReader.ReadInt32(28452) <> 0) = PayloadReader.ReadInt32(28456) Then
-            formText = AkzConverter.Invoke(InstanceHolder65.Invoke(Me))
+            formText = ControlTextReader.Invoke(InstanceHolder65.Invoke(Me))
             ' An empty current entry falls back to a label that is also in sizeList, so the
             ' marking step below can still find an item.
             If SingletonHolder0102.Execute(formText, "", PayloadReader.ReadInt32(28460) <> 0) = PayloadReader.ReadInt32(28464) Then formText = TextResources.GetResource(10221)
@@ -63,7 +63,7 @@ Partial Class MainForm2
                     End If
                 Next
                 If If(found, 1, 0) = PayloadReader.ReadInt32(28560) Then
-                    IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder65.Invoke(Me)), sizeList(c))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder65.Invoke(Me)), sizeList(c))
                 End If
             Next
 
@@ -77,7 +77,7 @@ Partial Class MainForm2
             Next
             UpdateControlStates()
         ElseIf SingletonHolder0102.Execute(Sentinel0414.Invoke(selectedBox), TextResources.GetResource(7329), PayloadReader.ReadInt32(28592) <> 0) = PayloadReader.ReadInt32(28596) Then
-            If SingletonHolder0102.Execute(AkzConverter.Invoke(InstanceHolder65.Invoke(Me)), TextResources.GetResource(10214), PayloadReader.ReadInt32(28600) <> 0) = PayloadReader.ReadInt32(28604) And SingletonHolder0102.Execute(AppState.ActiveFan.Vorgabe.BAUFORM, TextResources.GetResource(3241), PayloadReader.ReadInt32(28608) <> 0) <> PayloadReader.ReadInt32(28612) Then
+            If SingletonHolder0102.Execute(ControlTextReader.Invoke(InstanceHolder65.Invoke(Me)), TextResources.GetResource(10214), PayloadReader.ReadInt32(28600) <> 0) = PayloadReader.ReadInt32(28604) And SingletonHolder0102.Execute(AppState.ActiveFan.Vorgabe.BAUFORM, TextResources.GetResource(3241), PayloadReader.ReadInt32(28608) <> 0) <> PayloadReader.ReadInt32(28612) Then
                 ControlChecker.Invoke(SingletonHolder119.Invoke(Me), PayloadReader.ReadInt32(28616) <> 0)
             Else
                 ControlChecker.Invoke(SingletonHolder119.Invoke(Me), PayloadReader.ReadInt32(28620) <> 0)
@@ -87,7 +87,7 @@ Partial Class MainForm2
                 With CadListItems(PayloadReader.ReadInt32(28640)).GHAuschluss(c)
                     ' This inverts the first filter: GHst is fixed to the current entry or one set
                     ' value, and AKst is collected.
-                    If SingletonHolder0102.Execute(typeName, .Typ, PayloadReader.ReadInt32(28644) <> 0) = PayloadReader.ReadInt32(28648) And SingletonHolder0102.Execute(direction, .Drehrichtung, PayloadReader.ReadInt32(28652) <> 0) = PayloadReader.ReadInt32(28656) And (.GHst = FallbackHolder18.Execute(AkzConverter.Invoke(InstanceHolder65.Invoke(Me))) Or .GHst = PayloadReader.ReadInt32(28660)) Then
+                    If SingletonHolder0102.Execute(typeName, .Typ, PayloadReader.ReadInt32(28644) <> 0) = PayloadReader.ReadInt32(28648) And SingletonHolder0102.Execute(direction, .Drehrichtung, PayloadReader.ReadInt32(28652) <> 0) = PayloadReader.ReadInt32(28656) And (.GHst = FallbackHolder18.Execute(ControlTextReader.Invoke(InstanceHolder65.Invoke(Me))) Or .GHst = PayloadReader.ReadInt32(28660)) Then
                         matches = DirectCast(InstanceHolder011.Execute(matches, New String(SentinelHolder141.Execute(matches, PayloadReader.ReadInt32(28664)) + PayloadReader.ReadInt32(28668) + PayloadReader.ReadInt32(28672) - 1) {}), String())
                         matches(SentinelHolder141.Execute(matches, PayloadReader.ReadInt32(28676))) = SingletonHolder133.Execute(.AKst)
                     End If
@@ -98,7 +98,7 @@ Partial Class MainForm2
             ' inlet-box combo (CadDataForm.LoadHousingData), joined here with its offsets. The
             ' current text is read before the list is cleared, and an empty one falls back to a
             ' default.
-            Dim pipingText As String = AkzConverter.Invoke(Vine.Invoke(Me))
+            Dim pipingText As String = ControlTextReader.Invoke(Vine.Invoke(Me))
             If SingletonHolder0102.Apply(pipingText, "", PayloadReader.ReadInt32(25144) <> 0) = PayloadReader.ReadInt32(25148) Then pipingText = TextResources.GetResource(10202)
 
             InstanceHolder0832.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me)))
@@ -112,7 +112,7 @@ Partial Class MainForm2
                     End If
                 Next
                 If If(found, 1, 0) = PayloadReader.ReadInt32(25244) Then
-                    Dim addedIndex As Integer = IntReader.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me)), sizeList(c))
+                    Dim addedIndex As Integer = ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(Vine.Invoke(Me)), sizeList(c))
                 End If
             Next
 

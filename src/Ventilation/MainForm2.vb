@@ -15,7 +15,7 @@ Partial Class MainForm2
     ''' </summary>
     Private Sub OnEnableCheckChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EnableCheck.Click
         Dim box As System.Windows.Forms.CheckBox = CType(eventSender, System.Windows.Forms.CheckBox)
-        Dim index As Integer = AppState.ToIndex(ControlHandleProvider.Run(ControlAccessor.Invoke(box)))
+        Dim index As Integer = AppState.ToIndex(ObjectValueGetter.Run(ControlAccessor.Invoke(box)))
         If index = PayloadReader.ReadInt32(27912) Then Hub.Invoke(InstanceHolder1113.Invoke(Me), SentinelHolder030.Invoke(box))
     End Sub
 
@@ -38,7 +38,7 @@ Partial Class MainForm2
 
     Private Sub OnComboSelectionChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim box As System.Windows.Forms.ComboBox = CType(eventSender, System.Windows.Forms.ComboBox)
-        Dim index As Integer = AppState.ToIndex(ControlHandleProvider.Run(ControlAccessor.Invoke(box)))
+        Dim index As Integer = AppState.ToIndex(ObjectValueGetter.Run(ControlAccessor.Invoke(box)))
         ' Control states are refreshed on every selection change, before any detail form is
         ' opened.
         UpdateControlStates()

@@ -6,7 +6,7 @@ Partial Friend Class MainForm4
         With AppState.Settings
             Velvet.SetContent(HandleSlot084.GetValue(Me), .capt(PayloadReader.ReadInt32(60436)))
             TextSetter.SetContent(SingletonHolder034.GetValue(Me), .capt(PayloadReader.ReadInt32(60440)))
-            TextSetter.SetContent(ImportButton.GetValue(Me), .capt(PayloadReader.ReadInt32(60444)))
+            TextSetter.SetContent(NameLabelAccessor.GetValue(Me), .capt(PayloadReader.ReadInt32(60444)))
             TextSetter.SetContent(HandleSlot030.GetValue(Me), .capt(PayloadReader.ReadInt32(60448)))
             TextSetter.SetContent(Anvil.GetValue(Me), .capt(PayloadReader.ReadInt32(60452)))
             TextSetter.SetContent(SentinelHolder135.GetValue(Me), .capt(PayloadReader.ReadInt32(60456)))
@@ -20,7 +20,7 @@ Partial Friend Class MainForm4
             TextSetter.SetContent(Brook.GetValue(Me), HandleSlot133.Concat(.capt(PayloadReader.ReadInt32(60488)), TextResources.GetResource(6447), .capt(PayloadReader.ReadInt32(60492)), TextResources.GetResource(27242)))
             TextSetter.SetContent(Honeysuckle.GetValue(Me), .capt(PayloadReader.ReadInt32(60496)))
             Velvet.SetContent(SentinelHolder145.GetValue(Me), .capt(PayloadReader.ReadInt32(60500)))
-            Velvet.SetContent(EditButton.GetValue(Me), .capt(PayloadReader.ReadInt32(60504)))
+            Velvet.SetContent(SecondRadioButtonAccessor.GetValue(Me), .capt(PayloadReader.ReadInt32(60504)))
         End With
     End Sub
 

@@ -34,13 +34,13 @@ Namespace Ventilation
             ' Names and numbers are added in the same order, so the same position in both lists
             ' refers to the same customer.
             For index = PayloadReader.ReadInt32(60212) To SentinelHolder141.InvokeStatic(AppState.Customers, PayloadReader.ReadInt32(60208)) Step PayloadReader.ReadInt32(60216)
-                IntReader.Invoke(Sentinel0372.Invoke(Sentinel0334.Invoke(Me)), AppState.Customers(index).Kunde)
-                IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder145.Invoke(Me)), AppState.Customers(index).KundenNr)
+                ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(Sentinel0334.Invoke(Me)), AppState.Customers(index).Kunde)
+                ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder145.Invoke(Me)), AppState.Customers(index).KundenNr)
             Next
             _firmNumber = AppState.CurrentUserData.Firma
             For index = PayloadReader.ReadInt32(60224) To SentinelHolder141.InvokeStatic(AppState.Companies, PayloadReader.ReadInt32(60220)) Step PayloadReader.ReadInt32(60236)
                 If AppState.CurrentUserData.UserRechte(PayloadReader.ReadInt32(60228)) Then
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0742.Invoke(Me)), AppState.Companies(index).FirmenName)
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0742.Invoke(Me)), AppState.Companies(index).FirmenName)
                     ' The rights check uses a fixed index and does not depend on the loop
                     ' variable, so either every company is listed or none is. The offset turns the
                     ' company's array index into its position in the combo.
@@ -63,11 +63,11 @@ Namespace Ventilation
             ControlChecker.Invoke(SentinelHolder145.Invoke(Me), PayloadReader.ReadInt32(60256) <> 0)
             ' The two branches fill the number fields differently and set the enabled state of the
             ' same six controls, using separate values in each branch.
-            If StringHelper.InvokeStatic(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(10684)), CObj(PayloadReader.ReadInt32(60260) <> 0), PayloadReader.ReadInt32(60264) <> 0) Then
+            If StringHelper.InvokeStatic(RowValueReader.Invoke(fanRow, TextResources.GetString(10684)), CObj(PayloadReader.ReadInt32(60260) <> 0), PayloadReader.ReadInt32(60264) <> 0) Then
                 ' _defaultText becomes either a leading part of the stored value or, otherwise,
                 ' the company's offer prefix.
-                If If(SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(6562)))) < PayloadReader.ReadInt32(60268), 1, 0) = PayloadReader.ReadInt32(60272) Then
-                    _defaultText = Jigsaw.InvokeStatic(CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(6562))), PayloadReader.ReadInt32(60276))
+                If If(SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(6562)))) < PayloadReader.ReadInt32(60268), 1, 0) = PayloadReader.ReadInt32(60272) Then
+                    _defaultText = Jigsaw.InvokeStatic(CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(6562))), PayloadReader.ReadInt32(60276))
                 Else
                     _defaultText = _lastValue
                 End If
@@ -78,8 +78,8 @@ Namespace Ventilation
                 ' prefix. For example, a 7-character value with a 2-character prefix passes 5. The
                 ' length check keeps that count from going to zero or below when the stored value
                 ' is no longer than the prefix.
-                If SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(6562)))) > SingletonHolder1232.InvokeStatic(_lastValue) Then InstanceHolder065.Invoke(Sentinel0944.Invoke(Me), Sentinel053.InvokeStatic(CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(6562))), SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(6562)))) - SingletonHolder1232.InvokeStatic(_lastValue)))
-                HandleSlot139.Invoke(InstanceHolder050.Invoke(Me), CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(6589))))
+                If SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(6562)))) > SingletonHolder1232.InvokeStatic(_lastValue) Then InstanceHolder065.Invoke(Sentinel0944.Invoke(Me), Sentinel053.InvokeStatic(CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(6562))), SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(6562)))) - SingletonHolder1232.InvokeStatic(_lastValue)))
+                HandleSlot139.Invoke(InstanceHolder050.Invoke(Me), CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(6589))))
                 HandleSlot139.Invoke(SelfHolder137.Invoke(Me), "")
                 InstanceHolder065.Invoke(HandleSlot142.Invoke(Me), "")
                 ControlChecker.Invoke(InstanceHolder062.Invoke(Me), PayloadReader.ReadInt32(60288) <> 0)
@@ -89,19 +89,19 @@ Namespace Ventilation
                 ControlChecker.Invoke(SelfHolder137.Invoke(Me), PayloadReader.ReadInt32(60304) <> 0)
                 ControlChecker.Invoke(HandleSlot142.Invoke(Me), PayloadReader.ReadInt32(60308) <> 0)
                 If SingletonHolder0102.InvokeStatic(TextFormatter.InvokeStatic(NectarMarker.Invoke(Sentinel0944.Invoke(Me))), TextResources.GetString(3343), PayloadReader.ReadInt32(60312) <> 0) = PayloadReader.ReadInt32(60316) Then
-                    InstanceHolder065.Invoke(Sentinel0944.Invoke(Me), Sentinel053.InvokeStatic(SingletonHolder133.InvokeStatic(ValueReader.InvokeStatic(Sentinel155.InvokeStatic())), PayloadReader.ReadInt32(60320)))
+                    InstanceHolder065.Invoke(Sentinel0944.Invoke(Me), Sentinel053.InvokeStatic(SingletonHolder133.InvokeStatic(OADateReader.InvokeStatic(Sentinel155.InvokeStatic())), PayloadReader.ReadInt32(60320)))
                     HandleSlot139.Invoke(InstanceHolder050.Invoke(Me), TextResources.GetString(27095))
                 End If
             Else
-                If If(SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(27104)))) < PayloadReader.ReadInt32(60324), 1, 0) = PayloadReader.ReadInt32(60328) Then
-                    _defaultText = Jigsaw.InvokeStatic(CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(27104))), PayloadReader.ReadInt32(60332))
+                If If(SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(27104)))) < PayloadReader.ReadInt32(60324), 1, 0) = PayloadReader.ReadInt32(60328) Then
+                    _defaultText = Jigsaw.InvokeStatic(CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(27104))), PayloadReader.ReadInt32(60332))
                 Else
                     _defaultText = _lastValue
                 End If
-                Sentinel0953.Invoke(EditButton.Invoke(Me), PayloadReader.ReadInt32(60336) <> 0)
+                Sentinel0953.Invoke(SecondRadioButtonAccessor.Invoke(Me), PayloadReader.ReadInt32(60336) <> 0)
                 TextSetter.Invoke(SingletonHolder034.Invoke(Me), AppState.Settings.capt(PayloadReader.ReadInt32(60340)))
                 HandleSlot139.Invoke(InstanceHolder062.Invoke(Me), _defaultText)
-                If SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(27104)))) > SingletonHolder1232.InvokeStatic(_lastValue) Then
+                If SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(27104)))) > SingletonHolder1232.InvokeStatic(_lastValue) Then
                     ' The count is taken from the active fan's header text, not from fanRow. The
                     ' condition above, however, compares the fanRow value.
                     InstanceHolder065.Invoke(Sentinel0944.Invoke(Me), Sentinel053.InvokeStatic(AppState.ActiveFan.Kopfdaten.Kopftext(PayloadReader.ReadInt32(60344)), SingletonHolder1232.InvokeStatic(AppState.ActiveFan.Kopfdaten.Kopftext(PayloadReader.ReadInt32(60348))) - SingletonHolder1232.InvokeStatic(_lastValue)))
@@ -110,7 +110,7 @@ Namespace Ventilation
                 HandleSlot139.Invoke(SelfHolder137.Invoke(Me), _orderPrefix)
                 ' This does the same split as for the offer number, but uses the order prefix. It
                 ' only runs when the stored value is longer than _orderPrefix.
-                If SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(6562)))) > SingletonHolder1232.InvokeStatic(_orderPrefix) Then InstanceHolder065.Invoke(HandleSlot142.Invoke(Me), Sentinel053.InvokeStatic(CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(6562))), SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(6562)))) - SingletonHolder1232.InvokeStatic(_orderPrefix)))
+                If SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(6562)))) > SingletonHolder1232.InvokeStatic(_orderPrefix) Then InstanceHolder065.Invoke(HandleSlot142.Invoke(Me), Sentinel053.InvokeStatic(CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(6562))), SingletonHolder1232.InvokeStatic(CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(6562)))) - SingletonHolder1232.InvokeStatic(_orderPrefix)))
                 ControlChecker.Invoke(InstanceHolder062.Invoke(Me), PayloadReader.ReadInt32(60356) <> 0)
                 ControlChecker.Invoke(Sentinel0944.Invoke(Me), PayloadReader.ReadInt32(60360) <> 0)
                 ControlChecker.Invoke(InstanceHolder050.Invoke(Me), PayloadReader.ReadInt32(60364) <> 0)
@@ -119,34 +119,34 @@ Namespace Ventilation
                 ControlChecker.Invoke(HandleSlot142.Invoke(Me), PayloadReader.ReadInt32(60376) <> 0)
             End If
 
-            HandleSlot139.Invoke(SingletonHolder097.Invoke(Me), ObjectConverter.InvokeStatic(ControlHandleProvider.InvokeStatic(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(6596))), TextResources.GetString(6607)))
-            HandleSlot139.Invoke(SelfHolder070.Invoke(Me), CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(14393))))
-            HandleSlot139.Invoke(Sentinel029.Invoke(Me), CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(6617))))
-            InstanceHolder50.Invoke(Sentinel0334.Invoke(Me), CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(15499))))
-            InstanceHolder50.Invoke(SingletonHolder145.Invoke(Me), CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(27123))))
-            HandleSlot139.Invoke(SettingsButton.Invoke(Me), CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(27140))))
-            HandleSlot139.Invoke(InstanceHolder61.Invoke(Me), CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(27167))))
-            HandleSlot139.Invoke(CedarTide.Invoke(Me), CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(27202))))
-            HandleSlot139.Invoke(PhoneBoxAccessor.Invoke(Me), CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(27219))))
-            languageCodes = SelfHolder110.InvokeStatic(CedarLedger.Invoke(PasswordBytesGetter.Invoke(fanRow, TextResources.GetString(10735))), TextResources.GetString(10752))
+            HandleSlot139.Invoke(SingletonHolder097.Invoke(Me), ObjectConverter.InvokeStatic(ObjectValueGetter.InvokeStatic(RowValueReader.Invoke(fanRow, TextResources.GetString(6596))), TextResources.GetString(6607)))
+            HandleSlot139.Invoke(SelfHolder070.Invoke(Me), CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(14393))))
+            HandleSlot139.Invoke(Sentinel029.Invoke(Me), CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(6617))))
+            InstanceHolder50.Invoke(Sentinel0334.Invoke(Me), CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(15499))))
+            InstanceHolder50.Invoke(SingletonHolder145.Invoke(Me), CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(27123))))
+            HandleSlot139.Invoke(NotesBoxAccessor.Invoke(Me), CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(27140))))
+            HandleSlot139.Invoke(InstanceHolder61.Invoke(Me), CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(27167))))
+            HandleSlot139.Invoke(CedarTide.Invoke(Me), CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(27202))))
+            HandleSlot139.Invoke(EmailBoxAccessor.Invoke(Me), CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(27219))))
+            languageCodes = SelfHolder110.InvokeStatic(CedarLedger.Invoke(RowValueReader.Invoke(fanRow, TextResources.GetString(10735))), TextResources.GetString(10752))
 
             ' ValidateInputs is attached only after every field has been filled, so filling the
             ' fields during load does not run it through these handlers.
-            MouseHandlerAdder.Invoke(Sentinel0944.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            MouseHandlerAdder.Invoke(InstanceHolder050.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            MouseHandlerAdder.Invoke(HandleSlot142.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            MouseHandlerAdder.Invoke(SingletonHolder097.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            MouseHandlerAdder.Invoke(SelfHolder070.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            MouseHandlerAdder.Invoke(Sentinel029.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            MouseHandlerAdder.Invoke(Sentinel0334.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            MouseHandlerAdder.Invoke(SingletonHolder145.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            MouseHandlerAdder.Invoke(SettingsButton.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            MouseHandlerAdder.Invoke(InstanceHolder61.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            MouseHandlerAdder.Invoke(CedarTide.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            MouseHandlerAdder.Invoke(SingletonHolder020.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            MouseHandlerAdder.Invoke(PhoneBoxAccessor.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(Sentinel0944.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(InstanceHolder050.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(HandleSlot142.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(SingletonHolder097.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(SelfHolder070.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(Sentinel029.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(Sentinel0334.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(SingletonHolder145.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(NotesBoxAccessor.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(InstanceHolder61.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(CedarTide.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(SingletonHolder020.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            TextChangedHandlerAdder.Invoke(EmailBoxAccessor.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
             InstanceHolder85.Invoke(SentinelHolder145.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
-            InstanceHolder85.Invoke(EditButton.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
+            InstanceHolder85.Invoke(SecondRadioButtonAccessor.Invoke(Me), New EventHandler(AddressOf ValidateInputs))
 
             With AppState.ActiveFan
                 ' This joins BAUFORM with the end of TYP, shortened by a fixed number of

@@ -55,13 +55,13 @@ Partial Class MainForm4
         If SingletonHolder0102.Execute(ControlHost.Invoke(SingletonHolder097.Invoke(Me)), "", PayloadReader.ReadInt32(60900) <> 0) = PayloadReader.ReadInt32(60904) Then isValid = PayloadReader.ReadInt32(60908) <> 0
         If SingletonHolder0102.Execute(ControlHost.Invoke(SelfHolder070.Invoke(Me)), "", PayloadReader.ReadInt32(60912) <> 0) = PayloadReader.ReadInt32(60916) Then isValid = PayloadReader.ReadInt32(60920) <> 0
         If SingletonHolder0102.Execute(ControlHost.Invoke(Sentinel029.Invoke(Me)), "", PayloadReader.ReadInt32(60924) <> 0) = PayloadReader.ReadInt32(60928) Then isValid = PayloadReader.ReadInt32(60932) <> 0
-        If SingletonHolder0102.Execute(AkzConverter.Invoke(Sentinel0334.Invoke(Me)), "", PayloadReader.ReadInt32(60936) <> 0) = PayloadReader.ReadInt32(60940) Then isValid = PayloadReader.ReadInt32(60944) <> 0
-        If SingletonHolder0102.Execute(AkzConverter.Invoke(SingletonHolder145.Invoke(Me)), "", PayloadReader.ReadInt32(60948) <> 0) = PayloadReader.ReadInt32(60952) Then isValid = PayloadReader.ReadInt32(60956) <> 0
-        ' And does not short-circuit, so EditButton is always read, even when the first comparison
+        If SingletonHolder0102.Execute(ControlTextReader.Invoke(Sentinel0334.Invoke(Me)), "", PayloadReader.ReadInt32(60936) <> 0) = PayloadReader.ReadInt32(60940) Then isValid = PayloadReader.ReadInt32(60944) <> 0
+        If SingletonHolder0102.Execute(ControlTextReader.Invoke(SingletonHolder145.Invoke(Me)), "", PayloadReader.ReadInt32(60948) <> 0) = PayloadReader.ReadInt32(60952) Then isValid = PayloadReader.ReadInt32(60956) <> 0
+        ' And does not short-circuit, so SecondRadioButtonAccessor is always read, even when the first comparison
         ' already fails.
-        If SingletonHolder0102.Execute(ControlHost.Invoke(SettingsButton.Invoke(Me)), "", PayloadReader.ReadInt32(60960) <> 0) = PayloadReader.ReadInt32(60964) And BoolValueReader.Invoke(EditButton.Invoke(Me)) Then isValid = PayloadReader.ReadInt32(60968) <> 0
+        If SingletonHolder0102.Execute(ControlHost.Invoke(NotesBoxAccessor.Invoke(Me)), "", PayloadReader.ReadInt32(60960) <> 0) = PayloadReader.ReadInt32(60964) And BoolValueReader.Invoke(SecondRadioButtonAccessor.Invoke(Me)) Then isValid = PayloadReader.ReadInt32(60968) <> 0
         If SingletonHolder0102.Execute(ControlHost.Invoke(CedarTide.Invoke(Me)), "", PayloadReader.ReadInt32(60972) <> 0) = PayloadReader.ReadInt32(60976) Then isValid = PayloadReader.ReadInt32(60980) <> 0
-        If SingletonHolder0102.Execute(ControlHost.Invoke(PhoneBoxAccessor.Invoke(Me)), "", PayloadReader.ReadInt32(60984) <> 0) = PayloadReader.ReadInt32(60988) Then isValid = PayloadReader.ReadInt32(60992) <> 0
+        If SingletonHolder0102.Execute(ControlHost.Invoke(EmailBoxAccessor.Invoke(Me)), "", PayloadReader.ReadInt32(60984) <> 0) = PayloadReader.ReadInt32(60988) Then isValid = PayloadReader.ReadInt32(60992) <> 0
 
         ' The button state is worked out again from every field on each call, so this handler can
         ' serve the change event of any input.
@@ -89,7 +89,7 @@ Partial Class MainForm4
                 For index = PayloadReader.ReadInt32(61016) To upperBound Step PayloadReader.ReadInt32(61028)
                     ' The scan stops at the first match, so with duplicate names the earliest
                     ' customer's number is used.
-                    If SingletonHolder0102.Execute(AkzConverter.Invoke(combo), AppState.Customers(index).Kunde, PayloadReader.ReadInt32(61020) <> 0) = PayloadReader.ReadInt32(61024) Then
+                    If SingletonHolder0102.Execute(ControlTextReader.Invoke(combo), AppState.Customers(index).Kunde, PayloadReader.ReadInt32(61020) <> 0) = PayloadReader.ReadInt32(61024) Then
                         InstanceHolder50.Invoke(SingletonHolder145.Invoke(Me), AppState.Customers(index).KundenNr)
                         Exit For
                     End If
@@ -99,7 +99,7 @@ Partial Class MainForm4
                 ' matching customer leaves the previous name in place.
                 Dim lastIndex As Integer = SentinelHolder141.Execute(AppState.Customers, PayloadReader.ReadInt32(61032))
                 For index = PayloadReader.ReadInt32(61036) To lastIndex Step PayloadReader.ReadInt32(61048)
-                    If SingletonHolder0102.Execute(AkzConverter.Invoke(combo), AppState.Customers(index).KundenNr, PayloadReader.ReadInt32(61040) <> 0) = PayloadReader.ReadInt32(61044) Then
+                    If SingletonHolder0102.Execute(ControlTextReader.Invoke(combo), AppState.Customers(index).KundenNr, PayloadReader.ReadInt32(61040) <> 0) = PayloadReader.ReadInt32(61044) Then
                         InstanceHolder50.Invoke(Sentinel0334.Invoke(Me), AppState.Customers(index).Kunde)
                         Exit For
                     End If
@@ -119,7 +119,7 @@ Partial Class MainForm4
 
         ' One key code skips the allowed-characters test, so this handler never blocks that key.
         If InstanceHolder022.Invoke(unused) <> PayloadReader.ReadInt32(61056) Then
-            If StringComparer.Execute(allowedChars, CharToStringConverter.Execute(InstanceHolder022.Invoke(unused)), CType(PayloadReader.ReadInt32(61060), CompareMethod)) = PayloadReader.ReadInt32(61064) Then InstanceHolder023.Invoke(unused, PayloadReader.ReadInt32(61068) <> 0)
+            If TextPositionFinder.Execute(allowedChars, CharToStringConverter.Execute(InstanceHolder022.Invoke(unused)), CType(PayloadReader.ReadInt32(61060), CompareMethod)) = PayloadReader.ReadInt32(61064) Then InstanceHolder023.Invoke(unused, PayloadReader.ReadInt32(61068) <> 0)
         End If
 
     End Sub

@@ -28,7 +28,7 @@ Partial Friend Class MainForm4
         End If
         ' Reads the stored author from the row before the row is rewritten, because the same
         ' column (resource 6617) is overwritten further down.
-        Dim storedUser As String = StringConvert.Run(PasswordBytesGetter.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetString(6545))), PayloadReader.ReadInt32(60508)), TextResources.GetString(6617)))
+        Dim storedUser As String = StringConvert.Run(RowValueReader.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetString(6545))), PayloadReader.ReadInt32(60508)), TextResources.GetString(6617)))
         ' Starts as the current user and is replaced by storedUser when an existing report is
         ' found, so the header keeps the stored author.
         Dim userName As String = AppState.CurrentUserData.Benutzername
@@ -91,7 +91,7 @@ Partial Friend Class MainForm4
                     .Kopftext(PayloadReader.ReadInt32(60636)) = ControlHost.Invoke(InstanceHolder050.Invoke(Me))
                     ' When the slot compares greater than resource 6188, two other slots are
                     ' blanked.
-                    If StringComparer.Run(.Kopftext(PayloadReader.ReadInt32(60640)), TextResources.GetString(6188), CType(PayloadReader.ReadInt32(60644), CompareMethod)) > PayloadReader.ReadInt32(60648) Then
+                    If TextPositionFinder.Run(.Kopftext(PayloadReader.ReadInt32(60640)), TextResources.GetString(6188), CType(PayloadReader.ReadInt32(60644), CompareMethod)) > PayloadReader.ReadInt32(60648) Then
                         .Kopftext(PayloadReader.ReadInt32(60652)) = ""
                         .Kopftext(PayloadReader.ReadInt32(60656)) = ""
                     End If
@@ -107,9 +107,9 @@ Partial Friend Class MainForm4
                         .Kopftext(PayloadReader.ReadInt32(60688)) = ""
                     End If
                     .Kopftext(PayloadReader.ReadInt32(60692)) = ControlHost.Invoke(InstanceHolder61.Invoke(Me))
-                    .Kopftext(PayloadReader.ReadInt32(60696)) = ControlHost.Invoke(SettingsButton.Invoke(Me))
+                    .Kopftext(PayloadReader.ReadInt32(60696)) = ControlHost.Invoke(NotesBoxAccessor.Invoke(Me))
                     .Kopftext(PayloadReader.ReadInt32(60700)) = ControlHost.Invoke(CedarTide.Invoke(Me))
-                    .Kopftext(PayloadReader.ReadInt32(60704)) = ControlHost.Invoke(PhoneBoxAccessor.Invoke(Me))
+                    .Kopftext(PayloadReader.ReadInt32(60704)) = ControlHost.Invoke(EmailBoxAccessor.Invoke(Me))
                 End With
                 Dim seriesCount As Integer = Salvia.Invoke(AppState.ProjectService, AppState.FanDataSet, AppState.ActiveSeriesIndex, AppState.CurrentUserData)
                 Dim imageData As String = ""
@@ -145,13 +145,13 @@ Partial Friend Class MainForm4
                 RowWriter.Invoke(row, TextResources.GetString(6596), SelfHolder082.Run(ControlHost.Invoke(SingletonHolder097.Invoke(Me))))
                 RowWriter.Invoke(row, TextResources.GetString(14393), TextFormatter.Run(ControlHost.Invoke(SelfHolder070.Invoke(Me))))
                 RowWriter.Invoke(row, TextResources.GetString(6617), TextFormatter.Run(ControlHost.Invoke(Sentinel029.Invoke(Me))))
-                RowWriter.Invoke(row, TextResources.GetString(15499), TextFormatter.Run(AkzConverter.Invoke(Sentinel0334.Invoke(Me))))
-                RowWriter.Invoke(row, TextResources.GetString(27123), TextFormatter.Run(AkzConverter.Invoke(SingletonHolder145.Invoke(Me))))
-                RowWriter.Invoke(row, TextResources.GetString(27140), TextFormatter.Run(ControlHost.Invoke(SettingsButton.Invoke(Me))))
+                RowWriter.Invoke(row, TextResources.GetString(15499), TextFormatter.Run(ControlTextReader.Invoke(Sentinel0334.Invoke(Me))))
+                RowWriter.Invoke(row, TextResources.GetString(27123), TextFormatter.Run(ControlTextReader.Invoke(SingletonHolder145.Invoke(Me))))
+                RowWriter.Invoke(row, TextResources.GetString(27140), TextFormatter.Run(ControlHost.Invoke(NotesBoxAccessor.Invoke(Me))))
                 RowWriter.Invoke(row, TextResources.GetString(27167), TextFormatter.Run(ControlHost.Invoke(InstanceHolder61.Invoke(Me))))
                 RowWriter.Invoke(row, TextResources.GetString(27202), TextFormatter.Run(ControlHost.Invoke(CedarTide.Invoke(Me))))
                 RowWriter.Invoke(row, TextResources.GetString(11324), TextFormatter.Run(ControlHost.Invoke(SingletonHolder020.Invoke(Me))))
-                RowWriter.Invoke(row, TextResources.GetString(27219), TextFormatter.Run(ControlHost.Invoke(PhoneBoxAccessor.Invoke(Me))))
+                RowWriter.Invoke(row, TextResources.GetString(27219), TextFormatter.Run(ControlHost.Invoke(EmailBoxAccessor.Invoke(Me))))
                 Dim definition As String = ""
                 ' Any exception while decoding is shown to the user and the save stops before
                 ' the definition column is written.
@@ -185,7 +185,7 @@ Partial Friend Class MainForm4
                 AppState.ShowPreview = PayloadReader.ReadInt32(60752) <> 0
                 Dim reportOptions As AppState.PrintOptions2
                 reportOptions.Dreh = Sentinel023.Invoke(InstanceHolder0372.Invoke(My.Forms.PrintOptionsForm))
-                reportOptions.Stell = Sentinel0802.Run(AkzConverter.Invoke(InstanceHolder0432.Invoke(My.Forms.PrintOptionsForm)))
+                reportOptions.Stell = Sentinel0802.Run(ControlTextReader.Invoke(InstanceHolder0432.Invoke(My.Forms.PrintOptionsForm)))
                 If BoolValueReader.Invoke(InstanceHolder098.Invoke(My.Forms.PrintOptionsForm)) Then
                     reportOptions.StellMotor = PayloadReader.ReadInt32(60756)
                 Else
@@ -206,8 +206,8 @@ Partial Friend Class MainForm4
                 Else
                     reportOptions.Blocklager = PayloadReader.ReadInt32(60784)
                 End If
-                reportOptions.AKZ1 = AkzConverter.Invoke(InstanceHolder068.Invoke(My.Forms.PrintOptionsForm))
-                reportOptions.AKZ2 = AkzConverter.Invoke(SingletonHolder0422.Invoke(My.Forms.PrintOptionsForm))
+                reportOptions.AKZ1 = ControlTextReader.Invoke(InstanceHolder068.Invoke(My.Forms.PrintOptionsForm))
+                reportOptions.AKZ2 = ControlTextReader.Invoke(SingletonHolder0422.Invoke(My.Forms.PrintOptionsForm))
 
                 ' The options reach MainView, and the view is refreshed, only when the summary
                 ' passes this test. The row above has already been written either way.

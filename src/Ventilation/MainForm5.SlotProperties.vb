@@ -142,7 +142,7 @@ Partial Friend Class MainForm5
 
             End If
 
-            Dim a As Boolean = Sentinel1364.Invoke(FormStateReader.Invoke(Me))
+            Dim a As Boolean = Sentinel1364.Invoke(PropertyListAccessor.Invoke(Me))
             ' Runs after the table edits, so the checks see the blanked rows.
             CheckAccessoryErrors()
         End With
@@ -157,7 +157,7 @@ Partial Friend Class MainForm5
                 Btn_Go = ctrl2
                 ' Only framed boxes (framed by OnPictureLayout) are shifted back and lose their
                 ' frame, so a second call leaves them as they are.
-                Select Case CInt(SizeModeReader.Invoke(Btn_Go))
+                Select Case CInt(BorderStyleReader.Invoke(Btn_Go))
                     Case PayloadReader.ReadInt32(64468)
                         WidthSetter.Invoke(Btn_Go, SingletonHolder0992.Invoke(Btn_Go) - PayloadReader.ReadInt32(64472))
                         DualHolder01.Invoke(Btn_Go, HandleSlot092.Invoke(Btn_Go) - PayloadReader.ReadInt32(64476))

@@ -74,8 +74,8 @@ Namespace Ventilation
                 ' This call on the list comes before the two entries are added, and FormRefresher
                 ' runs only after both are in.
                 InstanceHolder0832.Invoke(Sentinel0372.Invoke(InstanceHolder068.Invoke(Me)))
-                IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder068.Invoke(Me)), TextResources.GetResource(10270))
-                IntReader.Invoke(Sentinel0372.Invoke(InstanceHolder068.Invoke(Me)), TextResources.GetResource(10283))
+                ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder068.Invoke(Me)), TextResources.GetResource(10270))
+                ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(InstanceHolder068.Invoke(Me)), TextResources.GetResource(10283))
                 FormRefresher.Invoke(InstanceHolder068.Invoke(Me))
 
                 InstanceHolder0832.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)))
@@ -86,19 +86,19 @@ Namespace Ventilation
                    SingletonHolder0102.Execute(Sentinel053.Execute(V.BAUFORM, PayloadReader.ReadInt32(16276)), TextResources.GetResource(3311), PayloadReader.ReadInt32(16280) <> 0) = PayloadReader.ReadInt32(16284) Then
                     ' Both branches add six entries and start with the same resource 10299. Only
                     ' the remaining five differ between the two sets.
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10299))
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10312))
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10327))
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10342))
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10357))
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10372))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10299))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10312))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10327))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10342))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10357))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10372))
                 Else
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10299))
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10387))
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10402))
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10417))
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10432))
-                    IntReader.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10447))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10299))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10387))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10402))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10417))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10432))
+                    ItemAdderWithIndex.Invoke(Sentinel0372.Invoke(SingletonHolder0422.Invoke(Me)), TextResources.GetResource(10447))
 
                 End If
                 ' AKZ1 is passed on only when its comparison against the empty string differs from

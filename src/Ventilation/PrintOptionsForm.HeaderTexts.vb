@@ -32,8 +32,8 @@ Partial Class PrintOptionsForm
                 Dim t_Text As String
                 ' The editor name comes from the current user value. Which branch applies depends
                 ' on a comparison with resource 6208.
-                If StringComparer.Call(ProxySlot05.Invoke(My.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(18452), CompareMethod)) > PayloadReader.ReadInt32(18456) Then
-                    t_Text = Sentinel053.Call(ProxySlot05.Invoke(My.User), SingletonHolder1232.Call(ProxySlot05.Invoke(My.User)) - StringComparer.Call(ProxySlot05.Invoke(My.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(18460), CompareMethod)))
+                If TextPositionFinder.Call(ProxySlot05.Invoke(My.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(18452), CompareMethod)) > PayloadReader.ReadInt32(18456) Then
+                    t_Text = Sentinel053.Call(ProxySlot05.Invoke(My.User), SingletonHolder1232.Call(ProxySlot05.Invoke(My.User)) - TextPositionFinder.Call(ProxySlot05.Invoke(My.User), TextResources.GetResource(6208), CType(PayloadReader.ReadInt32(18460), CompareMethod)))
                 Else
                     t_Text = ProxySlot05.Invoke(My.User)
                 End If

@@ -11,7 +11,7 @@ Partial Friend Class PrintOptionsForm
         Try
             With Options
                 ' Each check compares a value in Options with the matching entry on this form.
-                If If(.Stell = Sentinel0802.Execute(AkzConverter.Invoke(InstanceHolder0432.Invoke(Me))), 1, 0) = PayloadReader.ReadInt32(16308) Then
+                If If(.Stell = Sentinel0802.Execute(ControlTextReader.Invoke(InstanceHolder0432.Invoke(Me))), 1, 0) = PayloadReader.ReadInt32(16308) Then
                     AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16312))
                 End If
                 If If(.Dreh = Sentinel023.Invoke(InstanceHolder0372.Invoke(Me)), 1, 0) = PayloadReader.ReadInt32(16316) Then AppState.AllowEdit = CBool(PayloadReader.ReadInt32(16320))

@@ -53,7 +53,7 @@ Namespace Ventilation
                     ' same question back.
                     While If(retry, 1, 0) = PayloadReader.ReadInt32(19940)
                         If CInt(OnyxBeacon.Run(TextResources.GetResource(10891), CType(PayloadReader.ReadInt32(19920), MsgBoxStyle), TextResources.GetResource(11016))) = PayloadReader.ReadInt32(19924) Then
-                            Call ConfirmAndStore(ControlHandleProvider.Run(sender), e)
+                            Call ConfirmAndStore(ObjectValueGetter.Run(sender), e)
                             If AppState.ShowPreview Then
                                 retry = PayloadReader.ReadInt32(19928) <> 0
                                 doPrint = PayloadReader.ReadInt32(19932) <> 0
@@ -68,7 +68,7 @@ Namespace Ventilation
                     newLangs = ""
                     ' The language list stored in a FanDataSet row. Entries are split by the
                     ' separator resource also used in the scans below.
-                    langList = CedarLedger.Execute(PasswordBytesGetter.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(19948)), TextResources.GetResource(10735)))
+                    langList = CedarLedger.Execute(RowValueReader.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(19948)), TextResources.GetResource(10735)))
                     ' Starting text that is cleared once P_Lang turns up in the list.
                     langState = TextResources.GetResource(11031)
                     listLength = SingletonHolder1232.Run(langList)
@@ -116,8 +116,8 @@ Namespace Ventilation
                     ' is checked here matches the file the PDF branch opens. Its result, DicAbDa,
                     ' is one of the save triggers.
                     Dim DIC_Abfrage As String() = New String(PayloadReader.ReadInt32(20048) - 1) {}
-                    DIC_Abfrage(PayloadReader.ReadInt32(20052)) = GetPdfPath(CedarLedger.Execute(PasswordBytesGetter.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20056)), TextResources.GetResource(11037))), EmptyCheck.Run(PasswordBytesGetter.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20060)), TextResources.GetResource(10684))))
-                    DIC_Abfrage(PayloadReader.ReadInt32(20064)) = CedarLedger.Execute(PasswordBytesGetter.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20068)), TextResources.GetResource(11037)))
+                    DIC_Abfrage(PayloadReader.ReadInt32(20052)) = GetPdfPath(CedarLedger.Execute(RowValueReader.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20056)), TextResources.GetResource(11037))), BooleanConverter.Run(RowValueReader.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20060)), TextResources.GetResource(10684))))
+                    DIC_Abfrage(PayloadReader.ReadInt32(20064)) = CedarLedger.Execute(RowValueReader.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20068)), TextResources.GetResource(11037)))
                     DIC_Abfrage(PayloadReader.ReadInt32(20072)) = TextResources.GetResource(3343)
                     DIC_Abfrage(PayloadReader.ReadInt32(20076)) = AppState.Settings.P_Lang
                     DIC_Abfrage(PayloadReader.ReadInt32(20080)) = TextResources.GetResource(10699)
@@ -129,7 +129,7 @@ Namespace Ventilation
                         ' When the name stored in the row and the current user's Benutzername fail
                         ' this comparison, only a message is shown. doPrint stays unset, so
                         ' nothing is printed on this click.
-                        If SingletonHolder0102.Run(CedarLedger.Execute(PasswordBytesGetter.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20096)), TextResources.GetResource(6617))), AppState.CurrentUserData.Benutzername, PayloadReader.ReadInt32(20100) <> 0) <> PayloadReader.ReadInt32(20104) Then
+                        If SingletonHolder0102.Run(CedarLedger.Execute(RowValueReader.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20096)), TextResources.GetResource(6617))), AppState.CurrentUserData.Benutzername, PayloadReader.ReadInt32(20100) <> 0) <> PayloadReader.ReadInt32(20104) Then
                             Call OnyxBeacon.Run(TextResources.GetResource(11044), CType(PayloadReader.ReadInt32(20108), MsgBoxStyle), TextResources.GetResource(11016))
                         Else
                             If CInt(OnyxBeacon.Run(TextResources.GetResource(11161), CType(PayloadReader.ReadInt32(20112), MsgBoxStyle), TextResources.GetResource(11016))) = PayloadReader.ReadInt32(20116) Then
@@ -161,13 +161,13 @@ Namespace Ventilation
                                 HandleSlot139.Execute(HandleSlot101.Execute(Me), AppState.ActiveFan.Kopfdaten.Kopftext(PayloadReader.ReadInt32(20132)))
                                 ' Built from values just written to the row, so this has to come
                                 ' after those RowValueSetter calls.
-                                AppState.ActiveFan.Kopfdaten.Kopftext(PayloadReader.ReadInt32(20136)) = HandleSlot012.Run(ObjectConverter.Run(ControlHandleProvider.Run(PasswordBytesGetter.Execute(row, TextResources.GetResource(6596))), TextResources.GetResource(6607)), TextResources.GetResource(6610), CedarLedger.Execute(PasswordBytesGetter.Execute(row, TextResources.GetResource(6617))))
+                                AppState.ActiveFan.Kopfdaten.Kopftext(PayloadReader.ReadInt32(20136)) = HandleSlot012.Run(ObjectConverter.Run(ObjectValueGetter.Run(RowValueReader.Execute(row, TextResources.GetResource(6596))), TextResources.GetResource(6607)), TextResources.GetResource(6610), CedarLedger.Execute(RowValueReader.Execute(row, TextResources.GetResource(6617))))
                                 HandleSlot139.Execute(InstanceHolder0693.Execute(Me), AppState.ActiveFan.Kopfdaten.Kopftext(PayloadReader.ReadInt32(20140)))
                                 ' No code after this point uses the row.
                                 row = Nothing
                                 With printSelection
                                     .Dreh = Sentinel023.Execute(InstanceHolder0372.Execute(Me))
-                                    .Stell = Sentinel0802.Run(AkzConverter.Execute(InstanceHolder0432.Execute(Me)))
+                                    .Stell = Sentinel0802.Run(ControlTextReader.Execute(InstanceHolder0432.Execute(Me)))
                                     If BoolValueReader.Execute(InstanceHolder098.Execute(Me)) Then
                                         .StellMotor = PayloadReader.ReadInt32(20144)
                                     Else
@@ -188,8 +188,8 @@ Namespace Ventilation
                                     Else
                                         .Blocklager = PayloadReader.ReadInt32(20172)
                                     End If
-                                    .AKZ1 = AkzConverter.Execute(InstanceHolder068.Execute(Me))
-                                    .AKZ2 = AkzConverter.Execute(SingletonHolder0422.Execute(Me))
+                                    .AKZ1 = ControlTextReader.Execute(InstanceHolder068.Execute(Me))
+                                    .AKZ2 = ControlTextReader.Execute(SingletonHolder0422.Execute(Me))
                                 End With
                                 ' Options, doPrint and the settings only change when
                                 ' BuildProjectSummary's result passes this comparison. A failing
@@ -247,10 +247,10 @@ Namespace Ventilation
                         ' The PDF path is built from the same parts as DIC_Abfrage above. A
                         ' failure to open it shows a message instead of throwing.
                         If AppState.PrintOptions.pdf Then
-                            filePath = GetPdfPath(CedarLedger.Execute(PasswordBytesGetter.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20252)), TextResources.GetResource(11037))), EmptyCheck.Run(PasswordBytesGetter.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20256)), TextResources.GetResource(10684))))
+                            filePath = GetPdfPath(CedarLedger.Execute(RowValueReader.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20252)), TextResources.GetResource(11037))), BooleanConverter.Run(RowValueReader.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20256)), TextResources.GetResource(10684))))
                             Dim pdfParts As String() = New String(PayloadReader.ReadInt32(20260) - 1) {}
                             pdfParts(PayloadReader.ReadInt32(20264)) = filePath
-                            pdfParts(PayloadReader.ReadInt32(20268)) = CedarLedger.Execute(PasswordBytesGetter.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20272)), TextResources.GetResource(11037)))
+                            pdfParts(PayloadReader.ReadInt32(20268)) = CedarLedger.Execute(RowValueReader.Execute(SingletonHolder0582.Execute(Sentinel1274.Execute(Gravel.Execute(SentinelHolder065.Execute(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(20272)), TextResources.GetResource(11037)))
                             pdfParts(PayloadReader.ReadInt32(20276)) = TextResources.GetResource(3343)
                             pdfParts(PayloadReader.ReadInt32(20280)) = AppState.Settings.P_Lang
                             pdfParts(PayloadReader.ReadInt32(20284)) = TextResources.GetResource(10699)

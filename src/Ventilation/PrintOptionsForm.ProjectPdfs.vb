@@ -10,14 +10,14 @@ Partial Friend Class PrintOptionsForm
 
         Dim pos As Integer
         Dim cular As String = ""
-        Dim home As String = CedarLedger.Invoke(PasswordBytesGetter.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(21072)), TextResources.GetResource(10735)))
+        Dim home As String = CedarLedger.Invoke(RowValueReader.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(21072)), TextResources.GetResource(10735)))
         ' These overrides last only for the batch below and are undone at the end of this method.
         AppState.PrintOptions.pdf = PayloadReader.ReadInt32(21076) <> 0
         AppState.PrintOptions.Vorschau = PayloadReader.ReadInt32(21080) <> 0
 
-        If CedarLedger.Invoke(PasswordBytesGetter.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(21084)), TextResources.GetResource(11037))) <> "" Then
-            Dim hname As String = GetPdfPath(CedarLedger.Invoke(PasswordBytesGetter.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(21096)), TextResources.GetResource(11037))), EmptyCheck.Invoke(PasswordBytesGetter.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(21100)), TextResources.GetResource(10684))))
-            Dim insert As Boolean = InstanceHolder26.Invoke(AppState.ProjectService, hname, CedarLedger.Invoke(PasswordBytesGetter.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(21104)), TextResources.GetResource(11037))) & TextResources.GetResource(11596))
+        If CedarLedger.Invoke(RowValueReader.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(21084)), TextResources.GetResource(11037))) <> "" Then
+            Dim hname As String = GetPdfPath(CedarLedger.Invoke(RowValueReader.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(21096)), TextResources.GetResource(11037))), BooleanConverter.Invoke(RowValueReader.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(21100)), TextResources.GetResource(10684))))
+            Dim insert As Boolean = InstanceHolder26.Invoke(AppState.ProjectService, hname, CedarLedger.Invoke(RowValueReader.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(21104)), TextResources.GetResource(11037))) & TextResources.GetResource(11596))
             Dim count As Integer = Len(home)
             For pos = PayloadReader.ReadInt32(21108) To count Step PayloadReader.ReadInt32(21152)
                 If Mid(home, pos, PayloadReader.ReadInt32(21112)) = TextResources.GetResource(10752) Then
@@ -30,7 +30,7 @@ Partial Friend Class PrintOptionsForm
                         SettingsSaver.Invoke(AppState.OutputService, AppState.Settings, PayloadReader.ReadInt32(21132), Gravel.Invoke(SentinelHolder065.Invoke(AppState.MaterialDataSet), TextResources.GetResource(6237)))
                         SelfHolder117.Invoke(Me, PayloadReader.ReadInt32(21136) <> 0)
                         HandleSlot118.Invoke(Me, Sentinel0923.Invoke())
-                        PrintReport(HandleSlot012.Invoke(CedarLedger.Invoke(PasswordBytesGetter.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(21140)), TextResources.GetResource(11037))), TextResources.GetResource(3343), AppState.Settings.P_Lang))
+                        PrintReport(HandleSlot012.Invoke(CedarLedger.Invoke(RowValueReader.Invoke(SingletonHolder0582.Invoke(Sentinel1274.Invoke(Gravel.Invoke(SentinelHolder065.Invoke(AppState.FanDataSet), TextResources.GetResource(6545))), PayloadReader.ReadInt32(21140)), TextResources.GetResource(11037))), TextResources.GetResource(3343), AppState.Settings.P_Lang))
                         SelfHolder117.Invoke(Me, PayloadReader.ReadInt32(21144) <> 0)
                         HandleSlot118.Invoke(Me, HandleSlot146.Invoke())
                     End If

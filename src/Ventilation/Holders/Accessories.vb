@@ -37,7 +37,7 @@ End Class
 ''' A picture box's border style: the state that OnPictureLayout sets when it frames a slot and
 ''' that ResetPictureBorders looks for to undo it.
 ''' </summary>
-Friend NotInheritable Class SizeModeReader
+Friend NotInheritable Class BorderStyleReader
     Friend Shared Function Invoke(ByVal box As PictureBox) As BorderStyle
         Return box.BorderStyle
     End Function
@@ -100,7 +100,7 @@ Friend NotInheritable Class SingletonHolder1172
 End Class
 
 ''' <summary>The control of the editor that takes the focus after a removal.</summary>
-Friend NotInheritable Class FormStateReader
+Friend NotInheritable Class PropertyListAccessor
     Friend Shared Function Invoke(ByVal form As MainForm5) As ListBox
         Return form.PropertyList
     End Function

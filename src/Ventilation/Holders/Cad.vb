@@ -247,7 +247,7 @@ Friend NotInheritable Class SelfHolder122
 End Class
 
 ' Offer number field.
-Friend NotInheritable Class PasswordBox
+Friend NotInheritable Class OfferBoxAccessor
     Friend Shared Function Invoke(ByVal form As MainForm2) As TextBox
         Return form.TxtAngebot
     End Function
@@ -299,28 +299,28 @@ Friend NotInheritable Class SingletonHolder100
 End Class
 
 ''' <summary>Year (Visual Basic DateAndTime.Year).</summary>
-Friend NotInheritable Class ValueConverter
+Friend NotInheritable Class YearReader
     Friend Shared Function Convert(ByVal value As Date) As Integer
         Return DateAndTime.Year(value)
     End Function
 End Class
 
 ''' <summary>Year of a date (DateAndTime.Year).</summary>
-Friend NotInheritable Class PlanNumberSource
+Friend NotInheritable Class YearOfDateReader
     Friend Shared Function Apply(ByVal value As Date) As Integer
         Return DateAndTime.Year(value)
     End Function
 End Class
 
 ''' <summary>Month of a date (DateAndTime.Month).</summary>
-Friend NotInheritable Class PlanMonthSource
+Friend NotInheritable Class MonthReader
     Friend Shared Function Apply(ByVal value As Date) As Integer
         Return DateAndTime.Month(value)
     End Function
 End Class
 
 ''' <summary>Day of a date (DateAndTime.Day).</summary>
-Friend NotInheritable Class Inlet
+Friend NotInheritable Class DayReader
     Friend Shared Function Apply(ByVal value As Date) As Integer
         Return DateAndTime.Day(value)
     End Function

@@ -54,7 +54,7 @@ Friend NotInheritable Class ControlColorReader
     End Function
 End Class
 
-Friend NotInheritable Class ControlPanel
+Friend NotInheritable Class PointButton4Accessor
     Friend Shared Function Invoke(ByVal control As ImageSelector) As ToolStripButton
         Return control.CmdBP4
     End Function
@@ -645,7 +645,7 @@ Friend NotInheritable Class TextSetter
     End Sub
 End Class
 
-Friend NotInheritable Class TopPanel
+Friend NotInheritable Class PointButton0Accessor
     Friend Shared Function Invoke(ByVal control As ImageSelector) As ToolStripButton
         Return control.CmdBP0
     End Function

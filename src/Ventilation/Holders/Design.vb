@@ -71,7 +71,7 @@ Friend NotInheritable Class DriftLantern
 End Class
 
 ' Object to Boolean.
-Friend NotInheritable Class EmptyCheck
+Friend NotInheritable Class BooleanConverter
     Friend Shared Function Invoke(ByVal value As Object) As Boolean
         Return Microsoft.VisualBasic.CompilerServices.Conversions.ToBoolean(value)
     End Function
@@ -307,7 +307,7 @@ Friend NotInheritable Class InstanceHolder482
 End Class
 
 ' ComboBox.ObjectCollection.Add.
-Friend NotInheritable Class IntReader
+Friend NotInheritable Class ItemAdderWithIndex
     Friend Shared Function Invoke(ByVal items As ComboBox.ObjectCollection, ByVal item As Object) As Integer
         Return items.Add(item)
     End Function
@@ -337,7 +337,7 @@ Friend NotInheritable Class ItemInsertHelper
 End Class
 
 ' ProjectData.SetProjectError.
-Friend NotInheritable Class Lantern
+Friend NotInheritable Class ProjectErrorSetter
     Friend Shared Sub Execute(ByVal ex As Exception)
         Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
     End Sub
@@ -371,14 +371,14 @@ Friend NotInheritable Class Noble
 End Class
 
 ' Late-bound equal of two values.
-Friend NotInheritable Class NotEmptyCheck
+Friend NotInheritable Class ObjectEqualityComparer
     Friend Shared Function Invoke(ByVal left As Object, ByVal right As Object, ByVal textCompare As Boolean) As Object
         Return Microsoft.VisualBasic.CompilerServices.Operators.CompareObjectEqual(left, right, textCompare)
     End Function
 End Class
 
 ' DataRow item by column name.
-Friend NotInheritable Class PasswordBytesGetter
+Friend NotInheritable Class RowValueReader
     Friend Shared Function Invoke(ByVal row As DataRow, ByVal column As String) As Object
         Return row(column)
     End Function
@@ -918,8 +918,8 @@ Friend NotInheritable Class SingletonHolder153
     End Function
 End Class
 
-' Strings.InStr; the name shadows System.StringComparer inside Ventilation.
-Friend NotInheritable Class StringComparer
+' Strings.InStr.
+Friend NotInheritable Class TextPositionFinder
     Friend Shared Function Invoke(ByVal text As String, ByVal find As String, ByVal compare As CompareMethod) As Integer
         Return Strings.InStr(text, find, compare)
     End Function

@@ -703,7 +703,7 @@ Friend NotInheritable Class Maple
 End Class
 
 ' Check box under the 3-D view.
-Friend NotInheritable Class MenuAccessor
+Friend NotInheritable Class CheckBox16Accessor
     Friend Shared Function Invoke(ByVal form As ItemListForm) As CheckBox
         Return form.CheckBox16
     End Function
@@ -868,7 +868,7 @@ Friend NotInheritable Class Sage
 End Class
 
 ' Caption of the second blade angle.
-Friend NotInheritable Class SecondButtonRef
+Friend NotInheritable Class Label16Accessor
     Friend Shared Function GetControl(ByVal form As ItemListForm) As Label
         Return form.Label16
     End Function
@@ -1374,7 +1374,7 @@ Friend NotInheritable Class Temp1Ref
 End Class
 
 ' Caption of the blade count.
-Friend NotInheritable Class ThirdButtonRef
+Friend NotInheritable Class Label17Accessor
     Friend Shared Function GetControl(ByVal form As ItemListForm) As Label
         Return form.Label17
     End Function
@@ -1384,7 +1384,7 @@ Friend NotInheritable Class ThirdButtonRef
 End Class
 
 ' Impeller diameter D2s.
-Friend NotInheritable Class UnitOf
+Friend NotInheritable Class TxtLrd2sAccessor
     Friend Shared Function Apply(ByVal form As ItemListForm) As TextBox
         Return form.TxtLrd2s
     End Function

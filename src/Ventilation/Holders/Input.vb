@@ -4,7 +4,7 @@ Imports RVent2
 Namespace Ventilation
 
 ''' <summary>Control.Text get.</summary>
-Friend NotInheritable Class AkzConverter
+Friend NotInheritable Class ControlTextReader
     Friend Shared Function Invoke(ByVal control As Control) As String
         Return control.Text
     End Function
@@ -35,7 +35,7 @@ Friend NotInheritable Class BauformAccessor
 End Class
 
 ''' <summary>Control getter: the first regulation option (OBox13) of the input form.</summary>
-Friend NotInheritable Class ButtonAccessor
+Friend NotInheritable Class OBox13Accessor
     Friend Shared Function GetButton(ByVal form As TELSANIX.FrmEingabe) As RadioButton
         Return form.OBox13
     End Function
@@ -76,7 +76,7 @@ Friend NotInheritable Class ControlAccessor
 End Class
 
 ''' <summary>Control getter: the diffusor check box (ChkBox6) of the input form.</summary>
-Friend NotInheritable Class ControlFinder
+Friend NotInheritable Class ChkBox6Accessor
     Friend Shared Function Invoke(ByVal form As TELSANIX.FrmEingabe) As CheckBox
         Return form.ChkBox6
     End Function
@@ -554,7 +554,7 @@ Friend NotInheritable Class OptionBoxHolder
 End Class
 
 ''' <summary>Control getter: the design point 2 (RBtnBP2) of the input form.</summary>
-Friend NotInheritable Class PanelFinder
+Friend NotInheritable Class PointRadio2Accessor
     Friend Shared Function Invoke(ByVal form As TELSANIX.FrmEingabe) As RadioButton
         Return form.RBtnBP2
     End Function

@@ -32,7 +32,7 @@ Friend NotInheritable Class ControlEnabler
     End Sub
 End Class
 
-Friend NotInheritable Class ControlSetter
+Friend NotInheritable Class ToolStripItemWidthSetter
     Friend Shared Sub Invoke(ByVal item As ToolStripItem, ByVal value As Integer)
         item.Width = value
     End Sub
@@ -74,7 +74,7 @@ Friend NotInheritable Class FieldReader
     End Function
 End Class
 
-Friend NotInheritable Class FormHandle
+Friend NotInheritable Class AllPointsBoxAccessor
     Friend Shared Function GetControl(ByVal selector As ImageSelector) As CheckBox
         Return selector.ChkAlle
     End Function
@@ -352,7 +352,7 @@ End Class
 ''' <summary>
 ''' The chart control's horizontal scale strip, one of the heights OnFormResize adds up.
 ''' </summary>
-Friend NotInheritable Class PanelAccessor
+Friend NotInheritable Class TextHAccessor
     Friend Shared Function Invoke(ByVal selector As ImageSelector) As PictureBox
         Return selector.TextH
     End Function

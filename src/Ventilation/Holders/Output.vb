@@ -1265,7 +1265,7 @@ End Class
 
 ' ---- Names that the output dialog uses on holders written by other areas ----
 
-Partial Friend NotInheritable Class AkzConverter
+Partial Friend NotInheritable Class ControlTextReader
     Friend Shared Function Execute(ByVal control As Control) As String
         Return Invoke(control)
     End Function

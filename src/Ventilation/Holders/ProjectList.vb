@@ -38,7 +38,7 @@ Friend NotInheritable Class CharToStringConverter
 End Class
 
 ' MainForm4: The order option.
-Friend NotInheritable Class EditButton
+Friend NotInheritable Class SecondRadioButtonAccessor
     Friend Shared Function GetValue(ByVal form As MainForm4) As RadioButton
         Return form._secondRadioButton
     End Function
@@ -91,7 +91,7 @@ Friend NotInheritable Class Honeysuckle
 End Class
 
 ' MainForm4: The name's label.
-Friend NotInheritable Class ImportButton
+Friend NotInheritable Class NameLabelAccessor
     Friend Shared Function GetValue(ByVal form As MainForm4) As Label
         Return form._nameLabel
     End Function
@@ -203,7 +203,7 @@ Friend NotInheritable Class Lilac
 End Class
 
 ' Attaches a handler to a control's TextChanged.
-Friend NotInheritable Class MouseHandlerAdder
+Friend NotInheritable Class TextChangedHandlerAdder
     Friend Shared Sub Invoke(ByVal control As Control, ByVal handler As EventHandler)
         AddHandler control.TextChanged, handler
     End Sub
@@ -217,7 +217,7 @@ Friend NotInheritable Class NectarMarker
 End Class
 
 ' MainForm4: The text of column 27219.
-Friend NotInheritable Class PhoneBoxAccessor
+Friend NotInheritable Class EmailBoxAccessor
     Friend Shared Function Invoke(ByVal form As MainForm4) As TextBox
         Return form._emailTextBox
     End Function
@@ -430,7 +430,7 @@ Friend NotInheritable Class SentinelHolder145
 End Class
 
 ' MainForm4: The text of column 27140.
-Friend NotInheritable Class SettingsButton
+Friend NotInheritable Class NotesBoxAccessor
     Friend Shared Function Invoke(ByVal form As MainForm4) As TextBox
         Return form._notesTextBox
     End Function
@@ -517,7 +517,7 @@ Friend NotInheritable Class SingletonHolder1512
 End Class
 
 ' A date as a number (OLE date).
-Friend NotInheritable Class ValueReader
+Friend NotInheritable Class OADateReader
     Friend Shared Function InvokeStatic(ByVal value As Date) As Double
         Return value.ToOADate()
     End Function

@@ -25,7 +25,7 @@ Friend NotInheritable Class DecimalComparer
 End Class
 
 ' Decimal to text.
-Friend NotInheritable Class DecimalScaler
+Friend NotInheritable Class DecimalToText
     Friend Shared Function Invoke(ByVal value As Decimal) As String
         Return Microsoft.VisualBasic.CompilerServices.Conversions.ToString(value)
     End Function

@@ -29,7 +29,7 @@ Friend NotInheritable Class ArrayWriter
 End Class
 
 ''' <summary>RuntimeHelpers.GetObjectValue, the decompiler's wrapper around object values.</summary>
-Friend NotInheritable Class ControlHandleProvider
+Friend NotInheritable Class ObjectValueGetter
     Friend Shared Function Invoke(ByVal value As Object) As Object
         Return System.Runtime.CompilerServices.RuntimeHelpers.GetObjectValue(value)
     End Function
@@ -624,7 +624,7 @@ Friend NotInheritable Class RecordWriter
 End Class
 
 ''' <summary>Rectangle.Width.</summary>
-Friend NotInheritable Class RectangleLocationReader
+Friend NotInheritable Class RectangleWidthReader
     Friend Shared Function Invoke(ByVal area As Rectangle) As Integer
         Return area.Width
     End Function
