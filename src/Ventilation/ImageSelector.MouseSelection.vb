@@ -203,7 +203,7 @@ Partial Friend Class ImageSelector
                     ' on comparing the new point with it and on the grid size; a chosen type that
                     ' another form has reset since (the input form sets ActivePointCount) is drawn
                     ' and chosen again as well.
-                    If If(pointX = _bestX, 1, 0) = PayloadReader.ReadInt32(2040) Or If(pointY = _bestY, 1, 0) = PayloadReader.ReadInt32(2044) Or (AppState.FanList.NX(PayloadReader.ReadInt32(2048)) = PayloadReader.ReadInt32(2052) And AppState.FanList.NY = PayloadReader.ReadInt32(2056)) Or AppState.ActivePointCount <> HandleSlot001.FormatText(.TypNr, Math.Min(_currentIndex, .NGleich), .ZY, .ZX) Then
+                    If If(pointX = _bestX, 1, 0) = PayloadReader.ReadInt32(2040) Or If(pointY = _bestY, 1, 0) = PayloadReader.ReadInt32(2044) Or (AppState.FanList.NX(PayloadReader.ReadInt32(2048)) = PayloadReader.ReadInt32(2052) And AppState.FanList.NY = PayloadReader.ReadInt32(2056)) Or AppState.ActivePointCount <> HandleSlot001.ItemAt(.TypNr, Math.Min(_currentIndex, .NGleich), .ZY, .ZX) Then
                         _bestX = pointX
                         _bestY = pointY
                         _currentIndex = PayloadReader.ReadInt32(2060)

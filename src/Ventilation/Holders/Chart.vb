@@ -3,11 +3,8 @@
 
 Namespace Ventilation
 Friend NotInheritable Class Camellia
-    Friend Shared Function FormatText(ByVal value As Decimal) As Double
-        Return Convert.ToDouble(value)
-    End Function
     Friend Shared Function ToDouble(ByVal value As Decimal) As Double
-        Return FormatText(value)
+        Return Convert.ToDouble(value)
     End Function
 End Class
 
@@ -61,11 +58,11 @@ Friend NotInheritable Class PointButton4Accessor
 End Class
 
 Friend NotInheritable Class DecimalClearer
-    Friend Shared Sub FormatText(ByRef target As Decimal, ByVal value As Single)
+    Friend Shared Sub Assign(ByRef target As Decimal, ByVal value As Single)
         target = New Decimal(value)
     End Sub
     Friend Shared Sub Apply(ByRef target As Decimal, ByVal value As Single)
-        FormatText(target, value)
+        Assign(target, value)
     End Sub
 End Class
 
@@ -118,11 +115,11 @@ Friend NotInheritable Class Gorse2
 End Class
 
 Friend NotInheritable Class HandleSlot001
-    Friend Shared Function FormatText(ByVal values(,,) As Integer, ByVal i As Integer, ByVal j As Integer, ByVal k As Integer) As Integer
+    Friend Shared Function ItemAt(ByVal values(,,) As Integer, ByVal i As Integer, ByVal j As Integer, ByVal k As Integer) As Integer
         Return values(i, j, k)
     End Function
     Friend Shared Function Invoke(ByVal values(,,) As Integer, ByVal i As Integer, ByVal j As Integer, ByVal k As Integer) As Integer
-        Return FormatText(values, i, j, k)
+        Return ItemAt(values, i, j, k)
     End Function
 End Class
 
@@ -223,7 +220,7 @@ Friend NotInheritable Class InstanceHolder045
     Friend Shared Function Execute(ByVal value As Decimal) As Single
         Return Create(value)
     End Function
-    Friend Shared Function FormatText(ByVal value As Decimal) As Single
+    Friend Shared Function ToSingle(ByVal value As Decimal) As Single
         Return Create(value)
     End Function
     Friend Shared Function Invoke(ByVal value As Decimal) As Single
@@ -307,11 +304,11 @@ Friend NotInheritable Class Jigsaw
 End Class
 
 Friend NotInheritable Class Keel
-    Friend Shared Function FormatText(ByVal value As Decimal) As Integer
+    Friend Shared Function ToInt32(ByVal value As Decimal) As Integer
         Return Convert.ToInt32(value)
     End Function
     Friend Shared Function Invoke(ByVal value As Decimal) As Integer
-        Return FormatText(value)
+        Return ToInt32(value)
     End Function
 End Class
 
@@ -325,20 +322,20 @@ Friend NotInheritable Class NectarSignal
 End Class
 
 Friend NotInheritable Class NumberHelper
-    Friend Shared Function FormatText(ByVal value As Single) As Double
+    Friend Shared Function ToDouble(ByVal value As Single) As Double
         Return Convert.ToDouble(value)
     End Function
 End Class
 
 Friend NotInheritable Class Nutmeg
-    Friend Shared Function FormatText(ByVal left As Decimal, ByVal right As Decimal) As Decimal
+    Friend Shared Function Add(ByVal left As Decimal, ByVal right As Decimal) As Decimal
         Return Decimal.Add(left, right)
     End Function
     Friend Shared Function Apply(ByVal left As Decimal, ByVal right As Decimal) As Decimal
-        Return FormatText(left, right)
+        Return Add(left, right)
     End Function
     Friend Shared Function Invoke(ByVal left As Decimal, ByVal right As Decimal) As Decimal
-        Return FormatText(left, right)
+        Return Add(left, right)
     End Function
 End Class
 
@@ -421,7 +418,7 @@ Friend NotInheritable Class Sentinel0323
     Friend Shared Function Create(ByVal values(,) As Single, ByVal i As Integer, ByVal j As Integer) As Single
         Return values(i, j)
     End Function
-    Friend Shared Function FormatText(ByVal values(,) As Single, ByVal i As Integer, ByVal j As Integer) As Single
+    Friend Shared Function ItemAt(ByVal values(,) As Single, ByVal i As Integer, ByVal j As Integer) As Single
         Return Create(values, i, j)
     End Function
     Friend Shared Function Invoke(ByVal values(,) As Single, ByVal i As Integer, ByVal j As Integer) As Single
@@ -463,7 +460,7 @@ Friend NotInheritable Class Sentinel0823
 End Class
 
 Friend NotInheritable Class Sentinel087
-    Friend Shared Function FormatText(ByVal value As Double) As Double
+    Friend Shared Function Round(ByVal value As Double) As Double
         Return Math.Round(value)
     End Function
 End Class
@@ -613,7 +610,7 @@ Friend NotInheritable Class SingletonHolder0852
 End Class
 
 Friend NotInheritable Class SingletonHolder090
-    Friend Shared Function FormatText(ByVal size As SizeF) As Single
+    Friend Shared Function GetWidth(ByVal size As SizeF) As Single
         Return size.Width
     End Function
 End Class

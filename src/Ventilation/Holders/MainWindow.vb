@@ -677,9 +677,6 @@ Friend NotInheritable Class SingletonHolder1222
     Friend Shared Function Apply(ByVal value As Double) As Double
         Return Math.Round(value)
     End Function
-    Friend Shared Function FormatText(ByVal value As Double) As Double
-        Return Apply(value)
-    End Function
     Friend Shared Function Invoke(ByVal value As Double) As Double
         Return Apply(value)
     End Function
