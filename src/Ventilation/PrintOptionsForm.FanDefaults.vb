@@ -27,7 +27,7 @@ Partial Friend Class PrintOptionsForm
             Me.ThirdChoiceBox.Text = "VR - Vorratsraum"
             NinthChoiceBox.Text = AppState.ActiveFan.Vorgabe.Vol_Index
             Me.TenthChoiceBox.Text = AppState.ActiveFan.Vorgabe.KEINANZAHLABLAEUFE
-            Me.FirstChoiceButton.Text = CStr(AppState.Settings.capt(13))
+            Me.FirstChoiceButton.Text = AppState.Settings.capt(13)
 
 
             'Extrameter, tdat, Paramerter
