@@ -101,8 +101,8 @@ Namespace Ventilation
 
                 Dim d As AppState.PrintOptions2
                 d.Dreh = RotationComboBox.SelectedIndex
-                ' CInt throws on non-numeric input.
-                d.Stell = CInt(PositionTextBox.Text)
+                ' Val reads an empty or non-numeric box as 0, as the other readers of this box do.
+                d.Stell = CInt(Val(PositionTextBox.Text))
                 If MotorPositionYesRadio.Checked Then
                     d.StellMotor = 1
                 Else

@@ -168,7 +168,8 @@ Public Class OutputTests
     End Sub
     ''' <summary>
     ''' The project button saves the fan through the save-project dialog (offer, two languages ticked)
-    ''' and writes one PDF per project language into the project's PDF folder.
+    ''' and writes one PDF per project language into the project's PDF folder. An emptied position
+    ''' box is read as 0.
     ''' </summary>
     <Fact>
     Public Sub ProjectButtonSavesAndWritesOnePdfPerProjectLanguage()
@@ -176,6 +177,7 @@ Public Class OutputTests
             Sub()
                 Dim dialog As PrintOptionsForm = OpenDialog()
                 dialog.FirstComboBox.SelectedIndex = 0
+                dialog.PositionTextBox.Text = ""
                 ProjectTests.SaveAnswered(AddressOf dialog.ProjectButton.PerformClick, False)
                 Dim project As DataRow = AppState.FanDataSet.Tables("6545").Rows(0)
                 Assert.StartsWith("43619;1;", CStr(project("10735")))
