@@ -101,12 +101,14 @@ Partial Public Class FrmEingabe
         If M1ToolStripMenuItem.Enabled = False Then
             If M1ToolStripMenuItem.Checked Then
                 M2ToolStripMenuItem.Checked = True
+                M1ToolStripMenuItem.Checked = False
             End If
         End If
 
         If M2ToolStripMenuItem.Enabled = False Then
             If M1ToolStripMenuItem.Enabled Then
                 M1ToolStripMenuItem.Checked = True
+                M2ToolStripMenuItem.Checked = False
             Else
                 M2ToolStripMenuItem.Checked = False
             End If
