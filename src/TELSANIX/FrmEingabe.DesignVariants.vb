@@ -108,10 +108,8 @@ Partial Public Class FrmEingabe
         If M2ToolStripMenuItem.Enabled = False Then
             If M1ToolStripMenuItem.Enabled Then
                 M1ToolStripMenuItem.Checked = True
-                M2ToolStripMenuItem.Checked = False
-            Else
-                M2ToolStripMenuItem.Checked = False
             End If
+            M2ToolStripMenuItem.Checked = False
         End If
 
         If M1ToolStripMenuItem.Checked = False And M2ToolStripMenuItem.Checked = False Then
